@@ -1,0 +1,52 @@
+Partial Class FormImposta_AL
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents Panel1B As System.Windows.Forms.Panel
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1B As System.Windows.Forms.Label
+    Friend WithEvents Panel2B As System.Windows.Forms.Panel
+    Friend WithEvents Panel30 As System.Windows.Forms.Panel
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox23 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2B As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2A As System.Windows.Forms.Panel
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label2A As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2A As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1A As System.Windows.Forms.Panel
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label1A As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1A As System.Windows.Forms.PictureBox
+    Public WithEvents Button_Exit As System.Windows.Forms.Button
+    Public WithEvents Button_Apply As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1B_18B As Label
+    Friend WithEvents Label1B_18A As Label
+    Public WithEvents Label1B_8B As System.Windows.Forms.Label
+    Public WithEvents Label1B_7B As System.Windows.Forms.Label
+    Public WithEvents Label1B_6B As System.Windows.Forms.Label
+    Public WithEvents Label1B_5B As System.Windows.Forms.Label
+    Public WithEvents Label1B_4B As System.Windows.Forms.Label
+    Public WithEvents Label1B_3B As System.Windows.Forms.Label
+    Friend WithEvents Label1B_1A As Label
+    Friend WithEvents Label1B_17B As Label
+    Friend WithEvents Label1B_3A As Label
+    Friend WithEvents Label1B_4A As Label
+    Friend WithEvents Label1B_5A As Label
+    Friend WithEvents Label1B_6A As Label
+    Friend WithEvents Label1B_7A As Label
+    Friend WithEvents Label1B_8A As Label
+    Public WithEvents Label1B_1B As Label
+    Friend WithEvents Label1B_11A As Label
+    Friend WithEvents Label1B_12A As Label
+End Class

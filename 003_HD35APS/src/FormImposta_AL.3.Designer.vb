@@ -1,0 +1,49 @@
+Partial Class FormImposta_AL
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1B_13A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_17A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_14A As System.Windows.Forms.Label
+    Public WithEvents Label1B_11B As System.Windows.Forms.Label
+    Public WithEvents Label1B_12B As System.Windows.Forms.Label
+    Public WithEvents Label1B_13B As System.Windows.Forms.Label
+    Public WithEvents Label1B_14B As System.Windows.Forms.Label
+    Public WithEvents Button_Reload As System.Windows.Forms.Button
+    Friend WithEvents Panel7A As System.Windows.Forms.Panel
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label7A As System.Windows.Forms.Label
+    Friend WithEvents PictureBox7A As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel7B As System.Windows.Forms.Panel
+    Friend WithEvents Button7B_1 As System.Windows.Forms.Button
+    Public WithEvents GroupBox7B_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7B_1 As System.Windows.Forms.Label
+    Friend WithEvents Panel31 As System.Windows.Forms.Panel
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox7B As System.Windows.Forms.PictureBox
+    Friend WithEvents Label7B As System.Windows.Forms.Label
+    Friend WithEvents Button2B_1 As System.Windows.Forms.Button
+    Public WithEvents PictureBox2B_3 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox2B_2 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox2B_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label7B_2 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2B_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents Label4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label5 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents PictureBox2B_5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label7B_3 As System.Windows.Forms.Label
+    Public WithEvents PictureBox2B_3W As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox2B_2W As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox2B_1W As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox2B_5W As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox3B_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox4B_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton4B_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton4B_1 As System.Windows.Forms.RadioButton
+    Public WithEvents PictureBox4B_13 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel8B As System.Windows.Forms.Panel
+    Friend WithEvents Panel8B_1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+End Class

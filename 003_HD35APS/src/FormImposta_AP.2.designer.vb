@@ -1,0 +1,55 @@
+Partial Class FormImposta_AP
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Button_Exit As System.Windows.Forms.Button
+    Public WithEvents Button_Apply As System.Windows.Forms.Button
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1B_1A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_3A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_4A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_5A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_6A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_7A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_8A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_9A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_10A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_11A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_12A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_13A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_14A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_15A As System.Windows.Forms.Label
+    Friend WithEvents Label1B_16A As System.Windows.Forms.Label
+    Public WithEvents PictureBox2B_1 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox2B_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Label6B_1 As System.Windows.Forms.Label
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents Panel1B As System.Windows.Forms.Panel
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1B As System.Windows.Forms.Label
+    Friend WithEvents Panel2B As System.Windows.Forms.Panel
+    Friend WithEvents Panel30 As System.Windows.Forms.Panel
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox23 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2B As System.Windows.Forms.Label
+    Friend WithEvents Panel3B As System.Windows.Forms.Panel
+    Friend WithEvents Panel50 As System.Windows.Forms.Panel
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox32 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label3B As System.Windows.Forms.Label
+    Friend WithEvents Panel4B As System.Windows.Forms.Panel
+    Friend WithEvents Panel61 As System.Windows.Forms.Panel
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox26 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label4B As System.Windows.Forms.Label
+    Friend WithEvents Panel6B As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox25 As System.Windows.Forms.PictureBox
+End Class

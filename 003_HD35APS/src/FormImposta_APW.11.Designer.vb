@@ -1,0 +1,50 @@
+Partial Class FormImposta_APW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button23 As Button
+    Friend WithEvents Button24 As Button
+    Friend WithEvents Button25 As Button
+    Public WithEvents PictureBox26 As PictureBox
+    Public WithEvents PictureBox37 As PictureBox
+    Friend WithEvents IP_addr_0 As NumericUpDown
+    Friend WithEvents IP_addr_1 As NumericUpDown
+    Friend WithEvents IP_addr_2 As NumericUpDown
+    Friend WithEvents IP_addr_3 As NumericUpDown
+    Friend WithEvents Panel28 As Panel
+    Friend WithEvents Panel30 As Panel
+    Friend WithEvents IP_gat_3 As NumericUpDown
+    Friend WithEvents IP_gat_2 As NumericUpDown
+    Friend WithEvents IP_gat_1 As NumericUpDown
+    Friend WithEvents IP_gat_0 As NumericUpDown
+    Friend WithEvents Panel29 As Panel
+    Friend WithEvents IP_sub_3 As NumericUpDown
+    Friend WithEvents IP_sub_2 As NumericUpDown
+    Friend WithEvents IP_sub_1 As NumericUpDown
+    Friend WithEvents IP_sub_0 As NumericUpDown
+    Friend WithEvents Panel32 As Panel
+    Friend WithEvents IP_dns2_3 As NumericUpDown
+    Friend WithEvents IP_dns2_2 As NumericUpDown
+    Friend WithEvents IP_dns2_1 As NumericUpDown
+    Friend WithEvents IP_dns2_0 As NumericUpDown
+    Friend WithEvents Panel31 As Panel
+    Friend WithEvents IP_dns1_3 As NumericUpDown
+    Friend WithEvents IP_dns1_2 As NumericUpDown
+    Friend WithEvents IP_dns1_1 As NumericUpDown
+    Friend WithEvents IP_dns1_0 As NumericUpDown
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents Panel34 As Panel
+    Friend WithEvents DataGridView_wifi As DataGridView
+    Friend WithEvents Panel1B As Panel
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Button1B As Button
+    Friend WithEvents PictureBox1B As PictureBox
+    Friend WithEvents Label1B As Label
+    Friend WithEvents Panel1A As Panel
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label1A As Label
+    Friend WithEvents PictureBox1A As PictureBox
+    Friend WithEvents Label1B_2A As Label
+    Friend WithEvents Label1B_1A As Label
+    Friend WithEvents Button27 As Button
+    Friend WithEvents Button26 As Button
+End Class

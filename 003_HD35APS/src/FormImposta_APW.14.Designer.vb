@@ -1,0 +1,55 @@
+Partial Class FormImposta_APW
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox19 As TextBox
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Panel36 As Panel
+    Friend WithEvents Panel40 As Panel
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label18A As Label
+    Friend WithEvents PictureBox62 As PictureBox
+    Friend WithEvents Panel37 As Panel
+    Friend WithEvents Label129 As Label
+    Friend WithEvents Label15A As Label
+    Friend WithEvents PictureBox74 As PictureBox
+    Friend WithEvents Panel41 As Panel
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label17A As Label
+    Friend WithEvents PictureBox63 As PictureBox
+    Friend WithEvents Panel42 As Panel
+    Friend WithEvents Label99 As Label
+    Friend WithEvents Label16A As Label
+    Friend WithEvents PictureBox64 As PictureBox
+    Friend WithEvents Panel38 As Panel
+    Friend WithEvents Label131 As Label
+    Friend WithEvents Label14A As Label
+    Friend WithEvents PictureBox75 As PictureBox
+    Friend WithEvents Panel39 As Panel
+    Friend WithEvents Label133 As Label
+    Friend WithEvents Label13A As Label
+    Friend WithEvents PictureBox76 As PictureBox
+    Friend WithEvents Panel43 As Panel
+    Friend WithEvents Label102 As Label
+    Friend WithEvents Button37 As Button
+    Friend WithEvents PictureBox65 As PictureBox
+    Friend WithEvents PictureBox67 As PictureBox
+    Friend WithEvents PictureBox68 As PictureBox
+    Friend WithEvents TextBox21 As TextBox
+    Friend WithEvents Label104 As Label
+    Friend WithEvents TextBox22 As TextBox
+    Friend WithEvents Label105 As Label
+    Friend WithEvents Label16A_B As Label
+    Friend WithEvents Panel44 As Panel
+    Friend WithEvents PictureBox69 As PictureBox
+    Friend WithEvents Label107 As Label
+    Friend WithEvents TextBoxSERVERTEST As TextBox
+    Friend WithEvents Label108 As Label
+    Friend WithEvents Button38 As Button
+    Friend WithEvents PictureBox70 As PictureBox
+    Friend WithEvents Label18A_B As Label
+    Friend WithEvents Button39 As Button
+    Friend WithEvents TextBox24 As TextBox
+    Friend WithEvents Label110 As Label
+    Friend WithEvents Panel45 As Panel
+    Friend WithEvents GroupBox14 As GroupBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class FormImposta_APW
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents PictureBox27 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox17 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox16 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label3B As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox33 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox34 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox35 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label5AX As System.Windows.Forms.Label
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox36 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox42 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox44 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox45 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label8A As System.Windows.Forms.Label
+    Friend WithEvents PictureBox51 As System.Windows.Forms.PictureBox
+    Public WithEvents PictureBox40 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox_ftp_startTime As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_ftp_startTime As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker_init_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker_init_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents GroupBox_ftp_periodico As System.Windows.Forms.GroupBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+End Class

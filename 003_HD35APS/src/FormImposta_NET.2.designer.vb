@@ -1,0 +1,53 @@
+Partial Class FormImposta_NET
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Panel9 As Panel
+    Friend WithEvents Panel5A As Panel
+    Friend WithEvents Label52 As Label
+    Friend WithEvents Label5A As Label
+    Friend WithEvents PictureBox5A As PictureBox
+    Friend WithEvents Panel4A As Panel
+    Friend WithEvents Label70 As Label
+    Friend WithEvents Label4A As Label
+    Friend WithEvents PictureBox4A As PictureBox
+    Friend WithEvents Panel3A As Panel
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label3A As Label
+    Friend WithEvents PictureBox3A As PictureBox
+    Friend WithEvents Panel2A As Panel
+    Friend WithEvents Label74 As Label
+    Friend WithEvents Label2A As Label
+    Friend WithEvents PictureBox2A As PictureBox
+    Friend WithEvents Panel1A As Panel
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label1A As Label
+    Friend WithEvents PictureBox1A As PictureBox
+    Friend WithEvents Panel1B As Panel
+    Friend WithEvents Panel24 As Panel
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Label65 As Label
+    Friend WithEvents PictureBox24 As PictureBox
+    Friend WithEvents Label1B As Label
+    Public WithEvents Button_Exit As Button
+    Public WithEvents Button_Apply As Button
+    Friend WithEvents StatusStrip2 As StatusStrip
+    Friend WithEvents Label4 As ToolStripStatusLabel
+    Friend WithEvents Button1B_1 As Button
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents ToolStripStatusLabel1B_1 As ToolStripStatusLabel
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Button1B_2 As Button
+    Private WithEvents Label3 As Label
+    Private WithEvents Label2 As Label
+    Friend WithEvents Panel2B As Panel
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button2B_1 As Button
+    Friend WithEvents Panel30 As Panel
+    Friend WithEvents Label58 As Label
+    Friend WithEvents PictureBox23 As PictureBox
+    Friend WithEvents Label2B As Label
+    Private WithEvents Label2B_2 As Label
+    Private WithEvents Label6 As Label
+    Private WithEvents Label7 As Label
+    Friend WithEvents Panel2 As Panel
+End Class

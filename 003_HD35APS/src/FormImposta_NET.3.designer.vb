@@ -1,0 +1,56 @@
+Partial Class FormImposta_NET
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents Label2B_1 As System.Windows.Forms.Label
+    Public WithEvents ToolStripProgressBar1B_1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents Panel4B As System.Windows.Forms.Panel
+    Public WithEvents PictureBox4B_1W As System.Windows.Forms.PictureBox
+    Friend WithEvents Button4B_2 As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip3 As StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Ch As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Packet As System.Windows.Forms.ColumnHeader
+    Friend WithEvents RSSI As System.Windows.Forms.ColumnHeader
+    Friend WithEvents n_RSSI As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button4B_1 As Button
+    Friend WithEvents Panel61 As Panel
+    Friend WithEvents Label60 As Label
+    Friend WithEvents PictureBox26 As PictureBox
+    Friend WithEvents Label4B As Label
+    Friend WithEvents Panel5B As Panel
+    Friend WithEvents Button5B_2 As Button
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents Button5B_help As Button
+    Friend WithEvents Label62 As Label
+    Friend WithEvents PictureBox27 As PictureBox
+    Friend WithEvents Label5B As Label
+    Friend WithEvents Panel3B As Panel
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Panel50 As Panel
+    Friend WithEvents Label68 As Label
+    Friend WithEvents PictureBox32 As PictureBox
+    Friend WithEvents Label3B As Label
+    Friend WithEvents Label3B_1 As Label
+    Friend WithEvents Button3B_1 As Button
+    Friend WithEvents PictureBox1 As PictureBox
+    Private WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label5B_5 As Windows.Forms.RichTextBox
+    Private WithEvents Label2B_5 As Label
+    Private WithEvents Label2B_4 As Label
+    Private WithEvents Label2B_3 As Label
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents Label5 As ToolStripStatusLabel
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents Panel3 As Panel
+    Public WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents Panel6A As Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label6A As Label
+    Friend WithEvents PictureBox6A As PictureBox
+    Friend WithEvents Panel6B As Panel
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Label12 As Label
+    Friend WithEvents PictureBox6B As PictureBox
+End Class

@@ -1,0 +1,49 @@
+Partial Class FormSetup_Alarm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TreeView_IN_Net As System.Windows.Forms.TreeView
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents Input As System.Windows.Forms.TabPage
+    Friend WithEvents Output As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl_IN_Alarm As System.Windows.Forms.TabControl
+    Friend WithEvents AL_IN_1 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_2 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_3 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_4 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_5 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_6 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_7 As System.Windows.Forms.TabPage
+    Friend WithEvents AL_IN_8 As System.Windows.Forms.TabPage
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents CheckBox_IN As System.Windows.Forms.CheckBox
+    Friend WithEvents TreeViewAL_IN_1 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_2 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_3 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_4 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_5 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_6 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_7 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeViewAL_IN_8 As System.Windows.Forms.TreeView
+    Friend WithEvents CheckBoxAL_IN_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAL_IN_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabControl_OUT_Alarm As System.Windows.Forms.TabControl
+    Friend WithEvents AL_OUT_1 As System.Windows.Forms.TabPage
+    Friend WithEvents TreeViewAL_OUT_1 As System.Windows.Forms.TreeView
+    Friend WithEvents CheckBoxAL_OUT_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents AL_OUT_2 As System.Windows.Forms.TabPage
+    Friend WithEvents TreeViewAL_OUT_2 As System.Windows.Forms.TreeView
+    Friend WithEvents CheckBoxAL_OUT_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents AL_OUT_3 As System.Windows.Forms.TabPage
+    Friend WithEvents TreeViewAL_OUT_3 As System.Windows.Forms.TreeView
+    Friend WithEvents CheckBoxAL_OUT_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents AL_OUT_4 As System.Windows.Forms.TabPage
+    Friend WithEvents TreeViewAL_OUT_4 As System.Windows.Forms.TreeView
+End Class

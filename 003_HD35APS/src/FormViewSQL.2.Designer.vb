@@ -1,0 +1,51 @@
+Partial Class FormViewSQL
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStripExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripLast As System.Windows.Forms.ToolStripButton
+    Public WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripFirst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Private WithEvents zg1 As ZedGraph.ZedGraphControl
+    Public WithEvents MySQL_data As ToolStripStatusLabel
+    Friend WithEvents ToolStripButton1 As ToolStripButton
+    Private WithEvents colorDialog1 As ColorDialog
+    Friend WithEvents ToolStripRefresh As ToolStripSplitButton
+    Friend WithEvents AutoaggToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SetupintvToolStripMenuItem As ToolStripMenuItem
+    Public WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Public WithEvents MySQL_status As ToolStripStatusLabel
+    Friend WithEvents ToolStripButton4 As ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents SplitContainer3 As SplitContainer
+    Friend WithEvents DateTimePicker4 As DateTimePicker
+    Friend WithEvents DateTimePicker3 As DateTimePicker
+    Friend WithEvents DateTimePicker1 As DateTimePicker
+    Public WithEvents DumpBackground As ToolStripStatusLabel
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents ComboBox_Scroll As ComboBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents ComboBox_Scale As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Button4 As Button
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents DateTimePicker2 As DateTimePicker
+    Friend WithEvents Ck_Marker As CheckBox
+    Friend WithEvents ToolStripButton5 As ToolStripDropDownButton
+    Friend WithEvents SfondoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AssiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Panel1 As Panel
+End Class

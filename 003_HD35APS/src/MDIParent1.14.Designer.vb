@@ -1,0 +1,52 @@
+Partial Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SetupDataGridToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SetupDataGridToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ConnectionTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents TableLayoutPanel20 As TableLayoutPanel
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Strip_Dumpdati As ToolStripDropDownButton
+    Friend WithEvents ScaricodatiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SetupscaricodatiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StartmonitorToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SetupmonitorToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents DumpdatiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StartdumpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SetupdumpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As ToolStripSeparator
+    Friend WithEvents RadioButton1 As RadioButton
+    Friend WithEvents RadioButton2 As RadioButton
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents Strip_Alarm As ToolStripButton
+    Friend WithEvents Strip_User As ToolStripButton
+    Friend WithEvents SetupUserToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Strip_Activity As ToolStripButton
+    Friend WithEvents AttivitaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripLogout As ToolStripMenuItem
+    Friend WithEvents Strip_Net As ToolStripButton
+    Friend WithEvents ConfigAPToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem9 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents HIDterminalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label100 As Label
+    Friend WithEvents Label99 As Label
+    Friend WithEvents Label98 As Label
+    Friend WithEvents Label97 As Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ContentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LicenzaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolBarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusBarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TreeviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Strip_Help As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Monitortool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Stri_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DettagliToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IconeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Strip_Exit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents saveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConnectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CartellaDiLavoroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents UsercodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListBox_SerCmd As System.Windows.Forms.ListBox
+    Friend WithEvents ViewSerialCommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Strip_Monitor As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents MonitorToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetupFTPToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Public WithEvents dataGridView_Principale As System.Windows.Forms.DataGridView
+    Friend WithEvents Label_InfoAP As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+End Class
