@@ -3631,8 +3631,8 @@ Module Variabili
 
     Public Const CODICE_FISSO As String = "<FIXED_CODE>"
 
-    Public key As Byte()
-    Public iv As Byte()
+    Public key As Byte() = New Byte(23) {}
+    Public iv As Byte() = New Byte(7) {}
 
     Public dt_admin As System.Data.DataTable
     Public dt_superuser As System.Data.DataTable
