@@ -288,10 +288,10 @@ Module Variabili
 
     ''' <summary>
     ''' Inside this namespace, a bare Environment resolves to this field, so calls to the system
-    ''' Environment class must use System.Environment. It is an Integer, while the AMBIENTE_ codes
-    ''' are strings, so comparisons need a conversion.
+    ''' Environment class must use System.Environment. It holds the AMBIENTE_ code of the accepted
+    ''' password, or the text "Wrong password".
     ''' </summary>
-    Public Environment As Integer = 0
+    Public Environment As String = AMBIENTE_BASE
     Public Language As String = "ENG"
     Public VerSW As String = ""
     Public Radice As String = String.Empty
@@ -319,4 +319,25 @@ Module Variabili
     ''' 32767 is Int16.MaxValue.
     ''' </summary>
     Public HEX_EDIT_LIMIT_SIZE As Integer = 32767
+
+    ''' <summary>
+    ''' Connection.txt's values: 0 CP2110 (HID), 1 TCP server, 2 TCP client, 3 HD208 (HID). The
+    ''' form reads the address and port before Connection.txt is read, so they start at its defaults.
+    ''' </summary>
+    Public TipoConnessione As String = "0"
+    Public TcpPort As String = "1470"
+    Public TcpAddress As String = "127.0.0.1"
+    ''' <summary>
+    ''' True while nothing is connected.
+    ''' </summary>
+    Public fg_connect As Boolean = True
+    Public fg_tcp_connect As Integer = -1
+    Public LabelToView As String
+    ''' <summary>
+    ''' FIW (firmware upload), GNT or DNT (network file from or to the AP): the loader modes, set at
+    ''' the start; empty for the plain terminal.
+    ''' </summary>
+    Public tipoFunzionamento As String = ""
+    Public LogFileName As String = "LogFile.txt"
+    Public LogFilePath As String
 End Module

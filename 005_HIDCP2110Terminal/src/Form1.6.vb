@@ -10,7 +10,6 @@ Partial Public Class Form1
 #Region "TCP"
     'server
 #End Region
-    Public Const CAN As Byte = &H18
 
 #Region "XFER"
 
