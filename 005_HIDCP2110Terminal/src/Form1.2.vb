@@ -278,7 +278,7 @@ Partial Public Class Form1
         If TipoConnessione = "3" Then
             ' HD208
             m_comboHD208List.Items.Clear()
-            arrDeviceHID_HD208 = loaderHID_HD208.GetDevices
+            arrDeviceHID_HD208 = loaderHID_HD208.GetDevices.ToArray
             Dim index As Short = 0
             For i = 0 To arrDeviceHID_HD208.Length - 1
                 If (arrDeviceHID_HD208(i).ProductID = PID_HD208_B _
@@ -291,10 +291,11 @@ Partial Public Class Form1
                         index = m_comboHD208List.Items.Count - 1
                     End If
                     m_comboHD208List.SelectedIndex = index
+                    ' index counts the list's entries, not the loader's devices: keep the device of the selected entry.
+                    If index = m_comboHD208List.Items.Count - 1 Then SelectedDeviceHID_HD208 = arrDeviceHID_HD208(i)
                 End If
 
             Next i
-            SelectedDeviceHID_HD208 = arrDeviceHID_HD208(index)
             ' The HD208 branch always reports success, whatever was found.
             Return True
         Else

@@ -1,7 +1,9 @@
 ' STAND-IN for the CP2110 HID-to-UART DLL (SLABHIDtoUART.dll, a Windows DLL) and the CP2110 device.
 ' One device is found at VID &H10C4 / PID &HEA80 while the environment variable CP2110_UART_PORT holds
 ' a TCP port: its UART is looped to 127.0.0.1:<port>, where a test or a user plays the instrument
-' (for example `nc -l 127.0.0.1 5000`). With no port set no device is found.
+' (for example `nc -lk 127.0.0.1 5000`). With no port set no device is found. The UART stays wired to
+' the instrument while the device is closed and opened again; a link the instrument closed is made
+' again at the next open.
 ' Only the calls and constants the programs use; values written from their callers.
 Imports System.Collections.Generic
 Imports System.Diagnostics
@@ -43,7 +45,6 @@ Public Module SLAB_CP2110
     Private Const VERSION As Byte = 1
 
     Private Class OpenDevice
-        Public Client As TcpClient
         Public BaudRate As UInteger = 115200
         Public DataBits, Parity, StopBits, FlowControl As Byte
         Public ReadTimeout As UInteger = 1000
@@ -52,6 +53,7 @@ Public Module SLAB_CP2110
 
     Private ReadOnly opened As New Dictionary(Of Long, OpenDevice)
     Private nextHandle As Long = 1
+    Private link As TcpClient
 
     ''' <summary>The TCP port of the instrument, or 0 when no device is plugged.</summary>
     Private Function UartPort() As Integer
@@ -60,7 +62,7 @@ Public Module SLAB_CP2110
         Return port
     End Function
 
-    Private Function DeviceString(options As Integer) As String
+    Private Function StringOf(options As Integer) As String
         Select Case options
             Case HidUartStringType.HID_UART_VID_STR : Return STANDIN_VID.ToString("X4")
             Case HidUartStringType.HID_UART_PID_STR : Return STANDIN_PID.ToString("X4")
@@ -88,6 +90,11 @@ Public Module SLAB_CP2110
         Return d
     End Function
 
+    ''' <summary>False once the instrument has closed the link.</summary>
+    Private Function Wired() As Boolean
+        Return link IsNot Nothing AndAlso link.Client IsNot Nothing AndAlso link.Connected
+    End Function
+
     Public Function HidUart_GetNumDevices(ByRef numDevices As UInteger, vid As UShort, pid As UShort) As Integer
         numDevices = If(vid = STANDIN_VID AndAlso pid = STANDIN_PID AndAlso UartPort() > 0, 1UI, 0UI)
         Return HID_UART_SUCCESS
@@ -97,24 +104,26 @@ Public Module SLAB_CP2110
         Dim n As UInteger
         HidUart_GetNumDevices(n, vid, pid)
         If deviceNum >= n Then Return HID_UART_DEVICE_NOT_FOUND
-        Return PutString(DeviceString(options), deviceString)
+        Return PutString(StringOf(options), deviceString)
     End Function
 
     Public Function HidUart_Open(ByRef device As IntPtr, deviceNum As UInteger, vid As UShort, pid As UShort) As Integer
         Dim n As UInteger
         HidUart_GetNumDevices(n, vid, pid)
         If deviceNum >= n Then Return HID_UART_DEVICE_NOT_FOUND
-        Dim d As New OpenDevice
-        Try
-            d.Client = New TcpClient()
-            d.Client.NoDelay = True
-            d.Client.Connect("127.0.0.1", UartPort())
-        Catch ex As SocketException
-            Return HID_UART_DEVICE_ACCESS_ERROR
-        End Try
         SyncLock opened
+            If Not Wired() Then
+                Try
+                    link = New TcpClient()
+                    link.NoDelay = True
+                    link.Connect("127.0.0.1", UartPort())
+                Catch ex As SocketException
+                    link = Nothing
+                    Return HID_UART_DEVICE_ACCESS_ERROR
+                End Try
+            End If
             device = New IntPtr(nextHandle)
-            opened(nextHandle) = d
+            opened(nextHandle) = New OpenDevice
             nextHandle += 1
         End SyncLock
         Return HID_UART_SUCCESS
@@ -123,7 +132,7 @@ Public Module SLAB_CP2110
     Public Function HidUart_IsOpened(device As IntPtr, ByRef isOpened As Integer) As Integer
         Dim d As OpenDevice = Find(device)
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
-        isOpened = If(d.Client.Connected, 1, 0)
+        isOpened = 1
         Return HID_UART_SUCCESS
     End Function
 
@@ -133,13 +142,12 @@ Public Module SLAB_CP2110
         SyncLock opened
             opened.Remove(device.ToInt64())
         End SyncLock
-        d.Client.Close()
         Return HID_UART_SUCCESS
     End Function
 
     Public Function HidUart_GetOpenedString(device As IntPtr, deviceString As Byte(), options As Integer) As Integer
         If Find(device) Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
-        Return PutString(DeviceString(options), deviceString)
+        Return PutString(StringOf(options), deviceString)
     End Function
 
     Public Function HidUart_GetPartNumber(device As IntPtr, ByRef partNumber As Byte, ByRef version As Byte) As Integer
@@ -179,14 +187,18 @@ Public Module SLAB_CP2110
         numBytesRead = 0
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
         If numBytesToRead > buffer.Length Then Return HID_UART_INVALID_REQUEST_LENGTH
-        Dim sock As Socket = d.Client.Client
+        If Not Wired() Then Return HID_UART_DEVICE_IO_FAILED
+        Dim sock As Socket = link.Client
         Dim clock As Stopwatch = Stopwatch.StartNew()
         Try
             While numBytesRead < numBytesToRead
                 Dim left As Long = d.ReadTimeout - clock.ElapsedMilliseconds
                 If left <= 0 OrElse Not sock.Poll(CInt(left * 1000), SelectMode.SelectRead) Then Exit While
                 Dim got As Integer = sock.Receive(buffer, CInt(numBytesRead), CInt(numBytesToRead - numBytesRead), SocketFlags.None)
-                If got = 0 Then Return HID_UART_DEVICE_IO_FAILED
+                If got = 0 Then
+                    link.Close()
+                    Return HID_UART_DEVICE_IO_FAILED
+                End If
                 numBytesRead += CUInt(got)
             End While
         Catch ex As SocketException
@@ -200,9 +212,10 @@ Public Module SLAB_CP2110
         numBytesWritten = 0
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
         If numBytesToWrite > buffer.Length Then Return HID_UART_INVALID_REQUEST_LENGTH
+        If Not Wired() Then Return HID_UART_DEVICE_IO_FAILED
         Try
-            d.Client.Client.SendTimeout = CInt(d.WriteTimeout)
-            numBytesWritten = CUInt(d.Client.Client.Send(buffer, 0, CInt(numBytesToWrite), SocketFlags.None))
+            link.Client.SendTimeout = CInt(d.WriteTimeout)
+            numBytesWritten = CUInt(link.Client.Send(buffer, 0, CInt(numBytesToWrite), SocketFlags.None))
         Catch ex As SocketException
             Return If(ex.SocketErrorCode = SocketError.TimedOut, HID_UART_WRITE_TIMED_OUT, HID_UART_WRITE_ERROR)
         End Try
@@ -213,9 +226,10 @@ Public Module SLAB_CP2110
     Public Function HidUart_FlushBuffers(device As IntPtr, flushTransmit As Boolean, flushReceive As Boolean) As Integer
         Dim d As OpenDevice = Find(device)
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
+        If Not Wired() Then Return HID_UART_DEVICE_IO_FAILED
         Try
-            While flushReceive AndAlso d.Client.Available > 0
-                d.Client.Client.Receive(New Byte(d.Client.Available - 1) {})
+            While flushReceive AndAlso link.Available > 0
+                link.Client.Receive(New Byte(link.Available - 1) {})
             End While
         Catch ex As SocketException
             Return HID_UART_DEVICE_IO_FAILED
