@@ -2,12 +2,14 @@
 ' One device is found at VID &H10C4 / PID &HEA80 while the environment variable CP2110_UART_PORT holds
 ' a TCP port: its UART is looped to 127.0.0.1:<port>, where a test or a user plays the instrument
 ' (for example `nc -lk 127.0.0.1 5000`). With no port set no device is found. The UART stays wired to
-' the instrument while the device is closed and opened again; a link the instrument closed is made
-' again at the next open.
+' the instrument while the device is closed and opened again. As on a UART, an instrument that has
+' gone sends nothing (reads time out) and takes whatever is written; the next open links again, to
+' the port set then.
 ' Only the calls and constants the programs use; values written from their callers.
 Imports System.Collections.Generic
 Imports System.Diagnostics
 Imports System.Net.Sockets
+Imports System.Threading
 
 Public Module SLAB_CP2110
 
@@ -54,6 +56,7 @@ Public Module SLAB_CP2110
     Private ReadOnly opened As New Dictionary(Of Long, OpenDevice)
     Private nextHandle As Long = 1
     Private link As TcpClient
+    Private linkPort As Integer
 
     ''' <summary>The TCP port of the instrument, or 0 when no device is plugged.</summary>
     Private Function UartPort() As Integer
@@ -90,9 +93,9 @@ Public Module SLAB_CP2110
         Return d
     End Function
 
-    ''' <summary>False once the instrument has closed the link.</summary>
+    ''' <summary>False once the instrument has closed the link or another port is set.</summary>
     Private Function Wired() As Boolean
-        Return link IsNot Nothing AndAlso link.Client IsNot Nothing AndAlso link.Connected
+        Return link IsNot Nothing AndAlso link.Client IsNot Nothing AndAlso link.Connected AndAlso linkPort = UartPort()
     End Function
 
     Public Function HidUart_GetNumDevices(ByRef numDevices As UInteger, vid As UShort, pid As UShort) As Integer
@@ -114,9 +117,11 @@ Public Module SLAB_CP2110
         SyncLock opened
             If Not Wired() Then
                 Try
+                    If link IsNot Nothing Then link.Close()
                     link = New TcpClient()
                     link.NoDelay = True
-                    link.Connect("127.0.0.1", UartPort())
+                    linkPort = UartPort()
+                    link.Connect("127.0.0.1", linkPort)
                 Catch ex As SocketException
                     link = Nothing
                     Return HID_UART_DEVICE_ACCESS_ERROR
@@ -187,23 +192,19 @@ Public Module SLAB_CP2110
         numBytesRead = 0
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
         If numBytesToRead > buffer.Length Then Return HID_UART_INVALID_REQUEST_LENGTH
-        If Not Wired() Then Return HID_UART_DEVICE_IO_FAILED
-        Dim sock As Socket = link.Client
         Dim clock As Stopwatch = Stopwatch.StartNew()
         Try
-            While numBytesRead < numBytesToRead
+            While numBytesRead < numBytesToRead AndAlso Wired()
                 Dim left As Long = d.ReadTimeout - clock.ElapsedMilliseconds
-                If left <= 0 OrElse Not sock.Poll(CInt(left * 1000), SelectMode.SelectRead) Then Exit While
-                Dim got As Integer = sock.Receive(buffer, CInt(numBytesRead), CInt(numBytesToRead - numBytesRead), SocketFlags.None)
-                If got = 0 Then
-                    link.Close()
-                    Return HID_UART_DEVICE_IO_FAILED
-                End If
+                If left <= 0 OrElse Not link.Client.Poll(CInt(left * 1000), SelectMode.SelectRead) Then Exit While
+                Dim got As Integer = link.Client.Receive(buffer, CInt(numBytesRead), CInt(numBytesToRead - numBytesRead), SocketFlags.None)
+                If got = 0 Then link.Close()
                 numBytesRead += CUInt(got)
             End While
         Catch ex As SocketException
-            Return HID_UART_READ_ERROR
+            link.Close()
         End Try
+        If numBytesRead < numBytesToRead Then Thread.Sleep(CInt(Math.Max(0, d.ReadTimeout - clock.ElapsedMilliseconds)))
         Return If(numBytesRead = numBytesToRead, HID_UART_SUCCESS, HID_UART_READ_TIMED_OUT)
     End Function
 
@@ -212,13 +213,17 @@ Public Module SLAB_CP2110
         numBytesWritten = 0
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
         If numBytesToWrite > buffer.Length Then Return HID_UART_INVALID_REQUEST_LENGTH
-        If Not Wired() Then Return HID_UART_DEVICE_IO_FAILED
         Try
-            link.Client.SendTimeout = CInt(d.WriteTimeout)
-            numBytesWritten = CUInt(link.Client.Send(buffer, 0, CInt(numBytesToWrite), SocketFlags.None))
+            If Wired() Then
+                link.Client.SendTimeout = CInt(d.WriteTimeout)
+                link.Client.Send(buffer, 0, CInt(numBytesToWrite), SocketFlags.None)
+            End If
+        Catch ex As SocketException When ex.SocketErrorCode = SocketError.TimedOut
+            Return HID_UART_WRITE_TIMED_OUT
         Catch ex As SocketException
-            Return If(ex.SocketErrorCode = SocketError.TimedOut, HID_UART_WRITE_TIMED_OUT, HID_UART_WRITE_ERROR)
+            link.Close()
         End Try
+        numBytesWritten = numBytesToWrite
         Return HID_UART_SUCCESS
     End Function
 
@@ -226,13 +231,12 @@ Public Module SLAB_CP2110
     Public Function HidUart_FlushBuffers(device As IntPtr, flushTransmit As Boolean, flushReceive As Boolean) As Integer
         Dim d As OpenDevice = Find(device)
         If d Is Nothing Then Return HID_UART_INVALID_DEVICE_OBJECT
-        If Not Wired() Then Return HID_UART_DEVICE_IO_FAILED
         Try
-            While flushReceive AndAlso link.Available > 0
+            While flushReceive AndAlso Wired() AndAlso link.Available > 0
                 link.Client.Receive(New Byte(link.Available - 1) {})
             End While
         Catch ex As SocketException
-            Return HID_UART_DEVICE_IO_FAILED
+            link.Close()
         End Try
         Return HID_UART_SUCCESS
     End Function
