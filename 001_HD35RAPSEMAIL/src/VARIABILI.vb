@@ -14,6 +14,7 @@ Module Variabili
     '********Variabili gestione cfr21 part 11***********************************
     Public fg_CFR21_part11 As Boolean
     Public NOME_DELTALOG As String
+    Public NOME_EVTAVIA As String
     'variabile che abilita la richiesta di inserimento chiave hardware
     Public fg_bypass_cfr21_hwkey As Boolean
     Public Mostro_CheckEmail As Boolean

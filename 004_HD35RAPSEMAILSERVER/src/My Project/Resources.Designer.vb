@@ -1,0 +1,39 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    'The project's resources, read by name from Resources.resx.
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("HD35RAP_S_EMAIL_SERVER.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property check1() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("check1", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
