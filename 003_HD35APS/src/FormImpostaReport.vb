@@ -27,18 +27,18 @@ Partial Public Class FormImpostaReport
     ''' not only through this form.
     ''' </summary>
     Friend WithEvents Panel_elenco_report As Panel
-    Friend WithEvents Label_row0 As Label
+    Friend WithEvents Label_row0 As System.Windows.Forms.Label
     Friend WithEvents Button2 As Button
     Friend WithEvents Button1 As Button
-    Friend WithEvents Label4 As Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents SplitContainer2 As SplitContainer
     Friend WithEvents SplitContainer3 As SplitContainer
     Friend WithEvents TabControl1 As TabControl
     Friend WithEvents TabPage1 As TabPage
-    Friend WithEvents Label5 As Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Panel2 As Panel
     Friend WithEvents Panel3 As Panel
-    Friend WithEvents Label8 As Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Panel2B_1 As Panel
     Friend WithEvents CheckBox1 As CheckBox
     Friend WithEvents Button3 As Button
@@ -54,8 +54,8 @@ Partial Public Class FormImpostaReport
     Friend WithEvents Column2 As DataGridViewTextBoxColumn
     Friend WithEvents Button5 As Button
     Friend WithEvents SaveFileDialog1 As SaveFileDialog
-    Friend WithEvents Label_row2 As Label
-    Friend WithEvents Label_row1 As Label
+    Friend WithEvents Label_row2 As System.Windows.Forms.Label
+    Friend WithEvents Label_row1 As System.Windows.Forms.Label
 
     ''' <summary>
     ''' Stays Nothing until a table is assigned, so reading its rows or columns before then throws.

@@ -308,7 +308,7 @@ Partial Public Class MDIParent1
                     If System.IO.Directory.Exists(Variabili.DirectoryIni + "graph") Then
                         Dim info_dir_graph As New System.IO.DirectoryInfo(Variabili.DirectoryIni + "graph")
                         Dim Direc() As System.IO.FileInfo = info_dir_graph.GetFiles("*.*")
-                        Dim D1 As IO.FileInfo
+                        Dim D1 As System.IO.FileInfo
                         ' Only files directly in the graph folder are removed. The first failing
                         ' delete ends the loop and leaves the remaining files.
                         For Each D1 In Direc

@@ -234,7 +234,7 @@ Partial Public Class MDIParent1
             End If
             Dim i As Integer = 0
             Dim j As Integer = 0
-            Dim strBld As New Text.StringBuilder
+            Dim strBld As New System.Text.StringBuilder
             Dim valori As String()
             Dim righe As String()
             ' Lines are split on CR, and stray LF characters are then removed.
