@@ -157,8 +157,8 @@ Partial Public Class FormViewSQL
 
 
         ' Title
-        Dim titleFont As Font = New Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-        Dim bodyFont As Font = New Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim titleFont As Font = New Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim bodyFont As Font = New Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
 
         If fg_CheckBox_stampa_grafici Then
             'Salva l'immagine dello ZedGraph 
