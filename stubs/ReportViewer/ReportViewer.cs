@@ -87,6 +87,12 @@ namespace Microsoft.Reporting.WinForms
             Controls.Add(grid);
             Controls.Add(header);
             grid.Click += (s, e) => OnClick(e);
+            // The columns are made when the grid binds: their headers are the captions the program set.
+            grid.DataBindingComplete += (s, e) =>
+            {
+                if (grid.DataSource is DataTable shown)
+                    foreach (DataGridViewColumn c in grid.Columns) c.HeaderText = shown.Columns[c.DataPropertyName].Caption;
+            };
         }
 
         public LocalReport LocalReport { get; } = new LocalReport();
@@ -111,8 +117,6 @@ namespace Microsoft.Reporting.WinForms
             }
             header.Text = string.Join(Environment.NewLine, LocalReport.Parameters.Where(p => p.Visible).Select(p => p.Name + ": " + p.Value));
             grid.DataSource = table;
-            foreach (DataGridViewColumn c in grid.Columns)
-                c.HeaderText = table.Columns[c.DataPropertyName].Caption;
         }
 
         static DataTable Rows(object value)

@@ -139,6 +139,7 @@ namespace iText.Layout
             closed = true;
             if (pdf.Stamper != null) pdf.Stamper.Close();
             else Open().Close();
+            pdf.Writer.Output.Dispose();
         }
 
         public void Dispose() => Close();
