@@ -110,7 +110,10 @@ namespace Dundas.Gauges.WinControl
         {
             RectangleF r = Bounds(area);
             PaintBack(g, r);
-            TextPainter.Draw(g, Text, Font, TextColor, r, TextAlignment);
+            if (FontUnit != FontUnit.Percent) { TextPainter.Draw(g, Text, Font, TextColor, r, TextAlignment); return; }
+            // A size in percent is a share of the container's height.
+            using (var f = new Font(Font.FontFamily, Math.Max(4f, area.Height * Font.Size / 100f), Font.Style, GraphicsUnit.Pixel))
+                TextPainter.Draw(g, Text, f, TextColor, r, TextAlignment);
         }
     }
 
