@@ -108,7 +108,7 @@ namespace iText.Layout
         public Document Add(IBlockElement element)
         {
             Sharp.Document d = Open();
-            d.Add(Convert.ToSharp(element, new Inherited(), d.PageSize.Width - left - right));
+            d.Add(SharpElements.ToSharp(element, new Inherited(), d.PageSize.Width - left - right));
             return this;
         }
 
@@ -123,7 +123,7 @@ namespace iText.Layout
         {
             SharpPdf.PdfContentByte canvas = pdf.Stamper != null ? pdf.Stamper.GetOverContent(pageNumber) : Open() != null ? pdf.SharpWriter.DirectContent : null;
             Inherited props = p.Over(new Inherited());
-            var phrase = (Sharp.Phrase)Convert.ToSharp(p, new Inherited(), 0);
+            var phrase = (Sharp.Phrase)SharpElements.ToSharp(p, new Inherited(), 0);
             float size = props.FontSize ?? 12;
             if (vertAlign == VerticalAlignment.MIDDLE) y -= size / 3;
             else if (vertAlign == VerticalAlignment.TOP) y -= size;
@@ -159,14 +159,14 @@ namespace iText.Layout
         {
             if (element is Table t)
             {
-                SharpPdf.PdfPTable table = Convert.Table(t, new Inherited(), area.GetWidth());
+                SharpPdf.PdfPTable table = SharpElements.Table(t, new Inherited(), area.GetWidth());
                 table.WriteSelectedRows(0, -1, area.GetX(), area.GetTop(), content);
             }
             else
             {
                 var column = new SharpPdf.ColumnText(content);
                 column.SetSimpleColumn(area.GetX(), area.GetY(), area.GetX() + area.GetWidth(), area.GetTop());
-                column.AddElement(Convert.ToSharp(element, new Inherited(), area.GetWidth()));
+                column.AddElement(SharpElements.ToSharp(element, new Inherited(), area.GetWidth()));
                 column.Go();
             }
             return this;
@@ -174,7 +174,7 @@ namespace iText.Layout
     }
 
     /// <summary>Makes the served library's elements from the stand-in's.</summary>
-    internal static class Convert
+    internal static class SharpElements
     {
         internal static Sharp.IElement ToSharp(object element, Inherited parent, float width)
         {
@@ -326,7 +326,7 @@ namespace iText.Layout.Renderer
         public LayoutResult Layout(LayoutContext layoutContext)
         {
             Rectangle box = layoutContext.Area.GetBBox();
-            float height = Convert.Table(table, new Inherited(), box.GetWidth()).TotalHeight;
+            float height = SharpElements.Table(table, new Inherited(), box.GetWidth()).TotalHeight;
             return new LayoutResult(new LayoutArea(0, new Rectangle(box.GetX(), box.GetTop() - height, table.Width ?? box.GetWidth(), height)));
         }
     }
