@@ -317,6 +317,42 @@ Module Variabili
     Public rn_ack As Boolean
     Public ra_ack As Boolean
     Public hid_enumerator As UInteger
+    ''' <summary>CP2110 (HID-to-UART) device handle, baud rate and part number/version of the open device.</summary>
+    Public m_hidUart As UInt32
+    Public m_baudRate As UInt32
+    Public m_edit_partNumber As UInt32
+    Public m_edit_version As UInt32
+    ''' <summary>Options of HidUart_GetOpenedString: which descriptor string of the open device to read.</summary>
+    Public Const HID_UART_GET_VID_STRING As Byte = &H1
+    Public Const HID_UART_GET_PID_STRING As Byte = &H2
+    Public Const HID_UART_GET_DEVICE_PATH_STRING As Byte = &H3
+    Public Const HID_UART_GET_DEVICE_SERIAL_STRING As Byte = &H4
+    Public Const HID_UART_GET_MANUFACTURER_STRING As Byte = &H5
+    Public Const HID_UART_GET_PRODUCT_STRING As Byte = &H6
+    ''' <summary>HD208 receivers on plain USB HID: the loader lists them, SelectedDevice is the one in use and currentDeviceStream its open stream.</summary>
+    Public loaderHID_HD208 As New HidSharp.HidDeviceLoader
+    Public arrDeviceHID_HD208() As HidSharp.HidDevice
+    Public SelectedDeviceHID_HD208 As HidSharp.HidDevice
+    Public currentDeviceStreamHID_HD208 As HidSharp.HidStream
+    ''' <summary>Demanded before each TCP connection to the access points.</summary>
+    Public permission As New System.Net.SocketPermission(NetworkAccess.Connect, TransportType.Tcp, "", System.Net.SocketPermission.AllPorts)
+    ''' <summary>The e-mail server program (HD35RAP-S-EMAIL_SERVER.exe), started with the main program and killed when it closes.</summary>
+    Public myProcess As New Process
+    ''' <summary>Module options: e-mail sending, MySQL 5.7 or later (ControlloVersioneMySQL), BurgerKing login with members_rev1.</summary>
+    Public fg_Email_send As Boolean
+    Public fg_MySQL_Version57 As Boolean
+    Public fg_CFR21_BurgerKing As Boolean
+    ''' <summary>Set before FormUserPassw_ScreenSaver is shown: check the user type too, or create a new user.</summary>
+    Public fg_verify_userType As Boolean
+    Public fg_crea_nuovo_utente As Boolean
+    Public fg_email_daDevice As Boolean
+    ''' <summary>Same cycle as the other fg_req_ED_ flags: -1 idle, 0 to send, 1 sent, 2 done, 3 failed.</summary>
+    Public fg_SetAlarm_measuresEmail As Integer
+    Public fg_req_ED_Set_email_device_list As Integer
+    Public fg_req_ED_email_thdu As Integer
+    ''' <summary>RF log times of the instruments before and after FormRF_LOG_time; the audit trail logs each pair.</summary>
+    Public old_save_RF_LOG_time() As Struct_RF_LOG_time
+    Public new_save_RF_LOG_time() As Struct_RF_LOG_time
     Public hid_name As String
     Public fg_auto As Boolean
 
@@ -2761,7 +2797,15 @@ Module Variabili
     Public strUmPressure_japan() As String
     Public strUmRain_japan() As String
 
-    Public unitMeas() As String
+    ''' <summary>
+    ''' Unit labels by device code. InitUnitMeas (MDIParent1) fills unitMeas_HD35 and unitMeas_HD31
+    ''' up to code 255, then unitMeas: positions 0 to 255 mirror the HD35 codes and 256 to 352 hold
+    ''' selected HD31 labels. unitMeas_Length is the number of positions the unit searches scan.
+    ''' </summary>
+    Public Const unitMeas_Length As Integer = 353
+    Public unitMeas(unitMeas_Length - 1) As String
+    Public unitMeas_HD35(255) As String
+    Public unitMeas_HD31(255) As String
     Public unitMeas_japan() As String
     Public StringaMisura() As String
 
@@ -3843,29 +3887,29 @@ Module Variabili
     ''' shape, so a column index means the same column in both.
     ''' </summary>
     Public Structure AlarmStruct
-        Public AlarmColumn00 As String
-        Public AlarmColumn01 As String
-        Public AlarmColumn02 As String
-        Public AlarmColumn03 As String
-        Public AlarmColumn04 As String
-        Public AlarmColumn05 As String
-        Public AlarmColumn06 As String
-        Public AlarmColumn07 As String
-        Public AlarmColumn08 As String
-        Public AlarmColumn09 As String
-        Public AlarmColumn10 As String
-        Public AlarmColumn11 As String
-        Public AlarmColumn12 As String
-        Public AlarmColumn13 As String
-        Public AlarmColumn14 As String
-        Public AlarmColumn15 As String
-        Public AlarmColumn16 As String
-        Public AlarmColumn17 As String
-        Public AlarmColumn18 As String
-        Public AlarmColumn19 As String
-        Public AlarmColumn20 As String
-        Public AlarmColumn21 As String
-        Public AlarmColumn22 As String
+        Public field_00 As String
+        Public field_01 As String
+        Public field_02 As String
+        Public field_03 As String
+        Public field_04 As String
+        Public field_05 As String
+        Public field_06 As String
+        Public field_07 As String
+        Public field_08 As String
+        Public field_09 As String
+        Public field_10 As String
+        Public field_11 As String
+        Public field_12 As String
+        Public field_13 As String
+        Public field_14 As String
+        Public field_15 As String
+        Public field_16 As String
+        Public field_17 As String
+        Public field_18 As String
+        Public field_19 As String
+        Public field_20 As String
+        Public field_21 As String
+        Public field_22 As String
     End Structure
 
     Public CurrentAlarm_Text As AlarmStruct
