@@ -99,7 +99,7 @@ Partial Public Class Form1
         Return ""
     End Function
 
-    Private Sub Bt_backup_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_backup_Click(sender As Object, e As EventArgs) Handles bt_backup.Click
         Dim res As DialogResult
         Dim temp_dir As String
         If ListView2B_1.CheckedItems.Count <= 0 Then
@@ -298,7 +298,7 @@ Partial Public Class Form1
         Return True
     End Function
 
-    Private Sub Bt_restore_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_restore_Click(sender As Object, e As EventArgs) Handles bt_restore.Click
         Dim res As DialogResult
         Dim temp_dir As String
 
@@ -371,7 +371,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Ch_2B_1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Ch_2B_1_CheckedChanged(sender As Object, e As EventArgs) Handles SelectAllCheckBox.CheckedChanged
         If ListView2B_1.Items.Count > 0 Then
             For i = 0 To ListView2B_1.Items.Count - 1
                 ListView2B_1.Items(i).Checked = SelectAllCheckBox.Checked
@@ -380,7 +380,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1B_1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1B_1_Click(sender As Object, e As EventArgs) Handles Button1B_1.Click
         Dim svDlg As FolderBrowserDialog = New FolderBrowserDialog
 
         FolderBrowserDialog1.SelectedPath = DirectoryDati
@@ -472,7 +472,7 @@ Partial Public Class Form1
         Return temp
     End Function
 
-    Private Sub Timer_polling_backup_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_polling_backup_Tick(sender As Object, e As EventArgs) Handles Timer_polling_backup.Tick
         Dim res As DialogResult
 
         Dim terminati As Boolean = True 'spegnere timer quando tutti i processi sono finiti
@@ -521,7 +521,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Timer_polling_ripristino_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_polling_ripristino_Tick(sender As Object, e As EventArgs) Handles Timer_polling_ripristino.Tick
         Dim res As DialogResult
         Dim terminati As Boolean = True 'spegnere timer quando tutti i processi sono finiti
         For i = 0 To Me.myProcess.Length - 1
@@ -562,7 +562,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub Bt_3B_1_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_3B_1_Click(sender As Object, e As EventArgs) Handles bt_3B_1.Click
         'Aggiunge i file selezionati dalla lista di sinistra (ListView3B_1) in quella a destra (ListView3B_2) dei files da ripristinare
         If ListView3B_1.SelectedItems.Count > 0 Then
             For i = 0 To ListView3B_1.SelectedItems.Count - 1
@@ -587,7 +587,7 @@ Partial Public Class Form1
         Return False
     End Function
 
-    Private Sub Bt_3B_2_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_3B_2_Click(sender As Object, e As EventArgs) Handles bt_3B_2.Click
         'Rimuove gli elementi selezionati al momento della lista destra (ListView3B_2) dei files da ripristinare
         If ListView3B_2.SelectedItems.Count > 0 Then
             ' Removes from the end because each Remove shrinks SelectedItems and would shift the
@@ -598,7 +598,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Bt_3B_3_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_3B_3_Click(sender As Object, e As EventArgs) Handles bt_3B_3.Click
         'Aggiunge i file dalla lista di sinistra (ListView3B_1) in quella a destra (ListView3B_2) dei files da ripristinare
         If ListView3B_1.Items.Count > 0 Then
             For i = 0 To ListView3B_1.Items.Count - 1
@@ -611,22 +611,22 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Bt_3B_4_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_3B_4_Click(sender As Object, e As EventArgs) Handles bt_3B_4.Click
         'pulisce la lista dei files da ripristinare
         ListView3B_2.Items.Clear()
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click, Button2.Click, Button4.Click
         arg_help_view = "MySQLBackup.htm"
         Dim nuovo As New FormHelpView
         nuovo.Show()
     End Sub
 
-    Private Sub Button1B_2_Click(sender As Object, e As EventArgs)
+    Private Sub Button1B_2_Click(sender As Object, e As EventArgs) Handles Button1B_2.Click
         Dim svDlg As FolderBrowserDialog = New FolderBrowserDialog
 
         FolderBrowserDialog1.SelectedPath = DirectoryDati
