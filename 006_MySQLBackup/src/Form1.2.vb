@@ -343,8 +343,9 @@ Partial Public Class Form1
                 myProcess(i).StartInfo.FileName = "cmd.exe"
                 myProcess(i).StartInfo.UseShellExecute = False
                 ' The working directory is the folder that holds mysql.exe, so cmd finds the bare
-                ' "mysql" typed below there first.
-                myProcess(i).StartInfo.WorkingDirectory = temp_dir
+                ' "mysql" typed below there first. Its closing backslash is left out: Mono keeps it as
+                ' part of the folder's name and then cmd does not start.
+                myProcess(i).StartInfo.WorkingDirectory = temp_dir.TrimEnd("\"c)
                 myProcess(i).StartInfo.RedirectStandardInput = True
                 myProcess(i).StartInfo.RedirectStandardOutput = True
                 myProcess(i).StartInfo.WindowStyle = ProcessWindowStyle.Hidden

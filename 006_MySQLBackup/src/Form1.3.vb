@@ -104,13 +104,13 @@ Partial Public Class Form1
         Return (DateTimePicker2B_3.Value.Date + DateTimePicker2B_4.Value.TimeOfDay).ToString("yyMMddHHmmss")
     End Function
 
-    ''' <summary>Highlights menu entry num (1 connection, 2 backup, 3 restore) and shows only its panel, where Panel2B stands.</summary>
+    ''' <summary>Highlights menu entry num (1 connection, 2 backup, 3 restore; 4 stays hidden) and shows only its panel, where Panel2B stands.</summary>
     Private Sub Seleziona(ByVal num As Integer)
         ReinizializzaTimeoutScreenSaver()
-        Dim pannelliA() As Panel = {Panel1A, Panel2A, Panel3A}
-        Dim etichetteA() As Label = {Label1A, Label2A, Label3A}
-        Dim pannelliB() As Panel = {Panel1B, Panel2B, Panel3B}
-        For i = 0 To 2
+        Dim pannelliA() As Panel = {Panel1A, Panel2A, Panel3A, Panel4A}
+        Dim etichetteA() As Label = {Label1A, Label2A, Label3A, Label4A}
+        Dim pannelliB() As Panel = {Panel1B, Panel2B, Panel3B, Panel4B}
+        For i = 0 To 3
             pannelliA(i).BackColor = If(i + 1 = num, SystemColors.ActiveCaption, SystemColors.Control)
             etichetteA(i).ForeColor = If(i + 1 = num, SystemColors.ActiveCaptionText, SystemColors.ControlText)
             pannelliB(i).Location = New Point(182, 9)
