@@ -351,6 +351,10 @@ Module Variabili
     Public fg_req_ED_Set_email_device_list As Integer
     Public fg_req_ED_email_thdu As Integer
     ''' <summary>RF log times of the instruments before and after FormRF_LOG_time; the audit trail logs each pair.</summary>
+    ''' <summary>Battery level texts in the user's language (CaricaStringhe_MDI sets them), shown for the battery measure.</summary>
+    Public FULL_BATTERY As String
+    Public HALF_BATTERY As String
+    Public LOW_BATTERY As String
     Public old_save_RF_LOG_time() As Struct_RF_LOG_time
     Public new_save_RF_LOG_time() As Struct_RF_LOG_time
     Public hid_name As String
@@ -1363,7 +1367,7 @@ Module Variabili
     Public nameFileDownload As String
     Public pathFileDump As String
     Public nameFileDump As String
-    Public statoConnessione As Integer
+    Public statoConnessione As Stati.StatoConnessione
     Public ScanPeriod As Integer
     Public UnitPeriod As Integer
     Public NroTable As Integer

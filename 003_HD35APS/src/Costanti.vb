@@ -16,9 +16,4 @@ Module Costanti
     Public Const VID As UInt16 = &H10C4
     Public Const PID As UInt16 = &HEA80
 
-    ''' <summary>Battery level texts, in the user's language (CaricaStringhe_MDI sets them).</summary>
-    Public FULL_BATTERY As String
-    Public HALF_BATTERY As String
-    Public LOW_BATTERY As String
-
 End Module

@@ -18,10 +18,3 @@ Public Enum StatoDumpStrumento
     RichiediDump = 1
     EseguitoConErrore = 5
 End Enum
-
-''' <summary>Values of Variabili.statoConnessione.</summary>
-Public Enum StatoConnessione
-    Disconnesso = 0
-    Connesso = 2
-    StopScaricoDati = 3
-End Enum

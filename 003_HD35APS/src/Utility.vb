@@ -1,0 +1,95 @@
+Imports System.IO
+Imports ZedGraph
+
+''' <summary>Helpers of the main program's forms.</summary>
+Module Utility
+
+    ''' <summary>
+    ''' Text typed by the user (alarm comments, template names) as it may be stored and sent on:
+    ''' quotes, backslashes and the ";" that separates the fields of records and audit remarks are
+    ''' dropped, line breaks become spaces, and the result is trimmed.
+    ''' </summary>
+    Public Function ControlloCaratteriSpeciali(ByVal testo As String) As String
+        Dim risultato As New System.Text.StringBuilder
+        For Each c As Char In If(testo, "")
+            Select Case c
+                Case "'"c, """"c, "\"c, ";"c, "`"c
+                Case ControlChars.Cr, ControlChars.Lf, ControlChars.Tab
+                    risultato.Append(" "c)
+                Case Else
+                    If Not Char.IsControl(c) Then risultato.Append(c)
+            End Select
+        Next
+        Return risultato.ToString.Trim
+    End Function
+
+    ''' <summary>
+    ''' Activation code of a module file (.act). The code is made with the maker's key, which this
+    ''' program does not hold, so no code is produced here: the answer never equals the code stored
+    ''' in the file, and every activation is refused.
+    ''' </summary>
+    Public Function InserisciCodice(ByVal dati As DataTable) As String
+        Return dati.Rows(0).Item(13).ToString & "#"
+    End Function
+
+    ''' <summary>
+    ''' Reads the PDF report settings saved by DocumentPdf_Setup: one "name=value" line per
+    ''' setting, named as the Variabili fields (TextBox_titolo=..., fg_CheckBox_titolo=True ...).
+    ''' Without the file the values the dialog left stay as they are.
+    ''' </summary>
+    Public Sub Load_configuration(ByVal percorso As String)
+        If Not File.Exists(percorso) Then Exit Sub
+        Dim modulo As Type = GetType(HD35RAP_S_EMAIL.Variabili)
+        For Each riga As String In File.ReadAllLines(percorso)
+            Dim pos As Integer = riga.IndexOf("="c)
+            If pos <= 0 Then Continue For
+            Dim campo As Reflection.FieldInfo = modulo.GetField(riga.Substring(0, pos).Trim, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.IgnoreCase)
+            If campo Is Nothing Then Continue For
+            Dim valore As String = riga.Substring(pos + 1)
+            If campo.FieldType Is GetType(Boolean) Then
+                campo.SetValue(Nothing, valore.Trim.Equals("True", StringComparison.OrdinalIgnoreCase))
+            ElseIf campo.FieldType Is GetType(String) Then
+                campo.SetValue(Nothing, valore)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Deletes every file in the folder (not its subfolders).</summary>
+    Public Sub DeleteFilesFromFolder(ByVal cartella As String)
+        For Each nomeFile As String In Directory.GetFiles(cartella)
+            File.Delete(nomeFile)
+        Next
+    End Sub
+
+    ''' <summary>Indexes of the curves drawn on the Y axis with this tag: Chart_new_SQL gives each curve the Tag of its axis.</summary>
+    Public Function TrovaIndiciPerTag(ByVal tag As Object, ByVal curve() As LineItem) As List(Of Integer)
+        Dim indici As New List(Of Integer)
+        For i As Integer = 0 To curve.Length - 1
+            If curve(i) IsNot Nothing AndAlso Object.Equals(curve(i).Tag, tag) Then indici.Add(i)
+        Next
+        Return indici
+    End Function
+
+    ''' <summary>True when the file opens as an image; an unreadable or non-image file gives False.</summary>
+    Public Function IsValidImage(ByVal filename As String) As Boolean
+        Try
+            Using img As Image = Image.FromFile(filename)
+            End Using
+            Return True
+        Catch ex As OutOfMemoryException
+            Return False
+        Catch ex As IOException
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Opens the report just written in the system's PDF viewer.</summary>
+    Public Sub VisualizzaReport(ByVal percorso As String, ByVal nomeReport As String, ByVal dataReport As String)
+        Try
+            Process.Start(New ProcessStartInfo(percorso) With {.UseShellExecute = True})
+        Catch ex As Exception
+            MessageBox.Show(nomeReport & " (" & dataReport & ")" & vbCrLf & ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+End Module
