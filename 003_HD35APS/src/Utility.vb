@@ -92,4 +92,30 @@ Module Utility
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Left-menu selection of the setup forms: entry num of voci (menu panel, its label, page
+    ''' panel, by control name) is highlighted and its page shown, every other entry is drawn plain
+    ''' and its page hidden. Names of controls the form lacks, and empty rows, are skipped; a num
+    ''' outside the table changes nothing.
+    ''' </summary>
+    Public Sub SelezionaVoce(ByVal f As Form, ByVal voci(,) As String, ByVal num As Integer)
+        If num < 0 OrElse num > voci.GetUpperBound(0) OrElse voci(num, 0) Is Nothing Then Exit Sub
+        Dim trova = Function(nome As String) If(nome Is Nothing, Nothing, f.Controls.Find(nome, True).FirstOrDefault)
+        For i As Integer = 0 To voci.GetUpperBound(0)
+            If voci(i, 0) Is Nothing Then Continue For
+            Dim scelta As Boolean = (i = num)
+            Dim voce As Control = trova(voci(i, 0))
+            If voce IsNot Nothing Then voce.BackColor = If(scelta, SystemColors.ActiveCaption, SystemColors.Control)
+            Dim etichetta As Control = trova(voci(i, 1))
+            If etichetta IsNot Nothing Then
+                etichetta.ForeColor = If(scelta, SystemColors.ActiveCaptionText, SystemColors.ControlText)
+                etichetta.Font = New Font("Microsoft Sans Serif", 8.25!, If(scelta, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point, CType(0, Byte))
+            End If
+            Dim pagina As Control = trova(voci(i, 2))
+            If pagina IsNot Nothing AndAlso voci(i, 2) <> voci(num, 2) Then pagina.Visible = False
+        Next
+        Dim selezionata As Control = trova(voci(num, 2))
+        If selezionata IsNot Nothing Then selezionata.Visible = True
+    End Sub
+
 End Module
