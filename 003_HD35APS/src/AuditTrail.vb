@@ -7,8 +7,8 @@ Module AuditTrail
                                       _user As String,
                                       _category As String,
                                       _remark As String,
-                                      _old_data As String,
-                                      _new_data As String)
+                                      Optional _old_data As String = "",
+                                      Optional _new_data As String = "")
 
 
         ' Without an open connection nothing is written and fg_refresh_AuditTrail is left

@@ -325,8 +325,6 @@ Partial Public Class MDIParent1
         MyBase.OnHandleCreated(e)
     End Sub
 
-    Private Const WM_DEVICECHANGE As Integer = &H219
-    Private Const DBT_DEVICEARRIVAL As Integer = &H8000
 
     Protected Overrides Sub WndProc(ByRef m As Message)
         ' Device changes are handled before the base procedure, and the message is still passed

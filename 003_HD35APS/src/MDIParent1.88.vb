@@ -568,13 +568,6 @@ Partial Public Class MDIParent1
     End Sub
     ' QST PER ORA NON SI USANO MA SI PUO' SFRUTTARE....
 
-    Private Shared Function QuoteIdentifier(ByVal name As String) As String
-        ' Wraps the name in backticks and doubles any backtick inside it, so a`b becomes `a``b`.
-        ' Nothing becomes the empty identifier ``.
-        If name Is Nothing Then name = ""
-        Return "`" & name.Replace("`", "``") & "`"
-    End Function
-
     Private Sub SelezionaGrid(ByVal addrSel As String)
 
         Label_InstrModel.Text = Info_NET(matr, addrSel).InstrModel
