@@ -193,4 +193,17 @@ Partial Public Class FormImpostaReport
     End Sub
 
 
+    ''' <summary>
+    ''' The tree of the report's parts: the report itself with the four groups of the page under it,
+    ''' all checked, so that checking or clearing the report does the same to every group.
+    ''' </summary>
+    Private Sub InitializeTreeView()
+        ThreeStateTreeview1.Nodes.Clear()
+        Dim report As TreeNode = ThreeStateTreeview1.Nodes.Add("REPORT", Label48.Text)
+        For n As Integer = 3597 To 3600
+            report.Nodes.Add(n.ToString, StringaTesto(n))
+        Next
+        report.Checked = True
+        ThreeStateTreeview1.ExpandAll()
+    End Sub
 End Class

@@ -1,5 +1,18 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FormImposta_AP
     Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
 
     'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
     'Può essere modificata using Progettazione Windows Form.  
@@ -3333,4 +3346,33 @@ Partial Class FormImposta_AP
 
     End Sub
 
+    Friend WithEvents Label2B_2 As System.Windows.Forms.Label
+    Friend WithEvents Label2B_1 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox2B_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button2B_1 As System.Windows.Forms.Button
+    Friend WithEvents Label2B_5 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton2B_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2B_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2B_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2B_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComboBox3B_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button9B_1 As System.Windows.Forms.Button
+    Friend WithEvents TextBox9B_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9B_1 As System.Windows.Forms.Label
+    Friend WithEvents Panel9A As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label9A As System.Windows.Forms.Label
+    Friend WithEvents PictureBox9A As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel9B As System.Windows.Forms.Panel
+    Friend WithEvents Button9B_2 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label9B As System.Windows.Forms.Label
+    Friend WithEvents Button_reportAP As System.Windows.Forms.Button
+    Friend WithEvents PictureBox2B_10 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
 End Class

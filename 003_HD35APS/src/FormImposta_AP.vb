@@ -484,4 +484,33 @@ Partial Public Class FormImposta_AP
         PictureBox7B_7.Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Fills the Modbus address list with the access point's own address first, then each address of
+    ''' Modbus_startAddr..Modbus_endAddr that no present device uses; the start and end lists get 001..247.
+    ''' </summary>
+    Public Sub LoadAdressID()
+        comboBox7B_5.Items.Clear()
+        Try
+            comboBox7B_5.Items.Add(String.Format("{0:000}", Info_AP(matr).Modbus_Addr))
+            For addr As Integer = Info_AP(matr).Modbus_startAddr To Info_AP(matr).Modbus_endAddr
+                Dim usato As Boolean = (addr = Info_AP(matr).Modbus_Addr)
+                For i As Integer = 1 To 255
+                    If Info_NET(matr, i).Present AndAlso addr = CInt(Info_NET(matr, i).AddrID) Then usato = True
+                Next i
+                If Not usato Then comboBox7B_5.Items.Add(String.Format("{0:000}", addr))
+            Next addr
+        Catch ex As System.Exception
+        End Try
+        If comboBox7B_5.Items.Count > 0 Then comboBox7B_5.Text = comboBox7B_5.Items(0)
+
+        ComboBox7B_7.Items.Clear()
+        ComboBox7B_8.Items.Clear()
+        For addr As Integer = 1 To 247
+            ComboBox7B_7.Items.Add(String.Format("{0:000}", addr))
+            ComboBox7B_8.Items.Add(String.Format("{0:000}", addr))
+        Next addr
+        ComboBox7B_7.Text = ComboBox7B_7.Items(0)
+        ComboBox7B_8.Text = ComboBox7B_8.Items(ComboBox7B_8.Items.Count - 1)
+    End Sub
+
 End Class

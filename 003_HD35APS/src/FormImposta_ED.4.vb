@@ -647,4 +647,19 @@ Partial Public Class FormImposta_ED
 
 
 
+    ''' <summary>
+    ''' Shows the page of calibration step step_cal(indice) (1: Panel5B_1A, 2: Panel5B_1B, 3: Panel5B_1C,
+    ''' 4: Panel5B_1D) above the Prev and Next buttons and hides the other pages.
+    ''' </summary>
+    Public Sub Select_Cal(ByVal indice As Integer)
+        Dim pagine() As Panel = {Panel5B_1A, Panel5B_1B, Panel5B_1C, Panel5B_1D, Panel5B_1E, Panel5B_1F}
+        For n As Integer = 0 To pagine.Length - 1
+            Dim mostra As Boolean = (n + 1 = step_cal(indice))
+            pagine(n).Visible = mostra
+            If mostra Then
+                pagine(n).Location = New Point(Button_Prev.Left, 30)
+                pagine(n).BringToFront()
+            End If
+        Next
+    End Sub
 End Class

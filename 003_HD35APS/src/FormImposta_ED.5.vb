@@ -431,4 +431,42 @@ Partial Public Class FormImposta_ED
             fg_req_ED_ch2_meas = 0
         End If
     End Sub
+    ''' <summary>
+    ''' Sets the scaling panel of an analogue channel for the input type (1: 0-1 V, 2: 0-50 mV, 3: 4-20 mA,
+    ''' 4: potentiometer %, 5: 0-10 V, 6: -50..+50 mV; 0 shows no scaling): the input points X1 and X2 take
+    ''' the decimals the device command is scaled by, the input unit and the measured unit beside them.
+    ''' When the user picked the type (modificato) X1 and X2 start at the ends of the input range.
+    ''' </summary>
+    Private Sub Setup_map_anx(ByVal tipo As Integer, ByVal modificato As Boolean, x1 As NumericUpDown, x2 As NumericUpDown,
+                              um_x1 As Label, um_x2 As Label, um_y1 As Label, um_y2 As Label, um As ComboBox)
+        If tipo < 1 Or tipo > 6 Then Exit Sub
+        Dim unita() As String = {"V", "mV", "mA", "%", "V", "mV"}
+        Dim decimali() As Integer = {4, 2, 2, 0, 3, 2}
+        Dim minimo() As Decimal = {0, 0, 4, 0, 0, -50}
+        Dim massimo() As Decimal = {1, 50, 20, 100, 10, 50}
+        For Each x As NumericUpDown In {x1, x2}
+            x.DecimalPlaces = decimali(tipo - 1)
+            x.Increment = CDec(10 ^ -decimali(tipo - 1))
+        Next
+        If modificato Then
+            x1.Value = minimo(tipo - 1)
+            x2.Value = massimo(tipo - 1)
+        End If
+        um_x1.Text = unita(tipo - 1)
+        um_x2.Text = unita(tipo - 1)
+        um_y1.Text = um.Text
+        um_y2.Text = um.Text
+    End Sub
+
+    Private Sub Setup_map_anx_1(ByVal tipo As Integer, ByVal modificato As Boolean)
+        Setup_map_anx(tipo, modificato, N_an_1_x1, N_an_1_x2, Label_um_xx1_ch1, Label_um_xx2_ch1, Label_um_yy1_ch1, Label_um_yy2_ch1, Cb_anx_1_um)
+    End Sub
+
+    Private Sub Setup_map_anx_2(ByVal tipo As Integer, ByVal modificato As Boolean)
+        Setup_map_anx(tipo, modificato, N_an_2_x1, N_an_2_x2, Label_um_xx1_ch2, Label_um_xx2_ch2, Label_um_yy1_ch2, Label_um_yy2_ch2, Cb_anx_2_um)
+    End Sub
+
+    Private Sub Setup_map_anx_3(ByVal tipo As Integer, ByVal modificato As Boolean)
+        Setup_map_anx(tipo, modificato, N_an_3_x1, N_an_3_x2, Label_um_xx1_ch3, Label_um_xx2_ch3, Label_um_yy1_ch3, Label_um_yy2_ch3, Cb_anx_3_um)
+    End Sub
 End Class

@@ -706,4 +706,108 @@ Partial Public Class FormSetup_Alarm
     End Sub
 
 
+    ''' <summary>
+    ''' Copies the node selected in TreeView_OUT_Net, with its children, into the alarm's output tree
+    ''' under the same path of parent names (the path is made where missing); a node of the same name
+    ''' already there is replaced.
+    ''' </summary>
+    Private Sub Copia_nodo_OUT(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox)
+        Dim nodo As TreeNode = TreeView_OUT_Net.SelectedNode
+        Dim percorso As New List(Of TreeNode)
+        Dim p As TreeNode = nodo.Parent
+        While p IsNot Nothing
+            percorso.Insert(0, p)
+            p = p.Parent
+        End While
+        Dim nodi As TreeNodeCollection = _TreeViewAL.Nodes
+        For Each p In percorso
+            If Not nodi.ContainsKey(p.Name) Then nodi.Add(p.Name, p.Text, p.ImageIndex, p.SelectedImageIndex)
+            nodi = nodi(p.Name).Nodes
+        Next
+        If nodi.ContainsKey(nodo.Name) Then nodi.RemoveByKey(nodo.Name)
+        nodi.Add(CType(nodo.Clone(), TreeNode))
+        If _CheckBoxAL.Checked Then _TreeViewAL.ExpandAll()
+    End Sub
+
+    Private Sub Add_OUT_node_level0(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox)
+        Copia_nodo_OUT(_TreeViewAL, _CheckBoxAL)
+    End Sub
+
+    Private Sub Add_OUT_node_level1(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox)
+        Copia_nodo_OUT(_TreeViewAL, _CheckBoxAL)
+    End Sub
+
+    Private Sub Add_OUT_node_level2(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox)
+        Copia_nodo_OUT(_TreeViewAL, _CheckBoxAL)
+    End Sub
+
+    Private Sub Add_OUT_node_level3(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox)
+        Copia_nodo_OUT(_TreeViewAL, _CheckBoxAL)
+    End Sub
+
+    ''' <summary>
+    ''' Adds one output read from the access point to an alarm's output tree: val 3 to 6 are the
+    ''' notices of the access point (sms, email, software, software_email), any other val is relay
+    ''' rl_val of the device in Info_NET slot a. Device nodes are named as Add_output_al reads them.
+    ''' </summary>
+    Public Sub Add_OUT_node(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox, ByVal a As Integer, ByVal val As Integer)
+        Dim avvisi() As String = {"sms", "email", "software", "software_email"}
+        Dim dispositivo, testo, uscita As String
+        If val >= 3 And val <= 6 Then
+            testo = Info_AP(matr).InstrType & "_" & Info_AP(matr).MacAddress
+            dispositivo = "ap_" & Info_AP(matr).MacAddress
+            uscita = avvisi(val - 3)
+        Else
+            testo = Info_NET(matr, a).InstrType & "_" & Info_NET(matr, a).MacAddress
+            dispositivo = testo.ToLowerInvariant
+            uscita = "rl_" & val.ToString
+        End If
+        If _TreeViewAL.Nodes.Count = 0 Then _TreeViewAL.Nodes.Add(_TreeViewAL.Parent.Name, _TreeViewAL.Parent.Text)
+        Dim nodi As TreeNodeCollection = _TreeViewAL.Nodes(0).Nodes
+        If Not nodi.ContainsKey(dispositivo) Then nodi.Add(dispositivo, testo)
+        If Not nodi(dispositivo).Nodes.ContainsKey(uscita) Then nodi(dispositivo).Nodes.Add(uscita, uscita)
+        If _CheckBoxAL.Checked Then _TreeViewAL.ExpandAll()
+    End Sub
+
+    ''' <summary>
+    ''' Prepares the window for a new reading of the alarm setup: texts in the current language, empty
+    ''' alarm trees, no alarm marked for the next Apply.
+    ''' </summary>
+    Public Sub CaricaLabel()
+        fg_load_setupAL = True
+        fg_modifyvalue_Setup_Alarm = False
+
+        Button_Reload.Text = StringaTesto(1543)
+        Button_Apply.Text = StringaTesto(73)
+        Button_Exit.Text = StringaTesto(1007)
+
+        For Each tv As TreeView In {TreeViewAL_IN_1, TreeViewAL_IN_2, TreeViewAL_IN_3, TreeViewAL_IN_4, TreeViewAL_IN_5, TreeViewAL_IN_6, TreeViewAL_IN_7, TreeViewAL_IN_8,
+                                     TreeViewAL_OUT_1, TreeViewAL_OUT_2, TreeViewAL_OUT_3, TreeViewAL_OUT_4, TreeViewAL_OUT_5, TreeViewAL_OUT_6, TreeViewAL_OUT_7, TreeViewAL_OUT_8}
+            tv.Nodes.Clear()
+        Next
+        fg_AL_IN_1 = False : fg_AL_IN_2 = False : fg_AL_IN_3 = False : fg_AL_IN_4 = False
+        fg_AL_IN_5 = False : fg_AL_IN_6 = False : fg_AL_IN_7 = False : fg_AL_IN_8 = False
+        fg_AL_OUT_1 = False : fg_AL_OUT_2 = False : fg_AL_OUT_3 = False : fg_AL_OUT_4 = False
+        fg_AL_OUT_5 = False : fg_AL_OUT_6 = False : fg_AL_OUT_7 = False : fg_AL_OUT_8 = False
+
+        fg_load_setupAL = False
+    End Sub
+
+    ''' <summary>
+    ''' After the reading: each alarm tab shows image 18 (check) when its tree holds something and 20
+    ''' (grey check) when it is empty; the trees open as their check boxes say.
+    ''' </summary>
+    Public Sub SetImageTreeView()
+        Dim schede() As TabPage = {AL_IN_1, AL_IN_2, AL_IN_3, AL_IN_4, AL_IN_5, AL_IN_6, AL_IN_7, AL_IN_8,
+                                   AL_OUT_1, AL_OUT_2, AL_OUT_3, AL_OUT_4, AL_OUT_5, AL_OUT_6, AL_OUT_7, AL_OUT_8}
+        Dim alberi() As TreeView = {TreeViewAL_IN_1, TreeViewAL_IN_2, TreeViewAL_IN_3, TreeViewAL_IN_4, TreeViewAL_IN_5, TreeViewAL_IN_6, TreeViewAL_IN_7, TreeViewAL_IN_8,
+                                    TreeViewAL_OUT_1, TreeViewAL_OUT_2, TreeViewAL_OUT_3, TreeViewAL_OUT_4, TreeViewAL_OUT_5, TreeViewAL_OUT_6, TreeViewAL_OUT_7, TreeViewAL_OUT_8}
+        Dim caselle() As CheckBox = {CheckBoxAL_IN_1, CheckBoxAL_IN_2, CheckBoxAL_IN_3, CheckBoxAL_IN_4, CheckBoxAL_IN_5, CheckBoxAL_IN_6, CheckBoxAL_IN_7, CheckBoxAL_IN_8,
+                                     CheckBoxAL_OUT_1, CheckBoxAL_OUT_2, CheckBoxAL_OUT_3, CheckBoxAL_OUT_4, CheckBoxAL_OUT_5, CheckBoxAL_OUT_6, CheckBoxAL_OUT_7, CheckBoxAL_OUT_8}
+        For i As Integer = 0 To schede.Length - 1
+            schede(i).ImageIndex = If(alberi(i).GetNodeCount(True) > 0, 18, 20)
+            If caselle(i).Checked Then alberi(i).ExpandAll() Else alberi(i).CollapseAll()
+        Next
+    End Sub
+
 End Class

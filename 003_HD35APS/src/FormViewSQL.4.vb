@@ -815,4 +815,29 @@ Partial Public Class FormViewSQL
     End Function
 #End Region
 
+    ''' <summary>
+    ''' Images of a database node in treeViewMySQL: each database is an access point's.
+    ''' </summary>
+    Private ImgCerca As Integer = ImmaginiTreeView.DISPOSITIVO_OFF
+    Private ImgSelCerca As Integer = ImmaginiTreeView.DISPOSITIVO_ON
+
+    ''' <summary>
+    ''' Readies the window: chart colours, its own connection to the MySQL server of the program's
+    ''' session (opened again when closed) and the tree of the access points' databases.
+    ''' </summary>
+    Public Sub LoadForm()
+        fg_load = False
+        ReinizializzaTimeoutScreenSaver()
+        Setup_ColoriGrafico()
+        If listAP_enable Is Nothing Then listAP_enable = New List(Of String)
+        Try
+            If MySQL_View_Connection Is Nothing OrElse MySQL_View_Connection.State <> ConnectionState.Open Then
+                MySQL_View_Connection = New MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text))
+                MySQL_View_Connection.Open()
+            End If
+        Catch ex As Exception
+        End Try
+        Load_MySQL()
+        fg_load = True
+    End Sub
 End Class
