@@ -222,8 +222,7 @@ Partial Public Class MDIParent1
 
                     .Label5.Text = StringaTesto(2204) 'modifica del valore
 
-                    ' The code value is read from FormImposta_ED, not from FormUsercode.
-                    ListBox_SerCmd.Items.Add("<" & String.Format("{0:000}", CInt(IndirizzoSetup)) & ">" & "D3" & ";" & FormImposta_ED.TextBox2B_1.Text)
+                    ListBox_SerCmd.Items.Add("<" & String.Format("{0:000}", CInt(IndirizzoSetup)) & ">" & "D3" & ";" & .TextBox2B_1.Text)
 
 
                 Case 1

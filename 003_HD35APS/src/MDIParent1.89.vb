@@ -292,9 +292,10 @@ Private Sub SetupinputToolStripMenuItem1_Click(ByVal sender As System.Object, By
 
     Try
 
-        ' A new FormUsercode is created on every click, so no state carries over between openings.
-        Dim lug As New FormUsercode
-        lug.ShowDialog()
+        ' The default instance is the one setAll_UserCode reads; disposing it after the dialog
+        ' makes the next click open a fresh form, so no state carries over between openings.
+        FormUsercode.ShowDialog()
+        FormUsercode.Dispose()
 
     Catch ex As Exception
 
