@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Text
-
 ''' <summary>
 ''' Layout of the main grid for the connected access point: which columns are shown and in which
 ''' order (SetupView&lt;MAC&gt;.txt, one "StringaTesto(n)" line per column, taken from table_field),
@@ -18,8 +15,8 @@ Public Class FormGruppi
 
     Private Function LeggiRighe(tipo As String) As List(Of String)
         Dim righe As New List(Of String)
-        If File.Exists(NomeFile(tipo)) Then
-            For Each r As String In File.ReadAllLines(NomeFile(tipo), Encoding.UTF8)
+        If System.IO.File.Exists(NomeFile(tipo)) Then
+            For Each r As String In System.IO.File.ReadAllLines(NomeFile(tipo), System.Text.Encoding.UTF8)
                 If r.Trim <> "" Then righe.Add(r.Trim)
             Next
         End If
@@ -71,7 +68,7 @@ Public Class FormGruppi
 
     Private Sub Button_Apply_Click(sender As Object, e As EventArgs) Handles Button_Apply.Click
         ReinizializzaTimeoutScreenSaver()
-        Dim colonne As New StringBuilder, dispositivi As New StringBuilder, gruppi As New StringBuilder
+        Dim colonne As New System.Text.StringBuilder, dispositivi As New System.Text.StringBuilder, gruppi As New System.Text.StringBuilder
         For Each i As Integer In CheckedListBox_colonne.CheckedIndices
             colonne.Append(voci_colonne(i) & vbCrLf)
         Next
@@ -81,9 +78,9 @@ Public Class FormGruppi
         For Each g As Object In CheckedListBox_gruppi.CheckedItems
             gruppi.Append(g.ToString & vbCrLf)
         Next
-        File.WriteAllText(NomeFile("SetupView"), colonne.ToString, Encoding.UTF8)
-        File.WriteAllText(NomeFile("DevicesList"), dispositivi.ToString, Encoding.UTF8)
-        File.WriteAllText(NomeFile("GroupsList"), gruppi.ToString, Encoding.UTF8)
+        System.IO.File.WriteAllText(NomeFile("SetupView"), colonne.ToString, System.Text.Encoding.UTF8)
+        System.IO.File.WriteAllText(NomeFile("DevicesList"), dispositivi.ToString, System.Text.Encoding.UTF8)
+        System.IO.File.WriteAllText(NomeFile("GroupsList"), gruppi.ToString, System.Text.Encoding.UTF8)
         MDIParent1.VisibleDataGridView()
         Me.Close()
     End Sub

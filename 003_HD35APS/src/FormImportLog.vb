@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Imports log files saved by the HD208 (.log / .lg) into the database: each chosen file is read
 ''' and handed to the same parser that imports the loggers' files fetched by FTP
@@ -31,7 +29,7 @@ Public Class FormImportLog
         Dim importati As Integer = 0
         Me.Cursor = Cursors.WaitCursor
         For Each nome As String In ListBox1.Items
-            If FormFTP_Server.Parsing_DumpMemory(File.ReadAllText(nome), True, False, Nothing) Then importati += 1
+            If FormFTP_Server.Parsing_DumpMemory(System.IO.File.ReadAllText(nome), True, False, Nothing) Then importati += 1
         Next
         Me.Cursor = Cursors.Default
         Label5.Text = StringaTesto(4710) & ": " & importati & " / " & ListBox1.Items.Count
