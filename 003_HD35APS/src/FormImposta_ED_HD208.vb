@@ -73,10 +73,7 @@ Public Class FormImposta_ED_HD208
         For Each pb As PictureBox In {PictureBox2B_2, PictureBox2B_3, PictureBox3B_1, PictureBox3B_4}
             pb.Visible = False
         Next
-        For Each c As Control In modificati
-            c.ResetBackColor()
-        Next
-        modificati.Clear()
+        AnnullaEvidenziazione(modificati)
         For c As Integer = 0 To 11
             CanaleModificato("fg_req_ED_thd_", c, False)
             CanaleModificato("fg_req_ED_thu_", c, False)
@@ -128,23 +125,7 @@ Public Class FormImposta_ED_HD208
             MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
             Return False
         End If
-        If fg_CFR21_IxteNix Then
-            fg_verify_Password = -2
-            FormUserPassw_ScreenSaver.ShowDialog()
-            If fg_verify_Password <> 0 Then
-                MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Return False
-            End If
-        End If
-        If fg_CFR21_part11 Then
-            fg_verify_Password = -2
-            Form_Req_Password.ShowDialog()
-            If fg_verify_Password <> 0 Then
-                MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Return False
-            End If
-        End If
-        Return True
+        Return PasswordCFR21Accettata()
     End Function
 
     Private Sub Button_Apply_Click(sender As Object, e As EventArgs) Handles Button_Apply.Click
@@ -189,9 +170,7 @@ Public Class FormImposta_ED_HD208
         ReinizializzaTimeoutScreenSaver()
         If Not fg_load_setupED Then Exit Sub
         flag = 0
-        Dim c As Control = CType(campo, Control)
-        c.BackColor = Color.Khaki
-        If Not modificati.Contains(c) Then modificati.Add(c)
+        EvidenziaModificato(campo, modificati)
         Button_Apply.Enabled = True
         fg_modifyvalue_ED = True
     End Sub

@@ -75,10 +75,7 @@ Public Class FormImposta_GSM
 
     ''' <summary>Clears the highlight of every field edited since the last load.</summary>
     Public Sub Reset_BackColor()
-        For Each c As Control In modificati
-            c.ResetBackColor()
-        Next
-        modificati.Clear()
+        AnnullaEvidenziazione(modificati)
     End Sub
 
     Private Sub FormImposta_GSM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -102,26 +99,11 @@ Public Class FormImposta_GSM
         fg_leggiInfoGSM = True
     End Sub
 
-    ''' <summary>True when the password dialogs that CFR21 modes ask for are passed (or not asked).</summary>
+    ''' <summary>True when the CFR21 passwords are passed and no other request is in progress.</summary>
     Private Function PasswordAccettata() As Boolean
-        If fg_CFR21_IxteNix Then
-            fg_verify_Password = -2
-            FormUserPassw_ScreenSaver.ShowDialog()
-            If fg_verify_Password <> 0 Then
-                MessageBox.Show(StringaTesto(2742), NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Return False
-            End If
-        End If
-        If fg_CFR21_part11 Then
-            fg_verify_Password = -2
-            Form_Req_Password.ShowDialog()
-            If fg_verify_Password <> 0 Then
-                MessageBox.Show(StringaTesto(2742), NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Return False
-            End If
-        End If
+        If Not PasswordCFR21Accettata() Then Return False
         If SetGSM_state <> -1 Then
-            MessageBox.Show(StringaTesto(2713), NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+            MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
             Return False
         End If
         Return True
@@ -139,7 +121,7 @@ Public Class FormImposta_GSM
     Private Sub Button_Reload_Click(sender As Object, e As EventArgs) Handles Button_Reload.Click
         ReinizializzaTimeoutScreenSaver()
         If SetGSM_state <> -1 Then
-            MessageBox.Show(StringaTesto(2713), NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+            MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
         Else
             Reset_BackColor()
             LeggiInfoGSM()
@@ -181,9 +163,7 @@ Public Class FormImposta_GSM
         ReinizializzaTimeoutScreenSaver()
         If Not fg_load_setupGSM Then Exit Sub
         flag = 0
-        Dim c As Control = CType(campo, Control)
-        c.BackColor = Color.Khaki
-        If Not modificati.Contains(c) Then modificati.Add(c)
+        EvidenziaModificato(campo, modificati)
         Button_Apply.Enabled = True
         fg_modifyvalue_GSM = True
     End Sub
