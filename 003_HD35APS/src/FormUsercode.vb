@@ -36,7 +36,7 @@ Public Class FormUsercode
     Private Sub Button_Apply_Click(sender As Object, e As EventArgs) Handles Button_Apply.Click
         ReinizializzaTimeoutScreenSaver()
         If ComboBox1.SelectedIndex < 0 Then Exit Sub
-        If fg_req_All_user_code = 0 Or fg_req_All_user_code = 1 Then
+        If fg_req_All_user_code = 1 Then
             MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
