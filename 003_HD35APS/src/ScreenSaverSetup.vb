@@ -1,0 +1,45 @@
+''' <summary>
+''' Tools > Screensaver: the inactivity time (ATTESA, seconds) after which the screen locks. It is
+''' kept in DirectoryIni\wait.txt as "&lt;seconds&gt;;sec", the file MDIParent1 reads at start.
+''' In the 21 CFR modes the change needs the user's password, like the other settings.
+''' </summary>
+Public Class ScreenSaverSetup
+
+    Private Sub ScreenSaverSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Text = StringaTesto(5604)
+        Label1.Text = StringaTesto(5605)
+        Button_Apply.Text = StringaTesto(73)
+        Button_Exit.Text = StringaTesto(1007)
+        NumericUpDown1.Value = Math.Max(NumericUpDown1.Minimum, Math.Min(NumericUpDown1.Maximum, ATTESA))
+    End Sub
+
+    Private Sub Button_Apply_Click(sender As Object, e As EventArgs) Handles Button_Apply.Click
+        ReinizializzaTimeoutScreenSaver()
+        If fg_CFR21_IxteNix Then
+            fg_verify_Password = -2
+            FormUserPassw_ScreenSaver.ShowDialog()
+            If fg_verify_Password <> 0 Then
+                MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+        End If
+        If fg_CFR21_part11 Then
+            fg_verify_Password = -2
+            Form_Req_Password.ShowDialog()
+            If fg_verify_Password <> 0 Then
+                MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+        End If
+        ATTESA = CInt(NumericUpDown1.Value)
+        IO.File.WriteAllText(DirectoryIni & "wait.txt", ATTESA.ToString & ";sec" & vbCrLf, System.Text.Encoding.ASCII)
+        ReinizializzaTimeoutScreenSaver()
+        Me.Close()
+    End Sub
+
+    Private Sub Button_Exit_Click(sender As Object, e As EventArgs) Handles Button_Exit.Click
+        ReinizializzaTimeoutScreenSaver()
+        Me.Close()
+    End Sub
+
+End Class
