@@ -51,12 +51,12 @@ Public Class Form_Req_Password
         If e.KeyChar = Chr(Keys.Enter) Then VerificaPsw()
     End Sub
 
-    Private Function Cripta_password(ByVal pass As String) As String
+    Friend Shared Function Cripta_password(ByVal pass As String) As String
         Dim mystring As String = "<PASSWORD_SALT>" & pass
         Cripta_password = Cripta(mystring)
     End Function
 
-    Private Function Cripta(ByVal sData As String) As String
+    Private Shared Function Cripta(ByVal sData As String) As String
         Try
             Dim Key1() As Byte = Encoding.UTF8.GetBytes("<KEY_PART_1>")
             Dim Key2() As Byte = Encoding.UTF8.GetBytes("<KEY_PART_2_PLACEHOLDER>")
