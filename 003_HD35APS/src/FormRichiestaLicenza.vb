@@ -12,7 +12,7 @@ Public Class FormRichiestaLicenza
         Button_Save.Text = StringaTesto(2468)
         Button_Exit.Text = StringaTesto(1007)
         Dim testo As New List(Of String) From {NOME_DELTALOG & " " & My.Application.Info.Version.ToString, "PC: " & Environment.MachineName}
-        If Info_AP IsNot Nothing AndAlso statoConnessione > 0 Then
+        If Info_AP IsNot Nothing AndAlso Variabili.statoConnessione > 0 Then
             With Info_AP(matr)
                 testo.Add("AP: " & .InstrModel & " SN " & .InstrSN & " MAC " & .MacAddress)
             End With
