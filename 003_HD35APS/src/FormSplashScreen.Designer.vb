@@ -2,16 +2,6 @@
 Partial Class FormSplashScreen
     Inherits System.Windows.Forms.Form
 
-    <System.Diagnostics.DebuggerNonUserCode()>
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        Try
-            If disposing AndAlso components IsNot Nothing Then components.Dispose()
-        Finally
-            MyBase.Dispose(disposing)
-        End Try
-    End Sub
-    Private components As System.ComponentModel.IContainer
-
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label()
