@@ -70,9 +70,7 @@ Public Class DocumentPdf_Setup
                 MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            fg_verify_Password = -2
-            Form_Req_Password.ShowDialog()
-            If fg_verify_Password <> 0 Then
+            If Not Form_account_user.VerificaPasswordUtente() Then
                 MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If

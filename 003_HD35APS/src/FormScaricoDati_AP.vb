@@ -28,20 +28,6 @@ Public Class FormScaricoDati_AP
         Return Button8B_1.Text = StringaTesto(1140)
     End Function
 
-    Private Function VerificaPassword() As Boolean
-        If fg_CFR21_IxteNix Then
-            fg_verify_Password = -2
-            FormUserPassw_ScreenSaver.ShowDialog()
-            If fg_verify_Password <> 0 Then Return False
-        End If
-        If fg_CFR21_part11 Then
-            fg_verify_Password = -2
-            Form_Req_Password.ShowDialog()
-            If fg_verify_Password <> 0 Then Return False
-        End If
-        Return True
-    End Function
-
     Private Sub Button8B_2_Click(sender As Object, e As EventArgs) Handles Button8B_2.Click
         ReinizializzaTimeoutScreenSaver()
         If InCorso() Then Exit Sub
@@ -52,7 +38,7 @@ Public Class FormScaricoDati_AP
 
     Private Sub Button8B_1_Click(sender As Object, e As EventArgs) Handles Button8B_1.Click
         ReinizializzaTimeoutScreenSaver()
-        If Not VerificaPassword() Then
+        If Not Form_account_user.VerificaPasswordUtente() Then
             MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If

@@ -128,9 +128,7 @@ Public Class FormUserManagement
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         ReinizializzaTimeoutScreenSaver()
         If Info_USER.profile <> "2" OrElse Not fg_MySQL_Connect Then Exit Sub
-        fg_verify_Password = -2
-        Form_Req_Password.ShowDialog()
-        If fg_verify_Password <> 0 Then
+        If Not Form_account_user.VerificaPasswordUtente() Then
             MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If

@@ -73,9 +73,7 @@ Public Class FormViewPDF
                 Exit Sub
             End If
         End With
-        fg_verify_Password = -2
-        If fg_CFR21_part11 Then Form_Req_Password.ShowDialog() Else FormUserPassw_ScreenSaver.ShowDialog()
-        If fg_verify_Password <> 0 Then
+        If Not Form_account_user.VerificaPasswordUtente() Then
             MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If

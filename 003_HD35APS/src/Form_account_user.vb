@@ -161,6 +161,24 @@ Public Class Form_account_user
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' The password asked before a change in the 21 CFR modes, as the setup forms do it: with
+    ''' IxteNix FormUserPassw_ScreenSaver, with Part 11 Form_Req_Password must answer 0.
+    ''' </summary>
+    Friend Shared Function VerificaPasswordUtente() As Boolean
+        If fg_CFR21_IxteNix Then
+            fg_verify_Password = -2
+            FormUserPassw_ScreenSaver.ShowDialog()
+            If fg_verify_Password <> 0 Then Return False
+        End If
+        If fg_CFR21_part11 Then
+            fg_verify_Password = -2
+            Form_Req_Password.ShowDialog()
+            If fg_verify_Password <> 0 Then Return False
+        End If
+        Return True
+    End Function
+
     Private Sub Rifiuta(testo As String)
         TextBox_Password.Text = ""
         MessageBox.Show(testo, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)

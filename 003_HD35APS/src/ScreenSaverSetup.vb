@@ -15,21 +15,9 @@ Public Class ScreenSaverSetup
 
     Private Sub Button_Apply_Click(sender As Object, e As EventArgs) Handles Button_Apply.Click
         ReinizializzaTimeoutScreenSaver()
-        If fg_CFR21_IxteNix Then
-            fg_verify_Password = -2
-            FormUserPassw_ScreenSaver.ShowDialog()
-            If fg_verify_Password <> 0 Then
-                MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Exit Sub
-            End If
-        End If
-        If fg_CFR21_part11 Then
-            fg_verify_Password = -2
-            Form_Req_Password.ShowDialog()
-            If fg_verify_Password <> 0 Then
-                MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Exit Sub
-            End If
+        If Not Form_account_user.VerificaPasswordUtente() Then
+            MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End If
         ATTESA = CInt(NumericUpDown1.Value)
         IO.File.WriteAllText(DirectoryIni & "wait.txt", ATTESA.ToString & ";sec" & vbCrLf, System.Text.Encoding.ASCII)
