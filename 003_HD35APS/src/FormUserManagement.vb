@@ -139,6 +139,8 @@ Public Class FormUserManagement
             MessageBox.Show(StringaTesto(5615), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
+        Dim cifrata As String = Form_Req_Password.Cripta_password(password)
+        If cifrata Is Nothing Then Exit Sub
         If idCorrente = 0 AndAlso utenti.Select("login = '" & login.Replace("'", "''") & "'").Length > 0 Then
             MessageBox.Show(StringaTesto(5633), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -158,7 +160,7 @@ Public Class FormUserManagement
                     .AddWithValue("@id", idCorrente)
                     .AddWithValue("@date_reg", Now)
                     .AddWithValue("@login", login)
-                    .AddWithValue("@password", Form_Req_Password.Cripta_password(password))
+                    .AddWithValue("@password", cifrata)
                     .AddWithValue("@description", TextBox_Description.Text)
                     .AddWithValue("@inactive", ComboBox_stato.SelectedIndex)
                     .AddWithValue("@firstname", TextBox_Nome.Text)

@@ -104,7 +104,8 @@ Public Class Form_account_user
             Rifiuta(StringaTesto(5614))
             Exit Sub
         End If
-        If Form_Req_Password.Cripta_password(TextBox_Password.Text) <> riga("password").ToString Then
+        Dim cifrata As String = Form_Req_Password.Cripta_password(TextBox_Password.Text)
+        If cifrata Is Nothing OrElse cifrata <> riga("password").ToString Then
             Esegui(conn, "update hd35ap_s.members_rev1 set retry=@p0 where id=@p1;", tentativi + 1, riga("id"))
             Rifiuta(StringaTesto(5613))
             Exit Sub
@@ -129,7 +130,9 @@ Public Class Form_account_user
             MessageBox.Show(StringaTesto(5615), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        utente("password") = Form_Req_Password.Cripta_password(nuova)
+        Dim cifrata As String = Form_Req_Password.Cripta_password(nuova)
+        If cifrata Is Nothing Then Exit Sub
+        utente("password") = cifrata
         utente("lastwritetime") = Now.ToString("yyyy-MM-dd HH:mm:ss")
         utente("changepasswordatlogon") = 0
         Esegui(conn, "update hd35ap_s.members_rev1 set password=@p0, lastwritetime=@p1, changepasswordatlogon=0 where id=@p2;", utente("password"), utente("lastwritetime"), utente("id"))
