@@ -7,8 +7,8 @@ Imports System.IO
 ''' Module shared by the whole program: every member is a single process-wide instance, so a write
 ''' from any form, timer or thread is seen by every reader. Until something assigns them, fields
 ''' keep the language defaults. Numbers are 0, Booleans are False, and Strings are Nothing rather
-''' than empty. Arrays, Lists, StringBuilders, DataTables and sockets are also Nothing, so they must
-''' be created or ReDim'd before first use.
+''' than empty. Arrays declared without a size, Lists, StringBuilders, DataTables and sockets are
+''' also Nothing, so they must be created or ReDim'd before first use.
 ''' </summary>
 Module Variabili
     '********Variabili gestione cfr21 part 11***********************************
@@ -1325,7 +1325,7 @@ Module Variabili
     Public TipoStrumento As String
     Public TipoUserCal As Integer
     Public vect_sec() As Integer
-    Public vect_durata_log() As String
+    Public vect_durata_log(0) As String
     Public strDurata As String
     Public TextInfoStrumento As String
     Public fg_setup As Boolean
@@ -1459,8 +1459,8 @@ Module Variabili
     Public parita_NMEA() As String
     Public baud_MODBUS() As String
     Public interfaccia_MODBUS() As String
-    Public parita_MODBUS() As String
-    Public attesa_MODBUS() As String
+    Public parita_MODBUS(5) As String
+    Public attesa_MODBUS(1) As String
     Public addrSDI12() As String
     Public IntestazioneFileConfig As String
     Public IntestazioneFileMonitor As String
@@ -2581,13 +2581,13 @@ Module Variabili
     ''' Jagged array: each inner row must be allocated on its own before it is indexed, and rows may
     ''' have different lengths.
     ''' </summary>
-    Public dump_meas()() As String
-    Public Info_AP() As Struct_info_AP
+    Public dump_meas(35)() As String
+    Public Info_AP(9) As Struct_info_AP
     ''' <summary>
     ''' Two-dimensional array of device descriptions. It is Nothing until ReDim'd, and ReDim without
     ''' Preserve clears every entry.
     ''' </summary>
-    Public Info_NET(,) As Struct_info_NET
+    Public Info_NET(9, 255) As Struct_info_NET
     Public TableCh() As Boolean
 
     Public varB_m_u As Integer
@@ -2682,11 +2682,11 @@ Module Variabili
     Public DatoSpedito As String
 
     'Elenchi variabili
-    Public dataTable_Info() As DataTable
-    Public dataTable_Data() As DataTable
+    Public dataTable_Info(9) As DataTable
+    Public dataTable_Data(9) As DataTable
     Public tcp_connection_status() As Integer
     Public fg_view_ALL_measure As Boolean
-    Public fg_ViewVar() As Integer
+    Public fg_ViewVar(2) As Integer
     Public table_field As String()
     Public table_field_alarms As String()
 
@@ -2811,7 +2811,7 @@ Module Variabili
     Public unitMeas_HD35(255) As String
     Public unitMeas_HD31(255) As String
     Public unitMeas_japan() As String
-    Public StringaMisura() As String
+    Public StringaMisura(301) As String
 
     Public fg_panel_monitor_monitor As Boolean
     Public campi() As String
@@ -2880,7 +2880,7 @@ Module Variabili
     Public lunghezza_fileReader As Integer
 
     Public cont_attesa As Long
-    Public xbuff() As Byte
+    Public xbuff(131) As Byte
     ''' <summary>
     ''' Control bytes of the XMODEM file-transfer protocol. SOH (0x01) starts a block, EOT (0x04)
     ''' ends the transfer, ACK (0x06) and NAK (0x15) accept or reject a block, and CAN (0x18)
@@ -3383,14 +3383,14 @@ Module Variabili
 
     Public fg_refresh_AuditTrail As Boolean
 
-    Public StringaMisura_ED_analogico_ch1() As String
-    Public StringaMisura_ED_analogico_ch2() As String
-    Public StringaMisura_ED_analogico_ch3() As String
+    Public StringaMisura_ED_analogico_ch1(26) As String
+    Public StringaMisura_ED_analogico_ch2(26) As String
+    Public StringaMisura_ED_analogico_ch3(30) As String
 
-    Public StringaMisura_ED_analogico_chx1() As String
-    Public StringaMisura_ED_analogico_chx2() As String
-    Public StringaMisura_ED_analogico_chx3() As String
-    Public StringaMisura_ED_analogico_chx4() As String
+    Public StringaMisura_ED_analogico_chx1(31) As String
+    Public StringaMisura_ED_analogico_chx2(31) As String
+    Public StringaMisura_ED_analogico_chx3(31) As String
+    Public StringaMisura_ED_analogico_chx4(36) As String
 
     Public StringaRisoluzione() As String
 
