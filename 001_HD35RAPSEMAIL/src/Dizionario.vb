@@ -16,7 +16,7 @@ Module Dizionario
     Public Sub CaricaLabel_Dizionario()
         Dim lingua As String = If(String.IsNullOrEmpty(Language), "ENG", Language.Trim(ChrW(13), ChrW(10), " "c, ChrW(&HFEFF)).ToUpperInvariant())
         Dim tabella As New Dictionary(Of Integer, String)
-        Dim file As String = Path.Combine(Path.GetDirectoryName(GetType(Dizionario).Assembly.Location), "Dizionario.txt")
+        Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dizionario.txt")
         If IO.File.Exists(file) Then
             Dim righe() As String = IO.File.ReadAllLines(file, Encoding.UTF8)
             Dim colonne() As String = righe(0).Split(ControlChars.Tab)
