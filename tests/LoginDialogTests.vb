@@ -4,10 +4,6 @@ Imports HD35RAP_S_EMAIL_SERVER
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
-' Under Mono a modal dialog disables every other open form, whatever thread shows it, so the test
-' classes that drive forms run one after the other.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' 004's re-login dialog (FormUserPassw_ScreenSaver) as the program joins it: the globals set, the
 ' dialog shown modally, login and password typed once it is shown and Button_OK clicked; the dialog
 ' closes itself and the test reads the flags it set. CFR21 IxteNix mode runs on the MariaDB on 127.0.0.1.
