@@ -118,4 +118,9 @@ Module Utility
         If selezionata IsNot Nothing Then selezionata.Visible = True
     End Sub
 
+    ''' <summary>Stores a dump or log text in MySQL: see MDIParent1.Parsing_DumpMemory.</summary>
+    Public Function Parsing_DumpMemory(ByVal testo As String, ByVal fg_database As Boolean, ByVal fg_file As Boolean, ByVal matricola As String) As Boolean
+        Return MDIParent1.Parsing_DumpMemory(testo, fg_database, fg_file, matricola)
+    End Function
+
 End Module
