@@ -1430,11 +1430,12 @@ Module Variabili
     Public newDataMonitor As String
     Public oldDataMonitor As String
     Public NewRecord As String
-    Public SeparatoreDecimale As String
-    Public RaggruppamentoCifre As String
-    Public SeparatoreElenco As String
-    Public SeparatoreOre As String
-    Public SeparatoreData As String
+    ''' <summary>Separators of the user's regional settings, read when the program starts.</summary>
+    Public SeparatoreDecimale As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+    Public RaggruppamentoCifre As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator
+    Public SeparatoreElenco As String = Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator
+    Public SeparatoreOre As String = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.TimeSeparator
+    Public SeparatoreData As String = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.DateSeparator
     Public TestoFileMonitor As String
     Public DirCollection As String
     Public fg_radioModem As Boolean
