@@ -58,7 +58,9 @@ Public Class Frm_emailsender
 
     Private Sub ComboBox_Lista_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox_Lista.SelectionChangeCommitted
         ReinizializzaTimeoutScreenSaver()
-        LoadEmailSettings(ComboBox_Lista.SelectedItem.ToString)
+        Dim nome As String = ComboBox_Lista.SelectedItem.ToString
+        ' the list is filled again after the selection event, not inside it
+        Me.BeginInvoke(Sub() LoadEmailSettings(nome))
     End Sub
 
     Private Sub Button_Indirizzi_Click(sender As Object, e As EventArgs) Handles Button_To.Click, Button_Cc.Click, Button_Bcc.Click
