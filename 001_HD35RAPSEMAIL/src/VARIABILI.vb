@@ -7,13 +7,14 @@ Imports System.IO
 ''' Module shared by the whole program: every member is a single process-wide instance, so a write
 ''' from any form, timer or thread is seen by every reader. Until something assigns them, fields
 ''' keep the language defaults. Numbers are 0, Booleans are False, and Strings are Nothing rather
-''' than empty. Arrays, Lists, StringBuilders, DataTables and sockets are also Nothing, so they must
-''' be created or ReDim'd before first use.
+''' than empty. Arrays declared without a size, Lists, StringBuilders, DataTables and sockets are
+''' also Nothing, so they must be created or ReDim'd before first use.
 ''' </summary>
 Module Variabili
     '********Variabili gestione cfr21 part 11***********************************
     Public fg_CFR21_part11 As Boolean
     Public NOME_DELTALOG As String
+    Public NOME_EVTAVIA As String
     'variabile che abilita la richiesta di inserimento chiave hardware
     Public fg_bypass_cfr21_hwkey As Boolean
     Public Mostro_CheckEmail As Boolean
@@ -317,6 +318,46 @@ Module Variabili
     Public rn_ack As Boolean
     Public ra_ack As Boolean
     Public hid_enumerator As UInteger
+    ''' <summary>CP2110 (HID-to-UART) device handle, baud rate and part number/version of the open device.</summary>
+    Public m_hidUart As UInt32
+    Public m_baudRate As UInt32
+    Public m_edit_partNumber As UInt32
+    Public m_edit_version As UInt32
+    ''' <summary>Options of HidUart_GetOpenedString: which descriptor string of the open device to read.</summary>
+    Public Const HID_UART_GET_VID_STRING As Byte = &H1
+    Public Const HID_UART_GET_PID_STRING As Byte = &H2
+    Public Const HID_UART_GET_DEVICE_PATH_STRING As Byte = &H3
+    Public Const HID_UART_GET_DEVICE_SERIAL_STRING As Byte = &H4
+    Public Const HID_UART_GET_MANUFACTURER_STRING As Byte = &H5
+    Public Const HID_UART_GET_PRODUCT_STRING As Byte = &H6
+    ''' <summary>HD208 receivers on plain USB HID: the loader lists them, SelectedDevice is the one in use and currentDeviceStream its open stream.</summary>
+    Public loaderHID_HD208 As New HidSharp.HidDeviceLoader
+    Public arrDeviceHID_HD208() As HidSharp.HidDevice
+    Public SelectedDeviceHID_HD208 As HidSharp.HidDevice
+    Public currentDeviceStreamHID_HD208 As HidSharp.HidStream
+    ''' <summary>Demanded before each TCP connection to the access points.</summary>
+    Public permission As New System.Net.SocketPermission(NetworkAccess.Connect, TransportType.Tcp, "", System.Net.SocketPermission.AllPorts)
+    ''' <summary>The e-mail server program (HD35RAP-S-EMAIL_SERVER.exe), started with the main program and killed when it closes.</summary>
+    Public myProcess As New Process
+    ''' <summary>Module options: e-mail sending, MySQL 5.7 or later (ControlloVersioneMySQL), BurgerKing login with members_rev1.</summary>
+    Public fg_Email_send As Boolean
+    Public fg_MySQL_Version57 As Boolean
+    Public fg_CFR21_BurgerKing As Boolean
+    ''' <summary>Set before FormUserPassw_ScreenSaver is shown: check the user type too, or create a new user.</summary>
+    Public fg_verify_userType As Boolean
+    Public fg_crea_nuovo_utente As Boolean
+    Public fg_email_daDevice As Boolean
+    ''' <summary>Same cycle as the other fg_req_ED_ flags: -1 idle, 0 to send, 1 sent, 2 done, 3 failed.</summary>
+    Public fg_SetAlarm_measuresEmail As Integer
+    Public fg_req_ED_Set_email_device_list As Integer
+    Public fg_req_ED_email_thdu As Integer
+    ''' <summary>RF log times of the instruments before and after FormRF_LOG_time; the audit trail logs each pair.</summary>
+    ''' <summary>Battery level texts in the user's language (CaricaStringhe_MDI sets them), shown for the battery measure.</summary>
+    Public FULL_BATTERY As String
+    Public HALF_BATTERY As String
+    Public LOW_BATTERY As String
+    Public old_save_RF_LOG_time() As Struct_RF_LOG_time
+    Public new_save_RF_LOG_time() As Struct_RF_LOG_time
     Public hid_name As String
     Public fg_auto As Boolean
 
@@ -1285,7 +1326,7 @@ Module Variabili
     Public TipoStrumento As String
     Public TipoUserCal As Integer
     Public vect_sec() As Integer
-    Public vect_durata_log() As String
+    Public vect_durata_log(0) As String
     Public strDurata As String
     Public TextInfoStrumento As String
     Public fg_setup As Boolean
@@ -1327,7 +1368,7 @@ Module Variabili
     Public nameFileDownload As String
     Public pathFileDump As String
     Public nameFileDump As String
-    Public statoConnessione As Integer
+    Public statoConnessione As Stati.StatoConnessione
     Public ScanPeriod As Integer
     Public UnitPeriod As Integer
     Public NroTable As Integer
@@ -1419,8 +1460,8 @@ Module Variabili
     Public parita_NMEA() As String
     Public baud_MODBUS() As String
     Public interfaccia_MODBUS() As String
-    Public parita_MODBUS() As String
-    Public attesa_MODBUS() As String
+    Public parita_MODBUS(5) As String
+    Public attesa_MODBUS(1) As String
     Public addrSDI12() As String
     Public IntestazioneFileConfig As String
     Public IntestazioneFileMonitor As String
@@ -2541,13 +2582,13 @@ Module Variabili
     ''' Jagged array: each inner row must be allocated on its own before it is indexed, and rows may
     ''' have different lengths.
     ''' </summary>
-    Public dump_meas()() As String
-    Public Info_AP() As Struct_info_AP
+    Public dump_meas(35)() As String
+    Public Info_AP(9) As Struct_info_AP
     ''' <summary>
     ''' Two-dimensional array of device descriptions. It is Nothing until ReDim'd, and ReDim without
     ''' Preserve clears every entry.
     ''' </summary>
-    Public Info_NET(,) As Struct_info_NET
+    Public Info_NET(9, 255) As Struct_info_NET
     Public TableCh() As Boolean
 
     Public varB_m_u As Integer
@@ -2642,11 +2683,11 @@ Module Variabili
     Public DatoSpedito As String
 
     'Elenchi variabili
-    Public dataTable_Info() As DataTable
-    Public dataTable_Data() As DataTable
+    Public dataTable_Info(9) As DataTable
+    Public dataTable_Data(9) As DataTable
     Public tcp_connection_status() As Integer
     Public fg_view_ALL_measure As Boolean
-    Public fg_ViewVar() As Integer
+    Public fg_ViewVar(2) As Integer
     Public table_field As String()
     Public table_field_alarms As String()
 
@@ -2761,9 +2802,17 @@ Module Variabili
     Public strUmPressure_japan() As String
     Public strUmRain_japan() As String
 
-    Public unitMeas() As String
+    ''' <summary>
+    ''' Unit labels by device code. InitUnitMeas (MDIParent1) fills unitMeas_HD35 and unitMeas_HD31
+    ''' up to code 255, then unitMeas: positions 0 to 255 mirror the HD35 codes and 256 to 352 hold
+    ''' selected HD31 labels. unitMeas_Length is the number of positions the unit searches scan.
+    ''' </summary>
+    Public Const unitMeas_Length As Integer = 353
+    Public unitMeas(unitMeas_Length - 1) As String
+    Public unitMeas_HD35(255) As String
+    Public unitMeas_HD31(255) As String
     Public unitMeas_japan() As String
-    Public StringaMisura() As String
+    Public StringaMisura(301) As String
 
     Public fg_panel_monitor_monitor As Boolean
     Public campi() As String
@@ -2832,7 +2881,7 @@ Module Variabili
     Public lunghezza_fileReader As Integer
 
     Public cont_attesa As Long
-    Public xbuff() As Byte
+    Public xbuff(131) As Byte
     ''' <summary>
     ''' Control bytes of the XMODEM file-transfer protocol. SOH (0x01) starts a block, EOT (0x04)
     ''' ends the transfer, ACK (0x06) and NAK (0x15) accept or reject a block, and CAN (0x18)
@@ -3335,14 +3384,14 @@ Module Variabili
 
     Public fg_refresh_AuditTrail As Boolean
 
-    Public StringaMisura_ED_analogico_ch1() As String
-    Public StringaMisura_ED_analogico_ch2() As String
-    Public StringaMisura_ED_analogico_ch3() As String
+    Public StringaMisura_ED_analogico_ch1(26) As String
+    Public StringaMisura_ED_analogico_ch2(26) As String
+    Public StringaMisura_ED_analogico_ch3(30) As String
 
-    Public StringaMisura_ED_analogico_chx1() As String
-    Public StringaMisura_ED_analogico_chx2() As String
-    Public StringaMisura_ED_analogico_chx3() As String
-    Public StringaMisura_ED_analogico_chx4() As String
+    Public StringaMisura_ED_analogico_chx1(31) As String
+    Public StringaMisura_ED_analogico_chx2(31) As String
+    Public StringaMisura_ED_analogico_chx3(31) As String
+    Public StringaMisura_ED_analogico_chx4(36) As String
 
     Public StringaRisoluzione() As String
 
@@ -3843,29 +3892,29 @@ Module Variabili
     ''' shape, so a column index means the same column in both.
     ''' </summary>
     Public Structure AlarmStruct
-        Public AlarmColumn00 As String
-        Public AlarmColumn01 As String
-        Public AlarmColumn02 As String
-        Public AlarmColumn03 As String
-        Public AlarmColumn04 As String
-        Public AlarmColumn05 As String
-        Public AlarmColumn06 As String
-        Public AlarmColumn07 As String
-        Public AlarmColumn08 As String
-        Public AlarmColumn09 As String
-        Public AlarmColumn10 As String
-        Public AlarmColumn11 As String
-        Public AlarmColumn12 As String
-        Public AlarmColumn13 As String
-        Public AlarmColumn14 As String
-        Public AlarmColumn15 As String
-        Public AlarmColumn16 As String
-        Public AlarmColumn17 As String
-        Public AlarmColumn18 As String
-        Public AlarmColumn19 As String
-        Public AlarmColumn20 As String
-        Public AlarmColumn21 As String
-        Public AlarmColumn22 As String
+        Public field_00 As String
+        Public field_01 As String
+        Public field_02 As String
+        Public field_03 As String
+        Public field_04 As String
+        Public field_05 As String
+        Public field_06 As String
+        Public field_07 As String
+        Public field_08 As String
+        Public field_09 As String
+        Public field_10 As String
+        Public field_11 As String
+        Public field_12 As String
+        Public field_13 As String
+        Public field_14 As String
+        Public field_15 As String
+        Public field_16 As String
+        Public field_17 As String
+        Public field_18 As String
+        Public field_19 As String
+        Public field_20 As String
+        Public field_21 As String
+        Public field_22 As String
     End Structure
 
     Public CurrentAlarm_Text As AlarmStruct
