@@ -8,7 +8,7 @@ Imports System.Text
 ''' </summary>
 Public Class FormSetupUserLanguage
 
-    Private ReadOnly fileDizionario As String = Path.Combine(Application.StartupPath, "Dizionario.txt")
+    Private ReadOnly fileDizionario As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dizionario.txt")
     Private righe() As String
 
     Private Sub FormSetupUserLanguage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
