@@ -10,18 +10,9 @@ Imports System.Net
 ''' </summary>
 Public Class FormFTP_Server
 
-    ''' <summary>
-    ''' Stores a logger file in MySQL through the main window's Parsing_DumpMemory; True when it
-    ''' ran, so that the caller can move the file to the server's backup folder.
-    ''' </summary>
-    Public Function Parsing_DumpMemory(testo As String, sovrascrivi As Boolean, riservato As Boolean, matricola As String) As Boolean
-        If Not fg_MySQL_Connect Then Return False
-        Try
-            MDIParent1.Parsing_DumpMemory(testo, sovrascrivi, riservato, matricola)
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+    ''' <summary>Imports a logger dump (file content) into MySQL; True when it was stored.</summary>
+    Public Function Parsing_DumpMemory(testo As String, fg_database As Boolean, fg_file As Boolean, matricola As String) As Boolean
+        Return Utility.Parsing_DumpMemory(testo, fg_database, fg_file, matricola)
     End Function
 
     Private Function Richiesta(file As String, metodo As String) As FtpWebRequest

@@ -13,7 +13,7 @@ Partial Public Class MDIParent1
     ''' be stored is skipped. The callers pass False and Nothing for the last two arguments, which
     ''' are not used.
     ''' </summary>
-    Friend Sub Parsing_DumpMemory(ByVal testo As String, ByVal sovrascrivi As Boolean, ByVal riservato As Boolean, ByVal opzione As Object)
+    Private Sub Parsing_DumpMemory(ByVal testo As String, ByVal sovrascrivi As Boolean, ByVal riservato As Boolean, ByVal opzione As Object)
         If Not fg_MySQL_Connect Then Exit Sub
         Dim righe As String = VerificaErrori(testo)
         If righe = "" Then Exit Sub
