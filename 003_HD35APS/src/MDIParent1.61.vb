@@ -377,40 +377,39 @@ Partial Public Class MDIParent1
             FormInConnessione.ProgressBar2.Value = 0
         End If
 
-        ' The same numbering rules apply here: an index with no Case does nothing.
+        ' The same numbering rules apply here: an index with no Case does nothing. Each getter
+        ' writes the next step's number when its command is done (ND writes 1, P0 writes 81), so
+        ' the sequence starts at 0 with ND.
         Select Case (GetIni_NET)
             Case -1
                 Exit Sub
 
             Case 0
-                GetIni_NET = 1
-
-            Case 1
                 getCMD_ND()
 
-            Case 2
+            Case 1
                 GetCMD_P1()
 
-            Case 3
+            Case 2
                 GetCMD_PC()
 
-            Case 4
+            Case 3
                 getCMD_VI()
 
-            Case 5
+            Case 4
                 getCMD_PW()
 
-            Case 6
+            Case 5
                 getCMD_QS()
 
-            Case 7
+            Case 6
                 getCMD_G3()
 
-            Case 8
+            Case 7
                 getCMD_RP()
 
-            Case 9
-                ' fg_reqBX_BK = 1 selects BX here and BK at step 28; any other value selects BZ
+            Case 8
+                ' fg_reqBX_BK = 1 selects BX here and BK at step 27; any other value selects BZ
                 ' here and HZ there.
                 If fg_reqBX_BK = 1 Then
                     GetCMD_BX()
@@ -418,202 +417,202 @@ Partial Public Class MDIParent1
                     GetCMD_BZ()
                 End If
 
-            Case 10
+            Case 9
                 GetCMD_B0()
 
-            Case 11
+            Case 10
                 getCMD_B1()
 
-            Case 12
+            Case 11
                 getCMD_B2()
 
-            Case 13
+            Case 12
                 getCMD_B3()
 
-            Case 14
+            Case 13
                 getCMD_B6()
 
-            Case 15
+            Case 14
                 getCMD_B4()
 
-            Case 16
+            Case 15
                 getCMD_B5()
 
-            Case 17
+            Case 16
                 getCMD_B8()
 
-            Case 18
+            Case 17
                 getCMD_B_u()
 
-            Case 19
+            Case 18
                 getCMD_B_r()
 
-            Case 20
+            Case 19
                 getCMD_BC()
 
-            Case 21
+            Case 20
                 getCMD_BD()
 
-            Case 22
+            Case 21
                 getCMD_BU()
 
-            Case 23
+            Case 22
                 getCMD_BL()
 
-            Case 24
+            Case 23
                 getCMD_BT()
 
-            Case 25
+            Case 24
                 getCMD_BF()
 
-            Case 26
+            Case 25
                 getCMD_BS()
 
-            Case 27
+            Case 26
                 getCMD_BG()
 
-            Case 28
+            Case 27
                 If fg_reqBX_BK = 1 Then
                     GetCMD_BK()
                 Else
                     getCMD_HZ()
                 End If
 
-            Case 29
+            Case 28
                 getCMD_HW()
 
-            Case 30
+            Case 29
                 getCMD_HT()
 
-            Case 31
+            Case 30
                 getCMD_HP()
 
-            Case 32
+            Case 31
                 getCMD_HWS()
 
-            Case 33
+            Case 32
                 getCMD_H_r()
 
-            Case 34
+            Case 33
                 getCMD_HPDD()
 
-            Case 35
+            Case 34
                 getCMD_HPD4()
 
-            Case 36
+            Case 35
                 getCMD_NE()
 
-            Case 37
+            Case 36
                 getCMD_NC()
 
-            Case 38
+            Case 37
                 getCMD_YG()
 
-            Case 39
+            Case 38
                 getCMD_YB()
 
-            Case 40
+            Case 39
                 getCMD_YP()
 
-            Case 41
+            Case 40
                 getCMD_JH()
 
-            Case 42
+            Case 41
                 GetCMD_GMA()
 
-            Case 43
+            Case 42
                 getCMD_JR()
 
-            Case 44
+            Case 43
                 getCMD_NG()
 
-            Case 45
+            Case 44
                 getCMD_B_d()
 
-            Case 46
+            Case 45
                 getCMD_BW()
 
-            Case 47
+            Case 46
                 getCMD_BE()
 
-            Case 48
+            Case 47
                 getCMD_B_c()
 
-            Case 49
+            Case 48
                 getCMD_BB()
 
-            Case 50
+            Case 49
                 getCMD_BTM()
 
-            Case 51
+            Case 50
                 getCMD_BLD()
 
-            Case 52
+            Case 51
                 getCMD_B_p()
 
-            Case 53
+            Case 52
                 getCMD_BWP()
 
-            Case 54
+            Case 53
                 getCMD_BRS()
 
-            Case 55
+            Case 54
                 getCMD_BYP()
 
-            Case 56
+            Case 55
                 getCMD_BYB()
 
-            Case 57
+            Case 56
                 getCMD_B_m_u()
 
-            Case 58
+            Case 57
                 getCMD_YF()
-            Case 59
+            Case 58
                 getCMD_B8M()
 
-            Case 60
+            Case 59
                 getCMD_B8_m()
 
-            Case 61
+            Case 60
                 getCMD_B8S()
 
-            Case 62
+            Case 61
                 getCMD_GA()
 
-            Case 63
+            Case 62
                 getCMD_BM()
 
-            Case 64
+            Case 63
                 getCMD_YD()
 
-            Case 65
+            Case 64
                 getCMD_GZ()
 
-            Case 66
+            Case 65
                 getCMD_HSS()
 
-            Case 67
+            Case 66
                 getCMD_BP()
 
-            Case 68
+            Case 67
                 GetCMD_GGS()
 
-            Case 69
+            Case 68
                 getCMD_GW_w()
 
-            Case 70
+            Case 69
                 getCMD_JRW()
 
-            Case 71
+            Case 70
                 getCMD_B_i()
 
-            Case 72
+            Case 71
                 getCMD_B_t()
 
-            Case 73
+            Case 72
                 GetCMD_RTA()
 
-            Case 74
+            Case 73
                 GetCMD_P0()
 
             Case 81

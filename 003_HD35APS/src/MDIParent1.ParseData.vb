@@ -1,15 +1,18 @@
 Partial Public Class MDIParent1
     Inherits System.Windows.Forms.Form
 
-    ' Reply parser of the access point. Each reply is one line "<NNN>CMD;field;field..." that
-    ' echoes the address and the command it answers; a "?" in place of the fields means the
-    ' command was refused. Record lines (RN, RA, BYM) carry the address alone: "<NNN>;...".
-    ' The command's fg_CMD_xx flag goes from 1 (waiting) to 2 (done) or 3 (refused).
+    ' Reply parser of the access point. Each reply line is "<NNN>CMD;field;field..." and echoes
+    ' the address and the command it answers; "?" in place of the fields means the command was
+    ' refused. The command's fg_CMD_xx flag then goes from 1 (waiting) to 2 (done) or 3
+    ' (refused), and so does the monitor step that sent it. Lines of several records:
+    '   <NNN>YM;yyMMddHHmmss;n;mask;(status;type;meas;unit;res) per present channel  live values (BYM)
+    '   <NNN>M;yyMMddHHmmss;n;mask;...   stored record of the download (RN), closed by <000>RN;count
+    '   <NNN>;yyyy-MM-dd HH:mm:ss;mac;am|ar|ab|ai;...   alarm list (RA), closed by <000>RA;count
     Private Sub ParseData(ByVal s As String)
         For Each riga As String In s.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             riga = riga.Trim
-            If riga.Length > 5 AndAlso riga.StartsWith("<") AndAlso riga.Chars(4) = ">" Then
-                ParseRiga(CInt(riga.Substring(1, 3)), riga.Substring(5).Split(";"c))
+            If riga.Length > 5 AndAlso riga.StartsWith("<") AndAlso riga.Chars(4) = ">" AndAlso IsNumeric(riga.Substring(1, 3)) Then
+                ParseRiga(riga)
             End If
         Next
     End Sub
@@ -24,9 +27,25 @@ Partial Public Class MDIParent1
         Return GetType(Variabili).GetField("fg_CMD_" & nome, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.IgnoreCase)
     End Function
 
-    Private Sub ParseRiga(ByVal addr As Integer, ByVal f() As String)
-        Dim cmd As String = f(0)
+    Private Sub ParseRiga(ByVal riga As String)
+        Dim f() As String = riga.Split(";"c)
+        Dim addr As Integer = CInt(riga.Substring(1, 3))
+        Dim cmd As String = f(0).Substring(5)
         Dim esito As Integer = If(f.Length > 1 AndAlso f(1) = "?", 3, 2)
+        Select Case cmd
+            Case ""     ' one alarm line, stored when the list is closed
+                If ListaAllarmiRicevuti Is Nothing Then ListaAllarmiRicevuti = New List(Of String)
+                ListaAllarmiRicevuti.Add(riga)
+                varRA += 1
+                Exit Sub
+            Case "YM"
+                StampaYM(f)
+                Exit Sub
+            Case "M"
+                Parsing_DumpMemory(riga, True, False, Nothing)
+                varRN += 1
+                Exit Sub
+        End Select
         If esito = 2 Then
             Select Case cmd
                 Case "ND"   ' ND;mac;model;type;serial;firmware version;firmware date;user code;group
@@ -42,11 +61,65 @@ Partial Public Class MDIParent1
                     Info_AP(matr).Level = f(1)
                 Case "PC"   ' PC;0 wrong password, 1 registered, 2 database format
                     fg_activation = CInt(f(1))
+                Case "GA"   ' GA;yyMMddHHmmss, the clock of the access point
+                    DataOraAP = f(1)
+                Case "DA"
+                    If fg_req_new_Clock = 1 Then fg_req_new_Clock = 2
+                Case "B0"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;log time (s)
+                    Dim a As Integer = CInt(f(1))
+                    With Info_NET(matr, a)
+                        .Present = True
+                        .AddrID = f(1)
+                        .InstrType = f(2)
+                        .InstrModel = f(3)
+                        .InstrSN = f(4)
+                        .MacAddress = f(5)
+                        .InstrFirmVer = f(6)
+                        .InstrFirmDate = f(7)
+                        .GroupName = f(8)
+                        .UserCode = f(9)
+                        .RF_Log_Time = f(10)
+                        .Meas_Time = f(10)
+                    End With
+                Case "B3"   ' B3;addr;(type;unit;resolution) per channel, 255 for a channel that is absent
+                    Dim a As Integer = CInt(f(1))
+                    For ch As Integer = 0 To (f.Length - 2) \ 3 - 1
+                        With Info_NET(matr, a).ch_vect(ch)
+                            .fgTipoMeas = f(2 + 3 * ch)
+                            .fgUnitMeas = f(3 + 3 * ch)
+                            .fgResolution = f(4 + 3 * ch)
+                            .fgChPresent = .fgTipoMeas <> "255"
+                        End With
+                    Next
+                    Info_NET(matr, a).nMeasure = (f.Length - 2) \ 3
+                Case "B4"   ' B4;addr;connection status;battery level;rx power;hops;last packet
+                    Dim a As Integer = CInt(f(1))
+                    With Info_NET(matr, a)
+                        .ConnStatus = f(2)
+                        .Battery_Lev = f(3)
+                        .Rx_PWR = f(4)
+                        .Multi_Hop = f(5)
+                        .Last_RF_Packet = f(6)
+                    End With
+                Case "RP", "RT"     ' read pointer set for the download
+                    If fg_START_RN = 1 Then fg_START_RN = 2
+                    If fg_START_RN = 8 Then fg_START_RN = 9
+                Case "RA"   ' RA;count: the alarm lines sent before it go to the alarm list
+                    If ListaAllarmiRicevuti IsNot Nothing Then ParsingListaAllarmiRicevuti(ListaAllarmiRicevuti)
+                    ListaAllarmiRicevuti = New List(Of String)
             End Select
+        ElseIf cmd = "RP" Or cmd = "RT" Then
+            If fg_START_RN = 1 Or fg_START_RN = 8 Then fg_START_RN = 3
+        ElseIf cmd = "DA" And fg_req_new_Clock = 1 Then
+            fg_req_new_Clock = 3
         End If
         Dim flag As Reflection.FieldInfo = FlagComando(cmd)
         If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then
             flag.SetValue(Nothing, esito)
+        End If
+        ' The monitor step waiting for this command moves on.
+        If fg_MonitorState_NET = 1 AndAlso ListaMonitor_YM IsNot Nothing AndAlso MonitorState_NET < ListaMonitor_YM.Count Then
+            If ListaMonitor_YM(MonitorState_NET).Substring(5).Split(";"c)(0) = cmd Then fg_MonitorState_NET = esito
         End If
     End Sub
 End Class
