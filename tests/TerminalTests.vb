@@ -217,8 +217,11 @@ Public Class TerminalTests
             Return data.ToArray()
         End Function
 
-        ''' <summary>XMODEM sender with the 8-bit checksum, once the receiver asks with NAK.</summary>
-        Public Sub XmodemSend(file As Byte())
+        ''' <summary>What the receiver answered to each block sent.</summary>
+        Public ReadOnly Answers As New List(Of Integer)
+
+        ''' <summary>XMODEM sender with the 8-bit checksum, once the receiver asks with NAK; the first try of block 1 may go with a bad checksum.</summary>
+        Public Sub XmodemSend(file As Byte(), Optional spoilFirst As Boolean = False)
             While Not Connected()
                 Thread.Sleep(10)
             End While
@@ -234,9 +237,11 @@ Public Class TerminalTests
                     block(3 + i) = If(n * 128 + i < file.Length, file(n * 128 + i), CByte(&H1A))
                     sum = (sum + block(3 + i)) And &HFF
                 Next
-                block(131) = CByte(sum)
+                block(131) = CByte(If(spoilFirst, sum Xor &HFF, sum))
+                spoilFirst = False
                 Stream.Write(block, 0, block.Length)
-                If Stream.ReadByte() = 6 Then n += 1
+                Answers.Add(Stream.ReadByte())
+                If Answers.Last() = 6 Then n += 1
             End While
             Stream.WriteByte(4)
             Stream.ReadByte()
@@ -279,6 +284,33 @@ Public Class TerminalTests
                      Assert.Equal("QS", f.TextBox10.Text)
                      f.Close()
                  End Using
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Cp2110_WithNoDeviceShowsTheFailure()
+        OnUi(Sub()
+                 System.Environment.SetEnvironmentVariable("CP2110_UART_PORT", Nothing)
+                 Dim f = StartTerminal("0", 1470)
+                 Assert.Equal(0, f.m_comboDeviceList.Items.Count)
+                 f.m_check_connect.PerformClick()
+                 Assert.Contains("Failed to connect to : 1", messages)
+                 Assert.Equal("Not connected - serial (HID)", f.m_statusBar.Text)
+                 Assert.False(f.m_sendXmodem.Enabled)
+                 f.Close()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TcpClient_WithNoPeerShowsTheFailure()
+        OnUi(Sub()
+                 Dim f = StartTerminal("2", FreePort())
+                 f.m_check_connect.PerformClick()
+                 Assert.Single(messages)
+                 Assert.True(V.fg_connect)
+                 Assert.True(f.m_check_connect.Enabled)
+                 Assert.Equal("Not connected - TCP client", f.m_statusBar.Text)
+                 f.Close()
              End Sub)
     End Sub
 
@@ -364,10 +396,11 @@ Public Class TerminalTests
                      f.m_check_connect.PerformClick()
                      fileName = Path.Combine(Path.GetTempPath(), "h005_down_" & Guid.NewGuid().ToString("N") & ".bin")
                      Dim data As Byte() = Enumerable.Range(0, 256).Select(Function(i) CByte(i)).ToArray()
-                     Dim sender As New Thread(Sub() dev.XmodemSend(data))
+                     Dim sender As New Thread(Sub() dev.XmodemSend(data, spoilFirst:=True))
                      sender.Start()
                      f.m_receiveXmodem.PerformClick()
                      sender.Join(10000)
+                     Assert.Equal({21, 6, 6}, dev.Answers)
                      Assert.Equal(data, File.ReadAllBytes(fileName))
                      Assert.Contains("RX 256 bytes." & vbCrLf & "Normal end", messages)
                      f.Close()

@@ -298,7 +298,7 @@ Partial Public Class Form1
         Dim stopBitsOut As Byte
         Dim status As Integer = 1
         Dim numDevices As UInteger = 0
-        Dim i As UInteger
+        Dim i As Integer
 
         ' Do the GetNumDevices() here, since we've changed the VID/PID values
         If (SLAB_CP2110.HidUart_GetNumDevices(numDevices, Variabili.VID, Variabili.PID) = C8051F3xx.HID_UART_SUCCESS) Then
