@@ -12,7 +12,7 @@ Public Class ConnectionType
     End Function
 
     Private Sub ConnectionType_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5607)
+        Me.Text = StringaTesto(1913)
         Label1.Text = StringaTesto(1919)
         Label2.Text = StringaTesto(3179)
         Button_Apply.Text = StringaTesto(73)

@@ -8,8 +8,8 @@ Imports System.IO
 Public Class FormCartellaDiLavoro
 
     Private Sub FormCartellaDiLavoro_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5602)
-        Label1.Text = StringaTesto(5602)
+        Me.Text = StringaTesto(674)
+        Label1.Text = StringaTesto(674)
         Button_Sfoglia.Text = StringaTesto(5603)
         Button_Apply.Text = StringaTesto(73)
         Button_Exit.Text = StringaTesto(1007)

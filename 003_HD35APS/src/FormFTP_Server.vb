@@ -25,7 +25,7 @@ Public Class FormFTP_Server
     End Function
 
     Private Sub FormFTP_Server_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5639)
+        Me.Text = StringaTesto(2643)
         Button_Aggiorna.Text = StringaTesto(1543)
         Button_Scarica.Text = StringaTesto(1015)
         Button_Exit.Text = StringaTesto(1007)

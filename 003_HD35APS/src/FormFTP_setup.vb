@@ -30,7 +30,7 @@ Public Class FormFTP_setup
     End Sub
 
     Private Sub FormFTP_setup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5638)
+        Me.Text = StringaTesto(2696)
         Label1.Text = StringaTesto(1318)
         Label2.Text = StringaTesto(1319)
         Label3.Text = StringaTesto(1320)

@@ -15,7 +15,7 @@ Public Class FormMonitorSetup
     End Function
 
     Private Sub FormMonitorSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(3)
+        Me.Text = StringaTesto(1547)
         Button_Save.Text = StringaTesto(2468)
         Button_Exit.Text = StringaTesto(1007)
         TreeView1.Nodes.Clear()

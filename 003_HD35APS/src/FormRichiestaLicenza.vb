@@ -7,7 +7,7 @@
 Public Class FormRichiestaLicenza
 
     Private Sub FormRichiestaLicenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5608)
+        Me.Text = StringaTesto(638)
         Label1.Text = StringaTesto(5609)
         Button_Save.Text = StringaTesto(2468)
         Button_Exit.Text = StringaTesto(1007)

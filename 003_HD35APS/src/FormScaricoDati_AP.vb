@@ -9,7 +9,7 @@
 Public Class FormScaricoDati_AP
 
     Private Sub FormScaricoDati_AP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5642)
+        Me.Text = StringaTesto(2486)
         Label5.Text = " - "
         Button8B_2.Text = StringaTesto(2233)
         Button8B_2.Enabled = True

@@ -4,7 +4,7 @@
 Public Class FormSplashScreen
 
     Private Sub FormSplashScreen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = NOME_DELTALOG
+        Me.Text = StringaTesto(19)
         Label1.Text = NOME_DELTALOG & vbCrLf & My.Application.Info.Version.ToString & vbCrLf & My.Application.Info.Copyright
         Button_OK.Text = StringaTesto(1176)
     End Sub

@@ -12,7 +12,7 @@ Public Class FormUserManagement
     Private idCorrente As Integer = 0
 
     Private Sub FormUserManagement_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5632)
+        Me.Text = StringaTesto(1951)
         Label_Login.Text = StringaTesto(3365)
         Label_Password.Text = StringaTesto(3366)
         Label_ConfirmPassword.Text = StringaTesto(5612)
@@ -182,7 +182,7 @@ Public Class FormUserManagement
             Exit Sub
         End Try
         new_user = Descrivi()
-        AuditTrail.AddTo_AuditTrail_MySQL(Now, Environment.MachineName, Info_USER.login, StringaTesto(5632), login, Testo(old_user), Testo(new_user))
+        AuditTrail.AddTo_AuditTrail_MySQL(Now, Environment.MachineName, Info_USER.login, StringaTesto(1951), login, Testo(old_user), Testo(new_user))
         CaricaUtenti()
         Nuovo()
     End Sub

@@ -12,7 +12,7 @@ Public Class FormViewPDF
     Private documenti As New DataTable
 
     Private Sub FormViewPDF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5643)
+        Me.Text = StringaTesto(4096)
         Button_Apri.Text = StringaTesto(5644)
         Button_Firma.Text = StringaTesto(4079)
         Button_Exit.Text = StringaTesto(1007)

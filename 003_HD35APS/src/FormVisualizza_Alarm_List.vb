@@ -10,7 +10,7 @@ Imports MySql.Data.MySqlClient
 Public Class FormVisualizza_Alarm_List
 
     Private Sub FormVisualizza_Alarm_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5636)
+        Me.Text = StringaTesto(1943)
         Button_Aggiorna.Text = StringaTesto(1543)
         Button_Verifica.Text = StringaTesto(4178)
         Button_Template.Text = StringaTesto(5637)
@@ -34,7 +34,7 @@ Public Class FormVisualizza_Alarm_List
     End Sub
 
     Public Sub AggiornaLabelStatus(stato As String)
-        Label_Status.Text = StringaTesto(5636) & ": " & dtAlarmTable.Rows.Count.ToString & "  " & stato
+        Label_Status.Text = StringaTesto(1943) & ": " & dtAlarmTable.Rows.Count.ToString & "  " & stato
     End Sub
 
     Private Sub Button_Aggiorna_Click(sender As Object, e As EventArgs) Handles Button_Aggiorna.Click

@@ -6,7 +6,7 @@
 Public Class ScreenSaverSetup
 
     Private Sub ScreenSaverSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = StringaTesto(5604)
+        Me.Text = StringaTesto(4051)
         Label1.Text = StringaTesto(5605)
         Button_Apply.Text = StringaTesto(73)
         Button_Exit.Text = StringaTesto(1007)
