@@ -2,8 +2,8 @@ Partial Public Class MDIParent1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills the two per-family label tables, then the combined table unitMeas. Positions 0 to 255
-    ''' of unitMeas follow the HD35 codes, and the higher positions hold selected HD31 labels. Both
+    ''' Fills the two per-family label tables, then the combined table unitMeas and the access
+    ''' point's unit lists. Positions 0 to 255 of unitMeas follow the HD35 codes, and the higher positions hold selected HD31 labels. Both
     ''' family tables are written up to index 255 and unitMeas up to index 352, so the arrays must
     ''' have at least 256 and 353 elements. A shorter declaration throws IndexOutOfRangeException
     ''' here. The family tables must be filled before the combined block, because unitMeas takes the
@@ -853,6 +853,12 @@ Partial Public Class MDIParent1
         unitMeas(350) = unitMeas_HD31(77)
         unitMeas(351) = unitMeas_HD31(78)
         unitMeas(352) = unitMeas_HD31(82)
+        ' The access point's unit lists are the HD35 labels of the codes its commands send: TT 0-1,
+        ' TP 5-17 (entry i is code i + 5), TWS 17-21 (code - 17) and Tr 38-40.
+        strUmTemperature = unitMeas_HD35.Skip(0).Take(2).ToArray
+        strUmPressure = unitMeas_HD35.Skip(5).Take(13).ToArray
+        strUmAirSpeed = unitMeas_HD35.Skip(17).Take(5).ToArray
+        strUmRain = unitMeas_HD35.Skip(38).Take(3).ToArray
 
 
     End Sub
