@@ -2963,7 +2963,7 @@ Module Variabili
 
     Public fg_refresh_RE As Integer
 
-    Public fg_req_ED_chx_userCode() As Integer
+    Public fg_req_ED_chx_userCode(35) As Integer
 
 
     Public fg_req_ED_ch01_userCode As Integer
@@ -3288,8 +3288,8 @@ Module Variabili
     Public fg_abort_connection As Boolean
 
 
-    Public StringaScale() As String
-    Public StringaScroll() As String
+    Public StringaScale(19) As String
+    Public StringaScroll(20) As String
 
     Public MySQL_keywords() As String
     Public MySQL_functions() As String
@@ -3635,8 +3635,8 @@ Module Variabili
     Public fg_req_ED_thd_10 As Boolean
     Public fg_req_ED_thd_11 As Boolean
     Public fg_req_ED_thd_12 As Boolean
-    Public fg_req_ED_thu_x As Boolean()
-    Public fg_req_ED_thd_x As Boolean()
+    Public fg_req_ED_thu_x(35) As Boolean
+    Public fg_req_ED_thd_x(35) As Boolean
 
     Public fg_req_ED_isteresi_1 As Boolean
     Public fg_req_ED_isteresi_2 As Boolean
@@ -3650,8 +3650,8 @@ Module Variabili
     Public fg_req_ED_isteresi_10 As Boolean
     Public fg_req_ED_isteresi_11 As Boolean
     Public fg_req_ED_isteresi_12 As Boolean
-    Public fg_req_ED_isteresi_x As Boolean()
-    Public fg_req_ED_soglia_x As Boolean()
+    Public fg_req_ED_isteresi_x(35) As Boolean
+    Public fg_req_ED_soglia_x(35) As Boolean
     Public fg_req_ED_soglia_1 As Boolean
     Public fg_req_ED_soglia_2 As Boolean
     Public fg_req_ED_soglia_3 As Boolean
@@ -3964,8 +3964,8 @@ Module Variabili
     Public fg_req_ED_bat_alarm As Integer
     Public fg_req_ED_email_alarm_settings As Integer
 
-    Public fg_req_ED_email_thd_x As Boolean()
-    Public fg_req_ED_email_thu_x As Boolean()
+    Public fg_req_ED_email_thd_x(35) As Boolean
+    Public fg_req_ED_email_thu_x(35) As Boolean
 
 
     Public fg_load_setupEmailSender As Boolean

@@ -305,7 +305,7 @@ Partial Public Class MDIParent1
         Return Nothing
     End Function
 
-    Private Function Decripta(ByVal StringaCriptata As String) As String
+    Friend Function Decripta(ByVal StringaCriptata As String) As String
 
         Try
             Dim EncryptedArray() As Byte = Convert.FromBase64String(StringaCriptata)
