@@ -1,0 +1,74 @@
+Partial Public Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>When the last queued command went out (see Timer1_Tick).</summary>
+    Private ultimoInvio As Date = Date.MinValue
+    ''' <summary>The connection state the status bar and buttons last showed.</summary>
+    Private statoMostrato As Integer = -2
+
+    ''' <summary>
+    ''' The main loop, every 100 ms from Load: one receive poll, then the next queued command of
+    ''' ListBox_SerCmd, then one step of the connect sequence, or, once connected, of the network
+    ''' monitor and of each setup in progress. Their 300-call timeouts count these ticks.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' RICEZIONE (ReceiveData returns at once while disconnected)
+        ReceiveData()
+
+        ' TRASMISSIONE: a command goes out once the reply to the previous one was parsed
+        ' (ElaboraDato sets fg_parsing_enable), or 2 s after it went out without one.
+        If ListBox_SerCmd.Items.Count > 0 AndAlso (fg_parsing_enable OrElse (Now - ultimoInvio).TotalSeconds > 2) Then
+            TextBox10.Text = ListBox_SerCmd.Items(0).ToString
+            ListBox_SerCmd.Items.RemoveAt(0)
+            fg_parsing_enable = False
+            ultimoInvio = Now
+            InviaDato()
+        End If
+        If statoConnessione = StatoConnessione.Disconnesso Then Exit Sub
+
+        ' LETTURA INIZIALE: Connect leaves statoConnessione 1 with GetIni_NET -1; the sequence
+        ' starts at step 0 and ends at -99 with statoConnessione 2.
+        If statoConnessione = 1 AndAlso GetIni_NET = -1 Then GetIni_NET = 0
+        If GetIni_NET >= 0 Then
+            If TipoConnessione = "3" Then LetturaInizialeNetwork_HD208() Else LetturaInizialeNetwork()
+            Exit Sub
+        End If
+        If statoConnessione <> StatoConnessione.Connesso Then Exit Sub
+
+        ' MONITOR della rete
+        If TipoConnessione = "3" Then LetturaRicorrenteNetwork_HD208() Else Req_monitor_net()
+
+        ' IMPOSTAZIONI: each setup runs from state 0 (set by its form) and is idle at -1.
+        If SetAP_state >= 0 Then ImpostazioniAP()
+        If SetAL_state >= 0 Then ImpostazioniAL()
+        If SetAL_In_Out_state >= 0 Then ImpostazioniAL_In_Out()
+        If fg_req_ViewStatistics >= 0 Then ImpostazioniAPViewStat()
+        If SetNET_state >= 0 Then ImpostazioniNET()
+        If SetCLOCK_state >= 0 Then ImpostazioniClock()
+        If SetAPW_state >= 0 Then ImpostazioniAPW()
+        If SetGSM_state >= 0 Then ImpostazioniGSM()
+        If SetLORA_state >= 0 Then ImpostazioniLORA()
+        If SetAllED_state >= 0 Then ImpostazioniAllED()
+        If set_All_userCode >= 0 Then ImpostazioniAllUserCode()
+        If fg_leggiInfo_SetupUser <> 0 Then ImpostazioniUSER()
+        ' The e-mail flags of an end device are steps 20 and 30 of its setup (they end at 21 and 31).
+        If SetED_state = 20 Then ImpostazioniAlarm_Battery_RFEmail()
+        If SetED_state = 30 Then ImpostazioniAlarm_MeasuresEmail()
+    End Sub
+
+    ''' <summary>
+    ''' Every 500 ms from Shown: the status bar and buttons follow the connection state when it
+    ''' changes, and a clock request sends the PC's time to the access point.
+    ''' </summary>
+    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
+        If statoConnessione <> statoMostrato Then
+            statoMostrato = statoConnessione
+            StatoDellaConnessione()
+        End If
+        If fg_req_clock AndAlso statoConnessione = StatoConnessione.Connesso Then
+            fg_req_clock = False
+            Scrivi_orologio()
+        End If
+    End Sub
+
+End Class
