@@ -21,8 +21,6 @@ Namespace My
             NOME_EVTAVIA = NOME_DELTALOG
             NomeDelMioPC = Environment.MachineName
             CR = vbCr
-            SeparatoreDecimale = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
-            SeparatoreData = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.DateSeparator
             ' Cifratura della password MySQL salvata (RijndaelSimple).
             passPhrase = "PASSPHRASE_PLACEHOLDER"
             saltValue = "SALT_PLACEHOLDER"
