@@ -106,6 +106,7 @@ Public Class FormImposta_MySQL
             SetNewSession()
         End If
         Button_Connect.Enabled = True
+        ElencaSessioni()
         ' Cleared only after every field is filled, so the TextChanged and ValueChanged events
         ' raised while loading do not count as user edits.
         fg_load = False
@@ -315,16 +316,90 @@ Public Class FormImposta_MySQL
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         Call ReinizializzaTimeoutScreenSaver()
+        Dim nome As String = ChiediNome("")
+        If nome = "" Then Exit Sub
+        nomeSessione = nome
+        Call Save_MySQL_CurrentSession()
+        Dim sessioni As DataTable = LeggiSessioni()
+        For Each riga As DataRow In sessioni.Select("session = '" & nome.Replace("'", "''") & "'")
+            sessioni.Rows.Remove(riga)
+        Next
+        sessioni.ImportRow(dataCurr_MySQL.Rows(0))
+        ScriviSessioni(sessioni)
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         Call ReinizializzaTimeoutScreenSaver()
-
+        If nomeSessione = "" Then Exit Sub
+        Dim sessioni As DataTable = LeggiSessioni()
+        For Each riga As DataRow In sessioni.Select("session = '" & nomeSessione.Replace("'", "''") & "'")
+            sessioni.Rows.Remove(riga)
+        Next
+        ScriviSessioni(sessioni)
+        ' The deleted session is no longer the current one, so the next start asks for a session.
+        nomeSessione = ""
+        dataCurr_MySQL.Rows.Clear()
+        dataCurr_MySQL.WriteXml(DirectoryIni & "MySQL_CurrentSession.xml", XmlWriteMode.WriteSchema)
     End Sub
 
     Private Sub RenameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameToolStripMenuItem.Click
         Call ReinizializzaTimeoutScreenSaver()
-        FormRenameMySQL.ShowDialog()
+        If nomeSessione = "" Then Exit Sub
+        Dim nome As String = ChiediNome(nomeSessione)
+        If nome = "" Then Exit Sub
+        Dim sessioni As DataTable = LeggiSessioni()
+        For Each riga As DataRow In sessioni.Select("session = '" & nomeSessione.Replace("'", "''") & "'")
+            riga(1) = nome
+        Next
+        ScriviSessioni(sessioni)
+        nomeSessione = nome
+        If dataCurr_MySQL.Rows.Count > 0 Then
+            dataCurr_MySQL.Rows(0)(1) = nome
+            dataCurr_MySQL.WriteXml(DirectoryIni & "MySQL_CurrentSession.xml", XmlWriteMode.WriteSchema)
+        End If
+        ElencaSessioni()
+    End Sub
+
+    ''' <summary>The name typed in FormRenameMySQL, or "" when it is closed without OK.</summary>
+    Private Function ChiediNome(attuale As String) As String
+        Dim f As New FormRenameMySQL
+        f.TextBox1.Text = attuale
+        If f.ShowDialog() <> DialogResult.OK Then Return ""
+        Return f.TextBox1.Text.Trim
+    End Function
+
+    ''' <summary>The saved sessions (DirectoryIni\MySQL_Sessions.xml), one row each as in the current session file.</summary>
+    Private Function LeggiSessioni() As DataTable
+        Dim sessioni As DataTable = dataCurr_MySQL.Clone
+        If IO.File.Exists(DirectoryIni & "MySQL_Sessions.xml") Then sessioni.ReadXml(DirectoryIni & "MySQL_Sessions.xml")
+        Return sessioni
+    End Function
+
+    Private Sub ScriviSessioni(sessioni As DataTable)
+        sessioni.WriteXml(DirectoryIni & "MySQL_Sessions.xml", XmlWriteMode.WriteSchema)
+        ElencaSessioni()
+    End Sub
+
+    ''' <summary>ComboBox1B_1 lists the saved sessions and shows the current one.</summary>
+    Private Sub ElencaSessioni()
+        Dim sessioni As DataTable = LeggiSessioni()
+        If sessioni.Rows.Count = 0 Then Exit Sub
+        ComboBox1B_1.Items.Clear()
+        For Each riga As DataRow In sessioni.Rows
+            ComboBox1B_1.Items.Add(riga(1).ToString)
+        Next
+        ComboBox1B_1.Text = nomeSessione
+        ComboBox1B_1.Enabled = True
+    End Sub
+
+    ''' <summary>Choosing a saved session fills the fields; Save or Connect makes it the current one.</summary>
+    Private Sub ComboBox1B_1_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox1B_1.SelectionChangeCommitted
+        Dim riga As DataRow = LeggiSessioni().Rows(ComboBox1B_1.SelectedIndex)
+        nomeSessione = riga(1).ToString
+        TextBox1B_1.Text = riga(2).ToString
+        TextBox1B_2.Text = riga(3).ToString
+        TextBox1B_3.Text = RijndaelSimple.Decrypt(riga(4).ToString, passPhrase, saltValue, hashAlgorithm, passwordIterations, initVector, keySize)
+        NumericUpDown1B_1.Value = Convert.ToDecimal(riga(5).ToString)
     End Sub
 
     Private Sub ComboBox1B_1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1B_1.SelectedIndexChanged, NumericUpDown1B_1.ValueChanged, TextBox1B_2.TextChanged, TextBox1B_3.TextChanged, TextBox1B_1.TextChanged

@@ -1,5 +1,6 @@
 ''' <summary>
-''' Rename dialog. fg_change marks unsaved edits, and closing the form asks about them.
+''' Rename dialog: the name of a MySQL session (Save as, Rename). fg_change marks unsaved edits,
+''' and closing the form asks about them.
 ''' </summary>
 Public Class FormRenameMySQL
     Dim fg_change As Boolean = False
@@ -75,6 +76,8 @@ Public Class FormRenameMySQL
     Private Sub SalvaNuovoNome()
         Me.Button2.Enabled = False
         fg_change = False
+        ' FormImposta_MySQL reads the new name from TextBox1.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub TextBox1_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox1.MouseClick, Button2.MouseClick, Label1.MouseClick, Button3.MouseClick
