@@ -174,7 +174,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         ReinizializzaTimeoutScreenSaver()
         ' Clicks are ignored while the form is being loaded.
@@ -531,12 +531,12 @@ Partial Public Class FormSetup_Alarm
     End Sub
 
 
-    Private Sub Button_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Exit.Click
         ReinizializzaTimeoutScreenSaver()
         Me.Close()
     End Sub
 
-    Private Sub Button_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Apply.Click
         ReinizializzaTimeoutScreenSaver()
 
         If fg_CFR21_IxteNix Then
@@ -581,7 +581,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub Button_Reload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Reload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Reload.Click
         ReinizializzaTimeoutScreenSaver()
         CaricaLabel()
         LeggiInfo_SetupAlarm()
@@ -635,7 +635,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub CheckBoxAL_OUT_4_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxAL_OUT_4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAL_OUT_4.CheckedChanged
         If fg_load_setupAL Then Exit Sub
         If CheckBoxAL_OUT_4.Checked Then
             TreeViewAL_OUT_4.ExpandAll()
@@ -645,7 +645,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub CheckBoxAL_OUT_5_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxAL_OUT_5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAL_OUT_5.CheckedChanged
         If fg_load_setupAL Then Exit Sub
         If CheckBoxAL_OUT_5.Checked Then
             TreeViewAL_OUT_5.ExpandAll()
@@ -655,7 +655,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub CheckBoxAL_OUT_6_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxAL_OUT_6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAL_OUT_6.CheckedChanged
         If fg_load_setupAL Then Exit Sub
         If CheckBoxAL_OUT_6.Checked Then
             TreeViewAL_OUT_6.ExpandAll()
@@ -665,7 +665,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub CheckBoxAL_OUT_7_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxAL_OUT_7_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAL_OUT_7.CheckedChanged
         If fg_load_setupAL Then Exit Sub
         If CheckBoxAL_OUT_7.Checked Then
             TreeViewAL_OUT_7.ExpandAll()
@@ -675,7 +675,7 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub CheckBoxAL_OUT_8_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxAL_OUT_8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAL_OUT_8.CheckedChanged
         If fg_load_setupAL Then Exit Sub
         If CheckBoxAL_OUT_8.Checked Then
             TreeViewAL_OUT_8.ExpandAll()
@@ -685,9 +685,9 @@ Partial Public Class FormSetup_Alarm
 
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         ReinizializzaTimeoutScreenSaver()
-        arg_help_view = "Hohtm#Impostazione_allarmi"
+        arg_help_view = "Home.htm#Impostazione_allarmi"
         Dim NewFormVisDef = New FormHelpView
         NewFormVisDef.Show()
     End Sub
@@ -700,19 +700,19 @@ Partial Public Class FormSetup_Alarm
         ReinizializzaTimeoutScreenSaver()
     End Sub
 
-    Private Sub Label4_Click(sender As Object, e As EventArgs)
+    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click
         ReinizializzaTimeoutScreenSaver()
 
     End Sub
 
 
     ''' <summary>
-    ''' Copies the node selected in TreeView_OUT_Net, with its children, into the alarm's output tree
-    ''' under the same path of parent names (the path is made where missing); a node of the same name
-    ''' already there is replaced.
+    ''' Copies the node selected in the network tree (TreeView_OUT_Net, or _Rete), with its children,
+    ''' into the alarm's tree under the same path of parent names (the path is made where missing; the
+    ''' network's root stands for the alarm tree's root); a node of the same name already there is replaced.
     ''' </summary>
-    Private Sub Copia_nodo_OUT(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox)
-        Dim nodo As TreeNode = TreeView_OUT_Net.SelectedNode
+    Private Sub Copia_nodo_OUT(ByVal _TreeViewAL As TreeView, ByVal _CheckBoxAL As CheckBox, Optional ByVal _Rete As TreeView = Nothing)
+        Dim nodo As TreeNode = If(_Rete, TreeView_OUT_Net).SelectedNode
         Dim percorso As New List(Of TreeNode)
         Dim p As TreeNode = nodo.Parent
         While p IsNot Nothing
@@ -721,6 +721,7 @@ Partial Public Class FormSetup_Alarm
         End While
         Dim nodi As TreeNodeCollection = _TreeViewAL.Nodes
         For Each p In percorso
+            If p.Level = 0 AndAlso nodi.Count > 0 Then nodi = nodi(0).Nodes : Continue For
             If Not nodi.ContainsKey(p.Name) Then nodi.Add(p.Name, p.Text, p.ImageIndex, p.SelectedImageIndex)
             nodi = nodi(p.Name).Nodes
         Next
