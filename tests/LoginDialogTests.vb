@@ -7,7 +7,6 @@ Imports Xunit
 ' 004's re-login dialog (FormUserPassw_ScreenSaver) as the program joins it: the globals set, the
 ' dialog shown modally, login and password typed once it is shown and Button_OK clicked; the dialog
 ' closes itself and the test reads the flags it set. CFR21 IxteNix mode runs on the MariaDB on 127.0.0.1.
-<Collection("Variabili")>
 Public Class LoginDialogTests
     Implements IDisposable
     Private Const Server As String = "server=127.0.0.1;port=3306;user id=root; password=root"
