@@ -2816,7 +2816,7 @@ Module Variabili
     Public StringaMisura(301) As String
 
     Public fg_panel_monitor_monitor As Boolean
-    Public campi() As String
+    Public campi(-1) As String
 
     Public fg_modifyvalue_Setup_Alarm As Boolean
     Public fg_leggiInfo_SetupAlarm As Integer
