@@ -809,6 +809,10 @@ Partial Public Class FormSetup_Alarm
             schede(i).ImageIndex = If(alberi(i).GetNodeCount(True) > 0, 18, 20)
             If caselle(i).Checked Then alberi(i).ExpandAll() Else alberi(i).CollapseAll()
         Next
+        ' The reading is over: LeggiInfo_SetupAlarm locked these. Apply waits for a change.
+        Button_Reload.Enabled = True
+        Button_Exit.Enabled = True
+        Me.Cursor = Cursors.Default
     End Sub
 
 End Class
