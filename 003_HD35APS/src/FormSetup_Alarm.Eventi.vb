@@ -89,33 +89,12 @@ Partial Public Class FormSetup_Alarm
     End Sub
 
     ''' <summary>
-    ''' Puts alarm n (1 to 8) of the input or output tabs into the next Apply: image 19 on its tab.
+    ''' Puts alarm n (1 to 8) of the input or output tabs into the next Apply (its fg_AL_IN_n or
+    ''' fg_AL_OUT_n) with image 19 on its tab.
     ''' </summary>
     Private Sub Segna_Allarme(ByVal schede As TabControl, ByVal n As Integer)
         schede.TabPages(n - 1).ImageIndex = 19
-        If schede Is TabControl_IN_Alarm Then
-            Select Case n
-                Case 1 : fg_AL_IN_1 = True
-                Case 2 : fg_AL_IN_2 = True
-                Case 3 : fg_AL_IN_3 = True
-                Case 4 : fg_AL_IN_4 = True
-                Case 5 : fg_AL_IN_5 = True
-                Case 6 : fg_AL_IN_6 = True
-                Case 7 : fg_AL_IN_7 = True
-                Case 8 : fg_AL_IN_8 = True
-            End Select
-        Else
-            Select Case n
-                Case 1 : fg_AL_OUT_1 = True
-                Case 2 : fg_AL_OUT_2 = True
-                Case 3 : fg_AL_OUT_3 = True
-                Case 4 : fg_AL_OUT_4 = True
-                Case 5 : fg_AL_OUT_5 = True
-                Case 6 : fg_AL_OUT_6 = True
-                Case 7 : fg_AL_OUT_7 = True
-                Case 8 : fg_AL_OUT_8 = True
-            End Select
-        End If
+        GetType(FormSetup_Alarm).GetField(If(schede Is TabControl_IN_Alarm, "fg_AL_IN_", "fg_AL_OUT_") & n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, True)
         Button_Apply.Enabled = True
         fg_modifyvalue_Setup_Alarm = True
     End Sub
