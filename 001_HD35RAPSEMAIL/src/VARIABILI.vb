@@ -255,7 +255,8 @@ Module Variabili
     Public fromDate As String
     Public toDate As String
 
-    Public addr_AP As String
+    ' The access point's network address: its commands go out as "<000>CMD".
+    Public addr_AP As String = "<000>"
     Public indice_MAX_PAG_MEMORIA_AP As Integer
     Public startWithSN As String
 
@@ -2689,7 +2690,9 @@ Module Variabili
     Public tcp_connection_status() As Integer
     Public fg_view_ALL_measure As Boolean
     Public fg_ViewVar(2) As Integer
-    Public table_field As String()
+    ' The header text of each of the main grid's first 36 columns (MDIParent1_Load adds them in
+    ' this order), as the SetupView<MAC>.txt lines name them.
+    Public table_field As String() = {"StringaTesto(1836)", "StringaTesto(1837)", "StringaTesto(1838)", "StringaTesto(1839)", "StringaTesto(1840)", "StringaTesto(2036)", "StringaTesto(1841)", "StringaTesto(1842)", "StringaTesto(1843)", "StringaTesto(1844)", "StringaTesto(1845)", "StringaTesto(1846)", "StringaTesto(1847)", "StringaTesto(1848)", "StringaTesto(1849)", "StringaTesto(1850)", "StringaTesto(1851)", "StringaTesto(1852)", "StringaTesto(1853)", "StringaTesto(1854)", "StringaTesto(1855)", "StringaTesto(1856)", "StringaTesto(1857)", "StringaTesto(1858)", "StringaTesto(1859)", "StringaTesto(1860)", "StringaTesto(1861)", "StringaTesto(1862)", "StringaTesto(1863)", "StringaTesto(1864)", "StringaTesto(1865)", "StringaTesto(1866)", "StringaTesto(1867)", "StringaTesto(1868)", "StringaTesto(1869)", "StringaTesto(1870)"}
     Public table_field_alarms As String()
 
     ' Stati autorefresh USB_device_change
@@ -3956,7 +3959,13 @@ Module Variabili
     Public fg_japan As Boolean
     Public fg_user_on As Boolean
 
-    Public ListColor() As Color
+    ' The chart colour of each channel: FormImpostaReport's palette of 31 colours, four times over.
+    Public ListColor() As Color = Enumerable.Repeat({Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}, 4).SelectMany(Function(c) c).ToArray()
 
     '***************aggiunta email*********************************
     Public fg_req_ED_email_thd As Integer

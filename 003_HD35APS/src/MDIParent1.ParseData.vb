@@ -1,3 +1,5 @@
+Imports System.IO
+
 Partial Public Class MDIParent1
     Inherits System.Windows.Forms.Form
 
@@ -104,6 +106,8 @@ Partial Public Class MDIParent1
                 Case "RP", "RT"     ' read pointer set for the download
                     If fg_START_RN = 1 Then fg_START_RN = 2
                     If fg_START_RN = 8 Then fg_START_RN = 9
+                Case "P0"   ' the last command of the connect sequence
+                    If fg_CMD_P0 = 1 Then ReteConnessa()
                 Case "RA"   ' RA;count: the alarm lines sent before it go to the alarm list
                     If ListaAllarmiRicevuti IsNot Nothing Then ParsingListaAllarmiRicevuti(ListaAllarmiRicevuti)
                     ListaAllarmiRicevuti = New List(Of String)
@@ -121,5 +125,41 @@ Partial Public Class MDIParent1
         If fg_MonitorState_NET = 1 AndAlso ListaMonitor_YM IsNot Nothing AndAlso MonitorState_NET < ListaMonitor_YM.Count Then
             If ListaMonitor_YM(MonitorState_NET).Substring(5).Split(";"c)(0) = cmd Then fg_MonitorState_NET = esito
         End If
+    End Sub
+
+    ' When the connect sequence ends, the network it read fills the grid, the access point's
+    ' database and the monitor list, as adding devices does (SetNET_AddDevices).
+    Private Sub ReteConnessa()
+        Dim mac As String = Info_AP(matr).MacAddress
+        For Each elenco As String In {"GroupsList", "GraphsList", "DevicesList"}
+            If File.Exists(DirectoryIni & elenco & mac & ".txt") = False Then
+                File.WriteAllText(DirectoryIni & elenco & mac & ".txt", "")
+            End If
+        Next
+        If File.Exists(DirectoryIni & "SetupView" & mac & ".txt") = False Then
+            Config_view_base(mac)
+        End If
+        ListaDevice(matrView) = New List(Of Integer)
+        dataTable_Info(0).Rows.Clear()
+        creaDataTable()
+        For Each a As Integer In ListaDevice(matrView)
+            AggiornaDataGRidView(a)
+        Next
+        ' Mono refuses to hide the grid's current row: the rows then stay shown.
+        Try
+            VisibleDataGridView()
+        Catch ex As InvalidOperationException
+        End Try
+        fg_create_DB = False
+        CreoDataBase_InfoAP_MySQL()
+        creoDataBase_InfoNet_MySQL()
+        creoDataBase_DatiNet_MySQL()
+        CreoDataBase_Instruments_MySQL()
+        Aggiorno_Instruments_mysql()
+        SaveDataBase_yaxis_MySQL()
+        fg_create_DB = True
+        CreoListaMonitor()
+        CreoListaReteXML()
+        MonitorState_NET = 0
     End Sub
 End Class

@@ -115,9 +115,10 @@ Public Class ApDevice
         Return lista.Take(massimo).ToList
     End Function
 
-    ' The reply to one command, its lines ending in CR LF; "" for text that is no command.
+    ' The reply to one command, its lines ending in CR LF; "" for text that is no command. The
+    ' program's writes end with a NUL after the CR, which the device passes over.
     Public Function Rispondi(ByVal comando As String) As String
-        comando = comando.Trim
+        comando = comando.Trim(ChrW(0), ChrW(10), ChrW(13), " "c)
         If comando.Length < 6 OrElse Not comando.StartsWith("<") OrElse comando.Chars(4) <> ">" Then Return ""
         Dim pre As String = comando.Substring(0, 5)
         Dim parti() As String = comando.Substring(5).Split(";"c)
@@ -255,7 +256,7 @@ Public Class ApDevice
                                         ricevuto &= Encoding.GetEncoding(28591).GetString(buf, 0, n)
                                         While ricevuto.Contains(vbCr)
                                             Dim risposta As String = Rispondi(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
-                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1).TrimStart(ChrW(10))
+                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1)
                                             If risposta <> "" Then
                                                 Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
                                                 s.Write(b, 0, b.Length)

@@ -1,0 +1,169 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Windows.Forms
+Imports MySql.Data.MySqlClient
+Imports HD35AP_S
+Imports HD35APDevice
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' 003's jobs with an access point: MDIParent1 against the access point stand-in
+''' (stubs/HD35APDevice) over TCP (TipoConnessione 2) and the MariaDB on 127.0.0.1 (root/root).
+''' Message boxes are answered by Dialoghi, as in the other tests.
+''' </summary>
+Public Class HD35APSDeviceTests
+    Implements IDisposable
+
+    Private Const IMPOSTAZIONI As String =
+        "ap=A1B2C3D4;HD35AP;12345678;2.10;2020/01/15;AP_LAB;LAB;{livello};{password}" & vbLf &
+        "ed=1;ED;HD35EDW1NTV;20000001;00AA0001;1.50;2019/06/01;LAB;FRIDGE;60;0/0/1/4.5/1.5/5.5,1/2/1/55/10/99" & vbLf &
+        "ed=2;ED;HD35EDW1NB;20000002;00AA0002;1.50;2019/06/01;LAB;ROOM;60;0/0/1/21/2/30" & vbLf &
+        "history=2"
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35d_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly dialoghi As New Dialoghi()
+    Private ap As ApDevice
+    Private f As MDIParent1
+
+    Public Sub New()
+        Directory.CreateDirectory(cartella)
+        Using b As New Bitmap(8, 8)
+            b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
+        End Using
+        Sql("DROP DATABASE IF EXISTS ap_a1b2c3d4; CREATE DATABASE IF NOT EXISTS hd35ap_s; DROP TABLE IF EXISTS hd35ap_s.alarm_list; DROP TABLE IF EXISTS hd35ap_s.ap_cfr21")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialoghi.Dispose()
+        If f IsNot Nothing Then
+            f.Timer1.Stop()
+            V.statoConnessione = 0
+            V.fg_CFR21_part11 = False
+            f.Hide()
+        End If
+        If ap IsNot Nothing Then ap.Ferma()
+    End Sub
+
+    Private Shared Function Sql(testo As String) As Object
+        Using c As New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=root;Allow User Variables=True")
+            c.Open()
+            Return New MySqlCommand(testo, c).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Starts the access point on a free port, then the program set to reach it.</summary>
+    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "")
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim porta As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password))
+        ap.Avvia()
+        File.WriteAllLines(cartella & "ConnectionType.txt", {"2", "127.0.0.1", porta.ToString, ""})
+        HD35AP_S.My.MyProject.Forms.MDIParent1 = Nothing
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        V.DirectoryDati = cartella
+        V.fg_first_Mysql_connection = False
+        V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+        V.fg_user_on = False
+        V.fg_connect = True
+        f = HD35AP_S.My.MyProject.Forms.MDIParent1
+        f.Show()
+        Gira(Function() V.fg_user_on)
+        ' The main loop's 100 ms, shortened so that a test runs the connect sequence in seconds.
+        f.Timer1.Interval = 10
+    End Sub
+
+    ''' <summary>Lets the program run (its timers, the replies) until the condition holds.</summary>
+    Private Sub Gira(condizione As Func(Of Boolean), Optional secondi As Integer = 90)
+        Dim limite As Date = Now.AddSeconds(secondi)
+        Do Until condizione() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+        Assert.True(condizione())
+    End Sub
+
+    Private Sub Connetti()
+        f.Strip_Connet.PerformClick()
+        Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+    End Sub
+
+    <Fact>
+    Public Sub Connect_ReadsTheAccessPointAndItsNetwork_Disconnect()
+        Avvia()
+        Connetti()
+        Assert.Equal("A1B2C3D4", V.Info_AP(0).MacAddress)
+        Assert.Equal("12345678", V.Info_AP(0).InstrSN)
+        Assert.Equal(2, V.dataTable_Info(0).Rows.Count)
+        Assert.Equal("00AA0002", V.dataTable_Info(0).Rows(1)("MacAddress"))
+        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='ap_a1b2c3d4' AND table_name='ed_00aa0001'")))
+        f.Strip_Connet.PerformClick()
+        Assert.Equal(0, V.statoConnessione)
+    End Sub
+
+    <Fact>
+    Public Sub Monitor_ShowsTheMeasuresOfTheEndDevices()
+        Avvia()
+        Connetti()
+        Gira(Function() V.Info_NET(0, 2).ch_vect(0).Meas <> 0)
+        Dim atteso As Double = ap.Misura(ap.Nodi(1), 0, V.Info_NET(0, 2).Date_Time)
+        Assert.Equal(atteso, V.Info_NET(0, 2).ch_vect(0).Meas, 1)
+    End Sub
+
+    <Fact>
+    Public Sub BackgroundDownload_StoresTheRecordsInTheApDatabase()
+        Avvia()
+        File.WriteAllText(cartella & "startSetup.txt", "startRNFrom=3" & vbCrLf)
+        Connetti()
+        f.StartStop_DumpMemory(False)
+        Gira(Function() Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_a1b2c3d4.ed_00aa0002")) >= 120, 120)
+        Dim prima As Object = Sql("SELECT MEAS_1 FROM ap_a1b2c3d4.ed_00aa0002 ORDER BY DATE_TIME LIMIT 1")
+        Assert.Equal(ap.Misura(ap.Nodi(1), 0, ap.Inizio), CDbl(prima), 1)
+    End Sub
+
+    <Fact>
+    Public Sub Alarms_OfTheAccessPoint_LandInTheAlarmList()
+        Avvia()
+        Connetti()
+        Gira(Function() Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='hd35ap_s' AND table_name='alarm_list'")) = 1 AndAlso
+                 Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35ap_s.alarm_list WHERE macaddress='00AA0001' AND apmacaddress='A1B2C3D4' AND al_type='am'")) > 0, 120)
+    End Sub
+
+    <Fact>
+    Public Sub Clock_IsSetOnTheAccessPoint()
+        Avvia()
+        Connetti()
+        V.ClockImpostato = "300102030405"
+        V.fg_req_new_Clock = 0
+        V.SetCLOCK_state = 0
+        Gira(Function()
+                 Return V.fg_req_new_Clock = -1
+             End Function)
+        Assert.Equal(New Date(2030, 1, 2, 3, 4, 5), ap.Orologio(), TimeSpan.FromSeconds(30))
+    End Sub
+
+    <Fact>
+    Public Sub Console_SendsTheTypedCommand()
+        Avvia()
+        Connetti()
+        f.TextBox10.Text = "<000>D6;CELLA"
+        f.Button8.PerformClick()
+        Gira(Function() V.fg_parsing_enable AndAlso ap.Gruppo = "CELLA")
+        Assert.Contains("<000>D6;CELLA", f.ListBoxTx.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+    End Sub
+
+    <Fact>
+    Public Sub Connect_WithTheWrongDevicePassword_EndsWithTheMessage()
+        Avvia("1", "giusta")
+        V.fg_CFR21_part11 = True
+        Sql("CREATE TABLE hd35ap_s.ap_cfr21 (date_reg datetime, model text not null, mac text not null, serial varchar(50) not null, password text, primary key (serial))")
+        Sql("INSERT INTO hd35ap_s.ap_cfr21 VALUES (now(), 'HD35AP', 'A1B2C3D4', '12345678', 'sbagliata')")
+        f.Strip_Connet.PerformClick()
+        Gira(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3493)))
+        Assert.NotEqual(2, V.statoConnessione)
+    End Sub
+
+End Class
