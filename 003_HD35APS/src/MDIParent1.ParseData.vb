@@ -153,6 +153,7 @@ Partial Public Class MDIParent1
         fg_create_DB = False
         CreoDataBase_InfoAP_MySQL()
         creoDataBase_InfoNet_MySQL()
+        Aggiorno_InfoNet_mysql()
         creoDataBase_DatiNet_MySQL()
         CreoDataBase_Instruments_MySQL()
         Aggiorno_Instruments_mysql()

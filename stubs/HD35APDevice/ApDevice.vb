@@ -34,7 +34,7 @@ Public Class ApDevice
     Public Scarto As TimeSpan
     ' First stored record, next record of the download, alarms acknowledged up to.
     Public Inizio, Puntatore, AllarmiFinoA As DateTime
-    Private ultimoAllarmeInviato As DateTime
+    Private ultimoAllarmeInviato, inizioLotto As DateTime
     Private ReadOnly impostazioni As New Dictionary(Of String, String)
     Private ReadOnly ascoltatori As New List(Of TcpListener)
     Private ReadOnly connessioni As New List(Of TcpClient)
@@ -106,9 +106,11 @@ Public Class ApDevice
         For Each n As Nodo In Nodi
             Dim k As Long = Math.Max(0, CLng(Math.Ceiling((da - Inizio).TotalSeconds / n.LogSecondi)))
             Dim t As DateTime = Inizio.AddSeconds(k * n.LogSecondi)
-            While t <= fino And lista.Count < massimo * Nodi.Count
+            Dim conta As Integer = 0
+            While t <= fino And conta < massimo
                 lista.Add(New KeyValuePair(Of DateTime, Nodo)(t, n))
                 t = t.AddSeconds(n.LogSecondi)
+                conta += 1
             End While
         Next
         lista.Sort(Function(a, b) a.Key.CompareTo(b.Key))
@@ -178,7 +180,9 @@ Public Class ApDevice
                     Else
                         righe.Add("RT;?")
                     End If
-                Case "RN"   ' up to 20 records from the read pointer on
+                Case "RN"   ' up to 20 records from the read pointer on; RN;0 sends the last ones again
+                    If arg = "0" Then Puntatore = inizioLotto
+                    inizioLotto = Puntatore
                     Dim lista = Registrati(Puntatore, 20)
                     For Each r In lista
                         righe.Add(String.Format("<{0:000}>M;", r.Value.Indirizzo) & Record(r.Value, r.Key))
