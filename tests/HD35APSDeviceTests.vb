@@ -149,6 +149,7 @@ Public Class HD35APSDeviceTests
     Public Sub Console_SendsTheTypedCommand()
         Avvia()
         Connetti()
+        f.ViewSerialCommandToolStripMenuItem.PerformClick()
         f.TextBox10.Text = "<000>D6;CELLA"
         f.Button8.PerformClick()
         Gira(Function() V.fg_parsing_enable AndAlso ap.Gruppo = "CELLA")
@@ -159,7 +160,7 @@ Public Class HD35APSDeviceTests
     Public Sub Connect_WithTheWrongDevicePassword_EndsWithTheMessage()
         Avvia("1", "giusta")
         V.fg_CFR21_part11 = True
-        Sql("CREATE TABLE hd35ap_s.ap_cfr21 (date_reg datetime, model text not null, mac text not null, serial varchar(50) not null, password text, primary key (serial))")
+        Sql("CREATE TABLE IF NOT EXISTS hd35ap_s.ap_cfr21 (date_reg datetime, model text not null, mac text not null, serial varchar(50) not null, password text, primary key (serial))")
         Sql("INSERT INTO hd35ap_s.ap_cfr21 VALUES (now(), 'HD35AP', 'A1B2C3D4', '12345678', 'sbagliata')")
         f.Strip_Connet.PerformClick()
         Gira(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3493)))

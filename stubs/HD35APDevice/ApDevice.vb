@@ -141,7 +141,7 @@ Public Class ApDevice
                 Case "GA" : righe.Add("GA;" & Orologio().ToString("yyMMddHHmmss"))
                 Case "DA"
                     Dim t As DateTime
-                    If DateTime.TryParseExact(arg, "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
+                    If DateTime.TryParseExact("20" & arg, "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
                         Scarto = t - Now
                         righe.Add("DA;" & arg)
                     Else
@@ -174,7 +174,7 @@ Public Class ApDevice
                     End If
                 Case "RT"
                     Dim t As DateTime
-                    If DateTime.TryParseExact(arg, "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
+                    If DateTime.TryParseExact("20" & arg, "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
                         Puntatore = t.AddSeconds(1)
                         righe.Add("RT;" & arg)
                     Else
