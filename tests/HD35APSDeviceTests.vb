@@ -22,27 +22,20 @@ Public Class HD35APSDeviceTests
         "ed=1;ED;HD35EDW1NTV;20000001;00AA0001;1.50;2019/06/01;LAB;FRIDGE;60;0/0/1/4.5/1.5/5.5,1/2/1/55/10/99" & vbLf &
         "ed=2;ED;HD35EDW1NB;20000002;00AA0002;1.50;2019/06/01;LAB;ROOM;60;0/0/1/21/2/30" & vbLf &
         "history=2"
-    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35d_" & Guid.NewGuid().ToString("N")) & "/"
+    Private Shared ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35d_" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly dialoghi As New Dialoghi()
     Private ap As ApDevice
-    Private f As MDIParent1
+    Private Shared f As MDIParent1
 
     Public Sub New()
-        Directory.CreateDirectory(cartella)
-        Using b As New Bitmap(8, 8)
-            b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
-        End Using
         Sql("DROP DATABASE IF EXISTS ap_a1b2c3d4; CREATE DATABASE IF NOT EXISTS hd35ap_s; DROP TABLE IF EXISTS hd35ap_s.alarm_list; DROP TABLE IF EXISTS hd35ap_s.ap_cfr21")
     End Sub
 
+    ''' <summary>Disconnects as the user does, then stops the access point.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
+        V.fg_CFR21_part11 = False
         dialoghi.Dispose()
-        If f IsNot Nothing Then
-            f.Timer1.Stop()
-            V.statoConnessione = 0
-            V.fg_CFR21_part11 = False
-            f.Hide()
-        End If
         If ap IsNot Nothing Then ap.Ferma()
     End Sub
 
@@ -53,7 +46,10 @@ Public Class HD35APSDeviceTests
         End Using
     End Function
 
-    ''' <summary>Starts the access point on a free port, then the program set to reach it.</summary>
+    ''' <summary>
+    ''' Starts the access point on a free port and points the program at it (ConnectionType's
+    ''' settings). The program starts once, as a user keeps it open from one access point to the next.
+    ''' </summary>
     Private Sub Avvia(Optional livello As String = "0", Optional password As String = "")
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
@@ -61,19 +57,25 @@ Public Class HD35APSDeviceTests
         l.Stop()
         ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password))
         ap.Avvia()
-        File.WriteAllLines(cartella & "ConnectionType.txt", {"2", "127.0.0.1", porta.ToString, ""})
-        HD35AP_S.My.MyProject.Forms.MDIParent1 = Nothing
-        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
-        V.DirectoryDati = cartella
-        V.fg_first_Mysql_connection = False
-        V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
-        V.fg_user_on = False
-        V.fg_connect = True
-        f = HD35AP_S.My.MyProject.Forms.MDIParent1
-        f.Show()
-        Gira(Function() V.fg_user_on)
-        ' The main loop's 100 ms, shortened so that a test runs the connect sequence in seconds.
-        f.Timer1.Interval = 10
+        If f Is Nothing Then
+            Directory.CreateDirectory(cartella)
+            Using b As New Bitmap(8, 8)
+                b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
+            End Using
+            File.WriteAllLines(cartella & "ConnectionType.txt", {"2", "127.0.0.1", porta.ToString, ""})
+            HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+            V.DirectoryDati = cartella
+            V.fg_first_Mysql_connection = False
+            V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+            V.fg_user_on = False
+            V.fg_connect = True
+            f = HD35AP_S.My.MyProject.Forms.MDIParent1
+            f.Show()
+            Gira(Function() V.fg_user_on)
+            ' The main loop's 100 ms, shortened so that a test runs the connect sequence in seconds.
+            f.Timer1.Interval = 10
+        End If
+        V.TipoConnessione = "2" : V.TcpAddress = "127.0.0.1" : V.TcpPort = porta.ToString
     End Sub
 
     ''' <summary>Lets the program run (its timers, the replies) until the condition holds.</summary>
