@@ -3258,7 +3258,8 @@ Module Variabili
     Public fg_InizioProgramma As Boolean
 
     Public stringaListaMySQL As List(Of String)
-    Public stringaMisureMySQL As List(Of String)
+    ''' <summary>Keys of the measure nodes of the stored-data trees: the columns MEAS_1 to MEAS_36 of the ED_ tables.</summary>
+    Public stringaMisureMySQL As List(Of String) = Enumerable.Range(1, 36).Select(Function(i) "MEAS_" & i).ToList()
     Public ImgQuery As Integer
     Public ImgSelQuery As Integer
 
@@ -3956,7 +3957,34 @@ Module Variabili
     Public fg_japan As Boolean
     Public fg_user_on As Boolean
 
-    Public ListColor() As Color
+    ''' <summary>
+    ''' The same 31 colors repeat four times, so the palette has 124 entries. Series 0 and 31 share
+    ''' a color, as do 1 and 32, and so on. An index of 124 or more is out of range.
+    ''' </summary>
+    Public ListColor() As Color = {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
+       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
+       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
+       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}
 
     '***************aggiunta email*********************************
     Public fg_req_ED_email_thd As Integer

@@ -43,34 +43,6 @@ Partial Public Class FormImpostaReport
     Dim dset As New DataSet
     Dim minimo As Double = 0D
     Dim maximo As Double = 0D
-    ''' <summary>
-    ''' The same 31 colors repeat four times, so the palette has 124 entries. Series 0 and 31 share
-    ''' a color, as do 1 and 32, and so on. An index of 124 or more is out of range.
-    ''' </summary>
-    Dim ListColor() As System.Drawing.Color = {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
-       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
-       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
-       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}
 
     Dim fg_blocco_treeView As Boolean = True
 

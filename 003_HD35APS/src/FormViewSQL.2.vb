@@ -46,6 +46,16 @@ Partial Public Class FormViewSQL
 
     Public Sub New()
         InitializeComponent()
+        ' The columns the code fills: a YAXIS_ row per curve (the tick draws it, min/max scale it,
+        ' the last cell shows its colour) and a row of statistics per measure.
+        For Each nome As String In {"AP_NAME", "ED_NAME", "MEAS_NAME", "MEAS_TEXT", "AUTOSCALE_Y", "MIN_Y", "MAX_Y", "COLOR"}
+            Dim colonna As DataGridViewColumn = If(nome = "AUTOSCALE_Y", New DataGridViewCheckBoxColumn, CType(New DataGridViewTextBoxColumn, DataGridViewColumn))
+            colonna.Name = nome : colonna.HeaderText = nome
+            dataGridView_SelectColor.Columns.Add(colonna)
+        Next
+        For Each nome As String In {"ap_name", "ed_name", "meas_name", "meas_text", "max", "min", "avg", "stddev", "mkt", "enable_mkt", "act_energy_mkt", "max-min", "max-avg", "avg-min"}
+            dataGridView_Statistics.Columns.Add(nome, nome)
+        Next
     End Sub
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.

@@ -1,0 +1,131 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MySql.Data.MySqlClient
+Imports HD35AP_S
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' The jobs on the measurements stored in MariaDB: the access point's database and its devices'
+''' tables are made by MDIParent1's own routines (as after a connection), the rows are written as
+''' a download writes them, then the viewer, its exports and the reports read them through the
+''' forms as the program opens them. Message boxes are answered by Dialoghi.
+''' </summary>
+Public Class HD35APSDataTests
+    Implements IDisposable
+
+    Private Const AP As String = "D7A0B1"
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35d_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly dialoghi As New Dialoghi()
+    Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+    Private ReadOnly inizio As Date = Date.Today.AddHours(-6)
+
+    Public Sub New()
+        Directory.CreateDirectory(cartella)
+        For Each f As String In {"ColorList.txt", "ColorGraph.txt", "white.png"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, f), cartella & f, True)
+        Next
+        V.DirectoryIni = cartella
+        V.DirectoryDati = cartella
+        V.NOME_DELTALOG = "HD35AP-S"
+        V.fg_CFR21_part11 = False
+        V.Image_StreamWhite = File.ReadAllBytes(cartella & "white.png")
+        V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+        V.MySQL_Connection = Form_account_user.NuovaConnessione()
+        V.fg_MySQL_Connect = True
+        Sql("drop database if exists ap_" & AP)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialoghi.Dispose()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot mdi Then f.Dispose()
+        Next
+        Sql("drop database if exists ap_" & AP)
+        V.MySQL_Connection.Close()
+        Directory.Delete(cartella, True)
+    End Sub
+
+    Private Shared Function Sql(testo As String) As Object
+        Using c As New MySqlCommand(testo, V.MySQL_Connection)
+            Return c.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Sub Passo(nome As String)
+        GetType(MDIParent1).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(mdi, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' An access point with two devices of two channels each (temperature and humidity), its
+    ''' database made by the program, and n rows a device ten minutes apart from inizio.
+    ''' </summary>
+    Private Sub Dati(n As Integer)
+        V.matr = 0
+        V.Info_AP(0).MacAddress = AP : V.Info_AP(0).InstrType = "AP" : V.Info_AP(0).UserCode = "SEDE"
+        For i As Integer = 0 To 255
+            V.Info_NET(0, i).Present = False
+        Next
+        For Each d In {1, 2}
+            V.Info_NET(0, d).Present = True : V.Info_NET(0, d).InstrType = "ED" : V.Info_NET(0, d).MacAddress = "E00" & d
+            V.Info_NET(0, d).AddrID = "00" & d : V.Info_NET(0, d).UserCode = "SALA" & d : V.Info_NET(0, d).InstrSN = "1000000" & d
+            ReDim V.Info_NET(0, d).ch_vect(35)
+            For c As Integer = 0 To 1
+                V.Info_NET(0, d).ch_vect(c).fgChPresent = True : V.Info_NET(0, d).ch_vect(c).fgTipoMeas = c.ToString
+            Next
+        Next
+        V.dataTable_Info(0) = New DataTable("INFONET")
+        V.dataTable_Info(0).Columns.Add("MacAddress") : V.dataTable_Info(0).Rows.Add("E001")
+        mdi.CaricaStringhe_MDI()
+        Passo("creoDataBase_DatiNet_MySQL")
+        Passo("CreoDataBase_Instruments_MySQL")
+        Passo("Aggiorno_Instruments_mysql")
+        Passo("SaveDataBase_yaxis_MySQL")
+        For Each d In {1, 2}
+            For k As Integer = 0 To n - 1
+                Dim t As Date = inizio.AddMinutes(10 * k)
+                Sql(String.Format("insert into ap_{0}.ED_E00{1} (DATE_TIME,DATE_DOUBLE,ADDR_ID,MAC_ID,TYPE,TYPE_1,MEAS_1,UM_1,TYPE_2,MEAS_2,UM_2) values ('{2:yyyy-MM-dd HH:mm:ss}',{3},{1},'E00{1}','m',0,{4},0,1,{5},0,)", AP, d, t, t.ToOADate.ToString(Globalization.CultureInfo.InvariantCulture), 20 + d + k, 50 + k).Replace(",)", ")"))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Opens the viewer from the toolbar and reads node between the dates of the form.</summary>
+    Private Function Leggi(f As FormViewSQL, nodo As TreeNode) As DataSet
+        f.treeViewMySQL.SelectedNode = nodo
+        f.ToolStripButton4.PerformClick()
+        Dim fine As Date = Now.AddSeconds(30)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop While f.BackgroundWorker4.IsBusy AndAlso Now < fine
+        Application.DoEvents()
+        Return Campo(Of DataSet)(f, "dset")
+    End Function
+
+    Private Shared Function Campo(Of T)(f As Object, nome As String) As T
+        Return CType(f.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(f), T)
+    End Function
+
+    Private Function Apri() As FormViewSQL
+        mdi.Strip_View.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of FormViewSQL)().Single()
+    End Function
+
+    <Fact>
+    Public Sub Visualizza_AlberoDeiDispositivi_LetturaEGrafico()
+        Dati(5)
+        Dim f = Apri()
+        Dim ap_nodo As TreeNode = f.treeViewMySQL.Nodes(0).Nodes("ap_" & AP.ToLowerInvariant)
+        Assert.Equal(2, ap_nodo.Nodes.Count)
+        Dim ed As TreeNode = ap_nodo.Nodes(0)
+        Assert.StartsWith("ED_E001", ed.Text)
+        Assert.Equal({"MEAS_1", "MEAS_2"}, ed.Nodes.Cast(Of TreeNode).Select(Function(m) m.Name).ToArray())
+        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        Dim ds = Leggi(f, ed)
+        Assert.Equal(5, ds.Tables(0).Rows.Count)
+        Assert.Equal(2, Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane.CurveList.Count)
+    End Sub
+
+End Class
