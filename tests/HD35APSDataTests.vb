@@ -128,4 +128,41 @@ Public Class HD35APSDataTests
         Assert.Equal(2, Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane.CurveList.Count)
     End Sub
 
+    ''' <summary>Answers the PDF dialog (DocumentPdf_Setup) with cover, data and statistics, and OK.</summary>
+    Private Shared Sub ConfermaPdf(s As Object, e As EventArgs)
+        For Each d As DocumentPdf_Setup In Application.OpenForms.OfType(Of DocumentPdf_Setup)().Where(Function(x) x.Visible).ToList()
+            d.CheckBox_stampa_copertina.Checked = True : d.CheckBox_titolo.Checked = True : d.TextBox_titolo.Text = "Magazzino"
+            d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = True : d.CheckBox_stampa_grafici.Checked = False
+            d.Button_OK.PerformClick()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Visualizza_EsportaCsvEPdf_LeRigheLette()
+        Dati(4)
+        Dim f = Apri()
+        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        Leggi(f, f.treeViewMySQL.Nodes(0).Nodes(0).Nodes(1))
+        Dim csv As String = cartella & "export.csv"
+        GetType(FormViewSQL).GetField("filenameExcel", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, csv)
+        f.ExportcsvToolStripMenuItem.PerformClick()
+        Dim righe() As String = File.ReadAllLines(csv)
+        Assert.Equal(5, righe.Length)
+        Assert.Equal(String.Join(V.SeparatoreElenco, "DATE_TIME", "DATE_DOUBLE", "MEAS_1", "UM_1", "TYPE_1", "MEAS_2", "UM_2", "TYPE_2"), righe(0))
+        Assert.EndsWith(String.Join(V.SeparatoreElenco, "25", "0", "0", "53", "0", "1"), righe(4))
+
+        Using t As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, AddressOf ConfermaPdf
+            f.btnExportPDF.PerformClick()
+        End Using
+        Dim pdf As String = Directory.GetFiles(cartella, "Doc_*.pdf").Single()
+        Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3698), dialoghi.Testi.First)
+        Dim lettore As New iTextSharp.text.pdf.PdfReader(pdf)
+        Dim testo As String = String.Join("", Enumerable.Range(1, lettore.NumberOfPages).Select(Function(p) Text.Encoding.ASCII.GetString(lettore.GetPageContent(p))))
+        Assert.Contains("(Magazzino)", testo)
+        For k As Integer = 0 To 3
+            Assert.Contains("(" & (50 + k) & ")", testo)
+        Next
+    End Sub
+
 End Class

@@ -335,7 +335,7 @@ Partial Public Class FormViewSQL
                     ' "probe1".
                     pippo(k_nummisure) = New DataGridView With
                     {
-                        .Name = DataGridView_ViewMySQL(i).Name.ToLowerInvariant.Replace("measure", "")
+                        .Name = DataGridView_ViewMySQL(i).Name.ToLowerInvariant.Replace("measure", ""), .AllowUserToAddRows = False
                     }
 
                     pippo(k_nummisure).Name = pippo(k_nummisure).Name.TrimEnd("-") 'Cancella il trattino quando l'utente decide di dare nome ad un radice e non voglia essere troppo drastico
