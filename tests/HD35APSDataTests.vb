@@ -165,4 +165,31 @@ Public Class HD35APSDataTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub Visualizza_ReportDellaPagina_LeRigheNelVisore()
+        Dati(3)
+        Dim f = Apri()
+        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        Leggi(f, f.treeViewMySQL.Nodes(0).Nodes(0).Nodes(0))
+        ' The report and its logo are read beside the program, which xunit runs from a shadow copy.
+        Dim programma As String = Path.GetDirectoryName(GetType(FormViewSQL).Assembly.Location)
+        For Each nome As String In {"Report_Measure.rdlc", "logo_ubuntu.bmp"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nome), Path.Combine(programma, nome), True)
+        Next
+        Dim righe As DataTable = Nothing
+        Dim chiudi As EventHandler = Sub(s, e)
+                                         For Each r As FormReport_Measure In Application.OpenForms.OfType(Of FormReport_Measure)().Where(Function(x) x.Visible).ToList()
+                                             righe = CType(CType(Campo(Of Control)(r, "_ReportViewer1").Controls.OfType(Of DataGridView)().Single().DataSource, DataTable), DataTable)
+                                             r.Close()
+                                         Next
+                                     End Sub
+        Using t As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, chiudi
+            f.ToolStripButton7.PerformClick()
+        End Using
+        Assert.Equal(3, righe.Rows.Count)
+        Assert.Equal({"22", "23"}, {righe.Rows(1)("meas_1"), righe.Rows(2)("meas_1")}.Select(Function(v) v.ToString).ToArray())
+        Assert.Equal("51", righe.Rows(1)("meas_2").ToString)
+    End Sub
+
 End Class
