@@ -192,4 +192,35 @@ Public Class HD35APSDataTests
         Assert.Equal("51", righe.Rows(1)("meas_2").ToString)
     End Sub
 
+    <Fact>
+    Public Sub Collezione_SalvataELettaDalVisore()
+        Dati(2)
+        Sql("drop table if exists collections.giro_uno")
+        Dim q As New FormQueryMySQL()
+        q.Show()
+        Application.DoEvents()
+        Dim albero As TreeView = q.treeViewMySQL
+        albero.SelectedNode = albero.Nodes("ap_" & AP.ToLowerInvariant).Nodes(1)
+        q.Bt_add_1_item.PerformClick()
+        q.Cb_Collections.Text = "giro uno"
+        q.Bt_Save.PerformClick()
+        Assert.Equal(2L, CLng(Sql("select count(*) from collections.giro_uno")))
+        q.Close()
+        Dim f = Apri()
+        Dim giro As TreeNode = f.treeViewListMySQL.Nodes("giro_uno")
+        f.TabControl2.SelectedTab = f.Tab_Collections
+        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        f.treeViewListMySQL.SelectedNode = giro
+        f.Button6.PerformClick()
+        Dim fine As Date = Now.AddSeconds(30)
+        Do
+            Application.DoEvents()
+        Loop While f.BackgroundWorker4.IsBusy AndAlso Now < fine
+        Application.DoEvents()
+        Dim ds = Campo(Of DataSet)(f, "dset")
+        Assert.Equal(2, ds.Tables(0).Rows.Count)
+        Assert.Equal({"DATE_TIME", "DATE_DOUBLE", "MEAS_1", "UM_1", "TYPE_1", "MEAS_2", "UM_2", "TYPE_2"}, ds.Tables(0).Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
+        Sql("drop table if exists collections.giro_uno")
+    End Sub
+
 End Class

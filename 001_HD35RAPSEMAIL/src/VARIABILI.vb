@@ -3293,8 +3293,9 @@ Module Variabili
     Public StringaScale(19) As String
     Public StringaScroll(20) As String
 
-    Public MySQL_keywords() As String
-    Public MySQL_functions() As String
+    ''' <summary>The SQL words and functions FormQueryMySQL offers beside its query text.</summary>
+    Public MySQL_keywords() As String = {"SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "BETWEEN", "LIKE", "IN", "IS NULL", "DISTINCT", "AS", "JOIN", "ON", "GROUP BY", "HAVING", "ORDER BY", "ASC", "DESC", "LIMIT", "UNION", "SHOW DATABASES", "SHOW TABLES", "USE"}
+    Public MySQL_functions() As String = {"COUNT()", "SUM()", "AVG()", "MIN()", "MAX()", "STDDEV()", "ROUND()", "ABS()", "NOW()", "DATE()", "TIME()", "YEAR()", "MONTH()", "DAY()", "HOUR()", "DATE_FORMAT()", "DATE_ADD()", "DATE_SUB()", "CONCAT()", "IFNULL()"}
     Public ftp_period() As String
     Public latenza_rf() As String
     Public alarm_delay() As String
