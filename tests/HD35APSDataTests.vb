@@ -223,4 +223,19 @@ Public Class HD35APSDataTests
         Sql("drop table if exists collections.giro_uno")
     End Sub
 
+    <Fact>
+    Public Sub DocumentoPdf_CopertinaEIntestazione()
+        V.FileNameLogo.nome = "white.png"
+        Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf
+        d.Show()
+        d.CheckBox_stampa_copertina.Checked = True : d.CheckBox_titolo.Checked = True : d.TextBox_titolo.Text = "Magazzino"
+        d.CheckBox_stampa_grafici.Checked = False : d.CheckBox_stampa_dati.Checked = False : d.CheckBox_stampa_statistica.Checked = False
+        d.TextBox_header_1.Text = "Ditta"
+        d.Button_OK.PerformClick()
+        Dim testo As String = Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(cartella & "results/temp_page_x_of_y.pdf").GetPageContent(1))
+        Assert.Contains("(Magazzino)", testo)
+        Assert.Contains("(Ditta)", testo)
+        Assert.Contains("(1/1)", testo)
+    End Sub
+
 End Class

@@ -68,8 +68,12 @@ Public Class DocumentPdf
         Next
     End Sub
 
+    ''' <summary>OK writes the report with the options chosen here (TableHeader) and shows it, numbered.</summary>
     Protected Overridable Sub Conferma()
+        Directory.CreateDirectory(DirectoryIni & "results")
+        Call New TableHeader().ManipulatePdf(DirectoryIni & "temp.pdf")
         Me.Close()
+        VisualizzaReport(DirectoryIni & "results/temp_page_x_of_y.pdf", Me.Text, Now.ToString)
     End Sub
 
     Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click
