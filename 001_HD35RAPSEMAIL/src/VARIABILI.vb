@@ -2689,7 +2689,12 @@ Module Variabili
     Public tcp_connection_status() As Integer
     Public fg_view_ALL_measure As Boolean
     Public fg_ViewVar(2) As Integer
-    Public table_field As String()
+    ''' <summary>
+    ''' The main grid's columns in their order (MDIParent1_Load), each as "StringaTesto(n)" of its
+    ''' header text: the lines SetupView(MAC).txt lists to choose the columns shown.
+    ''' </summary>
+    Public table_field As String() = Array.ConvertAll(("1836 1837 1838 1839 1840 2036 1841 1842 1843 1844 1845 1846 1847 1848 1849 1850 1851 1852 1853 1854 1855 1856 1857 1858 " &
+        "1859 1860 1861 1862 1863 1864 1865 1866 1867 1868 1869 1870 1871 1872 1873 1874 1875 1876 1877 1878 1879 1880 1881 1882 1883 1884 2102 2103 2104 2105 2106 2107 2108 2109 2110 2111 1885 1886 1887 2168").Split(" "c), Function(n) "StringaTesto(" & n & ")")
     Public table_field_alarms As String()
 
     ' Stati autorefresh USB_device_change
@@ -2964,7 +2969,7 @@ Module Variabili
 
     Public fg_refresh_RE As Integer
 
-    Public fg_req_ED_chx_userCode() As Integer
+    Public fg_req_ED_chx_userCode(35) As Integer
 
 
     Public fg_req_ED_ch01_userCode As Integer
@@ -3289,8 +3294,8 @@ Module Variabili
     Public fg_abort_connection As Boolean
 
 
-    Public StringaScale() As String
-    Public StringaScroll() As String
+    Public StringaScale(19) As String
+    Public StringaScroll(19) As String
 
     Public MySQL_keywords() As String
     Public MySQL_functions() As String
@@ -3636,8 +3641,8 @@ Module Variabili
     Public fg_req_ED_thd_10 As Boolean
     Public fg_req_ED_thd_11 As Boolean
     Public fg_req_ED_thd_12 As Boolean
-    Public fg_req_ED_thu_x As Boolean()
-    Public fg_req_ED_thd_x As Boolean()
+    Public fg_req_ED_thu_x(35) As Boolean
+    Public fg_req_ED_thd_x(35) As Boolean
 
     Public fg_req_ED_isteresi_1 As Boolean
     Public fg_req_ED_isteresi_2 As Boolean
@@ -3651,8 +3656,8 @@ Module Variabili
     Public fg_req_ED_isteresi_10 As Boolean
     Public fg_req_ED_isteresi_11 As Boolean
     Public fg_req_ED_isteresi_12 As Boolean
-    Public fg_req_ED_isteresi_x As Boolean()
-    Public fg_req_ED_soglia_x As Boolean()
+    Public fg_req_ED_isteresi_x(35) As Boolean
+    Public fg_req_ED_soglia_x(35) As Boolean
     Public fg_req_ED_soglia_1 As Boolean
     Public fg_req_ED_soglia_2 As Boolean
     Public fg_req_ED_soglia_3 As Boolean
@@ -3965,8 +3970,8 @@ Module Variabili
     Public fg_req_ED_bat_alarm As Integer
     Public fg_req_ED_email_alarm_settings As Integer
 
-    Public fg_req_ED_email_thd_x As Boolean()
-    Public fg_req_ED_email_thu_x As Boolean()
+    Public fg_req_ED_email_thd_x(35) As Boolean
+    Public fg_req_ED_email_thu_x(35) As Boolean
 
 
     Public fg_load_setupEmailSender As Boolean
