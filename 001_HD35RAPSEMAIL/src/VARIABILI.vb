@@ -3961,7 +3961,11 @@ Module Variabili
     Public fg_japan As Boolean
     Public fg_user_on As Boolean
 
-    Public ListColor() As Color
+    ''' <summary>Curve colours of the charts: the 31 colours of the report's palette (FormImpostaReport) four times, 124 entries.</summary>
+    Public ListColor() As Color = Enumerable.Range(0, 124).Select(Function(i) {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+        Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod, Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod,
+        Color.Maroon, Color.OliveDrab, Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise, Color.Tomato,
+        Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory, Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}(i Mod 31)).ToArray
 
     '***************aggiunta email*********************************
     Public fg_req_ED_email_thd As Integer
