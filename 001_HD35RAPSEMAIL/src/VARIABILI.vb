@@ -2821,7 +2821,7 @@ Module Variabili
     Public StringaMisura(301) As String
 
     Public fg_panel_monitor_monitor As Boolean
-    Public campi() As String
+    Public campi(-1) As String
 
     Public fg_modifyvalue_Setup_Alarm As Boolean
     Public fg_leggiInfo_SetupAlarm As Integer
@@ -3295,7 +3295,7 @@ Module Variabili
 
 
     Public StringaScale(19) As String
-    Public StringaScroll(19) As String
+    Public StringaScroll(20) As String
 
     Public MySQL_keywords() As String
     Public MySQL_functions() As String
