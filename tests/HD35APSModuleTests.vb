@@ -15,11 +15,12 @@ Public Class HD35APSModuleTests
         V.MySQL_Connection = New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=root")
         V.MySQL_Connection.Open()
         V.fg_MySQL_Connect = True
-        Sql("DROP DATABASE IF EXISTS ap_hd35t_mod; CREATE DATABASE ap_hd35t_mod; CREATE DATABASE IF NOT EXISTS hd35ap_s; DROP TABLE IF EXISTS hd35ap_s.abilitazioni;")
+        Sql("DROP DATABASE IF EXISTS ap_hd35t_mod; CREATE DATABASE ap_hd35t_mod; CREATE DATABASE IF NOT EXISTS hd35ap_s; DROP TABLE IF EXISTS hd35ap_s.abilitazioni; DROP TABLE IF EXISTS hd35ap_s.documents;")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sql("DROP DATABASE IF EXISTS ap_hd35t_mod; DROP TABLE IF EXISTS hd35ap_s.abilitazioni;")
+        Sql("DROP DATABASE IF EXISTS ap_hd35t_mod; DROP TABLE IF EXISTS hd35ap_s.abilitazioni; DROP TABLE IF EXISTS hd35ap_s.documents;")
+        V.fg_CFR21_part11 = False
         V.MySQL_Connection.Close()
     End Sub
 
@@ -48,7 +49,7 @@ Public Class HD35APSModuleTests
     End Sub
 
     <Fact>
-    Public Sub SqlHelpers_VersionPermissionsAndInfonetColumns()
+    Public Sub SqlHelpers_VersionPermissionsInfonetColumnsAndDocuments()
         Assert.False(mtd_SQL.ControlloVersioneMySQL())
         mtd_SQL.Leggi_abilitazioni_database()
         Assert.Equal({"1", "1", "1"}, {V.dt_user.Rows(0)("n19").ToString, V.dt_superuser.Rows(0)("n08").ToString, V.dt_admin.Rows(0)("n18").ToString})
@@ -58,6 +59,12 @@ Public Class HD35APSModuleTests
         Sql("CREATE TABLE ap_hd35t_mod.INFONET (MacAddress VARCHAR(10) PRIMARY KEY, AddrID VARCHAR(3));")
         AlterTableInfonet.UpdateDataBase()
         Assert.Equal(46L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.columns WHERE table_schema = 'ap_hd35t_mod' AND table_name = 'infonet';")))
+        ' In Part 11 mode an exported report is registered unsigned for its drafter, verifier and approver.
+        V.fg_CFR21_part11 = True : V.rdt = "anna" : V.vfc = "bob" : V.apr = "carl"
+        Using New Dialoghi()
+            Utility.VisualizzaReport("/hd35t_missing/report.pdf", "report.pdf", "2024-03-05 06:07:08")
+        End Using
+        Assert.Equal("anna|bob|carl|0|0|report.pdf", Sql("SELECT CONCAT_WS('|', login_red, login_ver, login_app, fg_red, status, name) FROM hd35ap_s.documents"))
     End Sub
 
     <Fact>

@@ -83,8 +83,31 @@ Module Utility
         End Try
     End Function
 
-    ''' <summary>Opens the report just written in the system's PDF viewer.</summary>
+    ''' <summary>
+    ''' Shows the report just written in the system's PDF viewer. In 21 CFR Part 11 mode, with a
+    ''' drafter chosen in DocumentPdf_Setup (rdt, vfc, apr: the logins that draft, verify and
+    ''' approve it), the report is first registered in hd35ap_s.documents, unsigned, where
+    ''' FormViewPDF lists it to those users for their signatures.
+    ''' </summary>
     Public Sub VisualizzaReport(ByVal percorso As String, ByVal nomeReport As String, ByVal dataReport As String)
+        If fg_CFR21_part11 AndAlso fg_MySQL_Connect AndAlso Not String.IsNullOrEmpty(rdt) Then
+            Try
+                Dim colonne As String = ""
+                For Each passo As String In {"red", "ver", "app"}
+                    colonne &= String.Format("fg_{0} INT NOT NULL DEFAULT 0, date_{0} DATETIME NULL, login_{0} TEXT, note_{0} TEXT, nomeCognome_{0} TEXT, ", passo)
+                Next
+                Call New MySql.Data.MySqlClient.MySqlCommand("CREATE TABLE IF NOT EXISTS hd35ap_s.documents (id INT NOT NULL AUTO_INCREMENT, name TEXT, date_report TEXT, " & colonne & "status INT NOT NULL DEFAULT 0, PRIMARY KEY (id)) ENGINE = InnoDB;", MySQL_Connection).ExecuteNonQuery()
+                Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("INSERT INTO hd35ap_s.documents (name, date_report, login_red, login_ver, login_app) VALUES (@name, @date_report, @red, @ver, @app);", MySQL_Connection)
+                cmd.Parameters.AddWithValue("@name", nomeReport)
+                cmd.Parameters.AddWithValue("@date_report", dataReport)
+                cmd.Parameters.AddWithValue("@red", rdt)
+                cmd.Parameters.AddWithValue("@ver", vfc)
+                cmd.Parameters.AddWithValue("@app", apr)
+                cmd.ExecuteNonQuery()
+            Catch ex As MySql.Data.MySqlClient.MySqlException
+                MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
         Try
             Process.Start(New ProcessStartInfo(percorso) With {.UseShellExecute = True})
         Catch ex As Exception
