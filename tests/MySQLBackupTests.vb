@@ -60,7 +60,7 @@ Public Class MySQLBackupTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub Attendi(condizione As Func(Of Boolean))
+    Friend Shared Sub Attendi(condizione As Func(Of Boolean))
         Dim limite As Date = Now.AddSeconds(60)
         Do Until condizione() OrElse Now > limite
             Application.DoEvents()
@@ -217,6 +217,8 @@ Friend Class Dialoghi
     Implements IDisposable
     Public ReadOnly Testi As New List(Of String)
     Public Cartella As String
+    ''' <summary>What a user does in any other modal window (a log-in, a password), when set.</summary>
+    Public Altro As Action(Of Form)
     Private WithEvents orologio As New Timer With {.Interval = 50, .Enabled = True}
 
     Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles orologio.Tick
@@ -225,11 +227,14 @@ Friend Class Dialoghi
             Dim tipo As Type = finestra.GetType()
             If tipo.Name = "MessageBoxForm" AndAlso finestra.Visible Then
                 Testi.Add(CStr(tipo.GetField("msgbox_text", campo).GetValue(finestra)))
-                finestra.DialogResult = If(CType(tipo.GetField("msgbox_buttons", campo).GetValue(finestra), MessageBoxButtons) = MessageBoxButtons.YesNo, DialogResult.Yes, DialogResult.OK)
+                Dim bottoni = CType(tipo.GetField("msgbox_buttons", campo).GetValue(finestra), MessageBoxButtons)
+                finestra.DialogResult = If(bottoni = MessageBoxButtons.YesNo OrElse bottoni = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
             ElseIf tipo.Name = "DialogForm" AndAlso finestra.Visible Then
                 Dim dialogo As Object = tipo.GetField("owner", campo).GetValue(finestra)
                 dialogo.GetType().GetField("selectedPath", campo).SetValue(dialogo, Cartella)
                 finestra.DialogResult = DialogResult.OK
+            ElseIf Altro IsNot Nothing AndAlso finestra.Modal AndAlso finestra.Visible Then
+                Altro(finestra)
             End If
         Next
     End Sub

@@ -21,7 +21,10 @@ Namespace My
             NOME_EVTAVIA = NOME_DELTALOG
             NomeDelMioPC = Environment.MachineName
             CR = vbCr
-            ' Cifratura della password MySQL salvata (RijndaelSimple).
+            ' No instrument link and no 21 CFR user logged in yet.
+            fg_connect = True
+            stato_login_21CFR = -1
+            ' Key of the saved MySQL passwords (RijndaelSimple).
             passPhrase = "PASSPHRASE_PLACEHOLDER"
             saltValue = "SALT_PLACEHOLDER"
             hashAlgorithm = "SHA1"
@@ -29,14 +32,14 @@ Namespace My
             initVector = "@1B2c3D4e5F6g7H8"
             keySize = 256
 
-            ' Lingua (menu Language): "ENG" + CR al primo avvio.
+            ' Language menu: "ENG" + CR on the first start.
             If Not File.Exists(DirectoryIni & "Language.txt") Then File.WriteAllText(DirectoryIni & "Language.txt", "ENG" & CR, Encoding.UTF8)
             Language = File.ReadAllText(DirectoryIni & "Language.txt").Trim(ChrW(13), ChrW(10), " "c, ChrW(&HFEFF))
 
-            ' Cartella dei dati (FormCartellaDiLavoro); "Desktop" diventa Documenti\HD35AP-DATA\ in CaricaDirectory.
+            ' Data folder (FormCartellaDiLavoro); "Desktop" becomes Documents\HD35AP-DATA\ in CaricaDirectory.
             DirectoryDati = If(File.Exists(DirectoryIni & "CartellaDiLavoro.txt"), File.ReadAllText(DirectoryIni & "CartellaDiLavoro.txt").Trim, "Desktop")
 
-            ' Tipo di connessione (ConnectionType): tipo, indirizzo, porta, elenco multi-client.
+            ' ConnectionType: type, address, port, multi-client list.
             Dim conn() As String = {"0", "", "", ""}
             If File.Exists(DirectoryIni & "ConnectionType.txt") Then
                 Dim righe() As String = File.ReadAllLines(DirectoryIni & "ConnectionType.txt")
@@ -47,11 +50,11 @@ Namespace My
             TcpPort = conn(2).Trim
             elencoTcpMultiAddress = conn(3).Trim
 
-            ' Viste e password all'avvio: scritti dall'uscita del programma (MDIParent1_FormClosing).
+            ' View options and the start password, as the exit writes them (MDIParent1_FormClosing).
             If Not File.Exists(DirectoryIni & "View.txt") Then File.WriteAllText(DirectoryIni & "View.txt", String.Join(vbCrLf, "True", "True", "True", "True") & vbCrLf, Encoding.UTF8)
             If Not File.Exists(DirectoryIni & "ReqP.txt") Then File.WriteAllText(DirectoryIni & "ReqP.txt", "False", Encoding.UTF8)
 
-            ' Sessione MySQL corrente (FormImposta_MySQL): senza una riga il primo avvio apre il dialogo.
+            ' Current MySQL session (FormImposta_MySQL): with no row, Shown opens the session dialog.
             dataCurr_MySQL = New DataTable("MySQL_CurrentSession")
             For Each colonna As String In {"id", "session", "server", "user", "password", "port"}
                 dataCurr_MySQL.Columns.Add(colonna, GetType(String))
@@ -70,7 +73,7 @@ Namespace My
                 Port_MySQL_Text = riga(5).ToString
             End If
 
-            ' Avvio ridotto a icona (FormSetupScaricoDati, LoadConfig): va letto prima di costruire MDIParent1.
+            ' Minimized start (FormSetupScaricoDati, LoadConfig): read before MDIParent1 is built.
             startMinimized = False
             If File.Exists(DirectoryIni & "startSetup.txt") Then
                 For Each riga As String In File.ReadAllLines(DirectoryIni & "startSetup.txt")
@@ -79,7 +82,7 @@ Namespace My
                 Next
             End If
 
-            ' 21 CFR Part 11 (Help > Attivazione_cfr21): cfr21.txt cifrato con il nome del PC, "0" spento, "1" acceso.
+            ' 21 CFR Part 11 (Help > Attivazione_cfr21): cfr21.txt holds the PC's name and "0" (off) or "1" (on), encrypted.
             If Not File.Exists(DirectoryIni & "cfr21.txt") Then File.WriteAllText(DirectoryIni & "cfr21.txt", MDIParent1.Cripta_password("0"), Encoding.ASCII)
             Dim cfr As String = MDIParent1.Decripta(File.ReadAllText(DirectoryIni & "cfr21.txt"))
             fg_CFR21_part11 = cfr IsNot Nothing AndAlso cfr.StartsWith(Environment.MachineName) AndAlso cfr.Replace(Environment.MachineName, "").Trim.StartsWith("1")

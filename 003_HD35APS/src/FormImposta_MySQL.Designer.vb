@@ -159,6 +159,7 @@ Partial Class FormImposta_MySQL
         Me.Panel1B.Controls.Add(Me.TextBox1B_1)
         Me.Panel1B.Controls.Add(Me.Label1B_2)
         Me.Panel1B.Controls.Add(Me.ComboBox1B_1)
+        Me.Panel1B.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Panel1B.Controls.Add(Me.Label1B_1)
         Me.Panel1B.Controls.Add(Me.Panel30)
         Me.Panel1B.Location = New System.Drawing.Point(9, 9)
@@ -349,6 +350,7 @@ Partial Class FormImposta_MySQL
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.ClientSize = New System.Drawing.Size(494, 341)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Controls.Add(Me.Button_Save)
         Me.Controls.Add(Me.Panel1B)
         Me.Controls.Add(Me.Button_Exit)

@@ -426,6 +426,7 @@ Partial Public Class MDIParent1
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        MyBase.Dispose(disposing)
 
         ' Disposing this window ends the whole application.
         Application.Exit()

@@ -251,7 +251,7 @@ Partial Public Class MDIParent1
     ''' The machine name is prefixed so the check in the CFR21 toggle matches. On a computer named
     ''' LAB01, "1" is encrypted as "LAB011".
     ''' </summary>
-    Friend Function Cripta_password(ByVal pass As String) As String
+    Friend Shared Function Cripta_password(ByVal pass As String) As String
         Dim passx As String = System.Environment.MachineName & pass
         Return Cripta(passx)
     End Function

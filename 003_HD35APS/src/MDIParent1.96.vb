@@ -282,7 +282,7 @@ Partial Public Class MDIParent1
 
     End Sub
 
-    Private Function Cripta(ByVal sData As String) As String
+    Private Shared Function Cripta(ByVal sData As String) As String
         Try
 
             Dim i As Integer
@@ -305,7 +305,7 @@ Partial Public Class MDIParent1
         Return Nothing
     End Function
 
-    Friend Function Decripta(ByVal StringaCriptata As String) As String
+    Friend Shared Function Decripta(ByVal StringaCriptata As String) As String
 
         Try
             Dim EncryptedArray() As Byte = Convert.FromBase64String(StringaCriptata)
@@ -332,7 +332,7 @@ Partial Public Class MDIParent1
         Return Nothing
     End Function
 
-    Private Function DecryptText(ByVal Data() As Byte, ByVal Key() As Byte, ByVal IV() As Byte) As String
+    Private Shared Function DecryptText(ByVal Data() As Byte, ByVal Key() As Byte, ByVal IV() As Byte) As String
         Try
             Dim strm As New MemoryStream(Data)
             Dim encrypted As TripleDES = TripleDES.Create()

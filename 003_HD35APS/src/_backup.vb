@@ -138,7 +138,7 @@ Partial Public Class MDIParent1
         Return AppDomain.CurrentDomain.SetupInformation.ApplicationBase
     End Function
 
-    Friend Sub ParseCommandLineArgs()
+    Friend Shared Sub ParseCommandLineArgs()
         ' specify the argument name we expect, include the "="
         Dim argName As String = "/input="
         Dim arg As String = String.Empty

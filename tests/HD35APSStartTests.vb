@@ -1,0 +1,196 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports MySql.Data.MySqlClient
+Imports HD35AP_S
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' 003's start as the program runs it (the Startup settings read from a fresh DirectoryIni, then
+''' MDIParent1 shown), against the MariaDB on 127.0.0.1 (root/root), and its MySQL session
+''' dialog. Message boxes and the modal dialogs the start opens are answered through Dialoghi.
+''' </summary>
+Public Class HD35APSStartTests
+    Implements IDisposable
+
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35s_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly dialoghi As New Dialoghi()
+    ''' <summary>Set when the main window of the last start has closed (FormClosed).</summary>
+    Private chiuso As Boolean
+
+    Public Sub New()
+        Directory.CreateDirectory(cartella)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "white.png"), cartella & "white.png")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialoghi.Dispose()
+        Directory.Delete(cartella, True)
+    End Sub
+
+    Private Shared Function Sql(testo As String) As Object
+        Using c As New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=root")
+            c.Open()
+            Return New MySqlCommand(testo, c).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>The start: the settings of DirectoryIni, then the main window shown until Shown has run.</summary>
+    Private Function Avvia(Optional part11 As Boolean = False) As MDIParent1
+        chiuso = False
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        If part11 Then V.fg_CFR21_part11 = True
+        V.fg_user_on = False
+        Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+        f.Show()
+        AddHandler f.FormClosed, Sub() chiuso = True
+        MySQLBackupTests.Attendi(Function() V.fg_user_on OrElse chiuso)
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Closes the main window (Nothing: it closes itself) and waits for it. Its Dispose ends the
+    ''' program with Application.Exit; the quit message that leaves is taken by a message box, as
+    ''' a new process would start without it.
+    ''' </summary>
+    Private Sub Chiudi(f As MDIParent1)
+        If f IsNot Nothing Then f.Close()
+        MySQLBackupTests.Attendi(Function() chiuso)
+        MessageBox.Show("")
+    End Sub
+
+    ''' <summary>Runs once what a user does in a modal window of type T, after it has opened.</summary>
+    Private Sub Quando(Of T As Form)(azione As Action(Of T))
+        Dim fatto As Boolean = False
+        dialoghi.Altro = Sub(finestra)
+                             If fatto OrElse Not TypeOf finestra Is T Then Return
+                             fatto = True
+                             finestra.BeginInvoke(Sub() azione(CType(finestra, T)))
+                         End Sub
+    End Sub
+
+    Private Sub SalvaSessione(porta As Integer)
+        Dim d As New FormImposta_MySQL
+        d.Show()
+        d.TextBox1B_1.Text = "127.0.0.1" : d.TextBox1B_2.Text = "root" : d.TextBox1B_3.Text = "root" : d.NumericUpDown1B_1.Value = porta
+        d.Button_Save.PerformClick()
+        d.Close()
+    End Sub
+
+    Private Shared Sub DaiNome(r As FormRenameMySQL, nome As String)
+        r.TextBox1.Text = nome
+        r.Button2.PerformClick()
+    End Sub
+
+    Private Shared Sub Password(p As Form_Req_Password, testo As String)
+        p.TextBox1.Text = testo
+        p.Button_Apply.PerformClick()
+    End Sub
+
+    Private Shared Sub Accedi(l As Form_account_user, login As String, testo As String)
+        l.TextBox_Login.Text = login
+        l.TextBox_Password.Text = testo
+        l.Button_OK.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Avvio_PrimaVoltaLaSessione_PoiDatabaseEUscita()
+        Sql("DROP DATABASE IF EXISTS hd35_stored_procedure")
+        Quando(Of FormImposta_MySQL)(Sub(d)
+                                         d.TextBox1B_3.Text = "root"
+                                         d.Button_Save.PerformClick()
+                                         d.Button_Connect.PerformClick()
+                                         d.Button_Exit.PerformClick()
+                                     End Sub)
+        Dim f As MDIParent1 = Avvia()
+        Assert.Equal("ENG", File.ReadAllText(cartella & "Language.txt").Trim)
+        Assert.False(V.fg_CFR21_part11)
+        Assert.Equal(Color.Green, f.MySQL_status.BackColor)
+        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.routines WHERE routine_schema='hd35_stored_procedure' AND routine_name='rain_hystogram'")))
+        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='hd35ap_s' AND table_name='alarm_list'")))
+        Assert.DoesNotContain(">root<", File.ReadAllText(cartella & "MySQL_CurrentSession.xml").Replace("<user>root<", ""))
+
+        f.ToolBarToolStripMenuItem.Checked = False
+        Chiudi(f)
+        Assert.True(chiuso)
+        Assert.Equal("False", File.ReadAllLines(cartella & "View.txt")(0))
+        ' The next start reads the session saved by the dialog and asks nothing.
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        Assert.False(V.fg_first_Mysql_connection)
+        Assert.Equal("root", V.Password_MySQL_Text)
+    End Sub
+
+    <Fact>
+    Public Sub SessioniMySQL_SalvaConNome_Rinomina_Elimina()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        Dim d As New FormImposta_MySQL
+        d.Show()
+        d.TextBox1B_1.Text = "127.0.0.1" : d.TextBox1B_2.Text = "root" : d.TextBox1B_3.Text = "root" : d.NumericUpDown1B_1.Value = 3306
+        Quando(Of FormRenameMySQL)(Sub(r) DaiNome(r, "prova"))
+        d.SaveAsToolStripMenuItem.PerformClick()
+        d.NumericUpDown1B_1.Value = 3307
+        Quando(Of FormRenameMySQL)(Sub(r) DaiNome(r, "altra"))
+        d.SaveAsToolStripMenuItem.PerformClick()
+        Quando(Of FormRenameMySQL)(Sub(r) DaiNome(r, "seconda"))
+        d.RenameToolStripMenuItem.PerformClick()
+        Assert.Equal({"prova", "seconda"}, d.ComboBox1B_1.Items.Cast(Of String)().ToArray())
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        Assert.Equal("3307", V.Port_MySQL_Text)
+
+        ' The first session chosen again and saved is the one the next start uses.
+        d.ComboBox1B_1.SelectedIndex = 0
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.ComboBox1B_1, {EventArgs.Empty})
+        d.Button_Save.PerformClick()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        Assert.Equal("3306", V.Port_MySQL_Text)
+        Assert.Equal("root", V.Password_MySQL_Text)
+
+        d.DeleteToolStripMenuItem.PerformClick()
+        Assert.Equal({"seconda"}, d.ComboBox1B_1.Items.Cast(Of String)().ToArray())
+        d.Close()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        Assert.True(V.fg_first_Mysql_connection)
+    End Sub
+
+    <Fact>
+    Public Sub Part11_SoloUnUtenteRegistratoTieneApertoIlProgramma()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        SalvaSessione(3306)
+        Sql("DROP TABLE IF EXISTS hd35ap_s.members_rev1")
+        ' No user yet: the provisional log-in creates the first one through user management.
+        Quando(Of Form_account_user)(Sub(l) Accedi(l, "capo", "9876"))
+        Dim f As MDIParent1 = Avvia(part11:=True)
+        Assert.False(chiuso)
+        Assert.True(V.fg_utente_provvisorio)
+        Dim u As New FormUserManagement
+        u.Show()
+        u.TextBox_Login.Text = "anna" : u.TextBox_Password.Text = "Segreta1" : u.TextBox_ConfirmPassword.Text = "Segreta1"
+        u.TextBox_Nome.Text = "Anna" : u.TextBox_Cognome.Text = "B" : u.ComboBox_profile.SelectedIndex = 2 : u.ComboBox_stato.SelectedIndex = 0
+        Quando(Of Form_Req_Password)(Sub(p) Password(p, "9876"))
+        u.Button_Save.PerformClick()
+        u.Close()
+        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35ap_s.members_rev1 WHERE login='anna'")))
+        Quando(Of Form_Req_Password)(Sub(p) Password(p, "9876"))
+        Chiudi(f)
+        Assert.True(chiuso)
+
+        ' A wrong password, then Exit: the program closes.
+        Quando(Of Form_account_user)(Sub(l)
+                                         Accedi(l, "anna", "sbagliata")
+                                         l.Button_Exit.PerformClick()
+                                     End Sub)
+        f = Avvia(part11:=True)
+        Chiudi(Nothing)
+        Assert.True(V.fg_chiudi_programma)
+
+        Quando(Of Form_account_user)(Sub(l) Accedi(l, "anna", "Segreta1"))
+        f = Avvia(part11:=True)
+        Assert.False(chiuso)
+        Assert.Equal("anna", V.Info_USER.login)
+        Assert.False(V.fg_utente_provvisorio)
+        Quando(Of Form_Req_Password)(Sub(p) Password(p, "Segreta1"))
+        Chiudi(f)
+        Assert.True(chiuso)
+    End Sub
+
+End Class
