@@ -128,6 +128,8 @@ Public Class FormUserManagement
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         ReinizializzaTimeoutScreenSaver()
         If Info_USER.profile <> "2" OrElse Not fg_MySQL_Connect Then Exit Sub
+        ' Il primo utente di IxteNix si crea con l'utente di fabbrica (FormUserPassw_ScreenSaver).
+        fg_crea_nuovo_utente = fg_CFR21_IxteNix AndAlso utenti.Rows.Count = 0
         If Not Form_account_user.VerificaPasswordUtente() Then
             MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -139,7 +141,8 @@ Public Class FormUserManagement
             MessageBox.Show(StringaTesto(5615), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        Dim cifrata As String = Form_Req_Password.Cripta_password(password)
+        ' Cifrata come la verifica la login della modalità: IxteNix FormUserPassw_ScreenSaver, Part 11 Form_account_user.
+        Dim cifrata As String = If(fg_CFR21_IxteNix, FormUserPassw_ScreenSaver.Cripta_password(password), Form_Req_Password.Cripta_password(password))
         If cifrata Is Nothing Then Exit Sub
         If idCorrente = 0 AndAlso utenti.Select("login = '" & login.Replace("'", "''") & "'").Length > 0 Then
             MessageBox.Show(StringaTesto(5633), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)

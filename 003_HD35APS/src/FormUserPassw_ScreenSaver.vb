@@ -73,13 +73,13 @@ Public Class FormUserPassw_ScreenSaver
     End Sub
 
     ' Cripto la password passata con la chiave precedente
-    Private Function Cripta_password(pass As String) As String
+    Friend Shared Function Cripta_password(pass As String) As String
         Dim miPass As String
         miPass = "PEPPER_PLACEHOLDER" & pass
         Return Cripta(miPass)
     End Function
 
-    Private Function Cripta(ByVal sData As String) As String
+    Private Shared Function Cripta(ByVal sData As String) As String
         Dim oData As Byte()
 
         Dim MIA_PASS As Byte()

@@ -156,6 +156,12 @@ Partial Public Class MDIParent1
         ' now do something with the value of the command line input
         ' arg (could be empty if /input= was not passed to the application)
         Variabili.RigaDiComando = arg.Trim
+        ' Le modalità del programma, separate da ";" (es. /input=IxteNix;demo): IxteNix verifica gli
+        ' utenti di members_rev1 (in FormUserPassw_ScreenSaver sotto il nome BurgerKing), demo blocca.
+        Dim modalita() As String = RigaDiComando.ToLowerInvariant.Split(";"c)
+        fg_CFR21_IxteNix = modalita.Contains("ixtenix")
+        fg_CFR21_BurgerKing = fg_CFR21_IxteNix
+        demo_program = modalita.Contains("demo")
     End Sub
 
 #Disable Warning IDE1006 ' Stili di denominazione
