@@ -3263,7 +3263,8 @@ Module Variabili
     Public fg_InizioProgramma As Boolean
 
     Public stringaListaMySQL As List(Of String)
-    Public stringaMisureMySQL As List(Of String)
+    ''' <summary>Keys of the measure nodes of the stored-data trees: the columns MEAS_1 to MEAS_36 of the ED_ tables.</summary>
+    Public stringaMisureMySQL As List(Of String) = Enumerable.Range(1, 36).Select(Function(i) "MEAS_" & i).ToList()
     Public ImgQuery As Integer
     Public ImgSelQuery As Integer
 
