@@ -368,7 +368,7 @@ Partial Public Class MDIParent1
                     AuditTrail.AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
                 Case 3
                     Variabili.fg_req_RE_group = -1
-                    Variabili.SetED_state = n
+                    Variabili.SetRE_state = n
                     cntTimeOut = 300
                     .Label5.Text = StringaTesto(2268)
                     Info_Activity.dateActivity = Now()

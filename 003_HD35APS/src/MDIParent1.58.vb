@@ -451,6 +451,7 @@ Partial Public Class MDIParent1
             Case Is = 16
                 statoLeggiInfoLORA = -1
                 fg_leggiInfoLORA = False
+                AggiornaImpostaLORA()
         End Select
     End Sub
     Private Sub LeggiInfoGSM()
@@ -648,6 +649,7 @@ Partial Public Class MDIParent1
             Case Is = 34
                 statoLeggiInfoGSM = -1
                 fg_leggiInfoGSM = False
+                AggiornaImpostaGSM()
 
         End Select
     End Sub

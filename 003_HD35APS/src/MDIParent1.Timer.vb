@@ -9,7 +9,7 @@ Partial Public Class MDIParent1
     ''' <summary>
     ''' The main loop, every 100 ms from Load: one receive poll, then the next queued command of
     ''' ListBox_SerCmd, then one step of the connect sequence, or, once connected, of the network
-    ''' monitor and of each setup in progress. Their 300-call timeouts count these ticks.
+    ''' monitor and of each setup in progress (and of the read-back a setup form asks for). Their 300-call timeouts count these ticks.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' RICEZIONE (ReceiveData returns at once while disconnected)
@@ -45,9 +45,10 @@ Partial Public Class MDIParent1
         If fg_req_ViewStatistics >= 0 Then ImpostazioniAPViewStat()
         If SetNET_state >= 0 Then ImpostazioniNET()
         If SetCLOCK_state >= 0 Then ImpostazioniClock()
-        If SetAPW_state >= 0 Then ImpostazioniAPW()
-        If SetGSM_state >= 0 Then ImpostazioniGSM()
-        If SetLORA_state >= 0 Then ImpostazioniLORA()
+        If SetAPW_state >= 0 OrElse fg_leggiInfoAPW Then ImpostazioniAPW()
+        If SetGSM_state >= 0 OrElse fg_leggiInfoGSM Then ImpostazioniGSM()
+        If SetLORA_state >= 0 OrElse fg_leggiInfoLORA Then ImpostazioniLORA()
+        If SetRE_state >= 0 Then ImpostazioniRE()
         If SetAllED_state >= 0 Then ImpostazioniAllED()
         If set_All_userCode >= 0 Then ImpostazioniAllUserCode()
         If fg_leggiInfo_SetupUser <> 0 Then ImpostazioniUSER()

@@ -1,0 +1,114 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports HD35AP_S
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' 003's device setup forms and utilities, on the default instances the program uses: a change
+''' marks its request, Apply starts the setup, and MDIParent1's own step (Impostazioni*, run by
+''' Timer1) queues the set commands in ListBox_SerCmd; a reply (its request flag at 2) moves it on,
+''' and the read-back refills the form. Message boxes are answered by Dialoghi.
+''' </summary>
+Public Class HD35APSSetupTests
+    Implements IDisposable
+
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35s_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly dialoghi As New Dialoghi()
+    Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+
+    Public Sub New()
+        Directory.CreateDirectory(cartella)
+        V.DirectoryIni = cartella
+        V.DirectoryDati = cartella
+        V.NOME_DELTALOG = "HD35AP-S"
+        V.fg_CFR21_part11 = False
+        V.fg_CFR21_IxteNix = False
+        V.fg_MySQL_Connect = False
+        V.matr = 0
+        V.addr_AP = "<000>"
+        V.Info_AP(0).InstrType = "AP" : V.Info_AP(0).MacAddress = "1234" : V.Info_AP(0).Environment = "2"
+        For i As Integer = 0 To 255
+            V.Info_NET(0, i).Present = False
+        Next
+        mdi.Reset_AP() : mdi.Reset_GSM() : mdi.Reset_LORA() : mdi.Reset_RE() : mdi.Reset_APW() : mdi.Reset_AL()
+        mdi.ListBox_SerCmd.Items.Clear()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialoghi.Dispose()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot mdi Then f.Dispose()
+        Next
+        Directory.Delete(cartella, True)
+    End Sub
+
+    ''' <summary>Runs a private step of MDIParent1 n times, as its timer does.</summary>
+    Private Sub Passo(nome As String, Optional n As Integer = 1)
+        For i As Integer = 1 To n
+            GetType(MDIParent1).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, Nothing)
+        Next
+    End Sub
+
+    Private Function Comandi() As String()
+        Return mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray()
+    End Function
+
+    ' ---- Repeater (grid Setup column, FormImposta_RE) ----
+
+    <Fact>
+    Public Sub ImpostaRE_CodiceEGruppo_ApplySpedisceEPoiRilegge()
+        V.Info_NET(0, 5).Present = True : V.Info_NET(0, 5).InstrType = "RE" : V.Info_NET(0, 5).AddrID = "5"
+        V.Info_NET(0, 5).UserCode = "R1" : V.Info_NET(0, 5).GroupName = "G1" : V.Info_NET(0, 5).MacAddress = "00AA0005"
+        V.IndirizzoSetup = "005"
+        File.WriteAllText(cartella & "GroupsList1234.txt", "G1" & vbCrLf)
+        Dim f As FormImposta_RE = HD35AP_S.My.MyProject.Forms.FormImposta_RE
+        f.Show()
+        Application.DoEvents()
+        f.TextBox2B_1.Text = "RIP2"
+        f.TextBox2B_2.Text = "PIANO2"
+        f.Button_Apply.PerformClick()
+        Assert.Equal(0, V.SetRE_state)
+        Passo("ImpostazioniRE", 2)
+        Assert.Equal({"<005>D3;RIP2"}, Comandi())
+        V.fg_req_RE_user_code = 2
+        Passo("ImpostazioniRE", 2)
+        Assert.Equal("<005>D6;PIANO2", Comandi()(1))
+        V.fg_req_RE_group = 2
+        V.fg_leggiInfoED = False
+        Passo("ImpostazioniRE", 6)
+        Assert.Equal(-1, V.SetRE_state)
+        Assert.True(V.fg_leggiInfoED)
+    End Sub
+
+    ' ---- GSM access point (FormImposta_GSM) ----
+
+    <Fact>
+    Public Sub ImpostaGSM_LetturaRiempie_ApplySpedisceDueCampi()
+        V.Info_AP(0).InstrModel = "HD35APG"
+        V.Info_AP(0).GSM_user_code = "U1" : V.Info_AP(0).GSM_apn = "web"
+        V.ftp_period = {"-", "1", "2", "3"}
+        V.Info_AP(0).GSM_emailperiod = "0" : V.Info_AP(0).GSM_ftpperiod = "0" : V.Info_AP(0).GSM_httpperiod = "0"
+        Dim f As FormImposta_GSM = HD35AP_S.My.MyProject.Forms.FormImposta_GSM
+        f.Show()
+        Application.DoEvents()
+        Assert.True(V.fg_leggiInfoGSM)
+        Passo("ImpostazioniGSM")
+        Assert.Equal({"<000>GGPRSUSER"}, Comandi())
+        ' The last reply of the read-back refills the form.
+        V.statoLeggiInfoGSM = 34
+        Passo("ImpostazioniGSM")
+        Assert.Equal("U1", f.TextBox29.Text)
+        Assert.True(V.fg_load_setupGSM)
+        f.TextBox29.Text = "U2"
+        f.TextBox4.Text = "internet"
+        f.Button_Apply.PerformClick()
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniGSM")
+        V.fg_req_GSM_user_code = 2
+        Passo("ImpostazioniGSM", 5)
+        Assert.Equal({"<000>DGPRSUSER;U2", "<000>DGAPN;internet"}, Comandi())
+    End Sub
+
+End Class
