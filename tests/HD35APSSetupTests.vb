@@ -88,7 +88,6 @@ Public Class HD35APSSetupTests
     Public Sub ImpostaGSM_LetturaRiempie_ApplySpedisceDueCampi()
         V.Info_AP(0).InstrModel = "HD35APG"
         V.Info_AP(0).GSM_user_code = "U1" : V.Info_AP(0).GSM_apn = "web"
-        V.ftp_period = {"-", "1", "2", "3"}
         V.Info_AP(0).GSM_emailperiod = "0" : V.Info_AP(0).GSM_ftpperiod = "0" : V.Info_AP(0).GSM_httpperiod = "0"
         Dim f As FormImposta_GSM = HD35AP_S.My.MyProject.Forms.FormImposta_GSM
         f.Show()
@@ -109,6 +108,71 @@ Public Class HD35APSSetupTests
         V.fg_req_GSM_user_code = 2
         Passo("ImpostazioniGSM", 5)
         Assert.Equal({"<000>DGPRSUSER;U2", "<000>DGAPN;internet"}, Comandi())
+    End Sub
+
+    ' ---- LoRa access point (FormImposta_LORA) ----
+
+    <Fact>
+    Public Sub ImpostaLORA_AperturaLegge_ApplySpedisceDueChiavi()
+        V.Info_AP(0).LORA_DeviceEui = "0011223344556677" : V.Info_AP(0).LORA_AppEui = "8899AABBCCDDEEFF"
+        Dim f As FormImposta_LORA = HD35AP_S.My.MyProject.Forms.FormImposta_LORA
+        f.Show()
+        Application.DoEvents()
+        Assert.True(V.fg_leggiInfoLORA)
+        Passo("ImpostazioniLORA")
+        Assert.Equal({"<000>lDEG"}, Comandi())
+        V.statoLeggiInfoLORA = 16
+        Passo("ImpostazioniLORA")
+        Assert.Equal("0011223344556677", f.TextBox3B.Text)
+        f.TextBox3B.Text = "0011223344550000"
+        f.TextBox4B.Text = "8899AABBCCDD0000"
+        f.Button_Apply.PerformClick()
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniLORA")
+        V.fg_req_LORA_DeviceEUI = 2
+        Passo("ImpostazioniLORA", 2)
+        Assert.Equal({"<000>lDES;0011223344550000", "<000>lJES;8899AABBCCDD0000"}, Comandi())
+    End Sub
+
+    ' ---- User codes (FormUsercode) ----
+
+    <Fact>
+    Public Sub Usercode_ApplySpedisceIlCodice_EPoiRilegge()
+        V.Info_NET(0, 3).Present = True : V.Info_NET(0, 3).InstrType = "ED" : V.Info_NET(0, 3).MacAddress = "00AA0003" : V.Info_NET(0, 3).UserCode = "FRIGO"
+        V.fg_req_All_user_code = -1 : V.set_All_userCode = -1
+        Dim f As FormUsercode = HD35AP_S.My.MyProject.Forms.FormUsercode
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal("FRIGO", f.TextBox2B_1.Text)
+        f.TextBox2B_1.Text = "FRIGO2"
+        f.Button_Apply.PerformClick()
+        Passo("ImpostazioniAllUserCode")
+        Assert.Equal({"<003>D3;FRIGO2"}, Comandi())
+        V.fg_req_All_user_code = 2
+        Passo("ImpostazioniAllUserCode", 4)
+        Assert.Equal({"<003>D3;FRIGO2", "<000>B3", "<000>B6"}, Comandi())
+        Assert.Equal(-1, V.set_All_userCode)
+    End Sub
+
+    ' ---- Logging intervals of every device (FormRF_LOG_time) ----
+
+    <Fact>
+    Public Sub RFLogTime_IntervalloEStato_ApplySpedisceIComandi()
+        V.Info_NET(0, 2).Present = True : V.Info_NET(0, 2).InstrType = "ED" : V.Info_NET(0, 2).MacAddress = "00AA0002"
+        V.Info_NET(0, 2).RF_Log_Time = "1" : V.Info_NET(0, 2).Meas_Time = "1" : V.Info_NET(0, 2).LogStatus = "0" : V.Info_NET(0, 2).LogMode = "0"
+        V.SetAllED_state = -1
+        Dim f As FormRF_LOG_time = HD35AP_S.My.MyProject.Forms.FormRF_LOG_time
+        f.Show()
+        Application.DoEvents()
+        Dim combo = f.Panel1.Controls.OfType(Of ComboBox).ToArray()
+        combo(1).SelectedIndex = 3
+        combo(2).SelectedIndex = 1
+        Assert.True(f.Button_Apply.Enabled)
+        f.Button_Apply.PerformClick()
+        Assert.Equal({"<002>LT;003", "<002>LS;1"}, V.list_measTime.ToArray())
+        Assert.Equal(-1, V.fg_req_allED_rf_log_interval)
+        Passo("ImpostazioniAllED", 2)
+        Assert.Contains("<002>LS;1", Comandi())
     End Sub
 
 End Class

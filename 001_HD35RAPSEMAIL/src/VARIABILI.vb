@@ -260,7 +260,8 @@ Module Variabili
     Public startWithSN As String
 
     '***Tabella delta rf******************
-    Public table_RFTime() As String
+    ' The device code of each option list of the setup windows is its position in the list.
+    Public table_RFTime() As String = {"1 s", "2 s", "5 s", "10 s", "15 s", "30 s", "1 min", "2 min", "5 min", "10 min", "15 min", "30 min", "1 h"}
     ''' <summary>
     ''' Each text field has a Boolean fg_ partner with the same suffix. Set or clear both together.
     ''' </summary>
@@ -1412,7 +1413,7 @@ Module Variabili
     Public codiceErrore As Integer
     Public IntestazioneFile As String
     Public CampiIntestazioneFile() As String
-    Public fusi() As String
+    Public fusi() As String = Enumerable.Range(-12, 27).Select(Function(h) "UTC" & h.ToString("+00;-00;+00") & ":00").ToArray()
     Public fusi_secondi() As Integer
     Public IntestazioneExcel As String
     Public UserCode_setup As String
@@ -2791,8 +2792,8 @@ Module Variabili
     Public Const ADD_DEVICE As Integer = 2
     Public Const DEL_DEVICE As Integer = 3
 
-    Public join_type_list() As String
-    Public protocol_list() As String
+    Public join_type_list() As String = {"ABP", "OTAA"}
+    Public protocol_list() As String = {"LoRaWAN 1.0", "LoRaWAN 1.1"}
 
     Public strUmTemperature() As String
     Public strUmAirSpeed() As String
@@ -3294,9 +3295,10 @@ Module Variabili
 
     Public MySQL_keywords() As String
     Public MySQL_functions() As String
-    Public ftp_period() As String
-    Public latenza_rf() As String
-    Public alarm_delay() As String
+    ' Sent as the position less one.
+    Public ftp_period() As String = {"---", "1 h", "2 h", "3 h", "4 h", "6 h", "8 h", "12 h", "24 h"}
+    Public latenza_rf() As String = {"1 s", "2 s", "5 s", "10 s", "30 s", "1 min"}
+    Public alarm_delay() As String = {"0 s", "1 min", "2 min", "5 min", "10 min", "15 min", "30 min", "1 h"}
 
     Public Const valTimeOut_1 As Integer = 300
     Public Const valTimeOut_2 As Integer = 5000

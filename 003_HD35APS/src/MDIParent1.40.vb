@@ -253,7 +253,9 @@ Partial Public Class MDIParent1
 
 
     Private Sub setAll_testBuzzer()
-
+        ' No window asks for a buzzer test of every device, so this step closes the sequence
+        ' (99: the codes are read back).
+        set_All_userCode = 99
     End Sub
 
     ''' <summary>
