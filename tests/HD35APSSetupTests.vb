@@ -175,4 +175,27 @@ Public Class HD35APSSetupTests
         Assert.Contains("<002>LS;1", Comandi())
     End Sub
 
+    ' ---- Clock (FormImposta_Clock) ----
+
+    <Fact>
+    Public Sub ImpostaClock_SincroEFuso_ApplySpedisceEPoiRilegge()
+        V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
+        V.DataOraAP = "201214103000"
+        Dim f As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal("UTC+00:00", f.ComboBox_fusi.Text)
+        f.CheckBox2.Checked = True
+        f.ComboBox_fusi.SelectedIndex = 13
+        f.Button_Apply.PerformClick()
+        Passo("ImpostazioniClock", 2)
+        Assert.Equal({"<000>DAA;1;0;13"}, Comandi())
+        V.fg_req_CLOCK_auto_time_sync = 2
+        Passo("ImpostazioniClock", 3)
+        V.fg_req_CLOCK_gsm_offset_index = 2
+        Passo("ImpostazioniClock", 6)
+        Assert.Equal({"<000>DAA;1;0;13", "<000>DAA;1;0;13", "<000>GA"}, Comandi())
+        Assert.Equal(-1, V.SetCLOCK_state)
+    End Sub
+
 End Class

@@ -2947,7 +2947,7 @@ Module Variabili
     Public Sub_SetED_state As Integer
     Public SetHD208_state As Integer
 
-    Public SetNET_state As Integer
+    Public SetNET_state As Integer = -1
     Public fg_req_NET_SearchDevices As Integer
     Public fg_req_NET_AddDevices As Integer
     Public fg_req_NET_DeleteDevices As Integer
@@ -2992,9 +2992,9 @@ Module Variabili
     Public fg_req_ED_set_senspyra As Integer
 
     Public SetAL_state As Integer
-    Public SetCLOCK_state As Integer
+    Public SetCLOCK_state As Integer = -1
 
-    Public fg_req_new_Clock As Integer
+    Public fg_req_new_Clock As Integer = -1
     Public ClockImpostato As String
 
 
@@ -3071,7 +3071,7 @@ Module Variabili
     Public fg_req_LORA_SetToDefault As Integer
     Public fg_LORA_device_presente As Boolean
 
-    Public SetAL_In_Out_state As Integer
+    Public SetAL_In_Out_state As Integer = -1
 
     Public SetAP_state As Integer
     Public fg_req_AP_user_code As Integer
@@ -3117,8 +3117,8 @@ Module Variabili
 
     Public new_RF_Log_time As Integer
 
-    Public set_All_userCode As Integer
-    Public fg_req_All_user_code As Integer
+    Public set_All_userCode As Integer = -1
+    Public fg_req_All_user_code As Integer = -1
     Public fg_req_All_group As Integer
     Public fg_req_All_buzzer_test As Integer
 
@@ -3470,12 +3470,12 @@ Module Variabili
     Public fg_modifyvalue_CLOCK As Boolean
 
 
-    Public fg_req_CLOCK_gsm_offset_index As Integer
-    Public fg_req_CLOCK_auto_time_sync As Integer
-    Public fg_req_CLOCK_auto_time_zone As Integer
+    Public fg_req_CLOCK_gsm_offset_index As Integer = -1
+    Public fg_req_CLOCK_auto_time_sync As Integer = -1
+    Public fg_req_CLOCK_auto_time_zone As Integer = -1
 
-    Public fg_req_CLOCK_check_sync As Integer
-    Public fg_req_CLOCK_set_sync As Integer
+    Public fg_req_CLOCK_check_sync As Integer = -1
+    Public fg_req_CLOCK_set_sync As Integer = -1
 
     ''''''''verifica disconnessione
     Public fg_disconnessione_volontaria As Boolean

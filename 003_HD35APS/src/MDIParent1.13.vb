@@ -432,9 +432,9 @@ Partial Public Class MDIParent1
                 ' more call.
                 Variabili.SetCLOCK_state = 99
             Case 99 ' NULL fine procedura 
-                ' SetCLOCK_state is not changed here, so each call made while it stays at 99
-                ' queues another GA.
+                ' The clock is read back once, and the setup is idle again.
                 ListBox_SerCmd.Items.Add("<000>GA") ' Visualizza data/ora attuale
+                Variabili.SetCLOCK_state = -1
         End Select
         FC = Nothing
     End Sub
