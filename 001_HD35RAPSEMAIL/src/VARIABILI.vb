@@ -260,7 +260,8 @@ Module Variabili
     Public startWithSN As String
 
     '***Tabella delta rf******************
-    Public table_RFTime() As String
+    ' The device code of each option list of the setup windows is its position in the list.
+    Public table_RFTime() As String = {"1 s", "2 s", "5 s", "10 s", "15 s", "30 s", "1 min", "2 min", "5 min", "10 min", "15 min", "30 min", "1 h"}
     ''' <summary>
     ''' Each text field has a Boolean fg_ partner with the same suffix. Set or clear both together.
     ''' </summary>
@@ -1412,7 +1413,7 @@ Module Variabili
     Public codiceErrore As Integer
     Public IntestazioneFile As String
     Public CampiIntestazioneFile() As String
-    Public fusi() As String
+    Public fusi() As String = Enumerable.Range(-12, 27).Select(Function(h) "UTC" & h.ToString("+00;-00;+00") & ":00").ToArray()
     Public fusi_secondi() As Integer
     Public IntestazioneExcel As String
     Public UserCode_setup As String
@@ -2796,8 +2797,8 @@ Module Variabili
     Public Const ADD_DEVICE As Integer = 2
     Public Const DEL_DEVICE As Integer = 3
 
-    Public join_type_list() As String
-    Public protocol_list() As String
+    Public join_type_list() As String = {"ABP", "OTAA"}
+    Public protocol_list() As String = {"LoRaWAN 1.0", "LoRaWAN 1.1"}
 
     Public strUmTemperature() As String
     Public strUmAirSpeed() As String
@@ -2951,7 +2952,7 @@ Module Variabili
     Public Sub_SetED_state As Integer
     Public SetHD208_state As Integer
 
-    Public SetNET_state As Integer
+    Public SetNET_state As Integer = -1
     Public fg_req_NET_SearchDevices As Integer
     Public fg_req_NET_AddDevices As Integer
     Public fg_req_NET_DeleteDevices As Integer
@@ -2996,9 +2997,9 @@ Module Variabili
     Public fg_req_ED_set_senspyra As Integer
 
     Public SetAL_state As Integer
-    Public SetCLOCK_state As Integer
+    Public SetCLOCK_state As Integer = -1
 
-    Public fg_req_new_Clock As Integer
+    Public fg_req_new_Clock As Integer = -1
     Public ClockImpostato As String
 
 
@@ -3075,7 +3076,7 @@ Module Variabili
     Public fg_req_LORA_SetToDefault As Integer
     Public fg_LORA_device_presente As Boolean
 
-    Public SetAL_In_Out_state As Integer
+    Public SetAL_In_Out_state As Integer = -1
 
     Public SetAP_state As Integer
     Public fg_req_AP_user_code As Integer
@@ -3121,8 +3122,8 @@ Module Variabili
 
     Public new_RF_Log_time As Integer
 
-    Public set_All_userCode As Integer
-    Public fg_req_All_user_code As Integer
+    Public set_All_userCode As Integer = -1
+    Public fg_req_All_user_code As Integer = -1
     Public fg_req_All_group As Integer
     Public fg_req_All_buzzer_test As Integer
 
@@ -3300,9 +3301,10 @@ Module Variabili
 
     Public MySQL_keywords() As String
     Public MySQL_functions() As String
-    Public ftp_period() As String
-    Public latenza_rf() As String
-    Public alarm_delay() As String
+    ' Sent as the position less one.
+    Public ftp_period() As String = {"---", "1 h", "2 h", "3 h", "4 h", "6 h", "8 h", "12 h", "24 h"}
+    Public latenza_rf() As String = {"1 s", "2 s", "5 s", "10 s", "30 s", "1 min"}
+    Public alarm_delay() As String = {"0 s", "1 min", "2 min", "5 min", "10 min", "15 min", "30 min", "1 h"}
 
     Public Const valTimeOut_1 As Integer = 300
     Public Const valTimeOut_2 As Integer = 5000
@@ -3474,12 +3476,12 @@ Module Variabili
     Public fg_modifyvalue_CLOCK As Boolean
 
 
-    Public fg_req_CLOCK_gsm_offset_index As Integer
-    Public fg_req_CLOCK_auto_time_sync As Integer
-    Public fg_req_CLOCK_auto_time_zone As Integer
+    Public fg_req_CLOCK_gsm_offset_index As Integer = -1
+    Public fg_req_CLOCK_auto_time_sync As Integer = -1
+    Public fg_req_CLOCK_auto_time_zone As Integer = -1
 
-    Public fg_req_CLOCK_check_sync As Integer
-    Public fg_req_CLOCK_set_sync As Integer
+    Public fg_req_CLOCK_check_sync As Integer = -1
+    Public fg_req_CLOCK_set_sync As Integer = -1
 
     ''''''''verifica disconnessione
     Public fg_disconnessione_volontaria As Boolean

@@ -1,0 +1,201 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports HD35AP_S
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' 003's device setup forms and utilities, on the default instances the program uses: a change
+''' marks its request, Apply starts the setup, and MDIParent1's own step (Impostazioni*, run by
+''' Timer1) queues the set commands in ListBox_SerCmd; a reply (its request flag at 2) moves it on,
+''' and the read-back refills the form. Message boxes are answered by Dialoghi.
+''' </summary>
+Public Class HD35APSSetupTests
+    Implements IDisposable
+
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35s_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly dialoghi As New Dialoghi()
+    Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+
+    Public Sub New()
+        Directory.CreateDirectory(cartella)
+        V.DirectoryIni = cartella
+        V.DirectoryDati = cartella
+        V.NOME_DELTALOG = "HD35AP-S"
+        V.fg_CFR21_part11 = False
+        V.fg_CFR21_IxteNix = False
+        V.fg_MySQL_Connect = False
+        V.matr = 0
+        V.addr_AP = "<000>"
+        V.Info_AP(0).InstrType = "AP" : V.Info_AP(0).MacAddress = "1234" : V.Info_AP(0).Environment = "2"
+        For i As Integer = 0 To 255
+            V.Info_NET(0, i).Present = False
+        Next
+        mdi.Reset_AP() : mdi.Reset_GSM() : mdi.Reset_LORA() : mdi.Reset_RE() : mdi.Reset_APW() : mdi.Reset_AL()
+        mdi.ListBox_SerCmd.Items.Clear()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialoghi.Dispose()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot mdi Then f.Dispose()
+        Next
+        Directory.Delete(cartella, True)
+    End Sub
+
+    ''' <summary>Runs a private step of MDIParent1 n times, as its timer does.</summary>
+    Private Sub Passo(nome As String, Optional n As Integer = 1)
+        For i As Integer = 1 To n
+            GetType(MDIParent1).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, Nothing)
+        Next
+    End Sub
+
+    Private Function Comandi() As String()
+        Return mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray()
+    End Function
+
+    ' ---- Repeater (grid Setup column, FormImposta_RE) ----
+
+    <Fact>
+    Public Sub ImpostaRE_CodiceEGruppo_ApplySpedisceEPoiRilegge()
+        V.Info_NET(0, 5).Present = True : V.Info_NET(0, 5).InstrType = "RE" : V.Info_NET(0, 5).AddrID = "5"
+        V.Info_NET(0, 5).UserCode = "R1" : V.Info_NET(0, 5).GroupName = "G1" : V.Info_NET(0, 5).MacAddress = "00AA0005"
+        V.IndirizzoSetup = "005"
+        File.WriteAllText(cartella & "GroupsList1234.txt", "G1" & vbCrLf)
+        Dim f As FormImposta_RE = HD35AP_S.My.MyProject.Forms.FormImposta_RE
+        f.Show()
+        Application.DoEvents()
+        f.TextBox2B_1.Text = "RIP2"
+        f.TextBox2B_2.Text = "PIANO2"
+        f.Button_Apply.PerformClick()
+        Assert.Equal(0, V.SetRE_state)
+        Passo("ImpostazioniRE", 2)
+        Assert.Equal({"<005>D3;RIP2"}, Comandi())
+        V.fg_req_RE_user_code = 2
+        Passo("ImpostazioniRE", 2)
+        Assert.Equal("<005>D6;PIANO2", Comandi()(1))
+        V.fg_req_RE_group = 2
+        V.fg_leggiInfoED = False
+        Passo("ImpostazioniRE", 6)
+        Assert.Equal(-1, V.SetRE_state)
+        Assert.True(V.fg_leggiInfoED)
+    End Sub
+
+    ' ---- GSM access point (FormImposta_GSM) ----
+
+    <Fact>
+    Public Sub ImpostaGSM_LetturaRiempie_ApplySpedisceDueCampi()
+        V.Info_AP(0).InstrModel = "HD35APG"
+        V.Info_AP(0).GSM_user_code = "U1" : V.Info_AP(0).GSM_apn = "web"
+        V.Info_AP(0).GSM_emailperiod = "0" : V.Info_AP(0).GSM_ftpperiod = "0" : V.Info_AP(0).GSM_httpperiod = "0"
+        Dim f As FormImposta_GSM = HD35AP_S.My.MyProject.Forms.FormImposta_GSM
+        f.Show()
+        Application.DoEvents()
+        Assert.True(V.fg_leggiInfoGSM)
+        Passo("ImpostazioniGSM")
+        Assert.Equal({"<000>GGPRSUSER"}, Comandi())
+        ' The last reply of the read-back refills the form.
+        V.statoLeggiInfoGSM = 34
+        Passo("ImpostazioniGSM")
+        Assert.Equal("U1", f.TextBox29.Text)
+        Assert.True(V.fg_load_setupGSM)
+        f.TextBox29.Text = "U2"
+        f.TextBox4.Text = "internet"
+        f.Button_Apply.PerformClick()
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniGSM")
+        V.fg_req_GSM_user_code = 2
+        Passo("ImpostazioniGSM", 5)
+        Assert.Equal({"<000>DGPRSUSER;U2", "<000>DGAPN;internet"}, Comandi())
+    End Sub
+
+    ' ---- LoRa access point (FormImposta_LORA) ----
+
+    <Fact>
+    Public Sub ImpostaLORA_AperturaLegge_ApplySpedisceDueChiavi()
+        V.Info_AP(0).LORA_DeviceEui = "0011223344556677" : V.Info_AP(0).LORA_AppEui = "8899AABBCCDDEEFF"
+        Dim f As FormImposta_LORA = HD35AP_S.My.MyProject.Forms.FormImposta_LORA
+        f.Show()
+        Application.DoEvents()
+        Assert.True(V.fg_leggiInfoLORA)
+        Passo("ImpostazioniLORA")
+        Assert.Equal({"<000>lDEG"}, Comandi())
+        V.statoLeggiInfoLORA = 16
+        Passo("ImpostazioniLORA")
+        Assert.Equal("0011223344556677", f.TextBox3B.Text)
+        f.TextBox3B.Text = "0011223344550000"
+        f.TextBox4B.Text = "8899AABBCCDD0000"
+        f.Button_Apply.PerformClick()
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniLORA")
+        V.fg_req_LORA_DeviceEUI = 2
+        Passo("ImpostazioniLORA", 2)
+        Assert.Equal({"<000>lDES;0011223344550000", "<000>lJES;8899AABBCCDD0000"}, Comandi())
+    End Sub
+
+    ' ---- User codes (FormUsercode) ----
+
+    <Fact>
+    Public Sub Usercode_ApplySpedisceIlCodice_EPoiRilegge()
+        V.Info_NET(0, 3).Present = True : V.Info_NET(0, 3).InstrType = "ED" : V.Info_NET(0, 3).MacAddress = "00AA0003" : V.Info_NET(0, 3).UserCode = "FRIGO"
+        V.fg_req_All_user_code = -1 : V.set_All_userCode = -1
+        Dim f As FormUsercode = HD35AP_S.My.MyProject.Forms.FormUsercode
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal("FRIGO", f.TextBox2B_1.Text)
+        f.TextBox2B_1.Text = "FRIGO2"
+        f.Button_Apply.PerformClick()
+        Passo("ImpostazioniAllUserCode")
+        Assert.Equal({"<003>D3;FRIGO2"}, Comandi())
+        V.fg_req_All_user_code = 2
+        Passo("ImpostazioniAllUserCode", 4)
+        Assert.Equal({"<003>D3;FRIGO2", "<000>B3", "<000>B6"}, Comandi())
+        Assert.Equal(-1, V.set_All_userCode)
+    End Sub
+
+    ' ---- Logging intervals of every device (FormRF_LOG_time) ----
+
+    <Fact>
+    Public Sub RFLogTime_IntervalloEStato_ApplySpedisceIComandi()
+        V.Info_NET(0, 2).Present = True : V.Info_NET(0, 2).InstrType = "ED" : V.Info_NET(0, 2).MacAddress = "00AA0002"
+        V.Info_NET(0, 2).RF_Log_Time = "1" : V.Info_NET(0, 2).Meas_Time = "1" : V.Info_NET(0, 2).LogStatus = "0" : V.Info_NET(0, 2).LogMode = "0"
+        V.SetAllED_state = -1
+        Dim f As FormRF_LOG_time = HD35AP_S.My.MyProject.Forms.FormRF_LOG_time
+        f.Show()
+        Application.DoEvents()
+        Dim combo = f.Panel1.Controls.OfType(Of ComboBox).ToArray()
+        combo(1).SelectedIndex = 3
+        combo(2).SelectedIndex = 1
+        Assert.True(f.Button_Apply.Enabled)
+        f.Button_Apply.PerformClick()
+        Assert.Equal({"<002>LT;003", "<002>LS;1"}, V.list_measTime.ToArray())
+        Assert.Equal(-1, V.fg_req_allED_rf_log_interval)
+        Passo("ImpostazioniAllED", 2)
+        Assert.Contains("<002>LS;1", Comandi())
+    End Sub
+
+    ' ---- Clock (FormImposta_Clock) ----
+
+    <Fact>
+    Public Sub ImpostaClock_SincroEFuso_ApplySpedisceEPoiRilegge()
+        V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
+        V.DataOraAP = "201214103000"
+        Dim f As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal("UTC+00:00", f.ComboBox_fusi.Text)
+        f.CheckBox2.Checked = True
+        f.ComboBox_fusi.SelectedIndex = 13
+        f.Button_Apply.PerformClick()
+        Passo("ImpostazioniClock", 2)
+        Assert.Equal({"<000>DAA;1;0;13"}, Comandi())
+        V.fg_req_CLOCK_auto_time_sync = 2
+        Passo("ImpostazioniClock", 3)
+        V.fg_req_CLOCK_gsm_offset_index = 2
+        Passo("ImpostazioniClock", 6)
+        Assert.Equal({"<000>DAA;1;0;13", "<000>DAA;1;0;13", "<000>GA"}, Comandi())
+        Assert.Equal(-1, V.SetCLOCK_state)
+    End Sub
+
+End Class
