@@ -260,7 +260,8 @@ Module Variabili
     Public startWithSN As String
 
     '***Tabella delta rf******************
-    Public table_RFTime() As String
+    ' The device code of each option list of the setup windows is its position in the list.
+    Public table_RFTime() As String = {"1 s", "2 s", "5 s", "10 s", "15 s", "30 s", "1 min", "2 min", "5 min", "10 min", "15 min", "30 min", "1 h"}
     ''' <summary>
     ''' Each text field has a Boolean fg_ partner with the same suffix. Set or clear both together.
     ''' </summary>
@@ -1412,7 +1413,7 @@ Module Variabili
     Public codiceErrore As Integer
     Public IntestazioneFile As String
     Public CampiIntestazioneFile() As String
-    Public fusi() As String
+    Public fusi() As String = Enumerable.Range(-12, 27).Select(Function(h) "UTC" & h.ToString("+00;-00;+00") & ":00").ToArray()
     Public fusi_secondi() As Integer
     Public IntestazioneExcel As String
     Public UserCode_setup As String
@@ -2689,7 +2690,12 @@ Module Variabili
     Public tcp_connection_status() As Integer
     Public fg_view_ALL_measure As Boolean
     Public fg_ViewVar(2) As Integer
-    Public table_field As String()
+    ''' <summary>
+    ''' The main grid's columns in their order (MDIParent1_Load), each as "StringaTesto(n)" of its
+    ''' header text: the lines SetupView(MAC).txt lists to choose the columns shown.
+    ''' </summary>
+    Public table_field As String() = Array.ConvertAll(("1836 1837 1838 1839 1840 2036 1841 1842 1843 1844 1845 1846 1847 1848 1849 1850 1851 1852 1853 1854 1855 1856 1857 1858 " &
+        "1859 1860 1861 1862 1863 1864 1865 1866 1867 1868 1869 1870 1871 1872 1873 1874 1875 1876 1877 1878 1879 1880 1881 1882 1883 1884 2102 2103 2104 2105 2106 2107 2108 2109 2110 2111 1885 1886 1887 2168").Split(" "c), Function(n) "StringaTesto(" & n & ")")
     Public table_field_alarms As String()
 
     ' Stati autorefresh USB_device_change
@@ -2791,8 +2797,8 @@ Module Variabili
     Public Const ADD_DEVICE As Integer = 2
     Public Const DEL_DEVICE As Integer = 3
 
-    Public join_type_list() As String
-    Public protocol_list() As String
+    Public join_type_list() As String = {"ABP", "OTAA"}
+    Public protocol_list() As String = {"LoRaWAN 1.0", "LoRaWAN 1.1"}
 
     Public strUmTemperature() As String
     Public strUmAirSpeed() As String
@@ -2946,7 +2952,7 @@ Module Variabili
     Public Sub_SetED_state As Integer
     Public SetHD208_state As Integer
 
-    Public SetNET_state As Integer
+    Public SetNET_state As Integer = -1
     Public fg_req_NET_SearchDevices As Integer
     Public fg_req_NET_AddDevices As Integer
     Public fg_req_NET_DeleteDevices As Integer
@@ -2991,9 +2997,9 @@ Module Variabili
     Public fg_req_ED_set_senspyra As Integer
 
     Public SetAL_state As Integer
-    Public SetCLOCK_state As Integer
+    Public SetCLOCK_state As Integer = -1
 
-    Public fg_req_new_Clock As Integer
+    Public fg_req_new_Clock As Integer = -1
     Public ClockImpostato As String
 
 
@@ -3070,7 +3076,7 @@ Module Variabili
     Public fg_req_LORA_SetToDefault As Integer
     Public fg_LORA_device_presente As Boolean
 
-    Public SetAL_In_Out_state As Integer
+    Public SetAL_In_Out_state As Integer = -1
 
     Public SetAP_state As Integer
     Public fg_req_AP_user_code As Integer
@@ -3116,8 +3122,8 @@ Module Variabili
 
     Public new_RF_Log_time As Integer
 
-    Public set_All_userCode As Integer
-    Public fg_req_All_user_code As Integer
+    Public set_All_userCode As Integer = -1
+    Public fg_req_All_user_code As Integer = -1
     Public fg_req_All_group As Integer
     Public fg_req_All_buzzer_test As Integer
 
@@ -3296,9 +3302,10 @@ Module Variabili
     ''' <summary>The SQL words and functions FormQueryMySQL offers beside its query text.</summary>
     Public MySQL_keywords() As String = {"SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "BETWEEN", "LIKE", "IN", "IS NULL", "DISTINCT", "AS", "JOIN", "ON", "GROUP BY", "HAVING", "ORDER BY", "ASC", "DESC", "LIMIT", "UNION", "SHOW DATABASES", "SHOW TABLES", "USE"}
     Public MySQL_functions() As String = {"COUNT()", "SUM()", "AVG()", "MIN()", "MAX()", "STDDEV()", "ROUND()", "ABS()", "NOW()", "DATE()", "TIME()", "YEAR()", "MONTH()", "DAY()", "HOUR()", "DATE_FORMAT()", "DATE_ADD()", "DATE_SUB()", "CONCAT()", "IFNULL()"}
-    Public ftp_period() As String
-    Public latenza_rf() As String
-    Public alarm_delay() As String
+    ' Sent as the position less one.
+    Public ftp_period() As String = {"---", "1 h", "2 h", "3 h", "4 h", "6 h", "8 h", "12 h", "24 h"}
+    Public latenza_rf() As String = {"1 s", "2 s", "5 s", "10 s", "30 s", "1 min"}
+    Public alarm_delay() As String = {"0 s", "1 min", "2 min", "5 min", "10 min", "15 min", "30 min", "1 h"}
 
     Public Const valTimeOut_1 As Integer = 300
     Public Const valTimeOut_2 As Integer = 5000
@@ -3470,12 +3477,12 @@ Module Variabili
     Public fg_modifyvalue_CLOCK As Boolean
 
 
-    Public fg_req_CLOCK_gsm_offset_index As Integer
-    Public fg_req_CLOCK_auto_time_sync As Integer
-    Public fg_req_CLOCK_auto_time_zone As Integer
+    Public fg_req_CLOCK_gsm_offset_index As Integer = -1
+    Public fg_req_CLOCK_auto_time_sync As Integer = -1
+    Public fg_req_CLOCK_auto_time_zone As Integer = -1
 
-    Public fg_req_CLOCK_check_sync As Integer
-    Public fg_req_CLOCK_set_sync As Integer
+    Public fg_req_CLOCK_check_sync As Integer = -1
+    Public fg_req_CLOCK_set_sync As Integer = -1
 
     ''''''''verifica disconnessione
     Public fg_disconnessione_volontaria As Boolean
@@ -3958,34 +3965,11 @@ Module Variabili
     Public fg_japan As Boolean
     Public fg_user_on As Boolean
 
-    ''' <summary>
-    ''' The same 31 colors repeat four times, so the palette has 124 entries. Series 0 and 31 share
-    ''' a color, as do 1 and 32, and so on. An index of 124 or more is out of range.
-    ''' </summary>
-    Public ListColor() As Color = {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
-       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
-       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
-       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
-       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
-       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
-       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
-       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}
+    ''' <summary>Curve colours of the charts: the 31 colours of the report's palette (FormImpostaReport) four times, 124 entries.</summary>
+    Public ListColor() As Color = Enumerable.Range(0, 124).Select(Function(i) {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+        Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod, Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod,
+        Color.Maroon, Color.OliveDrab, Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise, Color.Tomato,
+        Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory, Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}(i Mod 31)).ToArray
 
     '***************aggiunta email*********************************
     Public fg_req_ED_email_thd As Integer
