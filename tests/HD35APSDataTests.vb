@@ -90,18 +90,40 @@ Public Class HD35APSDataTests
         Next
     End Sub
 
-    ''' <summary>Opens the viewer from the toolbar and reads node between the dates of the form.</summary>
+    ''' <summary>Reads node between the dates of the form, as the toolbar's read button does.</summary>
     Private Function Leggi(f As FormViewSQL, nodo As TreeNode) As DataSet
         f.treeViewMySQL.SelectedNode = nodo
-        f.ToolStripButton4.PerformClick()
+        Return Attendi(f, f.ToolStripButton4)
+    End Function
+
+    ''' <summary>
+    ''' Clicks the read button and waits for the background reading. Its end is posted back to the
+    ''' thread that started it (the window's thread in the program): here to this queue, run below.
+    ''' </summary>
+    Private Shared Function Attendi(f As FormViewSQL, pulsante As Object) As DataSet
+        Dim coda As New Coda()
+        Threading.SynchronizationContext.SetSynchronizationContext(coda)
+        If TypeOf pulsante Is Button Then CType(pulsante, Button).PerformClick() Else CType(pulsante, ToolStripButton).PerformClick()
         Dim fine As Date = Now.AddSeconds(30)
         Do
             Application.DoEvents()
             Threading.Thread.Sleep(20)
+            Dim lavoro As Action = Nothing
+            While coda.Lavori.TryDequeue(lavoro)
+                lavoro()
+            End While
         Loop While f.BackgroundWorker4.IsBusy AndAlso Now < fine
         Application.DoEvents()
         Return Campo(Of DataSet)(f, "dset")
     End Function
+
+    Private Class Coda
+        Inherits Threading.SynchronizationContext
+        Public ReadOnly Lavori As New Concurrent.ConcurrentQueue(Of Action)
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Lavori.Enqueue(Sub() d(state))
+        End Sub
+    End Class
 
     Private Shared Function Campo(Of T)(f As Object, nome As String) As T
         Return CType(f.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(f), T)
@@ -211,13 +233,7 @@ Public Class HD35APSDataTests
         f.TabControl2.SelectedTab = f.Tab_Collections
         f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
         f.treeViewListMySQL.SelectedNode = giro
-        f.Button6.PerformClick()
-        Dim fine As Date = Now.AddSeconds(30)
-        Do
-            Application.DoEvents()
-        Loop While f.BackgroundWorker4.IsBusy AndAlso Now < fine
-        Application.DoEvents()
-        Dim ds = Campo(Of DataSet)(f, "dset")
+        Dim ds = Attendi(f, f.Button6)
         Assert.Equal(2, ds.Tables(0).Rows.Count)
         Assert.Equal({"DATE_TIME", "DATE_DOUBLE", "MEAS_1", "UM_1", "TYPE_1", "MEAS_2", "UM_2", "TYPE_2"}, ds.Tables(0).Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
         Sql("drop table if exists collections.giro_uno")
@@ -236,6 +252,54 @@ Public Class HD35APSDataTests
         Assert.Contains("(Magazzino)", testo)
         Assert.Contains("(Ditta)", testo)
         Assert.Contains("(1/1)", testo)
+    End Sub
+
+    Private Shared Sub Periodo(f As FormViewSQL, da As Date, a As Date)
+        ' Pickers 1 and 3 give the day, 2 and 4 the time of day.
+        f.DateTimePicker1.Value = da.Date.AddHours(3) : f.DateTimePicker2.Value = Date.Today.AddYears(-1).Add(da.TimeOfDay)
+        f.DateTimePicker3.Value = a.Date.AddHours(3) : f.DateTimePicker4.Value = Date.Today.AddYears(-1).Add(a.TimeOfDay)
+    End Sub
+
+    <Fact>
+    Public Sub Periodo_EstremiInclusi_VuotoSenzaPunti()
+        Dati(5)
+        Dim f = Apri()
+        Dim ed As TreeNode = f.treeViewMySQL.Nodes(0).Nodes(0).Nodes(0)
+        Periodo(f, inizio.AddMinutes(10), inizio.AddMinutes(30))
+        Dim ds = Leggi(f, ed)
+        Assert.Equal({22.0, 23.0, 24.0}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("MEAS_1"))).ToArray())
+        Periodo(f, inizio.AddHours(2), inizio.AddHours(3))
+        ds = Leggi(f, ed)
+        Assert.Equal(0, ds.Tables(0).Rows.Count)
+        Assert.True(Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane.CurveList.All(Function(c) c.Points.Count = 0))
+    End Sub
+
+    <Fact>
+    Public Sub Periodo_MedieOfferteSecondoLaDurata_ScorrimentoDellaScala()
+        Dati(1)
+        Dim f = Apri()
+        Dim voci = Function(da As Date, a As Date)
+                       Periodo(f, da, a)
+                       Return f.ComboBox1.Items.Count
+                   End Function
+        Assert.Equal(1, voci(inizio, inizio.AddMinutes(59)))
+        Assert.Equal(2, voci(inizio, inizio.AddHours(1)))
+        Assert.Equal(3, voci(inizio, inizio.AddDays(6)))
+        Assert.Equal(4, voci(inizio, inizio.AddDays(29)))
+        Assert.Equal(5, voci(inizio, inizio.AddDays(30)))
+        Assert.Equal(1, voci(inizio, inizio.AddDays(-3)))
+        ' Scale 1 h; scroll "auto" moves by the scale, scroll index 2 (10 min) by ten minutes.
+        Dim asse = Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane.XAxis.Scale
+        f.ComboBox_Scale.SelectedIndex = 3
+        f.Button3.PerformClick()
+        f.ComboBox_Scroll.SelectedIndex = 0
+        Dim prima As Double = asse.Min
+        f.Button1.PerformClick()
+        Assert.Equal(1 / 24, asse.Min - prima, 6)
+        Assert.Equal(1 / 24, asse.Max - asse.Min, 6)
+        f.ComboBox_Scroll.SelectedIndex = 2
+        f.Button2.PerformClick()
+        Assert.Equal(1 / 24 - 10 / 1440, asse.Min - prima, 6)
     End Sub
 
 End Class

@@ -830,6 +830,8 @@ Partial Public Class FormViewSQL
         ReinizializzaTimeoutScreenSaver()
         Setup_ColoriGrafico()
         If listAP_enable Is Nothing Then listAP_enable = New List(Of String)
+        ' The statistics of the measures chosen in the databases' tree; none before the first choice.
+        If listStatistics_Query Is Nothing Then listStatistics_Measure = New List(Of String) : listStatistics_Query = New List(Of String)
         Try
             If MySQL_View_Connection Is Nothing OrElse MySQL_View_Connection.State <> ConnectionState.Open Then
                 MySQL_View_Connection = New MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text))
