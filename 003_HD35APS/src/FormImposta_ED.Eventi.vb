@@ -1,27 +1,18 @@
 Partial Public Class FormImposta_ED
 
     ''' <summary>
-    ''' Gathers the channel rows that the designer holds by number into the arrays the form and its
-    ''' report read (the channel count numMeas is that of the rows present on every page), fills the
-    ''' e-mail lists, applies the rights of the 21 CFR mode and opens the first page.
+    ''' The channel count numMeas is that of the channel rows present on every page (Pict4B,
+    ''' PictureBox9B_Sx, Label8B_x, CheckBoxM_x), which Reset_BackColor and Apply go through; then the
+    ''' e-mail lists, the rights of the 21 CFR mode and the first page.
     ''' </summary>
     Private Sub FormImposta_ED_Load(sender As Object, e As EventArgs) Handles Me.Load
         ReinizializzaTimeoutScreenSaver()
-        Label4B_A = Serie(Of Label)("Label4B_", "0") : NumUpDw_A = Serie(Of NumericUpDown)("NumericUpDown4B_", "0", "A") : NumUpDw_B = Serie(Of NumericUpDown)("NumericUpDown4B_", "0", "B")
-        CheckBoxM_x = Serie(Of CheckBox)("CheckBoxM_", "00") : LabelM_x = Serie(Of Label)("LabelM_", "00") : TextBox8B_x = Serie(Of TextBox)("TextBox8B_", "00")
-        LabelR_x = Serie(Of Label)("LabelR_", "00") : LabelUM_x = Serie(Of Label)("LabelUM_", "00")
-        Label9B_x = Serie(Of Label)("Label9B_", "0") : NumericUpDown_9B_Sx = Serie(Of NumericUpDown)("NumericUpDown_9B_S", "0") : ComboBox_9B_Ix = Serie(Of ComboBox)("ComboBox_9B_I", "0")
         numMeas = {CheckBoxM_x.Length, Pict4B.Length, PictureBox9B_Sx.Length, Label8B_x.Length}.Min - 1
         LoadEmailList()
         Abilitazioni_cfr()
         Seleziona(1)
         TimerImpostaED.Enabled = True
     End Sub
-
-    ''' <summary>The controls named prefisso 1..12 (number in formato, then suffisso), up to the first missing.</summary>
-    Private Function Serie(Of T As Control)(prefisso As String, formato As String, Optional suffisso As String = "") As T()
-        Return Enumerable.Range(1, 12).Select(Function(i) TryCast(Controls.Find(prefisso & i.ToString(formato) & suffisso, True).FirstOrDefault, T)).TakeWhile(Function(c) c IsNot Nothing).ToArray
-    End Function
 
     Private Sub FormImposta_ED_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         MDIParent1.Cursor = Cursors.Default

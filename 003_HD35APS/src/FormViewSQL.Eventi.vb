@@ -128,7 +128,7 @@ Partial Public Class FormViewSQL
         MySQL_data.Text = righe.ToString
         If dset.Tables.Count > 0 AndAlso nodeSelect IsNot Nothing Then Chart_draw(dset, nodeSelect, False)
         Ck_Marker_CheckedChanged(Nothing, Nothing)
-        Visualizza_statistica_1()
+        If listStatistics_Query IsNot Nothing Then Visualizza_statistica_1()
         fg_newNodeSelect = False
     End Sub
 
