@@ -84,4 +84,33 @@ Public Class HD35APSModuleTests
         Assert.NotEqual("root", cifrato)
         Assert.Equal("root", RijndaelSimple.Decrypt(cifrato, "frase", "sale", "SHA1", 2, "@1B2c3D4e5F6g7H8", 256))
     End Sub
+
+    <Fact>
+    Public Sub ScreenSaver_CountsDownAndLocksUntilThePasswordIsGiven()
+        Dim f As New MDIParent1()
+        Dim tick = Sub() GetType(MDIParent1).GetMethod("ScreenSaver_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
+        V.fg_CFR21_IxteNix = True : V.ATTESA = 300 : V.fg_stato_BloccoSchermo = 0 : V.fg_utente_provvisorio = False
+        V.Info_USER.login = "op"
+        V.Info_USER.password = CStr(GetType(FormUserPassw_ScreenSaver).GetMethod("Cripta_password", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(New FormUserPassw_ScreenSaver(), {"giusta"}))
+        V.date1 = Now.AddSeconds(-10)
+        tick()
+        Assert.Equal("00:04:50", f.TS_TimeOut_ScreenSaver.Text)
+        ' Past ATTESA the lock asks until the password is right: a wrong one first, then the right one.
+        Dim tentativi As New List(Of String)
+        Using risponde As New Timer With {.Interval = 50, .Enabled = True}
+            AddHandler risponde.Tick, Sub()
+                                          Dim d = Application.OpenForms.OfType(Of FormUserPassw_ScreenSaver).FirstOrDefault(Function(x) x.Visible)
+                                          If d Is Nothing Then Exit Sub
+                                          tentativi.Add(If(tentativi.Count = 0, "sbagliata", "giusta"))
+                                          d.TextBox1B_4.Text = "op" : d.TextBox1.Text = tentativi.Last
+                                          d.Button_OK.PerformClick()
+                                      End Sub
+            V.date1 = Now.AddSeconds(-400)
+            tick()
+        End Using
+        V.fg_CFR21_IxteNix = False
+        Assert.Equal({"sbagliata", "giusta"}, tentativi.ToArray)
+        Assert.Equal(0, V.fg_stato_BloccoSchermo)
+        Assert.True((Now - V.date1).TotalSeconds < 60)
+    End Sub
 End Class
