@@ -1,24 +1,24 @@
 Partial Public Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>True while the screen saver waits for the user's login.</summary>
+    Private schermoBloccato As Boolean
 
     ''' <summary>
-    ''' Screen saver of the 21 CFR modes (Tools > Screensaver sets ATTESA): every 500 ms the time
-    ''' left before the lock, ATTESA seconds after the last activity (date1, restarted by
-    ''' ReinizializzaTimeoutScreenSaver), is shown in TS_TimeOut_ScreenSaver. At zero the screen
-    ''' locks (fg_stato_BloccoSchermo = 1) and FormUserPassw_ScreenSaver is shown until a user's
-    ''' password is accepted; then the screen saver starts again.
+    ''' Screen saver: once a second (every other Timer4 tick) the countdown that every user action
+    ''' restarts from ATTESA (ReinizializzaTimeoutScreenSaver) goes down. At zero, in the 21 CFR
+    ''' modes, the program stays locked until the user gives the login of the mode
+    ''' (IxteNix FormUserPassw_ScreenSaver, Part 11 Form_Req_Password).
     ''' </summary>
-    Private Sub ScreenSaver_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
-        If Not (fg_CFR21_part11 Or fg_CFR21_IxteNix) OrElse ATTESA <= 0 OrElse fg_stato_BloccoSchermo <> 0 Then Exit Sub
-        date2 = Now
-        Dim resto As Integer = ATTESA - CInt(Math.Floor((date2 - date1).TotalSeconds))
-        TS_TimeOut_ScreenSaver.Text = TimeSpan.FromSeconds(Math.Max(resto, 0)).ToString("hh\:mm\:ss")
-        If resto > 0 Then Exit Sub
-        fg_stato_BloccoSchermo = 1
-        Do
-            fg_verify_Password = -2
-            FormUserPassw_ScreenSaver.ShowDialog()
-        Loop Until fg_verify_Password = 0
-        fg_stato_BloccoSchermo = 0
+    Private Sub ScreenSaver_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
+        If fg_blink OrElse schermoBloccato OrElse Not (fg_CFR21_part11 OrElse fg_CFR21_IxteNix) Then Exit Sub
+        cnt_TimeoutScreenSaver -= 1
+        TS_TimeOut_ScreenSaver.Text = Math.Max(cnt_TimeoutScreenSaver, 0).ToString & " s"
+        If cnt_TimeoutScreenSaver > 0 Then Exit Sub
+        schermoBloccato = True
+        Do Until Form_account_user.VerificaPasswordUtente()
+        Loop
+        schermoBloccato = False
         ReinizializzaTimeoutScreenSaver()
     End Sub
 
