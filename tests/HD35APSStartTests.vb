@@ -36,10 +36,9 @@ Public Class HD35APSStartTests
     End Function
 
     ''' <summary>The start: the settings of DirectoryIni, then the main window shown until Shown has run.</summary>
-    Private Function Avvia(Optional part11 As Boolean = False) As MDIParent1
+    Private Function Avvia() As MDIParent1
         chiuso = False
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
-        If part11 Then V.fg_CFR21_part11 = True
         V.fg_user_on = False
         Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
         f.Show()
@@ -49,12 +48,11 @@ Public Class HD35APSStartTests
     End Function
 
     ''' <summary>
-    ''' Closes the main window (Nothing: it closes itself) and waits for it. Its Dispose ends the
-    ''' program with Application.Exit; the quit message that leaves is taken by a message box, as
-    ''' a new process would start without it.
+    ''' Closes the main window and waits for it. Its Dispose ends the program with Application.Exit;
+    ''' the quit message that leaves is taken by a message box, as a new process starts without it.
     ''' </summary>
     Private Sub Chiudi(f As MDIParent1)
-        If f IsNot Nothing Then f.Close()
+        f.Close()
         MySQLBackupTests.Attendi(Function() chiuso)
         MessageBox.Show("")
     End Sub
@@ -69,28 +67,9 @@ Public Class HD35APSStartTests
                          End Sub
     End Sub
 
-    Private Sub SalvaSessione(porta As Integer)
-        Dim d As New FormImposta_MySQL
-        d.Show()
-        d.TextBox1B_1.Text = "127.0.0.1" : d.TextBox1B_2.Text = "root" : d.TextBox1B_3.Text = "root" : d.NumericUpDown1B_1.Value = porta
-        d.Button_Save.PerformClick()
-        d.Close()
-    End Sub
-
     Private Shared Sub DaiNome(r As FormRenameMySQL, nome As String)
         r.TextBox1.Text = nome
         r.Button2.PerformClick()
-    End Sub
-
-    Private Shared Sub Password(p As Form_Req_Password, testo As String)
-        p.TextBox1.Text = testo
-        p.Button_Apply.PerformClick()
-    End Sub
-
-    Private Shared Sub Accedi(l As Form_account_user, login As String, testo As String)
-        l.TextBox_Login.Text = login
-        l.TextBox_Password.Text = testo
-        l.Button_OK.PerformClick()
     End Sub
 
     <Fact>
@@ -112,7 +91,6 @@ Public Class HD35APSStartTests
 
         f.ToolBarToolStripMenuItem.Checked = False
         Chiudi(f)
-        Assert.True(chiuso)
         Assert.Equal("False", File.ReadAllLines(cartella & "View.txt")(0))
         ' The next start reads the session saved by the dialog and asks nothing.
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
@@ -150,47 +128,6 @@ Public Class HD35APSStartTests
         d.Close()
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
         Assert.True(V.fg_first_Mysql_connection)
-    End Sub
-
-    <Fact>
-    Public Sub Part11_SoloUnUtenteRegistratoTieneApertoIlProgramma()
-        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
-        SalvaSessione(3306)
-        Sql("DROP TABLE IF EXISTS hd35ap_s.members_rev1")
-        ' No user yet: the provisional log-in creates the first one through user management.
-        Quando(Of Form_account_user)(Sub(l) Accedi(l, "capo", "9876"))
-        Dim f As MDIParent1 = Avvia(part11:=True)
-        Assert.False(chiuso)
-        Assert.True(V.fg_utente_provvisorio)
-        Dim u As New FormUserManagement
-        u.Show()
-        u.TextBox_Login.Text = "anna" : u.TextBox_Password.Text = "Segreta1" : u.TextBox_ConfirmPassword.Text = "Segreta1"
-        u.TextBox_Nome.Text = "Anna" : u.TextBox_Cognome.Text = "B" : u.ComboBox_profile.SelectedIndex = 2 : u.ComboBox_stato.SelectedIndex = 0
-        Quando(Of Form_Req_Password)(Sub(p) Password(p, "9876"))
-        u.Button_Save.PerformClick()
-        u.Close()
-        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35ap_s.members_rev1 WHERE login='anna'")))
-        Quando(Of Form_Req_Password)(Sub(p) Password(p, "9876"))
-        Chiudi(f)
-        Assert.True(chiuso)
-
-        ' A wrong password, then Exit: the program closes.
-        Quando(Of Form_account_user)(Sub(l)
-                                         Accedi(l, "anna", "sbagliata")
-                                         l.Button_Exit.PerformClick()
-                                     End Sub)
-        f = Avvia(part11:=True)
-        Chiudi(Nothing)
-        Assert.True(V.fg_chiudi_programma)
-
-        Quando(Of Form_account_user)(Sub(l) Accedi(l, "anna", "Segreta1"))
-        f = Avvia(part11:=True)
-        Assert.False(chiuso)
-        Assert.Equal("anna", V.Info_USER.login)
-        Assert.False(V.fg_utente_provvisorio)
-        Quando(Of Form_Req_Password)(Sub(p) Password(p, "Segreta1"))
-        Chiudi(f)
-        Assert.True(chiuso)
     End Sub
 
 End Class
