@@ -3299,8 +3299,9 @@ Module Variabili
     Public StringaScale(19) As String
     Public StringaScroll(20) As String
 
-    Public MySQL_keywords() As String
-    Public MySQL_functions() As String
+    ''' <summary>The SQL words and functions FormQueryMySQL offers beside its query text.</summary>
+    Public MySQL_keywords() As String = {"SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "BETWEEN", "LIKE", "IN", "IS NULL", "DISTINCT", "AS", "JOIN", "ON", "GROUP BY", "HAVING", "ORDER BY", "ASC", "DESC", "LIMIT", "UNION", "SHOW DATABASES", "SHOW TABLES", "USE"}
+    Public MySQL_functions() As String = {"COUNT()", "SUM()", "AVG()", "MIN()", "MAX()", "STDDEV()", "ROUND()", "ABS()", "NOW()", "DATE()", "TIME()", "YEAR()", "MONTH()", "DAY()", "HOUR()", "DATE_FORMAT()", "DATE_ADD()", "DATE_SUB()", "CONCAT()", "IFNULL()"}
     ' Sent as the position less one.
     Public ftp_period() As String = {"---", "1 h", "2 h", "3 h", "4 h", "6 h", "8 h", "12 h", "24 h"}
     Public latenza_rf() As String = {"1 s", "2 s", "5 s", "10 s", "30 s", "1 min"}
