@@ -48,8 +48,8 @@ Public Class FormVisualizza_Alarm_List
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         RowAlarm = DataGridView1.CurrentRow.Index
         Dim riga As DataRow = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
-        Dim valori As Object = New AlarmStruct
-        Dim nomi As Object = New AlarmStruct
+        Dim valori As ValueType = New AlarmStruct
+        Dim nomi As ValueType = New AlarmStruct
         For i As Integer = 0 To Math.Min(22, dtAlarmTable.Columns.Count - 1)
             Dim campo As Reflection.FieldInfo = GetType(AlarmStruct).GetField("field_" & i.ToString("00"))
             campo.SetValue(valori, riga(i).ToString)

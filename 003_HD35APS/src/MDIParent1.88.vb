@@ -150,6 +150,7 @@ Partial Public Class MDIParent1
         SetGlobalModeMysql()
 
         CreoTabella_Alarm_list()
+        AggiornaListaAllarmi()
 
         If Not startMinimized Then
             Me.WindowState = Windows.Forms.FormWindowState.Maximized

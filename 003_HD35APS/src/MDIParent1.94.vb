@@ -1,4 +1,4 @@
-Imports System.Security.Permissions
+﻿Imports System.Security.Permissions
 Imports System.Text
 Imports DundasWinGauge
 Imports AxAcroPDFLib
@@ -449,6 +449,11 @@ Start:
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
 
         fg_blink = Not fg_blink
+        ' Alarms stored, verified or archived since the last tick (and, in Part 11, the blink) set the bell.
+        If fg_arrivati_nuovi_allarmi Or fg_CFR21_part11 Then
+            fg_arrivati_nuovi_allarmi = False
+            AggiornaListaAllarmi()
+        End If
 
     End Sub
 
