@@ -132,4 +132,113 @@ Public Class HD35APSAlarmTests
         Assert.Contains("Canale 1 sopra soglia", posta)
     End Sub
 
+    <Fact>
+    Public Sub Template_SalvatoConPasswordERiletto()
+        V.fg_CFR21_IxteNix = True
+        V.fg_utente_provvisorio = False
+        V.Info_USER.login = "tecnico"
+        V.Info_USER.password = CStr(GetType(FormUserPassw_ScreenSaver).GetMethod("Cripta_password", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(New FormUserPassw_ScreenSaver, {"segreta"}))
+        Sql("drop table if exists hd35ap_s.alarm_template")
+        Ricevi(Stand_in().Rispondi("<000>RA;0"))
+        mdi.Strip_Alarm.PerformClick()
+        Dim lista As FormVisualizza_Alarm_List = HD35AP_S.My.MyProject.Forms.FormVisualizza_Alarm_List
+        Application.DoEvents()
+        Assert.True(lista.Button_Template.Visible)
+        Dim righe() As String = Nothing
+        NelDialogo(Of Form_Alarm_Template)(Sub(t)
+                                               t.Tb_NewTemplate.Text = "Porta del frigo aperta"
+                                               NelDialogo(Of FormUserPassw_ScreenSaver)(Sub(p)
+                                                                                            p.TextBox1B_4.Text = "tecnico" : p.TextBox1.Text = "segreta"
+                                                                                            p.Button_OK.PerformClick()
+                                                                                        End Sub)
+                                               t.Bt_ADD.PerformClick()
+                                               righe = t.Lb_AllTemplate.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray()
+                                               t.Bt_Exit.PerformClick()
+                                           End Sub)
+        lista.Button_Template.PerformClick()
+        Assert.Equal({"Porta del frigo aperta"}, righe)
+        Assert.Equal("Porta del frigo aperta", Sql("select template from hd35ap_s.alarm_template"))
+        Assert.Empty(dialoghi.Testi)
+    End Sub
+
+    <Fact>
+    Public Sub Email_IndirizzoErrato_GestitoDalModulo()
+        Dim prima As Integer = Directory.GetFiles(Maildir).Length
+        Dim f As New FormSendMail
+        f.Show()
+        f.TB_NomeHost.Text = "127.0.0.1" : f.NM_Port.Value = 2525
+        f.TB_EmailMittente.Text = "hd35@lab.example" : f.TB_EmailDestinatario.Text = "tecnico chez lab"
+        f.Button1.PerformClick()
+        Application.DoEvents()
+        Assert.Single(dialoghi.Testi)
+        Assert.StartsWith("System.FormatException", dialoghi.Testi(0))
+        Assert.Equal(prima, Directory.GetFiles(Maildir).Length)
+    End Sub
+
+    ''' <summary>The e-mail list: the To, Cc and Bcc buttons edit their own field through Form_AddName_email, joined with ";".</summary>
+    <Fact>
+    Public Sub ListaEmail_IndirizziPerCampo_Salvati()
+        Sql("drop table if exists hd35ap_s.email_list")
+        Dim f As Frm_emailsender = HD35AP_S.My.MyProject.Forms.Frm_emailsender
+        Assert.True(f.LoadEmailSettings(""))
+        f.Show()
+        f.ComboBox_Lista.Text = "Laboratorio"
+        For Each campo In {New With {.Bottone = f.Button_To, .Indirizzi = {"a@lab.example", " b@lab.example"}}, New With {.Bottone = f.Button_Bcc, .Indirizzi = {"c@lab.example"}}}
+            Dim indirizzi() As String = campo.Indirizzi
+            NelDialogo(Of Form_AddName_email)(Sub(a)
+                                                  For Each i As String In indirizzi
+                                                      a.Tb_CurrentName.Text = i : a.Bt_ADD.PerformClick()
+                                                  Next
+                                                  a.Tb_CurrentName.Text = "  " : a.Bt_ADD.PerformClick()
+                                                  a.Bt_Exit.PerformClick()
+                                              End Sub)
+            campo.Bottone.PerformClick()
+        Next
+        Assert.Equal("a@lab.example;b@lab.example", f.txtTo.Text)
+        Assert.Equal("", f.txtCc.Text)
+        Assert.Equal("c@lab.example", f.txtBcc.Text)
+        f.Button_Save.PerformClick()
+        Assert.Equal("a@lab.example;b@lab.example|c@lab.example", Sql("select concat(mailto,'|',mailbcc) from hd35ap_s.email_list where filename='Laboratorio'"))
+    End Sub
+
+    ''' <summary>The bell: grey and disabled with no alarm, the "active" tooltip while one is not verified, plain once all are.</summary>
+    <Fact>
+    Public Sub Campanella_SegueLoStatoDegliAllarmi()
+        Passo("AggiornaListaAllarmi")
+        Assert.False(mdi.Strip_Alarm.Enabled)
+        Ricevi(Stand_in().Rispondi("<000>RA;0"))
+        Passo("Timer4_Tick", Nothing, EventArgs.Empty)
+        Assert.True(mdi.Strip_Alarm.Enabled)
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1942), mdi.Strip_Alarm.ToolTipText)
+        Sql("update hd35ap_s.alarm_list set al_status='0'")
+        Passo("Timer4_Tick", Nothing, EventArgs.Empty)
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1942), mdi.Strip_Alarm.ToolTipText)
+        V.fg_arrivati_nuovi_allarmi = True
+        Passo("Timer4_Tick", Nothing, EventArgs.Empty)
+        Assert.True(mdi.Strip_Alarm.Enabled)
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1943), mdi.Strip_Alarm.ToolTipText)
+    End Sub
+
+    ''' <summary>
+    ''' An alarm row: a repeat of the same alarm updates it, bit 3 of its flags asks for the e-mail
+    ''' (email_al_status "0"), the pop-up waits ("0") only in the e-mail or IxteNix mode, and a
+    ''' line too short for one alarm is skipped.
+    ''' </summary>
+    <Fact>
+    Public Sub RigaAllarme_StatoEmailEPopup()
+        Dim riga As String = "<001>;2026-01-01 10:00:0{0};00AA0009;am;0;2;0;{1};0;1" & vbCr & "<001>;2026-01-01 10:00:0{0};00AA0009;ai;20000009;ED;M;G;U;1.0;2019;0;{2};" & vbCr
+        Ricevi(String.Format(riga, 1, 61, 8) & String.Format(riga, 1, 61, 8) & "<000>RA;2")
+        V.fg_Email_send = True
+        Ricevi(String.Format(riga, 2, 60, 0) & "<000>RA;1")
+        Ricevi(String.Format(riga, 3, 60, 0) & "<001>;x;00AA0009;am" & vbCr & "<000>RA;2")
+        Using da As New MySqlDataAdapter("select date_time, meas_val, alarm_event, email_al_status, fg_status_popup from hd35ap_s.alarm_list order by date_time", V.MySQL_Connection)
+            Dim t As New DataTable
+            da.Fill(t)
+            Assert.Equal(3, t.Rows.Count)
+            Assert.Equal({"6.1", "0", "-1"}, {t.Rows(0)(1).ToString.Substring(0, 3), t.Rows(0)(3), t.Rows(0)(4)})
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(4009), t.Rows(0)(2))
+            Assert.Equal({"-1", "0"}, {t.Rows(1)(3), t.Rows(1)(4)})
+        End Using
+    End Sub
+
 End Class
