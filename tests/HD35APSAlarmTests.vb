@@ -137,7 +137,7 @@ Public Class HD35APSAlarmTests
         V.fg_CFR21_IxteNix = True
         V.fg_utente_provvisorio = False
         V.Info_USER.login = "tecnico"
-        V.Info_USER.password = CStr(GetType(FormUserPassw_ScreenSaver).GetMethod("Cripta_password", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(New FormUserPassw_ScreenSaver, {"segreta"}))
+        V.Info_USER.password = FormUserPassw_ScreenSaver.Cripta_password("segreta")
         Sql("drop table if exists hd35ap_s.alarm_template")
         Ricevi(Stand_in().Rispondi("<000>RA;0"))
         mdi.Strip_Alarm.PerformClick()
