@@ -62,16 +62,11 @@ Public Class HD35APSAlarmTests
         Passo("ElaboraDato")
     End Sub
 
-    ''' <summary>Runs azione on the next modal dialog of type T once it shows (azione closes it).</summary>
-    Private Shared Sub NelDialogo(Of T As Form)(azione As Action(Of T))
-        Dim orologio As New Timer With {.Interval = 50}
-        AddHandler orologio.Tick, Sub()
-                                      Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                      If f Is Nothing Then Exit Sub
-                                      orologio.Dispose()
-                                      azione(f)
-                                  End Sub
-        orologio.Start()
+    ''' <summary>What the user does in the next modal window of type T (azione closes it), through Dialoghi.</summary>
+    Private Sub NelDialogo(Of T As Form)(azione As Action(Of T))
+        dialoghi.Altro = Sub(f)
+                             If TypeOf f Is T Then azione(CType(f, T))
+                         End Sub
     End Sub
 
     Private Shared Function Stand_in() As HD35APDevice.ApDevice
@@ -146,14 +141,18 @@ Public Class HD35APSAlarmTests
         Assert.True(lista.Button_Template.Visible)
         Dim righe() As String = Nothing
         NelDialogo(Of Form_Alarm_Template)(Sub(t)
+                                               If t.Tb_NewTemplate.Text <> "" Then Exit Sub
                                                t.Tb_NewTemplate.Text = "Porta del frigo aperta"
-                                               NelDialogo(Of FormUserPassw_ScreenSaver)(Sub(p)
-                                                                                            p.TextBox1B_4.Text = "tecnico" : p.TextBox1.Text = "segreta"
-                                                                                            p.Button_OK.PerformClick()
-                                                                                        End Sub)
-                                               t.Bt_ADD.PerformClick()
-                                               righe = t.Lb_AllTemplate.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray()
-                                               t.Bt_Exit.PerformClick()
+                                               ' the password dialog it opens is then answered from its own loop
+                                               t.BeginInvoke(Sub()
+                                                                 NelDialogo(Of FormUserPassw_ScreenSaver)(Sub(p)
+                                                                                                              p.TextBox1B_4.Text = "tecnico" : p.TextBox1.Text = "segreta"
+                                                                                                              p.Button_OK.PerformClick()
+                                                                                                          End Sub)
+                                                                 t.Bt_ADD.PerformClick()
+                                                                 righe = t.Lb_AllTemplate.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray()
+                                                                 t.Bt_Exit.PerformClick()
+                                                             End Sub)
                                            End Sub)
         lista.Button_Template.PerformClick()
         Assert.Equal({"Porta del frigo aperta"}, righe)
