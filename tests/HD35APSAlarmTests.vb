@@ -240,4 +240,27 @@ Public Class HD35APSAlarmTests
         End Using
     End Sub
 
+    ''' <summary>The e-mail service (e-mail mode): this PC takes over as the one sender from another, then switches sending off.</summary>
+    <Fact>
+    Public Sub ServizioEmail_QuestoPCDiventaMittente()
+        V.fg_Email_send = True
+        V.NomeDelMioPC = Environment.MachineName
+        Sql("drop table if exists hd35ap_s.emailmaster")
+        Dim f As Form_SoftwareEmail = HD35AP_S.My.MyProject.Forms.Form_SoftwareEmail
+        f.CreoDataBase_Master_EmailSender()
+        f.SalvoDataBase_Master_EmailSender("ALTRO-PC", "1", False)
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal("ALTRO-PC", f.Label2.Text)
+        f.Bt_Change.PerformClick()
+        Assert.Equal(V.NomeDelMioPC, f.Label2.Text)
+        Assert.True(f.CheckBox1.Checked)
+        f.CheckBox1.Checked = False
+        f.Bt_Apply.PerformClick()
+        Assert.False(f.Bt_Apply.Enabled)
+        Assert.False(f.CheckBox1.Checked)
+        Assert.Equal(V.NomeDelMioPC & "|0|1", Sql("select concat(pcmaster,'|',service,'|',count(*)) from hd35ap_s.emailmaster"))
+        Assert.Equal(2, dialoghi.Testi.Count)
+    End Sub
+
 End Class
