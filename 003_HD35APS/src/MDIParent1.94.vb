@@ -1,4 +1,4 @@
-﻿Imports System.Security.Permissions
+Imports System.Security.Permissions
 Imports System.Text
 Imports DundasWinGauge
 Imports AxAcroPDFLib
