@@ -55,6 +55,10 @@ Public Class HD35APSSetupTests
         Return mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray()
     End Function
 
+    Private Shared Sub Clicca(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ' ---- Repeater (grid Setup column, FormImposta_RE) ----
 
     <Fact>
@@ -196,6 +200,32 @@ Public Class HD35APSSetupTests
         Passo("ImpostazioniClock", 6)
         Assert.Equal({"<000>DAA;1;0;13", "<000>DAA;1;0;13", "<000>GA"}, Comandi())
         Assert.Equal(-1, V.SetCLOCK_state)
+    End Sub
+
+    ' ---- Radio network (FormImposta_NET) ----
+
+    <Fact>
+    Public Sub ImpostaNET_SaltiELatenza_ApplySpedisceSoloIModificati()
+        V.Info_AP(0).InstrModel = "HD35AP" : V.Info_AP(0).latenza = "0" : V.Info_AP(0).Number_RfLogicalChan = "8"
+        V.Info_AP(0).JoinToken = "1" : V.Info_AP(0).HopMax = "1" : V.Info_AP(0).AutoSync_RW_soglia = "1"
+        V.SetNET_state = -1 : V.fg_sincronizzaNetAP = -1 : V.fg_lowpowerParametri = -1
+        Dim f As FormImposta_NET = HD35AP_S.My.MyProject.Forms.FormImposta_NET
+        f.Show()
+        Application.DoEvents()
+        f.NumericUpDown6B_2.Value = 3
+        f.ComboBox6B_1.SelectedIndex = 2
+        Assert.True(f.Button_Apply.Enabled)
+        Clicca(f.Button_Apply)
+        Assert.Equal(0, V.SetNET_state)
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniNET", 9)
+        Assert.Equal({"<000>SH;3"}, Comandi())
+        V.fg_set_net_maxhop = 2
+        Passo("ImpostazioniNET", 4)
+        Assert.Equal({"<000>SH;3", "<000>Sl;2;1"}, Comandi())
+        V.fg_set_net_latenza = 2
+        Passo("ImpostazioniNET", 3)
+        Assert.Equal(-1, V.SetNET_state)
     End Sub
 
 End Class

@@ -2829,8 +2829,8 @@ Module Variabili
     Public fg_invio_setupAP As Boolean
     Public fg_leggiInfoAP As Boolean
     Public fg_leggiInfoED As Boolean
-    Public fg_scriviNetFileAP As Integer
-    Public fg_leggiNetFileAP As Integer
+    Public fg_scriviNetFileAP As Integer = -1
+    Public fg_leggiNetFileAP As Integer = -1
     Public fg_verify_Password As Integer
     Public fg_verify_ConnectionPassword As Integer
 
@@ -2948,11 +2948,11 @@ Module Variabili
     Public SetHD208_state As Integer
 
     Public SetNET_state As Integer = -1
-    Public fg_req_NET_SearchDevices As Integer
-    Public fg_req_NET_AddDevices As Integer
-    Public fg_req_NET_DeleteDevices As Integer
-    Public fg_req_NET_SearchOptimalChannel As Integer
-    Public fg_req_NET_changechRF As Integer
+    Public fg_req_NET_SearchDevices As Integer = -1
+    Public fg_req_NET_AddDevices As Integer = -1
+    Public fg_req_NET_DeleteDevices As Integer = -1
+    Public fg_req_NET_SearchOptimalChannel As Integer = -1
+    Public fg_req_NET_changechRF As Integer = -1
 
 
     Public SetRE_state As Integer
@@ -3331,10 +3331,10 @@ Module Variabili
     Public fg_leggiInfoNET As Boolean
     Public fg_sincronizzaNetAP As Integer
     Public fg_lowpowerParametri As Integer
-    Public fg_set_net_jointoken As Integer
-    Public fg_set_net_maxhop As Integer
+    Public fg_set_net_jointoken As Integer = -1
+    Public fg_set_net_maxhop As Integer = -1
     Public num_maxhop As Integer
-    Public fg_set_net_latenza As Integer
+    Public fg_set_net_latenza As Integer = -1
 
     Public fg_req_AL_cambio_Addr As Integer
     Public fg_req_AL_Appartiene_Modbus As Integer
