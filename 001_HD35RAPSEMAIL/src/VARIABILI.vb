@@ -2690,7 +2690,12 @@ Module Variabili
     Public tcp_connection_status() As Integer
     Public fg_view_ALL_measure As Boolean
     Public fg_ViewVar(2) As Integer
-    Public table_field As String()
+    ''' <summary>
+    ''' The main grid's columns in their order (MDIParent1_Load), each as "StringaTesto(n)" of its
+    ''' header text: the lines SetupView(MAC).txt lists to choose the columns shown.
+    ''' </summary>
+    Public table_field As String() = Array.ConvertAll(("1836 1837 1838 1839 1840 2036 1841 1842 1843 1844 1845 1846 1847 1848 1849 1850 1851 1852 1853 1854 1855 1856 1857 1858 " &
+        "1859 1860 1861 1862 1863 1864 1865 1866 1867 1868 1869 1870 1871 1872 1873 1874 1875 1876 1877 1878 1879 1880 1881 1882 1883 1884 2102 2103 2104 2105 2106 2107 2108 2109 2110 2111 1885 1886 1887 2168").Split(" "c), Function(n) "StringaTesto(" & n & ")")
     Public table_field_alarms As String()
 
     ' Stati autorefresh USB_device_change
@@ -3259,7 +3264,8 @@ Module Variabili
     Public fg_InizioProgramma As Boolean
 
     Public stringaListaMySQL As List(Of String)
-    Public stringaMisureMySQL As List(Of String)
+    ''' <summary>Keys of the measure nodes of the stored-data trees: the columns MEAS_1 to MEAS_36 of the ED_ tables.</summary>
+    Public stringaMisureMySQL As List(Of String) = Enumerable.Range(1, 36).Select(Function(i) "MEAS_" & i).ToList()
     Public ImgQuery As Integer
     Public ImgSelQuery As Integer
 
@@ -3958,7 +3964,11 @@ Module Variabili
     Public fg_japan As Boolean
     Public fg_user_on As Boolean
 
-    Public ListColor() As Color
+    ''' <summary>Curve colours of the charts: the 31 colours of the report's palette (FormImpostaReport) four times, 124 entries.</summary>
+    Public ListColor() As Color = Enumerable.Range(0, 124).Select(Function(i) {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+        Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod, Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod,
+        Color.Maroon, Color.OliveDrab, Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise, Color.Tomato,
+        Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory, Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}(i Mod 31)).ToArray
 
     '***************aggiunta email*********************************
     Public fg_req_ED_email_thd As Integer
