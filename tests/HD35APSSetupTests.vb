@@ -228,4 +228,84 @@ Public Class HD35APSSetupTests
         Assert.Equal(-1, V.SetNET_state)
     End Sub
 
+    ' ---- Download setup (FormSetupScaricoDati, startSetup.txt) ----
+
+    <Fact>
+    Public Sub SetupScaricoDati_SalvaAvvioEMinimizzato_InStartSetup()
+        Dim f As FormSetupScaricoDati = HD35AP_S.My.MyProject.Forms.FormSetupScaricoDati
+        f.Show()
+        Application.DoEvents()
+        Assert.Contains("startWithProg=False", File.ReadAllText(cartella & "startSetup.txt"))
+        Assert.False(f.button_1.Enabled)
+        f.CheckBox2.Checked = True
+        f.CheckBox3.Checked = True
+        Assert.True(f.button_1.Enabled)
+        f.button_1.PerformClick()
+        Dim testo As String = File.ReadAllText(cartella & "startSetup.txt")
+        Assert.Contains("startWithProg=True", testo)
+        Assert.Contains("startMinimized=True", testo)
+        Assert.True(V.startWithProg)
+    End Sub
+
+    ' ---- Utilities of the main menus ----
+
+    <Fact>
+    Public Sub TipoConnessione_ClientTcp_SalvatoPerIlProssimoAvvio()
+        V.TipoConnessione = "0" : V.TcpAddress = "" : V.TcpPort = "" : V.elencoTcpMultiAddress = ""
+        Dim f As ConnectionType = HD35AP_S.My.MyProject.Forms.ConnectionType
+        f.Show()
+        Application.DoEvents()
+        f.RadioButton2.Checked = True
+        f.TextBox_Indirizzo.Text = "127.0.0.1"
+        f.TextBox_Porta.Text = ""
+        f.Button_Apply.PerformClick()
+        Assert.Equal("0", V.TipoConnessione)
+        Assert.Single(dialoghi.Testi)
+        f.TextBox_Porta.Text = "5035"
+        f.Button_Apply.PerformClick()
+        Assert.Equal("2", V.TipoConnessione)
+        Assert.Equal({"2", "127.0.0.1", "5035", ""}, File.ReadAllLines(cartella & "ConnectionType.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub CartellaDiLavoro_CreataEScelta()
+        Dim nuova As String = cartella & "dati\"
+        Dim f As FormCartellaDiLavoro = HD35AP_S.My.MyProject.Forms.FormCartellaDiLavoro
+        f.Show()
+        Application.DoEvents()
+        f.TextBox1.Text = nuova.TrimEnd("\"c)
+        f.Button_Apply.PerformClick()
+        Assert.Equal(nuova, V.DirectoryDati)
+        Assert.True(Directory.Exists(nuova))
+        Assert.Equal(nuova, File.ReadAllText(cartella & "CartellaDiLavoro.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub Lingua_Italiano_SalvataETestiRicaricati()
+        ' The main window as the program loads it (its grid and texts).
+        Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
+        File.WriteAllText(cartella & "View.txt", String.Join(vbCrLf, {"True", "True", "True", "True"}))
+        File.WriteAllText(cartella & "ReqP.txt", "False")
+        V.Language = "ENG" : V.TipoConnessione = "2"
+        GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
+        mdi.ItalianToolStripMenuItem.PerformClick()
+        Assert.Equal("ITA", V.Language)
+        Assert.Equal("ITA", File.ReadAllText(cartella & "Language.txt").Trim())
+        Assert.Equal("Temperatura", V.strT)
+        mdi.EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal("ENG", V.Language)
+        Assert.Equal("Temperature", V.strT)
+    End Sub
+
+    <Fact>
+    Public Sub ElencoMulticlient_MostraGliAccessPoint()
+        V.elencoTcpMultiAddress = "127.0.0.1:5035#127.0.0.1:5036"
+        Dim f As Form_multiclient_list = HD35AP_S.My.MyProject.Forms.Form_multiclient_list
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal({"127.0.0.1:5035", "127.0.0.1:5036"}, f.multiTcpAddress.Lines)
+        f.Button_Abort.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+
 End Class

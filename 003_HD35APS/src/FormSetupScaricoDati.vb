@@ -33,13 +33,14 @@ Public Class FormSetupScaricoDati
     End Sub
     Private Sub CreateShortCut()
         Dim di As IO.FileInfo = New IO.FileInfo(Application.StartupPath)
-        ' Late-bound COM object, so the member calls below resolve only at run time.
-        Dim WshShell = CreateObject("WScript.Shell")
         Dim cartella As String = My.Computer.FileSystem.SpecialDirectories.Programs & "\Startup\"
         ' Errors are swallowed in both branches. The next LoadSetup reads the setting back from
         ' whether the shortcut exists.
         If winStart Then
             Try
+                ' Late-bound COM object (Windows only), so the member calls below resolve only at
+                ' run time.
+                Dim WshShell = CreateObject("WScript.Shell")
                 Dim MyShortcut
                 MyShortcut = WshShell.CreateShortcut(cartella & "\HD35AP-S.lnk")
                 MyShortcut.Arguments = ""

@@ -18,4 +18,15 @@ Public Class Form_multiclient_list
     Private Sub Me_Resize(sender As Object, e As EventArgs) Handles Me.Resize, Me.Move
         ReinizializzaTimeoutScreenSaver()
     End Sub
+
+    ''' <summary>
+    ''' The access points of the multi-client connection (TipoConnessione "4"), one "ip:port" a line.
+    ''' </summary>
+    Private Sub Form_multiclient_list_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        multiTcpAddress.Text = If(elencoTcpMultiAddress, "").Replace("#", vbCrLf)
+    End Sub
+
+    Private Sub Button_Abort_Click(sender As Object, e As EventArgs) Handles Button_Abort.Click
+        Me.Close()
+    End Sub
 End Class
