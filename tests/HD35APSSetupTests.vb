@@ -228,6 +228,33 @@ Public Class HD35APSSetupTests
         Assert.Equal(-1, V.SetNET_state)
     End Sub
 
+    ' ---- Wi-Fi/LAN access point (FormImposta_APW) ----
+
+    <Fact>
+    Public Sub ImpostaAPW_LetturaRiempie_ApplySpedisceUtenteEServerSmtp()
+        V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).APW_smtp_user = "ap@lab" : V.Info_AP(0).APW_smtp_server = "smtp.lab"
+        V.Info_AP(0).APW_emailperiod = "0" : V.Info_AP(0).APW_ftpperiod = "0" : V.Info_AP(0).APW_language = "1"
+        Dim f As FormImposta_APW = HD35AP_S.My.MyProject.Forms.FormImposta_APW
+        f.Show()
+        Application.DoEvents()
+        Assert.True(V.fg_leggiInfoAPW)
+        Passo("ImpostazioniAPW")
+        Assert.NotEmpty(Comandi())
+        V.statoLeggiInfoAPW = 37
+        Passo("ImpostazioniAPW")
+        Assert.Equal("ap@lab", f.TextBox1.Text)
+        Assert.Equal("Italian", f.ComboBox_Lingue_APW.Text)
+        f.TextBox1.Text = "logger@lab"
+        f.TextBox5.Text = "127.0.0.1"
+        Clicca(f.Button_Apply)
+        Assert.Equal(0, V.SetAPW_state)
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniAPW", 6)
+        V.fg_req_APW_smtp_user = 2
+        Passo("ImpostazioniAPW", 3)
+        Assert.Equal({"<000>DGSMTPUSER;logger@lab", "<000>DGSMTPSERVER;127.0.0.1"}, Comandi())
+    End Sub
+
     ' ---- Download setup (FormSetupScaricoDati, startSetup.txt) ----
 
     <Fact>

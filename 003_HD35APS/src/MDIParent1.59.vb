@@ -263,6 +263,7 @@ Partial Public Class MDIParent1
                 ' End of the sequence: back to idle, and fg_leggiInfoAPW is dropped.
                 statoLeggiInfoAPW = -1
                 fg_leggiInfoAPW = False
+                AggiornaImpostaAPW()
 
         End Select
 

@@ -1,0 +1,50 @@
+Partial Public Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Fills the Wi-Fi/LAN access point window from Info_AP(matr) once its settings were read
+    ''' (end of LeggiInfoAPW), as AggiornaImpostaGSM does for the cellular one: the e-mail, FTP and
+    ''' HTTP fields that the setAPW_* steps send, the send periods and the language. Changes made
+    ''' by the user count from here on (fg_load_setupAPW).
+    ''' </summary>
+    Sub AggiornaImpostaAPW()
+        Dim FormImposta_APW As FormImposta_APW = My.Forms.FormImposta_APW
+
+        fg_load_setupAPW = False
+        With FormImposta_APW
+            .TextBox7.Text = Info_AP(matr).APW_ret_email
+            .TextBox1.Text = Info_AP(matr).APW_smtp_user
+            .TextBox2.Text = Info_AP(matr).APW_smtp_psw
+            .TextBox5.Text = Info_AP(matr).APW_smtp_server
+            .TextBox6.Text = Info_AP(matr).APW_smtp_port
+            .CheckBox1.Checked = Info_AP(matr).APW_smtp_cfg = "1"
+            .TextBox8.Text = Info_AP(matr).APW_ftp_server
+            .TextBox9.Text = Info_AP(matr).APW_ftp_user
+            .TextBox10.Text = Info_AP(matr).APW_ftp_psw
+            .TextBox11.Text = Info_AP(matr).APW_ftp_file_dest
+            .TextBox12.Text = Info_AP(matr).APW_ftp_port
+            .TextBox13.Text = Info_AP(matr).APW_email_0
+            .TextBox14.Text = Info_AP(matr).APW_email_1
+            .TextBox15.Text = Info_AP(matr).APW_email_2
+            .TextBox16.Text = Info_AP(matr).APW_email_3
+            .TextBox17.Text = Info_AP(matr).APW_HTTP_host
+            .TextBox4.Text = Info_AP(matr).APW_HTTP_port
+            .TextBox3.Text = Info_AP(matr).APW_HTTP_absLink
+            ' The periods are sent as the list position less one (see setAPW_email_period).
+            .CheckBox2.Checked = Info_AP(matr).APW_emailstatus = "1"
+            If IsNumeric(Info_AP(matr).APW_emailperiod) Then .ComboBox1.SelectedIndex = CInt(Info_AP(matr).APW_emailperiod) + 1
+            .CheckBox_ftp_periodico.Checked = Info_AP(matr).APW_ftpstatus = "1"
+            If IsNumeric(Info_AP(matr).APW_ftpperiod) Then .ComboBox_Periodo_ftp.SelectedIndex = CInt(Info_AP(matr).APW_ftpperiod) + 1
+            .ComboBox_Lingue_APW.SelectedIndex = If(Info_AP(matr).APW_language = "1", 1, 0)
+
+            .Reset_BackColor()
+            fg_modifyvalue_APW = False
+            fg_load_setupAPW = True
+            .Button_Reload.Enabled = True
+            .Button_Apply.Enabled = False
+            .Button_Exit.Enabled = True
+            .Cursor = Cursors.Default
+        End With
+    End Sub
+
+End Class
