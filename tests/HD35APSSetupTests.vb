@@ -274,6 +274,50 @@ Public Class HD35APSSetupTests
         Assert.True(V.startWithProg)
     End Sub
 
+    ' ---- FTP fetch of logger files (FormFTP_setup, FormFTP_Server; .ci/ftp serves 127.0.0.1:2121) ----
+
+    Private Function ImpostaFtp(server As String, porta As String) As FormFTP_setup
+        ' The key of the saved passwords, as the program's start sets it.
+        V.passPhrase = "PASSPHRASE_PLACEHOLDER" : V.saltValue = "SALT_PLACEHOLDER" : V.hashAlgorithm = "SHA1"
+        V.passwordIterations = 2 : V.initVector = "@1B2c3D4e5F6g7H8" : V.keySize = 256
+        Dim f As FormFTP_setup = HD35AP_S.My.MyProject.Forms.FormFTP_setup
+        f.Show()
+        Application.DoEvents()
+        f.TextBox_Server.Text = server : f.TextBox_Port.Text = porta
+        f.TextBox_User.Text = "hd35" : f.TextBox_Password.Text = "hd35" : f.TextBox_Directory.Text = "/"
+        f.Button_Save.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub FtpSetup_PortaNonNumerica_ControlloDelForm()
+        Dim f = ImpostaFtp("127.0.0.1", "ventuno")
+        Assert.False(f.IsDisposed)
+        Assert.Single(dialoghi.Testi)
+        Assert.False(File.Exists(cartella & "FTP_CurrentSession.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub FtpServer_ElencaEScaricaIFileDelLogger()
+        Dim f = ImpostaFtp("127.0.0.1", "2121")
+        Assert.True(f.IsDisposed)
+        Assert.Equal("hd35", V.Password_FTP_Text)
+        Dim nome As String = "HD35_" & Guid.NewGuid().ToString("N").Substring(0, 8) & "_test.log"
+        Dim invio = CType(System.Net.WebRequest.Create("ftp://127.0.0.1:2121/" & nome), System.Net.FtpWebRequest)
+        invio.Method = System.Net.WebRequestMethods.Ftp.UploadFile
+        invio.Credentials = New System.Net.NetworkCredential("hd35", "hd35")
+        Dim dati() As Byte = Text.Encoding.ASCII.GetBytes("riga di prova")
+        Using flusso = invio.GetRequestStream() : flusso.Write(dati, 0, dati.Length) : End Using
+        invio.GetResponse().Close()
+        Dim s As FormFTP_Server = HD35AP_S.My.MyProject.Forms.FormFTP_Server
+        s.Show()
+        Application.DoEvents()
+        Assert.Contains(nome, s.ListBox1.Items.Cast(Of String))
+        s.ListBox1.SelectedItem = nome
+        s.Button_Scarica.PerformClick()
+        Assert.Equal("riga di prova", File.ReadAllText(cartella & "FTP/" & nome))
+    End Sub
+
     ' ---- Utilities of the main menus ----
 
     <Fact>
