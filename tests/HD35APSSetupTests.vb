@@ -359,6 +359,7 @@ Public Class HD35APSSetupTests
         File.WriteAllText(cartella & "ReqP.txt", "False")
         V.Language = "ENG" : V.TipoConnessione = "2"
         GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
+        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
         mdi.ItalianToolStripMenuItem.PerformClick()
         Assert.Equal("ITA", V.Language)
         Assert.Equal("ITA", File.ReadAllText(cartella & "Language.txt").Trim())
@@ -366,6 +367,41 @@ Public Class HD35APSSetupTests
         mdi.EnglishToolStripMenuItem.PerformClick()
         Assert.Equal("ENG", V.Language)
         Assert.Equal("Temperature", V.strT)
+    End Sub
+
+    <Fact>
+    Public Sub ControlloAggiornamenti_SenzaRete_NessunPulsanteNeMessaggio()
+        mdi.TStrip_SW_NewVersion.Visible = False
+        mdi.CheckupdatesToolStripMenuItem.PerformClick()
+        Assert.False(mdi.TStrip_SW_NewVersion.Visible)
+        Assert.False(File.Exists(cartella & "HD35AP_S.txt"))
+        Assert.Empty(dialoghi.Testi)
+    End Sub
+
+    <Fact>
+    Public Sub GestioneStrumenti_ElencaGliAccessPointRegistrati_SoloQuelloCollegatoModificabile()
+        V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+        V.MySQL_Connection = Form_account_user.NuovaConnessione()
+        V.fg_MySQL_Connect = True
+        Try
+            Dim f As FormInstrumentsManagement = HD35AP_S.My.MyProject.Forms.FormInstrumentsManagement
+            Using c As New MySql.Data.MySqlClient.MySqlCommand("create database if not exists hd35ap_s", V.MySQL_Connection) : c.ExecuteNonQuery() : End Using
+            f.Show() ' creates hd35ap_s.ap_cfr21
+            f.Close()
+            Using c As New MySql.Data.MySqlClient.MySqlCommand("replace into hd35ap_s.ap_cfr21 values (now(), 'HD35AP', 'A1B2C3D4', 'T0000001', ''), (now(), 'HD35AP', 'A1B2C3D5', 'T0000002', '')", V.MySQL_Connection) : c.ExecuteNonQuery() : End Using
+            V.statoConnessione = 2 : V.Info_AP(0).InstrSN = "T0000002" : V.fg_resul_cfr = -1
+            f = HD35AP_S.My.MyProject.Forms.FormInstrumentsManagement
+            f.Show()
+            Application.DoEvents()
+            Dim righe = f.dataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("Col_Serial").Value).StartsWith("T000000")).ToList()
+            Assert.Equal(2, righe.Count)
+            Assert.False(righe.Single(Function(r) CStr(r.Cells("Col_Serial").Value) = "T0000002").ReadOnly)
+            Assert.True(righe.Single(Function(r) CStr(r.Cells("Col_Serial").Value) = "T0000001").ReadOnly)
+        Finally
+            Using c As New MySql.Data.MySqlClient.MySqlCommand("delete from hd35ap_s.ap_cfr21 where serial like 'T000000%'", V.MySQL_Connection) : c.ExecuteNonQuery() : End Using
+            V.statoConnessione = 0 : V.fg_MySQL_Connect = False
+            V.MySQL_Connection.Close()
+        End Try
     End Sub
 
     <Fact>
