@@ -55,6 +55,10 @@ Public Class HD35APSSetupTests
         Return mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray()
     End Function
 
+    Private Shared Sub Clicca(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ' ---- Repeater (grid Setup column, FormImposta_RE) ----
 
     <Fact>
@@ -196,6 +200,219 @@ Public Class HD35APSSetupTests
         Passo("ImpostazioniClock", 6)
         Assert.Equal({"<000>DAA;1;0;13", "<000>DAA;1;0;13", "<000>GA"}, Comandi())
         Assert.Equal(-1, V.SetCLOCK_state)
+    End Sub
+
+    ' ---- Radio network (FormImposta_NET) ----
+
+    <Fact>
+    Public Sub ImpostaNET_SaltiELatenza_ApplySpedisceSoloIModificati()
+        V.Info_AP(0).InstrModel = "HD35AP" : V.Info_AP(0).latenza = "0" : V.Info_AP(0).Number_RfLogicalChan = "8"
+        V.Info_AP(0).JoinToken = "1" : V.Info_AP(0).HopMax = "1" : V.Info_AP(0).AutoSync_RW_soglia = "1"
+        V.SetNET_state = -1 : V.fg_sincronizzaNetAP = -1 : V.fg_lowpowerParametri = -1
+        Dim f As FormImposta_NET = HD35AP_S.My.MyProject.Forms.FormImposta_NET
+        f.Show()
+        Application.DoEvents()
+        f.NumericUpDown6B_2.Value = 3
+        f.ComboBox6B_1.SelectedIndex = 2
+        Assert.True(f.Button_Apply.Enabled)
+        Clicca(f.Button_Apply)
+        Assert.Equal(0, V.SetNET_state)
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniNET", 9)
+        Assert.Equal({"<000>SH;3"}, Comandi())
+        V.fg_set_net_maxhop = 2
+        Passo("ImpostazioniNET", 4)
+        Assert.Equal({"<000>SH;3", "<000>Sl;2;1"}, Comandi())
+        V.fg_set_net_latenza = 2
+        Passo("ImpostazioniNET", 3)
+        Assert.Equal(-1, V.SetNET_state)
+    End Sub
+
+    ' ---- Wi-Fi/LAN access point (FormImposta_APW) ----
+
+    <Fact>
+    Public Sub ImpostaAPW_LetturaRiempie_ApplySpedisceUtenteEServerSmtp()
+        V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).APW_smtp_user = "ap@lab" : V.Info_AP(0).APW_smtp_server = "smtp.lab"
+        V.Info_AP(0).APW_emailperiod = "0" : V.Info_AP(0).APW_ftpperiod = "0" : V.Info_AP(0).APW_language = "1"
+        Dim f As FormImposta_APW = HD35AP_S.My.MyProject.Forms.FormImposta_APW
+        f.Show()
+        Application.DoEvents()
+        Assert.True(V.fg_leggiInfoAPW)
+        Passo("ImpostazioniAPW")
+        Assert.NotEmpty(Comandi())
+        V.statoLeggiInfoAPW = 37
+        Passo("ImpostazioniAPW")
+        Assert.Equal("ap@lab", f.TextBox1.Text)
+        Assert.Equal("Italian", f.ComboBox_Lingue_APW.Text)
+        f.TextBox1.Text = "logger@lab"
+        f.TextBox5.Text = "127.0.0.1"
+        Clicca(f.Button_Apply)
+        Assert.Equal(0, V.SetAPW_state)
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniAPW", 6)
+        V.fg_req_APW_smtp_user = 2
+        Passo("ImpostazioniAPW", 3)
+        Assert.Equal({"<000>DGSMTPUSER;logger@lab", "<000>DGSMTPSERVER;127.0.0.1"}, Comandi())
+    End Sub
+
+    ' ---- Download setup (FormSetupScaricoDati, startSetup.txt) ----
+
+    <Fact>
+    Public Sub SetupScaricoDati_SalvaAvvioEMinimizzato_InStartSetup()
+        Dim f As FormSetupScaricoDati = HD35AP_S.My.MyProject.Forms.FormSetupScaricoDati
+        f.Show()
+        Application.DoEvents()
+        Assert.Contains("startWithProg=False", File.ReadAllText(cartella & "startSetup.txt"))
+        Assert.False(f.button_1.Enabled)
+        f.CheckBox2.Checked = True
+        f.CheckBox3.Checked = True
+        Assert.True(f.button_1.Enabled)
+        f.button_1.PerformClick()
+        Dim testo As String = File.ReadAllText(cartella & "startSetup.txt")
+        Assert.Contains("startWithProg=True", testo)
+        Assert.Contains("startMinimized=True", testo)
+        Assert.True(V.startWithProg)
+    End Sub
+
+    ' ---- FTP fetch of logger files (FormFTP_setup, FormFTP_Server; .ci/ftp serves 127.0.0.1:2121) ----
+
+    Private Function ImpostaFtp(server As String, porta As String) As FormFTP_setup
+        ' The key of the saved passwords, as the program's start sets it.
+        V.passPhrase = "PASSPHRASE_PLACEHOLDER" : V.saltValue = "SALT_PLACEHOLDER" : V.hashAlgorithm = "SHA1"
+        V.passwordIterations = 2 : V.initVector = "@1B2c3D4e5F6g7H8" : V.keySize = 256
+        Dim f As FormFTP_setup = HD35AP_S.My.MyProject.Forms.FormFTP_setup
+        f.Show()
+        Application.DoEvents()
+        f.TextBox_Server.Text = server : f.TextBox_Port.Text = porta
+        f.TextBox_User.Text = "hd35" : f.TextBox_Password.Text = "hd35" : f.TextBox_Directory.Text = "/"
+        f.Button_Save.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub FtpSetup_PortaNonNumerica_ControlloDelForm()
+        Dim f = ImpostaFtp("127.0.0.1", "ventuno")
+        Assert.False(f.IsDisposed)
+        Assert.Single(dialoghi.Testi)
+        Assert.False(File.Exists(cartella & "FTP_CurrentSession.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub FtpServer_ElencaEScaricaIFileDelLogger()
+        Dim f = ImpostaFtp("127.0.0.1", "2121")
+        Assert.True(f.IsDisposed)
+        Assert.Equal("hd35", V.Password_FTP_Text)
+        Dim nome As String = "HD35_" & Guid.NewGuid().ToString("N").Substring(0, 8) & "_test.log"
+        Dim invio = CType(System.Net.WebRequest.Create("ftp://127.0.0.1:2121/" & nome), System.Net.FtpWebRequest)
+        invio.Method = System.Net.WebRequestMethods.Ftp.UploadFile
+        invio.Credentials = New System.Net.NetworkCredential("hd35", "hd35")
+        Dim dati() As Byte = Text.Encoding.ASCII.GetBytes("riga di prova")
+        Using flusso = invio.GetRequestStream() : flusso.Write(dati, 0, dati.Length) : End Using
+        invio.GetResponse().Close()
+        Dim s As FormFTP_Server = HD35AP_S.My.MyProject.Forms.FormFTP_Server
+        s.Show()
+        Application.DoEvents()
+        Assert.Contains(nome, s.ListBox1.Items.Cast(Of String))
+        s.ListBox1.SelectedItem = nome
+        s.Button_Scarica.PerformClick()
+        Assert.Equal("riga di prova", File.ReadAllText(cartella & "FTP/" & nome))
+    End Sub
+
+    ' ---- Utilities of the main menus ----
+
+    <Fact>
+    Public Sub TipoConnessione_ClientTcp_SalvatoPerIlProssimoAvvio()
+        V.TipoConnessione = "0" : V.TcpAddress = "" : V.TcpPort = "" : V.elencoTcpMultiAddress = ""
+        Dim f As ConnectionType = HD35AP_S.My.MyProject.Forms.ConnectionType
+        f.Show()
+        Application.DoEvents()
+        f.RadioButton2.Checked = True
+        f.TextBox_Indirizzo.Text = "127.0.0.1"
+        f.TextBox_Porta.Text = ""
+        f.Button_Apply.PerformClick()
+        Assert.Equal("0", V.TipoConnessione)
+        Assert.Single(dialoghi.Testi)
+        f.TextBox_Porta.Text = "5035"
+        f.Button_Apply.PerformClick()
+        Assert.Equal("2", V.TipoConnessione)
+        Assert.Equal({"2", "127.0.0.1", "5035", ""}, File.ReadAllLines(cartella & "ConnectionType.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub CartellaDiLavoro_CreataEScelta()
+        Dim nuova As String = cartella & "dati\"
+        Dim f As FormCartellaDiLavoro = HD35AP_S.My.MyProject.Forms.FormCartellaDiLavoro
+        f.Show()
+        Application.DoEvents()
+        f.TextBox1.Text = nuova.TrimEnd("\"c)
+        f.Button_Apply.PerformClick()
+        Assert.Equal(nuova, V.DirectoryDati)
+        Assert.True(Directory.Exists(nuova))
+        Assert.Equal(nuova, File.ReadAllText(cartella & "CartellaDiLavoro.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub Lingua_Italiano_SalvataETestiRicaricati()
+        ' The main window as the program loads it (its grid and texts).
+        Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
+        File.WriteAllText(cartella & "View.txt", String.Join(vbCrLf, {"True", "True", "True", "True"}))
+        File.WriteAllText(cartella & "ReqP.txt", "False")
+        V.Language = "ENG" : V.TipoConnessione = "2"
+        GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
+        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
+        mdi.ItalianToolStripMenuItem.PerformClick()
+        Assert.Equal("ITA", V.Language)
+        Assert.Equal("ITA", File.ReadAllText(cartella & "Language.txt").Trim())
+        Assert.Equal("Temperatura", V.strT)
+        mdi.EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal("ENG", V.Language)
+        Assert.Equal("Temperature", V.strT)
+    End Sub
+
+    <Fact>
+    Public Sub ControlloAggiornamenti_SenzaRete_NessunPulsanteNeMessaggio()
+        mdi.TStrip_SW_NewVersion.Visible = False
+        mdi.CheckupdatesToolStripMenuItem.PerformClick()
+        Assert.False(mdi.TStrip_SW_NewVersion.Visible)
+        Assert.False(File.Exists(cartella & "HD35AP_S.txt"))
+        Assert.Empty(dialoghi.Testi)
+    End Sub
+
+    <Fact>
+    Public Sub GestioneStrumenti_ElencaGliAccessPointRegistrati_SoloQuelloCollegatoModificabile()
+        V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+        V.MySQL_Connection = Form_account_user.NuovaConnessione()
+        V.fg_MySQL_Connect = True
+        Try
+            Dim f As FormInstrumentsManagement = HD35AP_S.My.MyProject.Forms.FormInstrumentsManagement
+            Using c As New MySql.Data.MySqlClient.MySqlCommand("create database if not exists hd35ap_s", V.MySQL_Connection) : c.ExecuteNonQuery() : End Using
+            f.Show() ' creates hd35ap_s.ap_cfr21
+            f.Close()
+            Using c As New MySql.Data.MySqlClient.MySqlCommand("replace into hd35ap_s.ap_cfr21 values (now(), 'HD35AP', 'A1B2C3D4', 'T0000001', ''), (now(), 'HD35AP', 'A1B2C3D5', 'T0000002', '')", V.MySQL_Connection) : c.ExecuteNonQuery() : End Using
+            V.statoConnessione = 2 : V.Info_AP(0).InstrSN = "T0000002" : V.fg_resul_cfr = -1
+            f = HD35AP_S.My.MyProject.Forms.FormInstrumentsManagement
+            f.Show()
+            Application.DoEvents()
+            Dim righe = f.dataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("Col_Serial").Value).StartsWith("T000000")).ToList()
+            Assert.Equal(2, righe.Count)
+            Assert.False(righe.Single(Function(r) CStr(r.Cells("Col_Serial").Value) = "T0000002").ReadOnly)
+            Assert.True(righe.Single(Function(r) CStr(r.Cells("Col_Serial").Value) = "T0000001").ReadOnly)
+        Finally
+            Using c As New MySql.Data.MySqlClient.MySqlCommand("delete from hd35ap_s.ap_cfr21 where serial like 'T000000%'", V.MySQL_Connection) : c.ExecuteNonQuery() : End Using
+            V.statoConnessione = 0 : V.fg_MySQL_Connect = False
+            V.MySQL_Connection.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ElencoMulticlient_MostraGliAccessPoint()
+        V.elencoTcpMultiAddress = "127.0.0.1:5035#127.0.0.1:5036"
+        Dim f As Form_multiclient_list = HD35AP_S.My.MyProject.Forms.Form_multiclient_list
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal({"127.0.0.1:5035", "127.0.0.1:5036"}, f.multiTcpAddress.Lines)
+        f.Button_Abort.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 
 End Class

@@ -5,13 +5,14 @@
 Module Utility
 
     ''' <summary>
-    ''' Restarts the inactivity time of the screen saver, called on every click, move or resize:
-    ''' date1 and date2 are set to now, as when the program starts or the screen is unlocked; the
-    ''' screen locks once ATTESA seconds (wait.txt) pass without this.
+    ''' Seconds left before the screen saver locks the program. Every user action puts it back to
+    ''' ATTESA (read from wait.txt at start); the main program's screen saver counts it down.
     ''' </summary>
+    Public cnt_TimeoutScreenSaver As Integer
+
+    ''' <summary>Restarts the screen saver countdown from ATTESA: called on every click, move or resize.</summary>
     Public Sub ReinizializzaTimeoutScreenSaver()
-        date1 = Now
-        date2 = Now
+        cnt_TimeoutScreenSaver = ATTESA
     End Sub
 
     ''' <summary>The folder of the running program, ending with its separator.</summary>
