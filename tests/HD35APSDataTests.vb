@@ -20,6 +20,7 @@ Public Class HD35APSDataTests
     Private ReadOnly dialoghi As New Dialoghi()
     Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
     Private ReadOnly inizio As Date = Date.Today.AddHours(-6)
+    Private ReadOnly infoPrima As DataTable = V.dataTable_Info(0)
 
     Public Sub New()
         Directory.CreateDirectory(cartella)
@@ -44,6 +45,7 @@ Public Class HD35APSDataTests
         Next
         Sql("drop database if exists ap_" & AP)
         V.MySQL_Connection.Close()
+        V.Info_NET(0, 1).Present = False : V.Info_NET(0, 2).Present = False : V.dataTable_Info(0) = infoPrima
         Directory.Delete(cartella, True)
     End Sub
 
@@ -129,10 +131,17 @@ Public Class HD35APSDataTests
         Return CType(f.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(f), T)
     End Function
 
+    ''' <summary>Device n (0, 1) of the test's access point in the databases' tree.</summary>
+    Private Shared Function Dispositivo(f As FormViewSQL, n As Integer) As TreeNode
+        Return f.treeViewMySQL.Nodes(0).Nodes("ap_" & AP.ToLowerInvariant).Nodes(n)
+    End Function
+
+    ''' <summary>Opens the viewer from the main window's toolbar, as a new window (the one of an earlier test is dropped).</summary>
     Private Function Apri() As FormViewSQL
+        HD35AP_S.My.MyProject.Forms.FormViewSQL = Nothing
         mdi.Strip_View.PerformClick()
         Application.DoEvents()
-        Return Application.OpenForms.OfType(Of FormViewSQL)().Single()
+        Return HD35AP_S.My.MyProject.Forms.FormViewSQL
     End Function
 
     <Fact>
@@ -164,7 +173,7 @@ Public Class HD35APSDataTests
         Dati(4)
         Dim f = Apri()
         f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
-        Leggi(f, f.treeViewMySQL.Nodes(0).Nodes(0).Nodes(1))
+        Leggi(f, Dispositivo(f, 1))
         Dim csv As String = cartella & "export.csv"
         GetType(FormViewSQL).GetField("filenameExcel", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, csv)
         f.ExportcsvToolStripMenuItem.PerformClick()
@@ -192,7 +201,7 @@ Public Class HD35APSDataTests
         Dati(3)
         Dim f = Apri()
         f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
-        Leggi(f, f.treeViewMySQL.Nodes(0).Nodes(0).Nodes(0))
+        Leggi(f, Dispositivo(f, 0))
         ' The report and its logo are read beside the program, which xunit runs from a shadow copy.
         Dim programma As String = Path.GetDirectoryName(GetType(FormViewSQL).Assembly.Location)
         For Each nome As String In {"Report_Measure.rdlc", "logo_ubuntu.bmp"}
@@ -264,7 +273,7 @@ Public Class HD35APSDataTests
     Public Sub Periodo_EstremiInclusi_VuotoSenzaPunti()
         Dati(5)
         Dim f = Apri()
-        Dim ed As TreeNode = f.treeViewMySQL.Nodes(0).Nodes(0).Nodes(0)
+        Dim ed As TreeNode = Dispositivo(f, 0)
         Periodo(f, inizio.AddMinutes(10), inizio.AddMinutes(30))
         Dim ds = Leggi(f, ed)
         Assert.Equal({22.0, 23.0, 24.0}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("MEAS_1"))).ToArray())
