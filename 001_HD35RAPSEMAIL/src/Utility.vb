@@ -5,14 +5,13 @@
 Module Utility
 
     ''' <summary>
-    ''' Seconds left before the screen saver locks the program. Every user action puts it back to
-    ''' ATTESA (read from wait.txt at start); the main program's screen saver counts it down.
+    ''' Restarts the inactivity time of the screen saver, called on every click, move or resize:
+    ''' date1 and date2 are set to now, as when the program starts or the screen is unlocked; the
+    ''' screen locks once ATTESA seconds (wait.txt) pass without this.
     ''' </summary>
-    Public cnt_TimeoutScreenSaver As Integer
-
-    ''' <summary>Restarts the screen saver countdown from ATTESA: called on every click, move or resize.</summary>
     Public Sub ReinizializzaTimeoutScreenSaver()
-        cnt_TimeoutScreenSaver = ATTESA
+        date1 = Now
+        date2 = Now
     End Sub
 
     ''' <summary>The folder of the running program, ending with its separator.</summary>

@@ -668,8 +668,6 @@ Partial Public Class MDIParent1
             IO.File.WriteAllText(DirectoryIni & "wait.txt", "300;sec" & vbCrLf, System.Text.Encoding.ASCII)
             ATTESA = 300
         End Try
-        ' The screen saver's countdown starts from the ATTESA just read.
-        ReinizializzaTimeoutScreenSaver()
 
         ToolStripLogout.Visible = False
         ToolStripMenuItem_logo_cfr21.Visible = False
