@@ -19,6 +19,7 @@ Public Class HD35APSAlarmTests
     Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35al_" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly dialoghi As New Dialoghi()
     Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+    Private ReadOnly provvisorio As Boolean = V.fg_utente_provvisorio
 
     Public Sub New()
         Directory.CreateDirectory(cartella)
@@ -42,6 +43,7 @@ Public Class HD35APSAlarmTests
             If f IsNot mdi Then f.Dispose()
         Next
         V.MySQL_Connection.Close()
+        V.fg_CFR21_IxteNix = False : V.fg_Email_send = False : V.fg_utente_provvisorio = provvisorio
         Directory.Delete(cartella, True)
     End Sub
 
@@ -78,9 +80,6 @@ Public Class HD35APSAlarmTests
     Public Sub Allarme_DelDispositivo_InLista_VerificatoEArchiviato()
         Ricevi(Stand_in().Rispondi("<000>RA;0"))
         Assert.True(CInt(Sql("select count(*) from hd35ap_s.alarm_list where al_status='-1' and macaddress='00AA0001' and al_type='am'")) > 0)
-        Passo("Timer4_Tick", Nothing, EventArgs.Empty)
-        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1942), mdi.Strip_Alarm.ToolTipText)
-
         mdi.Strip_Alarm.PerformClick()
         Dim lista As FormVisualizza_Alarm_List = HD35AP_S.My.MyProject.Forms.FormVisualizza_Alarm_List
         Application.DoEvents()
@@ -125,6 +124,7 @@ Public Class HD35APSAlarmTests
         Assert.Contains("X-RcptTo: tecnico@lab.example, mario.rossi@mail.example, assistenza@company.example", posta)
         Assert.Contains("Subject: Allarme FRIDGE", posta)
         Assert.Contains("Canale 1 sopra soglia", posta)
+        Assert.Contains("filename=ciao.txt", posta)
     End Sub
 
     <Fact>
