@@ -78,8 +78,19 @@ Public Class HD35APSAlarmTests
 
     <Fact>
     Public Sub Allarme_DelDispositivo_InLista_VerificatoEArchiviato()
-        Ricevi(Stand_in().Rispondi("<000>RA;0"))
+        ' The network monitor polls the alarm list; after a correct reply the next poll acknowledges it.
+        Dim ap = Stand_in()
+        V.addr_AP = "<000>" : V.ra_ack = False : V.fg_leggiInfoED = False : V.Set_START_RN = -1
+        V.ListaMonitor_YM = New List(Of String) From {"<000>RA;0", "<000>RA;0"} : V.MonitorState_NET = 0 : V.fg_MonitorState_NET = 0
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("Req_monitor_net")
+        Ricevi(ap.Rispondi(mdi.ListBox_SerCmd.Items(0).ToString))
         Assert.True(CInt(Sql("select count(*) from hd35ap_s.alarm_list where al_status='-1' and macaddress='00AA0001' and al_type='am'")) > 0)
+        Passo("Req_monitor_net")
+        Passo("Req_monitor_net")
+        Assert.Equal({"<000>RA;0", "<000>RA;1"}, mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray())
+        Dim ultimo As Date = CDate(Sql("select max(date_time) from hd35ap_s.alarm_list"))
+        Assert.DoesNotContain(ultimo.ToString("yyyy-MM-dd HH:mm:ss"), ap.Rispondi("<000>RA;1"))
         mdi.Strip_Alarm.PerformClick()
         Dim lista As FormVisualizza_Alarm_List = HD35AP_S.My.MyProject.Forms.FormVisualizza_Alarm_List
         Application.DoEvents()
