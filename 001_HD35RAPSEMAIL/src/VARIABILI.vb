@@ -2834,8 +2834,8 @@ Module Variabili
     Public fg_invio_setupAP As Boolean
     Public fg_leggiInfoAP As Boolean
     Public fg_leggiInfoED As Boolean
-    Public fg_scriviNetFileAP As Integer
-    Public fg_leggiNetFileAP As Integer
+    Public fg_scriviNetFileAP As Integer = -1
+    Public fg_leggiNetFileAP As Integer = -1
     Public fg_verify_Password As Integer
     Public fg_verify_ConnectionPassword As Integer
 
@@ -2953,11 +2953,11 @@ Module Variabili
     Public SetHD208_state As Integer
 
     Public SetNET_state As Integer = -1
-    Public fg_req_NET_SearchDevices As Integer
-    Public fg_req_NET_AddDevices As Integer
-    Public fg_req_NET_DeleteDevices As Integer
-    Public fg_req_NET_SearchOptimalChannel As Integer
-    Public fg_req_NET_changechRF As Integer
+    Public fg_req_NET_SearchDevices As Integer = -1
+    Public fg_req_NET_AddDevices As Integer = -1
+    Public fg_req_NET_DeleteDevices As Integer = -1
+    Public fg_req_NET_SearchOptimalChannel As Integer = -1
+    Public fg_req_NET_changechRF As Integer = -1
 
 
     Public SetRE_state As Integer
@@ -3299,8 +3299,9 @@ Module Variabili
     Public StringaScale(19) As String
     Public StringaScroll(20) As String
 
-    Public MySQL_keywords() As String
-    Public MySQL_functions() As String
+    ''' <summary>The SQL words and functions FormQueryMySQL offers beside its query text.</summary>
+    Public MySQL_keywords() As String = {"SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "BETWEEN", "LIKE", "IN", "IS NULL", "DISTINCT", "AS", "JOIN", "ON", "GROUP BY", "HAVING", "ORDER BY", "ASC", "DESC", "LIMIT", "UNION", "SHOW DATABASES", "SHOW TABLES", "USE"}
+    Public MySQL_functions() As String = {"COUNT()", "SUM()", "AVG()", "MIN()", "MAX()", "STDDEV()", "ROUND()", "ABS()", "NOW()", "DATE()", "TIME()", "YEAR()", "MONTH()", "DAY()", "HOUR()", "DATE_FORMAT()", "DATE_ADD()", "DATE_SUB()", "CONCAT()", "IFNULL()"}
     ' Sent as the position less one.
     Public ftp_period() As String = {"---", "1 h", "2 h", "3 h", "4 h", "6 h", "8 h", "12 h", "24 h"}
     Public latenza_rf() As String = {"1 s", "2 s", "5 s", "10 s", "30 s", "1 min"}
@@ -3337,10 +3338,10 @@ Module Variabili
     Public fg_leggiInfoNET As Boolean
     Public fg_sincronizzaNetAP As Integer
     Public fg_lowpowerParametri As Integer
-    Public fg_set_net_jointoken As Integer
-    Public fg_set_net_maxhop As Integer
+    Public fg_set_net_jointoken As Integer = -1
+    Public fg_set_net_maxhop As Integer = -1
     Public num_maxhop As Integer
-    Public fg_set_net_latenza As Integer
+    Public fg_set_net_latenza As Integer = -1
 
     Public fg_req_AL_cambio_Addr As Integer
     Public fg_req_AL_Appartiene_Modbus As Integer
