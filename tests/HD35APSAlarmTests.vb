@@ -19,6 +19,7 @@ Public Class HD35APSAlarmTests
     Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35al_" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly dialoghi As New Dialoghi()
     Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+    Private ReadOnly provvisorio As Boolean = V.fg_utente_provvisorio
 
     Public Sub New()
         Directory.CreateDirectory(cartella)
@@ -42,6 +43,7 @@ Public Class HD35APSAlarmTests
             If f IsNot mdi Then f.Dispose()
         Next
         V.MySQL_Connection.Close()
+        V.fg_CFR21_IxteNix = False : V.fg_Email_send = False : V.fg_utente_provvisorio = provvisorio
         Directory.Delete(cartella, True)
     End Sub
 
@@ -76,11 +78,19 @@ Public Class HD35APSAlarmTests
 
     <Fact>
     Public Sub Allarme_DelDispositivo_InLista_VerificatoEArchiviato()
-        Ricevi(Stand_in().Rispondi("<000>RA;0"))
+        ' The network monitor polls the alarm list; after a correct reply the next poll acknowledges it.
+        Dim ap = Stand_in()
+        V.addr_AP = "<000>" : V.ra_ack = False : V.fg_leggiInfoED = False : V.Set_START_RN = -1
+        V.ListaMonitor_YM = New List(Of String) From {"<000>RA;0", "<000>RA;0"} : V.MonitorState_NET = 0 : V.fg_MonitorState_NET = 0
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("Req_monitor_net")
+        Ricevi(ap.Rispondi(mdi.ListBox_SerCmd.Items(0).ToString))
         Assert.True(CInt(Sql("select count(*) from hd35ap_s.alarm_list where al_status='-1' and macaddress='00AA0001' and al_type='am'")) > 0)
-        Passo("Timer4_Tick", Nothing, EventArgs.Empty)
-        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1942), mdi.Strip_Alarm.ToolTipText)
-
+        Passo("Req_monitor_net")
+        Passo("Req_monitor_net")
+        Assert.Equal({"<000>RA;0", "<000>RA;1"}, mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray())
+        Dim ultimo As Date = CDate(Sql("select max(date_time) from hd35ap_s.alarm_list"))
+        Assert.DoesNotContain(ultimo.ToString("yyyy-MM-dd HH:mm:ss"), ap.Rispondi("<000>RA;1"))
         mdi.Strip_Alarm.PerformClick()
         Dim lista As FormVisualizza_Alarm_List = HD35AP_S.My.MyProject.Forms.FormVisualizza_Alarm_List
         Application.DoEvents()
@@ -125,6 +135,7 @@ Public Class HD35APSAlarmTests
         Assert.Contains("X-RcptTo: tecnico@lab.example, mario.rossi@mail.example, assistenza@company.example", posta)
         Assert.Contains("Subject: Allarme FRIDGE", posta)
         Assert.Contains("Canale 1 sopra soglia", posta)
+        Assert.Contains("filename=ciao.txt", posta)
     End Sub
 
     <Fact>
