@@ -415,4 +415,29 @@ Public Class HD35APSSetupTests
         Assert.True(f.IsDisposed)
     End Sub
 
+    ' ---- Rules of the command building ----
+
+    ''' <summary>The end device setup runs its steps in order from Apply (0) to the read-back.</summary>
+    <Fact>
+    Public Sub ImpostazioniED_DaApplyAllaRilettura_SoloIPassiRichiesti()
+        V.Info_NET(0, 7).Present = True : V.Info_NET(0, 7).InstrType = "ED" : V.Info_NET(0, 7).AddrID = "7" : V.Info_NET(0, 7).MacAddress = "00AA0007"
+        V.IndirizzoSetup = "007"
+        mdi.Reset_ED()
+        HD35AP_S.My.MyProject.Forms.FormImposta_ED.TextBox2B_1.Text = "CELLA"
+        V.fg_req_ED_user_code = 0 : V.fg_leggiInfoED = False
+        V.SetED_state = 0
+        Passo("ImpostazioniED", 3)
+        Assert.Equal({"<007>D3;CELLA"}, Comandi())
+        V.fg_req_ED_user_code = 2
+        For i As Integer = 1 To 200
+            If V.SetED_state = -1 Then Exit For
+            If V.SetED_state = 20 Then V.SetED_state = 21
+            If V.SetED_state = 30 Then V.SetED_state = 31
+            Passo("ImpostazioniED")
+        Next
+        Assert.Equal(-1, V.SetED_state)
+        Assert.True(V.fg_leggiInfoED)
+        Assert.Single(Comandi())
+    End Sub
+
 End Class

@@ -423,6 +423,8 @@ Partial Public Class MDIParent1
         Variabili.fg_req_ED_ch3_meas = -1
         Variabili.fg_req_ED_rele1 = -1
         Variabili.fg_req_ED_rele2 = -1
+        Variabili.fg_req_ED_ch_nr_index = -1
+        Variabili.fg_req_ED_sonda_livello = -1
         Variabili.fg_dump_fromHD208 = -1
         Variabili.fg_req_GI = -1
 

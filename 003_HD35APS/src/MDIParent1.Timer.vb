@@ -49,6 +49,7 @@ Partial Public Class MDIParent1
         If SetGSM_state >= 0 OrElse fg_leggiInfoGSM Then ImpostazioniGSM()
         If SetLORA_state >= 0 OrElse fg_leggiInfoLORA Then ImpostazioniLORA()
         If SetRE_state >= 0 Then ImpostazioniRE()
+        If SetED_state >= 0 Then ImpostazioniED()
         If SetAllED_state >= 0 Then ImpostazioniAllED()
         If set_All_userCode >= 0 Then ImpostazioniAllUserCode()
         If fg_leggiInfo_SetupUser <> 0 Then ImpostazioniUSER()

@@ -1,0 +1,81 @@
+Partial Public Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Runs one step of the end device setup per call, as ImpostazioniAL does for the alarm module.
+    ''' Each setED_* step moves SetED_state on to the next one, also when it has nothing pending
+    ''' (-1); FormImposta_ED starts Apply at 0 and each of its buttons at its own step. Steps 20 and
+    ''' 30 are the e-mail flags (Timer1 runs them), the numbers without a step are passed over, and
+    ''' after the last step the device's info is read again (Reload).
+    ''' </summary>
+    Private Sub ImpostazioniED()
+        Select Case Variabili.SetED_state
+            Case 0 : setED_Address()
+            Case 1 : setED_Appartiene_Modbus()
+            Case 2 : setED_UserCode()
+            Case 3 : setED_Group()
+            Case 4 : setED_BuzzerTest()
+            Case 5 : setED_ModeFunc()
+            Case 6 : setED_RfLogTime()
+            Case 7 : setED_MeasTime()
+            Case 8 : setED_LogActiv()
+            Case 9 : setED_LogCicl()
+            Case 10 : setED_BuzzerAlarm()
+            Case 11 : setED_MeasThd()
+            Case 12 : SetED_MeasThu()
+            Case 13 : getED_OldestLog()
+            Case 14 : setED_DumpLogED()
+            Case 15 : setED_CalRH75()
+            Case 16 : setED_CalRH33()
+            Case 17 : setED_CalType()
+            Case 18 : setED_new_probe_sn()
+            Case 20, 30
+            Case 31 : setED_del_memory()
+            Case 32 : setED_dump_lista_Modbus()
+            Case 33 : setED_refresh()
+            Case 34 : setED_sens_piranometro()
+            Case 35 : setED_sens_CO()
+            Case 36 : SetED_ch_check()
+            Case 37 : setED_cal_CO2()
+            Case 38 : setED_CO2_delta_max()
+            Case 39 : setED_CO2_background()
+            Case 40 : setED_autocal_CO2_first_period()
+            Case 41 : setED_autocal_CO2_period()
+            Case 42 : setED_autocal_CO2()
+            Case 43 : setED_zero_CO()
+            Case 44 : setED_ch0_meas()
+            Case 45 : SetED_ch0_set_offset()
+            Case 46 : SetED_ch0_reset_offset()
+            Case 47 : SetED_ch1_meas()
+            Case 48 : SetED_ch1_set_offset()
+            Case 49 : SetED_ch1_reset_offset()
+            Case 50 : setED_ch2_meas()
+            Case 51 : setED_ch2_set_offset()
+            Case 52 : setED_ch2_reset_offset()
+            Case 53 : setED_ch3_meas()
+            Case 54 : setED_soglia()
+            Case 55 : setED_isteresi()
+            Case 56 : setED_windchill()
+            Case 57 : setED_gainoffset_wind()
+            Case 58 : setED_sense_pluviobucket()
+            Case 59 : setED_reset_pluviototale()
+            Case 60 : setED_reset_pluviogiornaliero()
+            Case 61 : setED_reset_allpluvio()
+            Case 62 : setED_senspyra()
+            Case 63 : setED_recovery_data()
+            Case 64 : setED_modify_channel_meas()
+            Case 65 : setED_act_energy()
+            Case 66 : setED_dflt_status()
+            Case 67 : setED_rele1()
+            Case 68 : setED_rele2()
+            Case 69 : setED_ch_nr_index()
+            Case 70 : setED_sonda_livello()
+            Case 71, 99
+                Variabili.fg_leggiInfoED = True
+                Variabili.SetED_state = -1
+            Case 19, 21 To 29
+                Variabili.SetED_state += 1
+        End Select
+    End Sub
+
+End Class
