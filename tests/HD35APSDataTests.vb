@@ -192,4 +192,50 @@ Public Class HD35APSDataTests
         Assert.Equal("51", righe.Rows(1)("meas_2").ToString)
     End Sub
 
+    <Fact>
+    Public Sub Collezione_SalvataELettaDalVisore()
+        Dati(2)
+        Sql("drop table if exists collections.giro_uno")
+        Dim q As New FormQueryMySQL()
+        q.Show()
+        Application.DoEvents()
+        Dim albero As TreeView = q.treeViewMySQL
+        albero.SelectedNode = albero.Nodes("ap_" & AP.ToLowerInvariant).Nodes(1)
+        q.Bt_add_1_item.PerformClick()
+        q.Cb_Collections.Text = "giro uno"
+        q.Bt_Save.PerformClick()
+        Assert.Equal(2L, CLng(Sql("select count(*) from collections.giro_uno")))
+        q.Close()
+        Dim f = Apri()
+        Dim giro As TreeNode = f.treeViewListMySQL.Nodes("giro_uno")
+        f.TabControl2.SelectedTab = f.Tab_Collections
+        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        f.treeViewListMySQL.SelectedNode = giro
+        f.Button6.PerformClick()
+        Dim fine As Date = Now.AddSeconds(30)
+        Do
+            Application.DoEvents()
+        Loop While f.BackgroundWorker4.IsBusy AndAlso Now < fine
+        Application.DoEvents()
+        Dim ds = Campo(Of DataSet)(f, "dset")
+        Assert.Equal(2, ds.Tables(0).Rows.Count)
+        Assert.Equal({"DATE_TIME", "DATE_DOUBLE", "MEAS_1", "UM_1", "TYPE_1", "MEAS_2", "UM_2", "TYPE_2"}, ds.Tables(0).Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
+        Sql("drop table if exists collections.giro_uno")
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoPdf_CopertinaEIntestazione()
+        V.FileNameLogo.nome = "white.png"
+        Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf
+        d.Show()
+        d.CheckBox_stampa_copertina.Checked = True : d.CheckBox_titolo.Checked = True : d.TextBox_titolo.Text = "Magazzino"
+        d.CheckBox_stampa_grafici.Checked = False : d.CheckBox_stampa_dati.Checked = False : d.CheckBox_stampa_statistica.Checked = False
+        d.TextBox_header_1.Text = "Ditta"
+        d.Button_OK.PerformClick()
+        Dim testo As String = Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(cartella & "results/temp_page_x_of_y.pdf").GetPageContent(1))
+        Assert.Contains("(Magazzino)", testo)
+        Assert.Contains("(Ditta)", testo)
+        Assert.Contains("(1/1)", testo)
+    End Sub
+
 End Class
