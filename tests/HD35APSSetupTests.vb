@@ -22,7 +22,7 @@ Public Class HD35APSSetupTests
         Directory.CreateDirectory(cartella)
         V.DirectoryIni = cartella
         V.DirectoryDati = cartella
-        V.NOME_DELTALOG = "HD35AP-S"
+        V.NOME_DELTALOG = "HD35AP-S" : V.Language = "ENG"
         V.fg_CFR21_part11 = False
         V.fg_CFR21_IxteNix = False
         V.fg_MySQL_Connect = False
@@ -84,6 +84,21 @@ Public Class HD35APSSetupTests
         Passo("ImpostazioniRE", 6)
         Assert.Equal(-1, V.SetRE_state)
         Assert.True(V.fg_leggiInfoED)
+    End Sub
+
+    <Fact>
+    Public Sub ImpostaRE_RichiestaInCorso_IlFormAvvisaENonRiparte()
+        V.Info_NET(0, 5).Present = True : V.Info_NET(0, 5).InstrType = "RE" : V.Info_NET(0, 5).AddrID = "5" : V.Info_NET(0, 5).MacAddress = "00AA0005"
+        V.IndirizzoSetup = "005"
+        Dim f As FormImposta_RE = HD35AP_S.My.MyProject.Forms.FormImposta_RE
+        f.Show()
+        Application.DoEvents()
+        f.TextBox2B_1.Text = "RIP3"
+        V.SetRE_state = 4
+        f.Button_Apply.PerformClick()
+        Assert.Equal(4, V.SetRE_state)
+        Assert.Equal({"Another operation is in progress, please wait"}, dialoghi.Testi.ToArray())
+        V.SetRE_state = -1
     End Sub
 
     ' ---- GSM access point (FormImposta_GSM) ----
