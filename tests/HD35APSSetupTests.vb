@@ -59,6 +59,16 @@ Public Class HD35APSSetupTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The main window as the program loads it (its grid and texts).</summary>
+    Private Sub CaricaFinestraPrincipale()
+        Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
+        File.WriteAllText(cartella & "View.txt", String.Join(vbCrLf, {"True", "True", "True", "True"}))
+        File.WriteAllText(cartella & "ReqP.txt", "False")
+        V.TipoConnessione = "2"
+        GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
+        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
+    End Sub
+
     ' ---- Repeater (grid Setup column, FormImposta_RE) ----
 
     <Fact>
@@ -368,13 +378,7 @@ Public Class HD35APSSetupTests
 
     <Fact>
     Public Sub Lingua_Italiano_SalvataETestiRicaricati()
-        ' The main window as the program loads it (its grid and texts).
-        Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
-        File.WriteAllText(cartella & "View.txt", String.Join(vbCrLf, {"True", "True", "True", "True"}))
-        File.WriteAllText(cartella & "ReqP.txt", "False")
-        V.Language = "ENG" : V.TipoConnessione = "2"
-        GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
-        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
+        CaricaFinestraPrincipale()
         mdi.ItalianToolStripMenuItem.PerformClick()
         Assert.Equal("ITA", V.Language)
         Assert.Equal("ITA", File.ReadAllText(cartella & "Language.txt").Trim())
@@ -417,6 +421,27 @@ Public Class HD35APSSetupTests
             V.statoConnessione = 0 : V.fg_MySQL_Connect = False
             V.MySQL_Connection.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Gruppi_ColonneEDispositiviScelti_ScrittiEApplicatiAllaGriglia()
+        CaricaFinestraPrincipale()
+        V.Info_AP(0).MacAddress = "1234"
+        V.Info_NET(0, 1).Present = True : V.Info_NET(0, 1).InstrType = "ED" : V.Info_NET(0, 1).MacAddress = "00AA0001" : V.Info_NET(0, 1).GroupName = "LAB"
+        V.Info_NET(0, 2).Present = True : V.Info_NET(0, 2).InstrType = "ED" : V.Info_NET(0, 2).MacAddress = "00AA0002" : V.Info_NET(0, 2).GroupName = "MAGAZZINO"
+        File.WriteAllText(cartella & "SetupView1234.txt", "StringaTesto(1836)" & vbCrLf & "StringaTesto(1842)" & vbCrLf)
+        Dim f As FormGruppi = HD35AP_S.My.MyProject.Forms.FormGruppi
+        f.Show()
+        Application.DoEvents()
+        Assert.True(f.CheckedListBox_colonne.GetItemChecked(1))
+        f.CheckedListBox_colonne.SetItemChecked(1, False)
+        f.CheckedListBox_gruppi.SetItemChecked(f.CheckedListBox_gruppi.Items.IndexOf("MAGAZZINO"), False)
+        f.Button_Apply.PerformClick()
+        Assert.Equal({"StringaTesto(1836)"}, File.ReadAllLines(cartella & "SetupView1234.txt"))
+        Assert.Equal({"LAB"}, File.ReadAllLines(cartella & "GroupsList1234.txt"))
+        Assert.Equal({"ED_00AA0001", "ED_00AA0002"}, File.ReadAllLines(cartella & "DevicesList1234.txt"))
+        Assert.True(mdi.dataGridView_Principale.Columns("AddrID").Visible)
+        Assert.False(mdi.dataGridView_Principale.Columns("UserCode").Visible)
     End Sub
 
     <Fact>
