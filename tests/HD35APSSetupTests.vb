@@ -455,20 +455,32 @@ Public Class HD35APSSetupTests
         Assert.True(f.IsDisposed)
     End Sub
 
-    ' ---- Rules of the command building ----
+    ' ---- End device (grid Setup column, FormImposta_ED) ----
 
-    ''' <summary>The end device setup runs its steps in order from Apply (0) to the read-back.</summary>
     <Fact>
-    Public Sub ImpostazioniED_DaApplyAllaRilettura_SoloIPassiRichiesti()
+    Public Sub ImpostaED_CodiceEGruppo_ApplySpedisceEPoiRilegge()
         V.Info_NET(0, 7).Present = True : V.Info_NET(0, 7).InstrType = "ED" : V.Info_NET(0, 7).AddrID = "7" : V.Info_NET(0, 7).MacAddress = "00AA0007"
+        V.Info_NET(0, 7).UserCode = "CELLA1" : V.Info_NET(0, 7).GroupName = "LAB"
         V.IndirizzoSetup = "007"
-        mdi.Reset_ED()
-        HD35AP_S.My.MyProject.Forms.FormImposta_ED.TextBox2B_1.Text = "CELLA"
-        V.fg_req_ED_user_code = 0 : V.fg_leggiInfoED = False
-        V.SetED_state = 0
+        File.WriteAllText(cartella & "GroupsList1234.txt", "LAB" & vbCrLf)
+        Dim f As FormImposta_ED = HD35AP_S.My.MyProject.Forms.FormImposta_ED
+        f.Show()
+        Application.DoEvents()
+        mdi.AggiornaImpostaED(7)
+        Assert.Equal("CELLA1", f.TextBox2B_1.Text)
+        f.TextBox2B_1.Text = "CELLA2"
+        f.TextBox2B_2.Text = "FRIGO"
+        Clicca(f.Button_Apply)
+        Assert.Equal(0, V.SetED_state)
+        V.fg_leggiInfoED = False
+        mdi.ListBox_SerCmd.Items.Clear()
         Passo("ImpostazioniED", 3)
-        Assert.Equal({"<007>D3;CELLA"}, Comandi())
+        Assert.Equal({"<007>D3;CELLA2"}, Comandi())
         V.fg_req_ED_user_code = 2
+        Passo("ImpostazioniED", 2)
+        Assert.Equal("<007>D6;FRIGO", Comandi()(1))
+        V.fg_req_ED_group = 2
+        ' The other steps have nothing to send; 20 and 30 (e-mail) are Timer1's own.
         For i As Integer = 1 To 200
             If V.SetED_state = -1 Then Exit For
             If V.SetED_state = 20 Then V.SetED_state = 21
@@ -477,7 +489,7 @@ Public Class HD35APSSetupTests
         Next
         Assert.Equal(-1, V.SetED_state)
         Assert.True(V.fg_leggiInfoED)
-        Assert.Single(Comandi())
+        Assert.Equal(2, Comandi().Length)
     End Sub
 
 End Class

@@ -78,4 +78,25 @@ Partial Public Class MDIParent1
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Fills FormImposta_ED from Info_NET(matr, addrED) once the device's info was read (BA), as
+    ''' AggiornaImpostaRE does for a repeater: the address list, the user code and the group, with
+    ''' no request pending. Changes made by the user count from here on (fg_load_setupED).
+    ''' </summary>
+    Public Sub AggiornaImpostaED(ByVal addrED As Integer)
+        Dim panelconfED = FormImposta_ED
+        Variabili.fg_load_setupED = False
+        panelconfED.Text = "[" & Info_NET(matr, addrED).InstrType & "_" & Info_NET(matr, addrED).MacAddress & "]"
+        panelconfED.LoadAdressID()
+        panelconfED.TextBox2B_1.Text = Info_NET(matr, addrED).UserCode
+        panelconfED.TextBox2B_2.Text = Info_NET(matr, addrED).GroupName
+        Reset_ED()
+        panelconfED.Reset_BackColor()
+        panelconfED.Button_Apply.Enabled = False
+        panelconfED.Button_Exit.Enabled = True
+        panelconfED.Cursor = Cursors.Default
+        fg_modifyvalue_ED = False
+        Variabili.fg_load_setupED = True
+    End Sub
+
 End Class
