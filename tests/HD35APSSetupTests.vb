@@ -194,11 +194,11 @@ Public Class HD35APSSetupTests
         f.Show()
         Application.DoEvents()
         Dim combo = f.Panel1.Controls.OfType(Of ComboBox).ToArray()
-        combo(1).SelectedIndex = 3
+        combo(1).SelectedIndex = 2
         combo(2).SelectedIndex = 1
         Assert.True(f.Button_Apply.Enabled)
         f.Button_Apply.PerformClick()
-        Assert.Equal({"<002>LT;003", "<002>LS;1"}, V.list_measTime.ToArray())
+        Assert.Equal({"<002>LT;002", "<002>LS;1"}, V.list_measTime.ToArray())
         Assert.Equal(-1, V.fg_req_allED_rf_log_interval)
         Passo("ImpostazioniAllED", 2)
         Assert.Contains("<002>LS;1", Comandi())
