@@ -27,7 +27,6 @@ Public Class HD35APSEvents2Tests
         V.fg_MySQL_Connect = False
         V.matr = 0
         V.addr_AP = "<000>"
-        V.table_RFTime = {"10 s", "30 s", "1 min"}
         For i As Integer = 0 To 255
             V.Info_NET(0, i).Present = False
         Next
