@@ -22,7 +22,7 @@ Public Class HD35APSSetupTests
         Directory.CreateDirectory(cartella)
         V.DirectoryIni = cartella
         V.DirectoryDati = cartella
-        V.NOME_DELTALOG = "HD35AP-S"
+        V.NOME_DELTALOG = "HD35AP-S" : V.Language = "ENG"
         V.fg_CFR21_part11 = False
         V.fg_CFR21_IxteNix = False
         V.fg_MySQL_Connect = False
@@ -59,6 +59,16 @@ Public Class HD35APSSetupTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The main window as the program loads it (its grid and texts).</summary>
+    Private Sub CaricaFinestraPrincipale()
+        Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
+        File.WriteAllText(cartella & "View.txt", String.Join(vbCrLf, {"True", "True", "True", "True"}))
+        File.WriteAllText(cartella & "ReqP.txt", "False")
+        V.TipoConnessione = "2"
+        GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
+        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
+    End Sub
+
     ' ---- Repeater (grid Setup column, FormImposta_RE) ----
 
     <Fact>
@@ -84,6 +94,21 @@ Public Class HD35APSSetupTests
         Passo("ImpostazioniRE", 6)
         Assert.Equal(-1, V.SetRE_state)
         Assert.True(V.fg_leggiInfoED)
+    End Sub
+
+    <Fact>
+    Public Sub ImpostaRE_RichiestaInCorso_IlFormAvvisaENonRiparte()
+        V.Info_NET(0, 5).Present = True : V.Info_NET(0, 5).InstrType = "RE" : V.Info_NET(0, 5).AddrID = "5" : V.Info_NET(0, 5).MacAddress = "00AA0005"
+        V.IndirizzoSetup = "005"
+        Dim f As FormImposta_RE = HD35AP_S.My.MyProject.Forms.FormImposta_RE
+        f.Show()
+        Application.DoEvents()
+        f.TextBox2B_1.Text = "RIP3"
+        V.SetRE_state = 4
+        f.Button_Apply.PerformClick()
+        Assert.Equal(4, V.SetRE_state)
+        Assert.Equal({"Another operation is in progress, please wait"}, dialoghi.Testi.ToArray())
+        V.SetRE_state = -1
     End Sub
 
     ' ---- GSM access point (FormImposta_GSM) ----
@@ -169,11 +194,11 @@ Public Class HD35APSSetupTests
         f.Show()
         Application.DoEvents()
         Dim combo = f.Panel1.Controls.OfType(Of ComboBox).ToArray()
-        combo(1).SelectedIndex = 3
+        combo(1).SelectedIndex = 2
         combo(2).SelectedIndex = 1
         Assert.True(f.Button_Apply.Enabled)
         f.Button_Apply.PerformClick()
-        Assert.Equal({"<002>LT;003", "<002>LS;1"}, V.list_measTime.ToArray())
+        Assert.Equal({"<002>LT;002", "<002>LS;1"}, V.list_measTime.ToArray())
         Assert.Equal(-1, V.fg_req_allED_rf_log_interval)
         Passo("ImpostazioniAllED", 2)
         Assert.Contains("<002>LS;1", Comandi())
@@ -353,13 +378,7 @@ Public Class HD35APSSetupTests
 
     <Fact>
     Public Sub Lingua_Italiano_SalvataETestiRicaricati()
-        ' The main window as the program loads it (its grid and texts).
-        Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
-        File.WriteAllText(cartella & "View.txt", String.Join(vbCrLf, {"True", "True", "True", "True"}))
-        File.WriteAllText(cartella & "ReqP.txt", "False")
-        V.Language = "ENG" : V.TipoConnessione = "2"
-        GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
-        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
+        CaricaFinestraPrincipale()
         mdi.ItalianToolStripMenuItem.PerformClick()
         Assert.Equal("ITA", V.Language)
         Assert.Equal("ITA", File.ReadAllText(cartella & "Language.txt").Trim())
@@ -405,6 +424,27 @@ Public Class HD35APSSetupTests
     End Sub
 
     <Fact>
+    Public Sub Gruppi_ColonneEDispositiviScelti_ScrittiEApplicatiAllaGriglia()
+        CaricaFinestraPrincipale()
+        V.Info_AP(0).MacAddress = "1234"
+        V.Info_NET(0, 1).Present = True : V.Info_NET(0, 1).InstrType = "ED" : V.Info_NET(0, 1).MacAddress = "00AA0001" : V.Info_NET(0, 1).GroupName = "LAB"
+        V.Info_NET(0, 2).Present = True : V.Info_NET(0, 2).InstrType = "ED" : V.Info_NET(0, 2).MacAddress = "00AA0002" : V.Info_NET(0, 2).GroupName = "MAGAZZINO"
+        File.WriteAllText(cartella & "SetupView1234.txt", "StringaTesto(1836)" & vbCrLf & "StringaTesto(1842)" & vbCrLf)
+        Dim f As FormGruppi = HD35AP_S.My.MyProject.Forms.FormGruppi
+        f.Show()
+        Application.DoEvents()
+        Assert.True(f.CheckedListBox_colonne.GetItemChecked(1))
+        f.CheckedListBox_colonne.SetItemChecked(1, False)
+        f.CheckedListBox_gruppi.SetItemChecked(f.CheckedListBox_gruppi.Items.IndexOf("MAGAZZINO"), False)
+        f.Button_Apply.PerformClick()
+        Assert.Equal({"StringaTesto(1836)"}, File.ReadAllLines(cartella & "SetupView1234.txt"))
+        Assert.Equal({"LAB"}, File.ReadAllLines(cartella & "GroupsList1234.txt"))
+        Assert.Equal({"ED_00AA0001", "ED_00AA0002"}, File.ReadAllLines(cartella & "DevicesList1234.txt"))
+        Assert.True(mdi.dataGridView_Principale.Columns("AddrID").Visible)
+        Assert.False(mdi.dataGridView_Principale.Columns("UserCode").Visible)
+    End Sub
+
+    <Fact>
     Public Sub ElencoMulticlient_MostraGliAccessPoint()
         V.elencoTcpMultiAddress = "127.0.0.1:5035#127.0.0.1:5036"
         Dim f As Form_multiclient_list = HD35AP_S.My.MyProject.Forms.Form_multiclient_list
@@ -413,6 +453,43 @@ Public Class HD35APSSetupTests
         Assert.Equal({"127.0.0.1:5035", "127.0.0.1:5036"}, f.multiTcpAddress.Lines)
         f.Button_Abort.PerformClick()
         Assert.True(f.IsDisposed)
+    End Sub
+
+    ' ---- End device (grid Setup column, FormImposta_ED) ----
+
+    <Fact>
+    Public Sub ImpostaED_CodiceEGruppo_ApplySpedisceEPoiRilegge()
+        V.Info_NET(0, 7).Present = True : V.Info_NET(0, 7).InstrType = "ED" : V.Info_NET(0, 7).AddrID = "7" : V.Info_NET(0, 7).MacAddress = "00AA0007"
+        V.Info_NET(0, 7).UserCode = "CELLA1" : V.Info_NET(0, 7).GroupName = "LAB"
+        V.IndirizzoSetup = "007"
+        File.WriteAllText(cartella & "GroupsList1234.txt", "LAB" & vbCrLf)
+        Dim f As FormImposta_ED = HD35AP_S.My.MyProject.Forms.FormImposta_ED
+        f.Show()
+        Application.DoEvents()
+        mdi.AggiornaImpostaED(7)
+        Assert.Equal("CELLA1", f.TextBox2B_1.Text)
+        f.TextBox2B_1.Text = "CELLA2"
+        f.TextBox2B_2.Text = "FRIGO"
+        Clicca(f.Button_Apply)
+        Assert.Equal(0, V.SetED_state)
+        V.fg_leggiInfoED = False
+        mdi.ListBox_SerCmd.Items.Clear()
+        Passo("ImpostazioniED", 3)
+        Assert.Equal({"<007>D3;CELLA2"}, Comandi())
+        V.fg_req_ED_user_code = 2
+        Passo("ImpostazioniED", 2)
+        Assert.Equal("<007>D6;FRIGO", Comandi()(1))
+        V.fg_req_ED_group = 2
+        ' The other steps have nothing to send; 20 and 30 (e-mail) are Timer1's own.
+        For i As Integer = 1 To 200
+            If V.SetED_state = -1 Then Exit For
+            If V.SetED_state = 20 Then V.SetED_state = 21
+            If V.SetED_state = 30 Then V.SetED_state = 31
+            Passo("ImpostazioniED")
+        Next
+        Assert.Equal(-1, V.SetED_state)
+        Assert.True(V.fg_leggiInfoED)
+        Assert.Equal(2, Comandi().Length)
     End Sub
 
 End Class
