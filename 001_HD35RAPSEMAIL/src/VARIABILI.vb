@@ -3965,11 +3965,34 @@ Module Variabili
     Public fg_japan As Boolean
     Public fg_user_on As Boolean
 
-    ''' <summary>Curve colours of the charts: the 31 colours of the report's palette (FormImpostaReport) four times, 124 entries.</summary>
-    Public ListColor() As Color = Enumerable.Range(0, 124).Select(Function(i) {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
-        Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod, Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod,
-        Color.Maroon, Color.OliveDrab, Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise, Color.Tomato,
-        Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory, Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}(i Mod 31)).ToArray
+    ''' <summary>
+    ''' The same 31 colors repeat four times, so the palette has 124 entries. Series 0 and 31 share
+    ''' a color, as do 1 and 32, and so on. An index of 124 or more is out of range.
+    ''' </summary>
+    Public ListColor() As System.Drawing.Color = {Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
+       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
+       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue,
+       Color.Red, Color.Blue, Color.Green, Color.Brown, Color.Chocolate,
+       Color.YellowGreen, Color.Olive, Color.DarkKhaki, Color.Sienna, Color.PaleGoldenrod,
+       Color.Peru, Color.Tan, Color.Khaki, Color.DarkGoldenrod, Color.Maroon, Color.OliveDrab,
+       Color.Gold, Color.DeepSkyBlue, Color.Fuchsia, Color.HotPink, Color.MistyRose, Color.Turquoise,
+       Color.Tomato, Color.BurlyWood, Color.LimeGreen, Color.Gray, Color.Magenta, Color.Ivory,
+       Color.MediumPurple, Color.SandyBrown, Color.SteelBlue}
 
     '***************aggiunta email*********************************
     Public fg_req_ED_email_thd As Integer
