@@ -28,7 +28,7 @@ Public Class HD35APSDeviceTests
     Private Shared f As MDIParent1
 
     Public Sub New()
-        Sql("DROP DATABASE IF EXISTS ap_a1b2c3d4; CREATE DATABASE IF NOT EXISTS hd35ap_s; DROP TABLE IF EXISTS hd35ap_s.alarm_list; DROP TABLE IF EXISTS hd35ap_s.ap_cfr21")
+        Sql("DROP DATABASE IF EXISTS ap_a1b2c3d4; CREATE DATABASE IF NOT EXISTS hd35ap_s; DROP TABLE IF EXISTS hd35ap_s.ap_cfr21")
     End Sub
 
     ''' <summary>Disconnects as the user does, then stops the access point.</summary>
@@ -76,6 +76,10 @@ Public Class HD35APSDeviceTests
             f.Timer1.Interval = 10
         End If
         V.TipoConnessione = "2" : V.TcpAddress = "127.0.0.1" : V.TcpPort = porta.ToString
+        ' The alarm list the program created at its start, without this access point's alarms.
+        If Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='hd35ap_s' AND table_name='alarm_list'")) = 1 Then
+            Sql("DELETE FROM hd35ap_s.alarm_list WHERE apmacaddress = 'A1B2C3D4'")
+        End If
     End Sub
 
     ''' <summary>Lets the program run (its timers, the replies) until the condition holds.</summary>
@@ -167,6 +171,47 @@ Public Class HD35APSDeviceTests
         f.Strip_Connet.PerformClick()
         Gira(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3493)))
         Assert.NotEqual(2, V.statoConnessione)
+    End Sub
+
+    Private Sub Analizza(testo As String)
+        GetType(MDIParent1).GetMethod("ParseData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {testo})
+    End Sub
+
+    <Fact>
+    Public Sub ParseData_AReplyEndsTheWaitOfItsCommand_RefusedWith3()
+        Avvia()
+        V.fg_CMD_B0 = 1 : V.fg_CMD_PW = 1 : V.fg_CMD_B_u = 1 : V.fg_CMD_BU = -1 : V.fg_req_new_Clock = 1
+        Analizza("rumore" & vbCrLf & "<000>B0;7;ED;HD35EDW1NB;20000007;00AA0007;1.50;2019/06/01;SALA;PORTA;120" & vbCrLf & "<000>PW;?" & vbCrLf & "<000>Bu;0" & vbCrLf & "<000>DA;?" & vbCrLf)
+        Assert.Equal(2, V.fg_CMD_B0)
+        Assert.True(V.Info_NET(0, 7).Present)
+        Assert.Equal("00AA0007", V.Info_NET(0, 7).MacAddress)
+        Assert.Equal("120", V.Info_NET(0, 7).RF_Log_Time)
+        Assert.Equal(3, V.fg_CMD_PW)
+        Assert.Equal(2, V.fg_CMD_B_u)
+        Assert.Equal(-1, V.fg_CMD_BU)
+        Assert.Equal(3, V.fg_req_new_Clock)
+    End Sub
+
+    <Fact>
+    Public Sub ParseData_TheMonitorStepMovesOnOnlyOnItsOwnReply()
+        Avvia()
+        V.ListaMonitor_YM = New List(Of String) From {"<000>BS", "<000>RA;1"}
+        V.MonitorState_NET = 1 : V.fg_MonitorState_NET = 1
+        Analizza("<000>BS;0" & vbCrLf)
+        Assert.Equal(1, V.fg_MonitorState_NET)
+        Analizza("<000>RA;?" & vbCrLf)
+        Assert.Equal(3, V.fg_MonitorState_NET)
+        V.fg_MonitorState_NET = -1
+    End Sub
+
+    <Fact>
+    Public Sub ParseData_AlarmLinesAreStoredWhenTheListCloses()
+        Avvia()
+        V.Info_AP(0).MacAddress = "A1B2C3D4"
+        Analizza("<003>;2026-01-02 03:04:05;00AA0003;am;0;2;0;58;0;1" & vbCrLf & "<003>;2026-01-02 03:04:05;00AA0003;ai;20000003;ED;HD35EDW1NTV;LAB;FRIGO;1.50;2019/06/01;0;0;" & vbCrLf)
+        Assert.Equal(0L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35ap_s.alarm_list WHERE macaddress='00AA0003'")))
+        Analizza("<000>RA;1" & vbCrLf)
+        Assert.Equal("5.8 [°C]", Sql("SELECT meas_val FROM hd35ap_s.alarm_list WHERE macaddress='00AA0003'"))
     End Sub
 
 End Class
