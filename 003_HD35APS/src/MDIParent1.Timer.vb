@@ -7,12 +7,14 @@ Partial Public Class MDIParent1
     Private statoMostrato As Integer = -2
 
     ''' <summary>
-    ''' The main loop, every 100 ms from Load: one receive poll, then the next queued command of
-    ''' ListBox_SerCmd, then one step of the connect sequence, or, once connected, of the network
-    ''' monitor and of each setup in progress (and of the read-back a setup form asks for). Their 300-call timeouts count these ticks.
+    ''' The main loop, every 100 ms from Load, while an access point is connected or connecting: one
+    ''' receive poll, then the next queued command of ListBox_SerCmd, then one step of the connect
+    ''' sequence, or, once connected, of the network monitor and of each setup in progress (and of
+    ''' the read-back a setup form asks for). Their 300-call timeouts count these ticks.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' RICEZIONE (ReceiveData returns at once while disconnected)
+        If statoConnessione = StatoConnessione.Disconnesso Then Exit Sub
+        ' RICEZIONE
         ReceiveData()
 
         ' TRASMISSIONE: a command goes out once the reply to the previous one was parsed
@@ -24,7 +26,6 @@ Partial Public Class MDIParent1
             ultimoInvio = Now
             InviaDato()
         End If
-        If statoConnessione = StatoConnessione.Disconnesso Then Exit Sub
 
         ' LETTURA INIZIALE: Connect leaves statoConnessione 1 with GetIni_NET -1; the sequence
         ' starts at step 0 and ends at -99 with statoConnessione 2.
