@@ -255,7 +255,8 @@ Module Variabili
     Public fromDate As String
     Public toDate As String
 
-    Public addr_AP As String
+    ' The access point's network address: its commands go out as "<000>CMD".
+    Public addr_AP As String = "<000>"
     Public indice_MAX_PAG_MEMORIA_AP As Integer
     Public startWithSN As String
 

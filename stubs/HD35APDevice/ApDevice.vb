@@ -34,7 +34,7 @@ Public Class ApDevice
     Public Scarto As TimeSpan
     ' First stored record, next record of the download, alarms acknowledged up to.
     Public Inizio, Puntatore, AllarmiFinoA As DateTime
-    Private ultimoAllarmeInviato As DateTime
+    Private ultimoAllarmeInviato, inizioLotto As DateTime
     Private ReadOnly impostazioni As New Dictionary(Of String, String)
     Private ReadOnly ascoltatori As New List(Of TcpListener)
     Private ReadOnly connessioni As New List(Of TcpClient)
@@ -106,18 +106,21 @@ Public Class ApDevice
         For Each n As Nodo In Nodi
             Dim k As Long = Math.Max(0, CLng(Math.Ceiling((da - Inizio).TotalSeconds / n.LogSecondi)))
             Dim t As DateTime = Inizio.AddSeconds(k * n.LogSecondi)
-            While t <= fino And lista.Count < massimo * Nodi.Count
+            Dim conta As Integer = 0
+            While t <= fino And conta < massimo
                 lista.Add(New KeyValuePair(Of DateTime, Nodo)(t, n))
                 t = t.AddSeconds(n.LogSecondi)
+                conta += 1
             End While
         Next
         lista.Sort(Function(a, b) a.Key.CompareTo(b.Key))
         Return lista.Take(massimo).ToList
     End Function
 
-    ' The reply to one command, its lines ending in CR LF; "" for text that is no command.
+    ' The reply to one command, its lines ending in CR LF; "" for text that is no command. The
+    ' program's writes end with a NUL after the CR, which the device passes over.
     Public Function Rispondi(ByVal comando As String) As String
-        comando = comando.Trim
+        comando = comando.Trim(ChrW(0), ChrW(10), ChrW(13), " "c)
         If comando.Length < 6 OrElse Not comando.StartsWith("<") OrElse comando.Chars(4) <> ">" Then Return ""
         Dim pre As String = comando.Substring(0, 5)
         Dim parti() As String = comando.Substring(5).Split(";"c)
@@ -138,7 +141,7 @@ Public Class ApDevice
                 Case "GA" : righe.Add("GA;" & Orologio().ToString("yyMMddHHmmss"))
                 Case "DA"
                     Dim t As DateTime
-                    If DateTime.TryParseExact(arg, "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
+                    If DateTime.TryParseExact("20" & arg, "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
                         Scarto = t - Now
                         righe.Add("DA;" & arg)
                     Else
@@ -171,13 +174,15 @@ Public Class ApDevice
                     End If
                 Case "RT"
                     Dim t As DateTime
-                    If DateTime.TryParseExact(arg, "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
+                    If DateTime.TryParseExact("20" & arg, "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, t) Then
                         Puntatore = t.AddSeconds(1)
                         righe.Add("RT;" & arg)
                     Else
                         righe.Add("RT;?")
                     End If
-                Case "RN"   ' up to 20 records from the read pointer on
+                Case "RN"   ' up to 20 records from the read pointer on; RN;0 sends the last ones again
+                    If arg = "0" Then Puntatore = inizioLotto
+                    inizioLotto = Puntatore
                     Dim lista = Registrati(Puntatore, 20)
                     For Each r In lista
                         righe.Add(String.Format("<{0:000}>M;", r.Value.Indirizzo) & Record(r.Value, r.Key))
@@ -255,7 +260,7 @@ Public Class ApDevice
                                         ricevuto &= Encoding.GetEncoding(28591).GetString(buf, 0, n)
                                         While ricevuto.Contains(vbCr)
                                             Dim risposta As String = Rispondi(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
-                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1).TrimStart(ChrW(10))
+                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1)
                                             If risposta <> "" Then
                                                 Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
                                                 s.Write(b, 0, b.Length)
