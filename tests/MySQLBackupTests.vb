@@ -225,7 +225,8 @@ Friend Class Dialoghi
             Dim tipo As Type = finestra.GetType()
             If tipo.Name = "MessageBoxForm" AndAlso finestra.Visible Then
                 Testi.Add(CStr(tipo.GetField("msgbox_text", campo).GetValue(finestra)))
-                finestra.DialogResult = If(CType(tipo.GetField("msgbox_buttons", campo).GetValue(finestra), MessageBoxButtons) = MessageBoxButtons.YesNo, DialogResult.Yes, DialogResult.OK)
+                Dim tasti As MessageBoxButtons = CType(tipo.GetField("msgbox_buttons", campo).GetValue(finestra), MessageBoxButtons)
+                finestra.DialogResult = If(tasti = MessageBoxButtons.YesNo OrElse tasti = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
             ElseIf tipo.Name = "DialogForm" AndAlso finestra.Visible Then
                 Dim dialogo As Object = tipo.GetField("owner", campo).GetValue(finestra)
                 dialogo.GetType().GetField("selectedPath", campo).SetValue(dialogo, Cartella)

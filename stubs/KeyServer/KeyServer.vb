@@ -5,7 +5,7 @@ Imports System.Text
 ''' <summary>
 ''' Stand-in for the licence (hardware key) server that 003's Form_Sok asks on TCP port 15151 to
 ''' switch 21 CFR Part 11 on. The real server proves it holds the key; this one holds none, so it
-''' refuses every request: whatever it is asked, it answers "DENIED".
+''' refuses every request: whatever it is asked first, it answers "DENIED" and hangs up.
 ''' Start: KeyServer.exe [port] (listens on 127.0.0.1, port 15151 unless given).
 ''' </summary>
 Public Module KeyServer
@@ -22,15 +22,17 @@ Public Module KeyServer
             Do
                 Using client As TcpClient = ascolto.AcceptTcpClient(), flusso As NetworkStream = client.GetStream()
                     Dim richiesta(1023) As Byte
-                    Do While flusso.Read(richiesta, 0, richiesta.Length) > 0
+                    flusso.ReadTimeout = 10000
+                    If flusso.Read(richiesta, 0, richiesta.Length) > 0 Then
                         Dim risposta() As Byte = Encoding.ASCII.GetBytes("DENIED")
                         flusso.Write(risposta, 0, risposta.Length)
-                    Loop
+                    End If
                 End Using
             Loop
         Catch ex As SocketException
         Catch ex As ObjectDisposedException
         Catch ex As InvalidOperationException
+        Catch ex As IO.IOException
         End Try
     End Sub
 
