@@ -251,7 +251,7 @@ Partial Public Class MDIParent1
     ''' The machine name is prefixed so the check in the CFR21 toggle matches. On a computer named
     ''' LAB01, "1" is encrypted as "LAB011".
     ''' </summary>
-    Friend Function Cripta_password(ByVal pass As String) As String
+    Friend Shared Function Cripta_password(ByVal pass As String) As String
         Dim passx As String = System.Environment.MachineName & pass
         Return Cripta(passx)
     End Function
@@ -449,6 +449,11 @@ Start:
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
 
         fg_blink = Not fg_blink
+        ' Alarms stored, verified or archived since the last tick (and, in Part 11, the blink) set the bell.
+        If fg_arrivati_nuovi_allarmi Or fg_CFR21_part11 Then
+            fg_arrivati_nuovi_allarmi = False
+            AggiornaListaAllarmi()
+        End If
 
     End Sub
 
