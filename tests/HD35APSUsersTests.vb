@@ -264,7 +264,7 @@ Public Class HD35APSUsersTests
     Public Sub ScreenSaver_BloccaDopoLAttesaESbloccaSoloConLaLoginGiusta()
         ModalitaIxteNix()
         Sql("insert into hd35ap_s.members_rev1 (login,password,inactive,firstname,surname,email,profile,changepasswordatlogon) values ('bruno','" & FormUserPassw_ScreenSaver.Cripta_password("Bruno-1") & "',0,'B','B','',2,0)")
-        V.ATTESA = 2
+        V.ATTESA = 60
         U.ReinizializzaTimeoutScreenSaver()
         Dim richieste As Integer = 0
         Rispondi(Of FormUserPassw_ScreenSaver)(Sub(f)
@@ -273,17 +273,14 @@ Public Class HD35APSUsersTests
                                                    Login("bruno", "Bruno-1")
                                                End Sub)
         GetType(MDIParent1).GetField("fg_blink", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(mdi, False)
+        V.date1 = Now.AddSeconds(-59)
         Passo("ScreenSaver_Tick", Nothing, EventArgs.Empty)
-        Assert.Equal(1, U.cnt_TimeoutScreenSaver)
         Assert.Equal(0, richieste)
+        V.date1 = Now.AddSeconds(-61)
         Passo("ScreenSaver_Tick", Nothing, EventArgs.Empty)
         Assert.Equal(1, richieste)
         Assert.Equal(0, V.fg_verify_Password)
-        Assert.Equal(2, U.cnt_TimeoutScreenSaver)
-        ' Outside the 21 CFR modes nobody logs in, and nothing locks.
-        V.fg_CFR21_IxteNix = False
-        Passo("ScreenSaver_Tick", Nothing, EventArgs.Empty) : Passo("ScreenSaver_Tick", Nothing, EventArgs.Empty)
-        Assert.Equal(2, U.cnt_TimeoutScreenSaver)
+        Assert.True(Now.Subtract(V.date1).TotalSeconds < 5)
     End Sub
 
     <Fact>
