@@ -351,6 +351,27 @@ Public Class HD35APSUsersTests
     End Sub
 
     <Fact>
+    Public Sub Part11_LogoutEnuovoLogin_NellAuditTrail()
+        V.fg_CFR21_part11 = True
+        V.statoConnessione = 0
+        Sql("create database if not exists HD35AP_S")
+        AuditTrail.AddTo_AuditTrail_MySQL(Now.AddDays(-1), "PC", "x", "x", "x")
+        Sql("delete from HD35AP_S.audit_trail_rev2")
+        Rispondi(Of Form_Req_Password)(Sub(p)
+                                           p.TextBox1.Text = "segreta"
+                                           p.Button_Apply.PerformClick()
+                                       End Sub)
+        Rispondi(Of Form_account_user)(Sub(f)
+                                           f.TextBox_Login.Text = "carlo" : f.TextBox_Password.Text = "9876"
+                                           f.Button_OK.PerformClick()
+                                       End Sub)
+        Clicca(mdi.ToolStripLogout)
+        Assert.False(V.fg_chiudi_programma)
+        Assert.Equal("carlo", V.Info_USER.login)
+        Assert.Equal({"anna", "carlo"}, CStr(Sql("select group_concat(user order by date_time_double) from HD35AP_S.audit_trail_rev2")).Split(","c))
+    End Sub
+
+    <Fact>
     Public Sub Part11_ProfiliEMenu()
         Leggi_abilitazioni_database()
         Sql("update hd35ap_s.abilitazioni set n19=0, n18=1 where profile=0")
