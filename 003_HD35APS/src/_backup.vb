@@ -157,7 +157,8 @@ Partial Public Class MDIParent1
         ' arg (could be empty if /input= was not passed to the application)
         Variabili.RigaDiComando = arg.Trim
         ' Le modalità del programma, separate da ";" (es. /input=IxteNix;demo): IxteNix verifica gli
-        ' utenti di members_rev1 (in FormUserPassw_ScreenSaver sotto il nome BurgerKing), demo blocca.
+        ' utenti di members_rev1 (in FormUserPassw_ScreenSaver sotto il nome BurgerKing); demo blocca
+        ' utenti, audit trail e alcune lingue.
         Dim modalita() As String = RigaDiComando.ToLowerInvariant.Split(";"c)
         fg_CFR21_IxteNix = modalita.Contains("ixtenix")
         fg_CFR21_BurgerKing = fg_CFR21_IxteNix
