@@ -34,6 +34,8 @@ Public Class HD35APSDeviceTests
     ''' <summary>Disconnects as the user does, then stops the access point.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
+        ' The program waits, its loop stopped, for the next test of this class.
+        If f IsNot Nothing Then f.Timer1.Stop() : f.Timer3.Stop()
         V.fg_CFR21_part11 = False
         dialoghi.Dispose()
         If ap IsNot Nothing Then ap.Ferma()
@@ -74,6 +76,8 @@ Public Class HD35APSDeviceTests
             Gira(Function() V.fg_user_on)
             ' The main loop's 100 ms, shortened so that a test runs the connect sequence in seconds.
             f.Timer1.Interval = 10
+        Else
+            f.Timer1.Start() : f.Timer3.Start()
         End If
         V.TipoConnessione = "2" : V.TcpAddress = "127.0.0.1" : V.TcpPort = porta.ToString
         ' The alarm list the program created at its start, without this access point's alarms.

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Partial Public Class MDIParent1
     Inherits System.Windows.Forms.Form
 
@@ -31,7 +29,6 @@ Partial Public Class MDIParent1
 
     Private Sub ParseRiga(ByVal riga As String)
         Dim f() As String = riga.Split(";"c)
-        Dim addr As Integer = CInt(riga.Substring(1, 3))
         Dim cmd As String = f(0).Substring(5)
         Dim esito As Integer = If(f.Length > 1 AndAlso f(1) = "?", 3, 2)
         Select Case cmd
@@ -132,11 +129,11 @@ Partial Public Class MDIParent1
     Private Sub ReteConnessa()
         Dim mac As String = Info_AP(matr).MacAddress
         For Each elenco As String In {"GroupsList", "GraphsList", "DevicesList"}
-            If File.Exists(DirectoryIni & elenco & mac & ".txt") = False Then
-                File.WriteAllText(DirectoryIni & elenco & mac & ".txt", "")
+            If System.IO.File.Exists(DirectoryIni & elenco & mac & ".txt") = False Then
+                System.IO.File.WriteAllText(DirectoryIni & elenco & mac & ".txt", "")
             End If
         Next
-        If File.Exists(DirectoryIni & "SetupView" & mac & ".txt") = False Then
+        If System.IO.File.Exists(DirectoryIni & "SetupView" & mac & ".txt") = False Then
             Config_view_base(mac)
         End If
         ListaDevice(matrView) = New List(Of Integer)

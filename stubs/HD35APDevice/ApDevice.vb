@@ -6,11 +6,6 @@
 ' and the download (RP/RT, RN) returns those stored records; readings above a channel's upper
 ' threshold are the alarm list (RA). A set command the stand-in does not model is stored, and the
 ' same command without arguments reads it back.
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-Imports System.Threading
 
 Public Class ApDevice
 
