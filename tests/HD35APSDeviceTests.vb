@@ -65,6 +65,8 @@ Public Class HD35APSDeviceTests
                 b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
             End Using
             File.WriteAllLines(cartella & "ConnectionType.txt", {"2", "127.0.0.1", porta.ToString, ""})
+            ' A new start: a main window that other tests left is gone.
+            HD35AP_S.My.MyProject.Forms.MDIParent1 = Nothing
             HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
             V.DirectoryDati = cartella
             V.fg_first_Mysql_connection = False
