@@ -15,7 +15,7 @@ Imports V = HD35RAP_S_EMAIL.Variabili
 ''' Message boxes are answered by Dialoghi, as in the other tests.
 ''' </summary>
 Public Class HD35APSDeviceTests
-    Implements IDisposable
+    Implements IDisposable, IClassFixture(Of FinestraPrincipale)
 
     Private Const IMPOSTAZIONI As String =
         "ap=A1B2C3D4;HD35AP;12345678;2.10;2020/01/15;AP_LAB;LAB;{livello};{password}" & vbLf &
@@ -66,7 +66,7 @@ Public Class HD35APSDeviceTests
             End Using
             File.WriteAllLines(cartella & "ConnectionType.txt", {"2", "127.0.0.1", porta.ToString, ""})
             ' A new start: a main window that other tests left is gone.
-            HD35AP_S.My.MyProject.Forms.MDIParent1 = Nothing
+            FinestraPrincipale.Ritira()
             HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
             V.DirectoryDati = cartella
             V.fg_first_Mysql_connection = False
@@ -120,6 +120,7 @@ Public Class HD35APSDeviceTests
     Public Sub Monitor_ShowsTheMeasuresOfTheEndDevices()
         Avvia()
         Connetti()
+        V.Info_NET(0, 2).ch_vect(0).Meas = 0 ' the value the last access point sent
         Gira(Function() V.Info_NET(0, 2).ch_vect(0).Meas <> 0)
         Dim atteso As Double = ap.Misura(ap.Nodi(1), 0, V.Info_NET(0, 2).Date_Time)
         Assert.Equal(atteso, V.Info_NET(0, 2).ch_vect(0).Meas, 1)
@@ -166,6 +167,7 @@ Public Class HD35APSDeviceTests
         f.Button8.PerformClick()
         Gira(Function() V.fg_parsing_enable AndAlso ap.Gruppo = "CELLA")
         Assert.Contains("<000>D6;CELLA", f.ListBoxTx.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+        f.ViewSerialCommandToolStripMenuItem.PerformClick() ' the console closed again
     End Sub
 
     <Fact>

@@ -28,6 +28,7 @@ Public Class HD35APSSetupTests
         V.fg_MySQL_Connect = False
         V.matr = 0
         V.addr_AP = "<000>"
+        V.fgLeggiInfoLORA_inviato = False : V.fgLeggiInfoAPW_inviato = False
         V.Info_AP(0).InstrType = "AP" : V.Info_AP(0).MacAddress = "1234" : V.Info_AP(0).Environment = "2"
         For i As Integer = 0 To 255
             V.Info_NET(0, i).Present = False
@@ -41,6 +42,7 @@ Public Class HD35APSSetupTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f IsNot mdi Then f.Dispose()
         Next
+        FinestraPrincipale.Ritira()
         Directory.Delete(cartella, True)
     End Sub
 
@@ -144,6 +146,7 @@ Public Class HD35APSSetupTests
     <Fact>
     Public Sub ImpostaLORA_AperturaLegge_ApplySpedisceDueChiavi()
         V.Info_AP(0).LORA_DeviceEui = "0011223344556677" : V.Info_AP(0).LORA_AppEui = "8899AABBCCDDEEFF"
+        V.statoLeggiInfoLORA = 0 ' as the menu does before it opens the form
         Dim f As FormImposta_LORA = HD35AP_S.My.MyProject.Forms.FormImposta_LORA
         f.Show()
         Application.DoEvents()
@@ -259,6 +262,7 @@ Public Class HD35APSSetupTests
     Public Sub ImpostaAPW_LetturaRiempie_ApplySpedisceUtenteEServerSmtp()
         V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).APW_smtp_user = "ap@lab" : V.Info_AP(0).APW_smtp_server = "smtp.lab"
         V.Info_AP(0).APW_emailperiod = "0" : V.Info_AP(0).APW_ftpperiod = "0" : V.Info_AP(0).APW_language = "1"
+        V.statoLeggiInfoAPW = 0 ' as the menu does before it opens the form
         Dim f As FormImposta_APW = HD35AP_S.My.MyProject.Forms.FormImposta_APW
         f.Show()
         Application.DoEvents()

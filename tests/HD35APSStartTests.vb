@@ -24,6 +24,7 @@ Public Class HD35APSStartTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        FinestraPrincipale.Ritira()
         dialoghi.Dispose()
         Directory.Delete(cartella, True)
     End Sub
@@ -38,6 +39,7 @@ Public Class HD35APSStartTests
     ''' <summary>The start: the settings of DirectoryIni, then the main window shown until Shown has run.</summary>
     Private Function Avvia() As MDIParent1
         chiuso = False
+        FinestraPrincipale.Ritira()
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
         V.fg_user_on = False
         Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
@@ -130,4 +132,24 @@ Public Class HD35APSStartTests
         Assert.True(V.fg_first_Mysql_connection)
     End Sub
 
+End Class
+
+''' <summary>
+''' Ends the main window that a test class leaves behind: its timers stopped and hidden, and
+''' My.Forms makes a new one at its next use, so that no class runs on another's window.
+''' </summary>
+Public Class FinestraPrincipale
+    Implements IDisposable
+
+    Public Shared Sub Ritira()
+        Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.m_MDIParent1
+        If f Is Nothing Then Return
+        f.Timer1.Stop() : f.Timer3.Stop() : f.Timer4.Stop()
+        If Not f.IsDisposed Then f.Hide()
+        HD35AP_S.My.MyProject.Forms.m_MDIParent1 = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ritira()
+    End Sub
 End Class

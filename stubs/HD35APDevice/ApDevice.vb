@@ -7,7 +7,7 @@
 ' threshold are the alarm list (RA). A set command the stand-in does not model is stored, and the
 ' same command without arguments reads it back.
 
-Public Class ApDevice
+Partial Public Class ApDevice
 
     Public Class Canale
         Public Tipo, Unita, Risoluzione As Integer
@@ -86,6 +86,7 @@ Public Class ApDevice
 
     ' "yyMMddHHmmss;n;mask;" and status;type;raw;unit;res for each channel.
     Private Function Record(ByVal n As Nodo, ByVal t As DateTime) As String
+        t = t.AddTicks(-(t.Ticks Mod TimeSpan.TicksPerSecond))   ' a record's time has whole seconds
         Dim sb As New StringBuilder(t.ToString("yyMMddHHmmss") & ";" & n.Canali.Count & ";" & ((1 << n.Canali.Count) - 1))
         For ch As Integer = 0 To n.Canali.Count - 1
             Dim c As Canale = n.Canali(ch)
