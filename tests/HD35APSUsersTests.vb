@@ -42,6 +42,7 @@ Public Class HD35APSUsersTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        FinestraPrincipale.Ritira()
         dialoghi.Dispose()
         inAttesa.ForEach(Sub(t) t.Dispose())
         inAttesa.Clear()
@@ -464,6 +465,33 @@ Public Class HD35APSUsersTests
         r.Show()
         Assert.Contains("PC: " & Environment.MachineName, r.TextBox1.Text)
         r.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AttivazioneModuli_IlFileActVieneRifiutato_NienteSiAttiva()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        V.Info_AP(0).InstrSN = "12345678" : V.Info_AP(0).Level = "0"
+        V.fg_save_cfr21 = -1
+        Dim modulo As New DataTable("Modulo")
+        For i As Integer = 0 To 13
+            modulo.Columns.Add("c" & i)
+        Next
+        modulo.Rows.Add("12345678", "", "", "", "", "", "", "", "", "", "", "", "HD35AP CFR21", "0123456789ABCDEF")
+        modulo.WriteXml(cartella & "cfr21.act", XmlWriteMode.WriteSchema)
+        dialoghi.NomeFile = cartella & "cfr21.act"
+        Clicca(mdi.AttivazioneprodottiToolStripMenuItem)
+        Dim f As FormAttivazioneModuli = HD35AP_S.My.MyProject.Forms.FormAttivazioneModuli
+        f.bt_1.PerformClick()
+        Assert.Equal(cartella & "cfr21.act", f.TextBox1.Text)
+        Assert.Equal({HD35RAP_S_EMAIL.Dizionario.StringaTesto(3574)}, dialoghi.Testi)
+        Assert.Equal(-1, V.FlagTerminatoAggiornamento)
+        Assert.Equal(-1, V.fg_save_cfr21)
+        ' The activation steps send nothing, and the form closes without asking.
+        Passo("ImpostazioneAP_PLUS")
+        Assert.Equal(0, mdi.ListBox_SerCmd.Items.Count)
+        f.bt_2.PerformClick()
+        Assert.False(f.Visible)
+        Assert.Single(dialoghi.Testi)
     End Sub
 
 End Class

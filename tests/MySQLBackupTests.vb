@@ -210,13 +210,16 @@ End Class
 
 ''' <summary>
 ''' Closes the modal dialogs of the form under test as a user would: a MessageBox is answered Yes
-''' (or OK), its text kept in Testi; a FolderBrowserDialog chooses Cartella and is closed with OK.
+''' (or OK), its text kept in Testi; a FolderBrowserDialog chooses Cartella and is closed with OK;
+''' an OpenFileDialog opens NomeFile.
 ''' It reads Mono's dialog windows (MessageBoxForm, CommonDialog's DialogForm) by reflection.
 ''' </summary>
 Friend Class Dialoghi
     Implements IDisposable
     Public ReadOnly Testi As New List(Of String)
     Public Cartella As String
+    ''' <summary>The file that an open-file dialog opens.</summary>
+    Public NomeFile As String
     ''' <summary>What a user does in any other modal window (a log-in, a password), when set.</summary>
     Public Altro As Action(Of Form)
     Private WithEvents orologio As New Timer With {.Interval = 50, .Enabled = True}
@@ -231,6 +234,12 @@ Friend Class Dialoghi
                 finestra.DialogResult = If(bottoni = MessageBoxButtons.YesNo OrElse bottoni = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
             ElseIf tipo.Name = "DialogForm" AndAlso finestra.Visible Then
                 Dim dialogo As Object = tipo.GetField("owner", campo).GetValue(finestra)
+                If TypeOf dialogo Is FileDialog Then
+                    ' A file dialog: the file's name typed in its box, then Open.
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", campo).GetValue(dialogo), ComboBox).Text = NomeFile
+                    CType(GetType(FileDialog).GetField("openSaveButton", campo).GetValue(dialogo), Button).PerformClick()
+                    Continue For
+                End If
                 dialogo.GetType().GetField("selectedPath", campo).SetValue(dialogo, Cartella)
                 finestra.DialogResult = DialogResult.OK
             ElseIf Altro IsNot Nothing AndAlso finestra.Modal AndAlso finestra.Visible Then

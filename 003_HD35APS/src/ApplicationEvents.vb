@@ -21,9 +21,10 @@ Namespace My
             NOME_EVTAVIA = NOME_DELTALOG
             NomeDelMioPC = Environment.MachineName
             CR = vbCr
-            ' No instrument link and no 21 CFR user logged in yet.
+            ' No instrument link, no 21 CFR user logged in and no module activation pending yet.
             fg_connect = True
             stato_login_21CFR = -1
+            FlagTerminatoAggiornamento = -1
             ' Key of the saved MySQL passwords (RijndaelSimple).
             passPhrase = "PASSPHRASE_PLACEHOLDER"
             saltValue = "SALT_PLACEHOLDER"
