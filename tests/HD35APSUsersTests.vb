@@ -470,6 +470,7 @@ Public Class HD35APSUsersTests
     <Fact>
     Public Sub AttivazioneModuli_IlFileActVieneRifiutato_NienteSiAttiva()
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        V.DirectoryDati = cartella
         V.Info_AP(0).InstrSN = "12345678" : V.Info_AP(0).Level = "0"
         V.fg_save_cfr21 = -1
         Dim modulo As New DataTable("Modulo")
@@ -492,6 +493,114 @@ Public Class HD35APSUsersTests
         f.bt_2.PerformClick()
         Assert.False(f.Visible)
         Assert.Single(dialoghi.Testi)
+    End Sub
+
+    ''' <summary>
+    ''' The program's start as HD35APSStartTests runs it, with 21 CFR Part 11 on as its check
+    ''' would have set it; returns once Shown has ended (fg_user_on).
+    ''' </summary>
+    Private Function AvviaPart11() As MDIParent1
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "white.png"), cartella & "white.png", True)
+        FinestraPrincipale.Ritira()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        V.fg_CFR21_part11 = True
+        V.fg_first_Mysql_connection = False : V.fg_Email_send = False
+        ' A new process: no user, no profiles read, no connection to the database yet.
+        V.Info_USER = New V.InfoUser
+        V.dt_user = Nothing : V.dt_superuser = Nothing : V.dt_admin = Nothing
+        V.MySQL_Connection.Close()
+        V.fg_MySQL_Connect = False
+        V.fg_user_on = False
+        Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+        f.Show()
+        MySQLBackupTests.Attendi(Function() V.fg_user_on)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Part11_AccessoAllAvvio_UtenteProfiloEAuditTrail()
+        ' The administrator registered an operator whose first password must be changed.
+        V.fg_CFR21_part11 = True
+        Rispondi(Of Form_Req_Password)(Sub(p)
+                                           p.TextBox1.Text = "segreta"
+                                           p.Button_Apply.PerformClick()
+                                       End Sub)
+        NuovoUtente("bruno", "Bruno-1", 0)
+        Leggi_abilitazioni_database()
+        Sql("update hd35ap_s.abilitazioni set n19=0 where profile=0")
+        Sql("create database if not exists HD35AP_S")
+        AuditTrail.AddTo_AuditTrail_MySQL(Now, "PC", "x", "x", "x")
+        Sql("delete from HD35AP_S.audit_trail_rev2 where user='bruno'")
+        Dim tentativi As Object = Nothing
+        Rispondi(Of Form_account_user)(Sub(a)
+                                           a.TextBox_Login.Text = "bruno" : a.TextBox_Password.Text = "bruno-1"
+                                           a.Button_OK.PerformClick()
+                                           Using c As MySqlConnection = Form_account_user.NuovaConnessione()
+                                               tentativi = New MySqlCommand("select retry from hd35ap_s.members_rev1 where login='bruno'", c).ExecuteScalar()
+                                           End Using
+                                           a.TextBox_Password.Text = "Bruno-1"
+                                           a.Button_OK.PerformClick()
+                                           a.TextBox_NuovaPassword.Text = "Bruno-2" : a.TextBox_ConfermaPassword.Text = "Bruno-2"
+                                           a.Button_OK.PerformClick()
+                                       End Sub)
+        Try
+            Dim f As MDIParent1 = AvviaPart11()
+            Assert.Equal({HD35RAP_S_EMAIL.Dizionario.StringaTesto(5613)}, dialoghi.Testi)
+            Assert.Equal(1, CInt(tentativi))
+            Assert.Equal("bruno", V.Info_USER.login)
+            Assert.Equal(0, V.stato_login_21CFR)
+            Assert.False(V.fg_chiudi_programma)
+            Assert.Equal(0, CInt(Sql("select retry from hd35ap_s.members_rev1 where login='bruno'")))
+            Assert.Equal(Form_Req_Password.Cripta_password("Bruno-2"), CStr(Sql("select password from hd35ap_s.members_rev1 where login='bruno'")))
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3362), CStr(Sql("select category from HD35AP_S.audit_trail_rev2 where user='bruno'")))
+            ' The operator opens Tools: no CFR21 menu, no firmware loader (n19=0), the terminal allowed, no session manager.
+            Clicca(f.ToolsMenu)
+            Assert.False(f.ToolStripMenuItem_CFR21.Enabled)
+            Assert.False(f.ToolStripMenuItem7.Enabled)
+            Assert.True(f.HIDterminalToolStripMenuItem.Enabled)
+            Assert.False(f.SessionManagerMySQLToolStripMenuItem.Enabled)
+        Finally
+            Using c As MySqlConnection = Form_account_user.NuovaConnessione()
+                Call New MySqlCommand("update hd35ap_s.abilitazioni set n19=1", c).ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Part11_Accesso_BloccatoDopoITentativiOSeInattivo()
+        V.fg_CFR21_part11 = True
+        Rispondi(Of Form_Req_Password)(Sub(p)
+                                           p.TextBox1.Text = "segreta"
+                                           p.Button_Apply.PerformClick()
+                                       End Sub)
+        NuovoUtente("bruno", "Bruno-1", 0)
+        Sql("update hd35ap_s.members_rev1 set changepasswordatlogon=0")
+        Dim accedi = Sub(password() As String)
+                         Rispondi(Of Form_account_user)(Sub(a)
+                                                            For Each p As String In password
+                                                                a.TextBox_Login.Text = "bruno" : a.TextBox_Password.Text = p
+                                                                a.Button_OK.PerformClick()
+                                                            Next
+                                                            If a.Visible Then a.Button_Exit.PerformClick()
+                                                        End Sub)
+                         HD35AP_S.My.MyProject.Forms.Form_account_user.ShowDialog()
+                     End Sub
+        ' Two attempts allowed: after two wrong passwords the right one is refused too.
+        V.Info_CFR21.check_psw_corretta_tentativi = True : V.Info_CFR21.value_psw_corretta_tentativi = 2
+        Try
+            accedi({"x", "y", "Bruno-1"})
+            Dim errata As String = HD35RAP_S_EMAIL.Dizionario.StringaTesto(5613), bloccato As String = HD35RAP_S_EMAIL.Dizionario.StringaTesto(5614)
+            Assert.Equal({errata, errata, bloccato}, dialoghi.Testi)
+            Assert.True(V.fg_chiudi_programma)
+            ' An inactive account is refused whatever the password, its attempts not counted.
+            Sql("update hd35ap_s.members_rev1 set retry=0, inactive=1")
+            accedi({"Bruno-1"})
+            Assert.Equal(bloccato, dialoghi.Testi.Last)
+            Assert.True(V.fg_chiudi_programma)
+            Assert.Equal(0, CInt(Sql("select retry from hd35ap_s.members_rev1 where login='bruno'")))
+        Finally
+            V.Info_CFR21 = New V.InfoCfr21
+        End Try
     End Sub
 
 End Class

@@ -235,9 +235,11 @@ Friend Class Dialoghi
             ElseIf tipo.Name = "DialogForm" AndAlso finestra.Visible Then
                 Dim dialogo As Object = tipo.GetField("owner", campo).GetValue(finestra)
                 If TypeOf dialogo Is FileDialog Then
-                    ' A file dialog: the file's name typed in its box, then Open.
+                    ' A file dialog: the file's name typed in its box, then Open (after this tick, so that a
+                    ' message box Open shows is answered by the next one).
                     CType(GetType(FileDialog).GetField("fileNameComboBox", campo).GetValue(dialogo), ComboBox).Text = NomeFile
-                    CType(GetType(FileDialog).GetField("openSaveButton", campo).GetValue(dialogo), Button).PerformClick()
+                    Dim apri As Button = CType(GetType(FileDialog).GetField("openSaveButton", campo).GetValue(dialogo), Button)
+                    finestra.BeginInvoke(Sub() apri.PerformClick())
                     Continue For
                 End If
                 dialogo.GetType().GetField("selectedPath", campo).SetValue(dialogo, Cartella)

@@ -155,6 +155,9 @@ Public Class Form_account_user
     End Sub
 
     Private Sub Concludi()
+        ' At start the log-in comes before Shown's connection: the program's connection opens here,
+        ' for the audit trail below and the profiles that Shown reads next.
+        If Not fg_MySQL_Connect Then MySQL_Connection = NuovaConnessione() : fg_MySQL_Connect = True
         stato_login_21CFR = CInt(Val(Info_USER.profile))
         fg_chiudi_programma = False
         Info_Activity.computer = Environment.MachineName
