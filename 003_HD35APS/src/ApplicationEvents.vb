@@ -31,6 +31,8 @@ Namespace My
             passwordIterations = 2
             initVector = "@1B2c3D4e5F6g7H8"
             keySize = 256
+            ' The HD208 of connection type 3: the stand-in stubs/HD208Device while HD208_PORT is set.
+            HD208Device.HD208Usb.Collega(VID_HD208, PID_HD208_B)
 
             ' Language menu: "ENG" + CR on the first start.
             If Not File.Exists(DirectoryIni & "Language.txt") Then File.WriteAllText(DirectoryIni & "Language.txt", "ENG" & CR, Encoding.UTF8)

@@ -466,7 +466,7 @@ Partial Public Class MDIParent1
                     safetyArray.Add(m_comboHD208List.Items(i).ToString())
                 Next
 
-                arrDeviceHID_HD208 = loaderHID_HD208.GetDevices()
+                arrDeviceHID_HD208 = loaderHID_HD208.GetDevices().ToArray()
 
                 ' One device gives a count of 1, and several give length minus 1. Together with
                 ' Math.Min, the loop covers indices 0..length-1; for example, 3 devices give a

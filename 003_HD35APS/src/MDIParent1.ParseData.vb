@@ -44,6 +44,14 @@ Partial Public Class MDIParent1
                 Parsing_DumpMemory(riga, True, False, Nothing)
                 varRN += 1
                 Exit Sub
+            Case "0"    ' "<000>0;P0": the HD208 answers P0 so (Connecting_HID_208 waits for it)
+                If f.Length > 1 AndAlso f(1) = "P0" Then ParseRiga(f(0).Substring(0, 5) & "P0;0")
+                Exit Sub
+            Case "GI"   ' GI;session;session...: the HD208's log sessions, listed by FormScaricoDati_HD208
+                listaSessioniLog = String.Join(";", f.Skip(1))
+                varGI = f.Length - 1
+                If fg_req_GI = 1 Then fg_req_GI = esito
+                Exit Sub
         End Select
         If esito = 2 Then
             Select Case cmd

@@ -54,6 +54,8 @@ Partial Public Class MDIParent1
         If SetAllED_state >= 0 Then ImpostazioniAllED()
         If set_All_userCode >= 0 Then ImpostazioniAllUserCode()
         If fg_leggiInfo_SetupUser <> 0 Then ImpostazioniUSER()
+        ' The HD208's log sessions (File > dump, connection type 3), then FormScaricoDati_HD208.
+        If fg_req_GI >= 0 Then LeggiSessioniLogHD208()
         ' The e-mail flags of an end device are steps 20 and 30 of its setup (they end at 21 and 31).
         If SetED_state = 20 Then ImpostazioniAlarm_Battery_RFEmail()
         If SetED_state = 30 Then ImpostazioniAlarm_MeasuresEmail()

@@ -1,0 +1,165 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Windows.Forms
+Imports MySql.Data.MySqlClient
+Imports HD35AP_S
+Imports HD208Device
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' 003's jobs with an HD208 (connection type 3, USB HID through HidSharp): MDIParent1 against the
+''' HD208 stand-in (stubs/HD208Device), reached as the program's start plugs it in (HD208_PORT),
+''' and the MariaDB on 127.0.0.1 (root/root).
+''' </summary>
+Public Class HD35APSHD208Tests
+    Implements IDisposable, IClassFixture(Of FinestraPrincipale)
+
+    Private Const IMPOSTAZIONI As String =
+        "ap=00D208A1;HD208;20800001;1.20;2021/03/10;HD208_LAB;LAB;0;" & vbLf &
+        "ed=1;ED;HD208;20800001;00D208A1;1.20;2021/03/10;LAB;HD208_LAB;60;0/0/1/20/3/40,1/2/1/50/8/90" & vbLf &
+        "history=1"
+    Private Shared ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd208_" & Guid.NewGuid().ToString("N")) & "/"
+    Private Shared originale As HidSharp.DeviceList
+    Private Shared f As MDIParent1
+    Private ReadOnly dialoghi As New Dialoghi()
+    Private hd208 As HD208Device.HD208Device
+
+    Public Sub New()
+        Sql("DROP DATABASE IF EXISTS ap_00d208a1")
+    End Sub
+
+    ''' <summary>Disconnects as the user does, stops the HD208 and unplugs it.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
+        If f IsNot Nothing Then f.Timer1.Stop() : f.Timer3.Stop()
+        For Each finestra As Form In {HD35AP_S.My.MyProject.Forms.m_FormScaricoDati_HD208}
+            If finestra IsNot Nothing Then finestra.Close()
+        Next
+        dialoghi.Dispose()
+        If hd208 IsNot Nothing Then hd208.Ferma()
+        Environment.SetEnvironmentVariable("HD208_PORT", Nothing)
+        GetType(HidSharp.DeviceList).GetProperty("Local").GetSetMethod(True).Invoke(Nothing, {originale})
+    End Sub
+
+    Private Shared Function Sql(testo As String) As Object
+        Using c As New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=root;Allow User Variables=True")
+            c.Open()
+            Return New MySqlCommand(testo, c).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Starts the HD208 on a free port and plugs it in as the program's start does with HD208_PORT
+    ''' set; the program (connection type 3) starts once for the class.
+    ''' </summary>
+    Private Sub Avvia()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim porta As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        hd208 = New HD208Device.HD208Device("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI)
+        hd208.Avvia()
+        If originale Is Nothing Then originale = HidSharp.DeviceList.Local
+        Environment.SetEnvironmentVariable("HD208_PORT", porta.ToString)
+        If f Is Nothing Then
+            Directory.CreateDirectory(cartella)
+            Using b As New Bitmap(8, 8)
+                b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
+            End Using
+            File.WriteAllLines(cartella & "ConnectionType.txt", {"3", "127.0.0.1", "0", ""})
+            FinestraPrincipale.Ritira()
+            HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+            V.DirectoryDati = cartella
+            V.fg_first_Mysql_connection = False
+            V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+            V.fg_user_on = False
+            V.fg_connect = True
+            f = HD35AP_S.My.MyProject.Forms.MDIParent1
+            f.Show()
+            Gira(Function() V.fg_user_on)
+            f.Timer1.Interval = 10
+        Else
+            HD208Usb.Collega(HD35AP_S.HD208.VID_HD208, HD35AP_S.HD208.PID_HD208_B)
+            f.UpdateDeviceList()
+            f.Timer1.Start() : f.Timer3.Start()
+        End If
+        V.TipoConnessione = "3"
+        V.fg_req_password_start_program = False
+    End Sub
+
+    Private Sub Gira(condizione As Func(Of Boolean), Optional secondi As Integer = 90)
+        Dim limite As Date = Now.AddSeconds(secondi)
+        Do Until condizione() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+        Assert.True(condizione())
+    End Sub
+
+    Private Sub Connetti()
+        f.Strip_Connet.PerformClick()
+        Try
+            Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0, 40)
+        Catch
+            File.WriteAllText("/tmp/h208diag.txt", "stato=" & V.statoConnessione & " ini=" & V.GetIni_NET & " connect=" & V.fg_connect & " rx=" & f.m_hexEditReceive.Text & " q=" & f.ListBox_SerCmd.Items.Count & " tx=" & f.TextBox10.Text)
+            Throw
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Connect_ReadsTheHD208OverUsb_Disconnect()
+        Avvia()
+        Assert.Equal({"HD208-" & Environment.GetEnvironmentVariable("HD208_PORT")}, f.m_comboHD208List.Items.Cast(Of String))
+        Connetti()
+        Assert.Equal("00D208A1", V.Info_AP(0).MacAddress)
+        Assert.Equal("HD208", V.Info_AP(0).InstrModel)
+        Assert.Equal("HD208_LAB", V.dataTable_Info(0).Rows(0)("UserCode"))
+        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='ap_00d208a1' AND table_name='ed_00d208a1'")))
+        f.Strip_Connet.PerformClick()
+        Assert.Equal(0, V.statoConnessione)
+    End Sub
+
+    <Fact>
+    Public Sub DumpMenu_ListsTheLogSessionsOfTheHD208()
+        Avvia()
+        hd208.Rispondi("<001>LE")   ' the memory erased once on the device: a second session
+        Connetti()
+        f.ScaricodatiAPToolStripMenuItem.PerformClick()
+        Gira(Function() HD35AP_S.My.MyProject.Forms.m_FormScaricoDati_HD208 IsNot Nothing AndAlso HD35AP_S.My.MyProject.Forms.FormScaricoDati_HD208.Visible)
+        Assert.Equal(hd208.Sessioni.Select(Function(t) t.ToString("yyyy/MM/dd HH:mm:ss")), HD35AP_S.My.MyProject.Forms.FormScaricoDati_HD208.ListBox1.Items.Cast(Of String))
+        Assert.True(f.Dumpdati_HD208.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ImportLog_StoresTheLoggedRecordsInTheHD208Database()
+        Avvia()
+        Connetti()
+        ' A log file saved from the HD208: its stored records from the first one on.
+        hd208.Rispondi("<000>RP;1")
+        Dim log As String = hd208.Rispondi("<000>RN").Replace(vbLf, "")
+        Dim righe() As String = log.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries).Where(Function(r) r.StartsWith("<001>M;")).ToArray
+        Assert.Equal(20, righe.Length)
+        File.WriteAllText(cartella & "hd208.log", log)
+        Dim esito As String = Nothing
+        dialoghi.Altro = Sub(finestra)
+                             Dim il As FormImportLog = TryCast(finestra, FormImportLog)
+                             If il Is Nothing OrElse esito IsNot Nothing Then Exit Sub
+                             il.ListBox1.Items.Add(cartella & "hd208.log")   ' the file chosen with Open
+                             il.Button_Apply.Enabled = True
+                             il.Button_Apply.PerformClick()
+                             esito = il.Label5.Text
+                             il.Button_Exit.PerformClick()
+                         End Sub
+        f.Dumpdati_HD208.PerformClick()
+        Assert.EndsWith(": 1 / 1", esito)
+        Dim primo As DateTime = DateTime.ParseExact(righe(0).Split(";"c)(1), "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
+        Dim ultimo As DateTime = DateTime.ParseExact(righe.Last.Split(";"c)(1), "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
+        Assert.Equal(20L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_00d208a1.ed_00d208a1 WHERE DATE_TIME BETWEEN '" & primo.ToString("yyyy-MM-dd HH:mm:ss") & "' AND '" & ultimo.ToString("yyyy-MM-dd HH:mm:ss") & "'")))
+        Dim valore As Object = Sql("SELECT MEAS_1 FROM ap_00d208a1.ed_00d208a1 WHERE DATE_TIME = '" & primo.ToString("yyyy-MM-dd HH:mm:ss") & "'")
+        Assert.Equal(hd208.Ap.Misura(hd208.Ap.Nodi(0), 0, primo), CDbl(valore), 1)
+    End Sub
+
+End Class
