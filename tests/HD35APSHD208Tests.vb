@@ -101,12 +101,7 @@ Public Class HD35APSHD208Tests
 
     Private Sub Connetti()
         f.Strip_Connet.PerformClick()
-        Try
-            Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0, 40)
-        Catch
-            File.WriteAllText("/tmp/h208diag.txt", "stato=" & V.statoConnessione & " ini=" & V.GetIni_NET & " connect=" & V.fg_connect & " rx=" & f.m_hexEditReceive.Text & " q=" & f.ListBox_SerCmd.Items.Count & " tx=" & f.TextBox10.Text)
-            Throw
-        End Try
+        Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
     End Sub
 
     <Fact>
@@ -127,6 +122,7 @@ Public Class HD35APSHD208Tests
         Avvia()
         hd208.Rispondi("<001>LE")   ' the memory erased once on the device: a second session
         Connetti()
+        Gira(Function() f.ScaricodatiAPToolStripMenuItem.Enabled)
         f.ScaricodatiAPToolStripMenuItem.PerformClick()
         Gira(Function() HD35AP_S.My.MyProject.Forms.m_FormScaricoDati_HD208 IsNot Nothing AndAlso HD35AP_S.My.MyProject.Forms.FormScaricoDati_HD208.Visible)
         Assert.Equal(hd208.Sessioni.Select(Function(t) t.ToString("yyyy/MM/dd HH:mm:ss")), HD35AP_S.My.MyProject.Forms.FormScaricoDati_HD208.ListBox1.Items.Cast(Of String))
