@@ -14,7 +14,7 @@ Imports V = HD35RAP_S_EMAIL.Variabili
 ''' (stubs/HD35APDevice) over TCP (TipoConnessione 2) and the MariaDB on 127.0.0.1 (root/root).
 ''' Message boxes are answered by Dialoghi, as in the other tests.
 ''' </summary>
-Public Class HD35APSDeviceTests
+Partial Public Class HD35APSDeviceTests
     Implements IDisposable, IClassFixture(Of FinestraPrincipale)
 
     Private Const IMPOSTAZIONI As String =
@@ -92,10 +92,26 @@ Public Class HD35APSDeviceTests
     Private Sub Gira(condizione As Func(Of Boolean), Optional secondi As Integer = 90)
         Dim limite As Date = Now.AddSeconds(secondi)
         Do Until condizione() OrElse Now > limite
-            Application.DoEvents()
+            Try
+                Application.DoEvents()
+            Catch ex As NullReferenceException When ex.TargetSite IsNot Nothing AndAlso ex.TargetSite.DeclaringType.Name = "XplatUIX11"
+                ' Mono's X11 driver lost a control of the window from its handle table (a late release of
+                ' a recreated handle): put them back, as a new start of the program would have them.
+                Ripristina(f)
+            End Try
             Threading.Thread.Sleep(5)
         Loop
         Assert.True(condizione())
+    End Sub
+
+    Private Shared Sub Ripristina(c As Control)
+        Const nascosto As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+        If c.IsHandleCreated AndAlso Control.FromHandle(c.Handle) Is Nothing Then
+            GetType(NativeWindow).GetMethod("AddToTable", nascosto).Invoke(Nothing, {GetType(Control).GetField("window", nascosto).GetValue(c)})
+        End If
+        For Each figlio As Control In c.Controls
+            Ripristina(figlio)
+        Next
     End Sub
 
     Private Sub Connetti()
