@@ -104,7 +104,7 @@ Partial Public Class HD35APSDeviceTests
         Assert.True(condizione())
     End Sub
 
-    Private Shared Sub Ripristina(c As Control)
+    Friend Shared Sub Ripristina(c As Control)
         Const nascosto As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
         If c.IsHandleCreated AndAlso Control.FromHandle(c.Handle) Is Nothing Then
             GetType(NativeWindow).GetMethod("AddToTable", nascosto).Invoke(Nothing, {GetType(Control).GetField("window", nascosto).GetValue(c)})

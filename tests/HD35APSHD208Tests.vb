@@ -93,7 +93,11 @@ Public Class HD35APSHD208Tests
     Private Sub Gira(condizione As Func(Of Boolean), Optional secondi As Integer = 90)
         Dim limite As Date = Now.AddSeconds(secondi)
         Do Until condizione() OrElse Now > limite
-            Application.DoEvents()
+            Try
+                Application.DoEvents()
+            Catch ex As NullReferenceException When ex.TargetSite IsNot Nothing AndAlso ex.TargetSite.DeclaringType.Name = "XplatUIX11"
+                HD35APSDeviceTests.Ripristina(f)   ' Mono's X11 driver lost a control, as in the device tests
+            End Try
             Threading.Thread.Sleep(5)
         Loop
         Assert.True(condizione())
