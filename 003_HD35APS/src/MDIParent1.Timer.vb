@@ -34,7 +34,7 @@ Partial Public Class MDIParent1
             If TipoConnessione = "3" Then LetturaInizialeNetwork_HD208() Else LetturaInizialeNetwork()
             Exit Sub
         End If
-        If statoConnessione <> StatoConnessione.Connesso Then Exit Sub
+        If statoConnessione <> StatoConnessione.StopScaricoDati Then Exit Sub
 
         ' MONITOR della rete
         If TipoConnessione = "3" Then LetturaRicorrenteNetwork_HD208() Else Req_monitor_net()
@@ -54,6 +54,8 @@ Partial Public Class MDIParent1
         If SetAllED_state >= 0 Then ImpostazioniAllED()
         If set_All_userCode >= 0 Then ImpostazioniAllUserCode()
         If fg_leggiInfo_SetupUser <> 0 Then ImpostazioniUSER()
+        ' The HD208's log sessions (File > dump, connection type 3), then FormScaricoDati_HD208.
+        If fg_req_GI >= 0 Then LeggiSessioniLogHD208()
         ' The e-mail flags of an end device are steps 20 and 30 of its setup (they end at 21 and 31).
         If SetED_state = 20 Then ImpostazioniAlarm_Battery_RFEmail()
         If SetED_state = 30 Then ImpostazioniAlarm_MeasuresEmail()
@@ -68,7 +70,7 @@ Partial Public Class MDIParent1
             statoMostrato = statoConnessione
             StatoDellaConnessione()
         End If
-        If fg_req_clock AndAlso statoConnessione = StatoConnessione.Connesso Then
+        If fg_req_clock AndAlso statoConnessione = StatoConnessione.StopScaricoDati Then
             fg_req_clock = False
             Scrivi_orologio()
         End If
