@@ -165,6 +165,7 @@ Partial Public Class HD35APSDeviceTests
     Public Sub Clock_IsSetOnTheAccessPoint()
         Avvia()
         Connetti()
+        Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
         V.ClockImpostato = "300102030405"
         V.fg_req_new_Clock = 0
         V.SetCLOCK_state = 0
@@ -172,6 +173,8 @@ Partial Public Class HD35APSDeviceTests
                  Return V.fg_req_new_Clock = -1
              End Function)
         Assert.Equal(New Date(2030, 1, 2, 3, 4, 5), ap.Orologio(), TimeSpan.FromSeconds(30))
+        ' The audit trail holds the request (the new time) and its outcome.
+        Assert.StartsWith("300102030405,", CStr(Sql("SELECT GROUP_CONCAT(new_data ORDER BY DATE_TIME_DOUBLE) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'")))
     End Sub
 
     <Fact>

@@ -302,10 +302,12 @@ Public Class HD35APSUsersTests
     End Sub
 
     <Fact>
-    Public Sub Demo_BloccaUtentiEAuditTrail()
-        V.demo_program = True
-        Clicca(mdi.Strip_User)
-        Clicca(mdi.Strip_Activity)
+    Public Sub Demo_BloccaUtentiAuditTrailELingue()
+        Dim finestra As MDIParent1 = Avvia(Sub() V.demo_program = True)
+        Assert.False(finestra.FrenchToolStripMenuItem1.Enabled)
+        Assert.False(finestra.UserlanguageToolStripMenuItem.Enabled)
+        Clicca(finestra.Strip_User)
+        Clicca(finestra.Strip_Activity)
         Assert.False(Application.OpenForms.OfType(Of FormUserManagement).Any(Function(f) f.Visible))
         Assert.False(Application.OpenForms.OfType(Of FormAuditTrail).Any(Function(f) f.Visible))
         V.demo_program = False
@@ -314,7 +316,7 @@ Public Class HD35APSUsersTests
                                             aperta = True
                                             f.Close()
                                         End Sub)
-        Clicca(mdi.Strip_User)
+        Clicca(finestra.Strip_User)
         Assert.True(aperta)
     End Sub
 
@@ -496,14 +498,14 @@ Public Class HD35APSUsersTests
     End Sub
 
     ''' <summary>
-    ''' The program's start as HD35APSStartTests runs it, with 21 CFR Part 11 on as its check
-    ''' would have set it; returns once Shown has ended (fg_user_on).
+    ''' The program's start as HD35APSStartTests runs it, in the mode that modo sets as /input= or
+    ''' the licence check would have set it; returns once Shown has ended (fg_user_on).
     ''' </summary>
-    Private Function AvviaPart11() As MDIParent1
+    Private Function Avvia(modo As Action) As MDIParent1
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "white.png"), cartella & "white.png", True)
         FinestraPrincipale.Ritira()
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
-        V.fg_CFR21_part11 = True
+        modo()
         V.fg_first_Mysql_connection = False : V.fg_Email_send = False
         ' A new process: no user, no profiles read, no connection to the database yet.
         V.Info_USER = New V.InfoUser
@@ -544,7 +546,7 @@ Public Class HD35APSUsersTests
                                            a.Button_OK.PerformClick()
                                        End Sub)
         Try
-            Dim f As MDIParent1 = AvviaPart11()
+            Dim f As MDIParent1 = Avvia(Sub() V.fg_CFR21_part11 = True)
             Assert.Equal({HD35RAP_S_EMAIL.Dizionario.StringaTesto(5613)}, dialoghi.Testi)
             Assert.Equal(1, CInt(tentativi))
             Assert.Equal("bruno", V.Info_USER.login)
