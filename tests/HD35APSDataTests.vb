@@ -263,6 +263,27 @@ Public Class HD35APSDataTests
         Assert.Contains("(1/1)", testo)
     End Sub
 
+    <Fact>
+    Public Sub DocumentoPdf_DatiEStatisticheDelVisore()
+        Dati(4)
+        Dim f = Apri()
+        Periodo(f, inizio.AddMinutes(10), inizio.AddMinutes(30))
+        Leggi(f, Dispositivo(f, 1))
+        V.FileNameLogo.nome = "white.png"
+        Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf
+        d.Show()
+        d.CheckBox_stampa_copertina.Checked = False : d.CheckBox_stampa_grafici.Checked = False
+        d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = True
+        d.Button_OK.PerformClick()
+        Dim lettore As New iTextSharp.text.pdf.PdfReader(cartella & "results/temp_page_x_of_y.pdf")
+        Dim testo As String = String.Join("", Enumerable.Range(1, lettore.NumberOfPages).Select(Function(p) Text.Encoding.ASCII.GetString(lettore.GetPageContent(p))))
+        Assert.Equal(2, lettore.NumberOfPages)
+        For Each atteso As String In {"(MEAS_2)", "(51)", "(52)", "(53)", "(max)", "(stddev)"}
+            Assert.Contains(atteso, testo)
+        Next
+        Assert.DoesNotContain("(50)", testo)
+    End Sub
+
     Private Shared Sub Periodo(f As FormViewSQL, da As Date, a As Date)
         ' Pickers 1 and 3 give the day, 2 and 4 the time of day.
         f.DateTimePicker1.Value = da.Date.AddHours(3) : f.DateTimePicker2.Value = Date.Today.AddYears(-1).Add(da.TimeOfDay)

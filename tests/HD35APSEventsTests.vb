@@ -248,6 +248,13 @@ Public Class HD35APSEventsTests
         f.Button15.PerformClick()
         Assert.Equal("Titolo", f.TextBox29.Text)
         Assert.Equal("Titolo", f.Label308.Text)
+        ' Each group keeps its own pair: the first group's restore leaves the third's texts alone.
+        f.TextBox24.Text = "Primo"
+        f.Button3.PerformClick()
+        f.TextBox24.Text = "" : f.TextBox29.Text = "Altro"
+        f.Button7.PerformClick()
+        Assert.Equal({"Primo", "Altro"}, {f.TextBox24.Text, f.TextBox29.Text})
+        Assert.Equal("Primo", f.Label228.Text)
     End Sub
 
 End Class

@@ -188,6 +188,24 @@ Public Class HD35APSFormsBTests
         Clic(f.Button_Firma)
         Assert.Equal(1, CInt(Sql("select status from hd35ap_s.documents")))
         f.Close()
+        ' The verifier answers "not verified" in FormVerificaReport: the approver can then sign nothing.
+        Dim risposto As Boolean = False
+        dialoghi.Altro = Sub(w)
+                             If risposto OrElse TypeOf w IsNot FormVerificaReport Then Return
+                             risposto = True
+                             CType(w, FormVerificaReport).RadioButton2.Checked = True
+                             ' clicked after the tick, which then answers the confirmation
+                             w.BeginInvoke(New Action(AddressOf CType(w, FormVerificaReport).Button_OK.PerformClick))
+                         End Sub
+        For Each utente As String In {"bob", "carl"}
+            V.Info_USER.login = utente
+            f = Apri(Of FormViewPDF)()
+            Clic(f.Button_Firma)
+            f.Close()
+        Next
+        Assert.Equal(2, CInt(Sql("select fg_ver from hd35ap_s.documents")))
+        Assert.Equal(0, CInt(Sql("select fg_app from hd35ap_s.documents")))
+        Assert.Equal(2, CInt(Sql("select status from hd35ap_s.documents")))
     End Sub
 
     <Fact>

@@ -71,6 +71,9 @@ Public Class DocumentPdf
     ''' <summary>OK writes the report with the options chosen here (TableHeader) and shows it, numbered.</summary>
     Protected Overridable Sub Conferma()
         Directory.CreateDirectory(DirectoryIni & "results")
+        ' The data and statistics sections print what the stored-data viewer shows.
+        Dim visore As FormViewSQL = Application.OpenForms.OfType(Of FormViewSQL)().FirstOrDefault()
+        If visore IsNot Nothing Then visore.ScriviDatiReport(DirectoryIni & "resources/data/")
         Call New TableHeader().ManipulatePdf(DirectoryIni & "temp.pdf")
         Me.Close()
         VisualizzaReport(DirectoryIni & "results/temp_page_x_of_y.pdf", Me.Text, Now.ToString)

@@ -113,12 +113,16 @@ Partial Public Class FormImpostaReport
     End Sub
 
     ''' <summary>
-    ''' Button2 saves every cover text, Button14 the two texts of the third group; Button15 brings
-    ''' the saved texts of the third group back.
+    ''' Button2 saves every cover text. Each of the four groups of the page has its pair (texts
+    ''' 3648/3649): the first button saves the group's two texts, the second brings the saved ones back.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click, Button14.Click, Button15.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click, Button3.Click, Button7.Click, Button10.Click, Button6.Click, Button14.Click, Button15.Click, Button12.Click, Button13.Click
         ReinizializzaTimeoutScreenSaver()
-        If sender Is Button2 Then Copertina(True, CampiCopertina()) Else Copertina(sender Is Button14, TextBox29, TextBox28)
+        If sender Is Button2 Then Copertina(True, CampiCopertina()) : Exit Sub
+        Dim salva() As Object = {Button3, Button10, Button14, Button12}
+        Dim gruppi()() As TextBox = {New TextBox() {TextBox24, TextBox23}, New TextBox() {TextBox26, TextBox25}, New TextBox() {TextBox29, TextBox28}, New TextBox() {TextBox31, TextBox30}}
+        Dim gruppo As Integer = Math.Max(Array.IndexOf(salva, sender), Array.IndexOf(New Object() {Button7, Button6, Button15, Button13}, sender))
+        Copertina(salva.Contains(sender), gruppi(gruppo))
     End Sub
 
     ''' <summary>

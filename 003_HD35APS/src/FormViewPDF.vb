@@ -73,12 +73,21 @@ Public Class FormViewPDF
                 Exit Sub
             End If
         End With
-        If Not Form_account_user.VerificaPasswordUtente() Then
+        ' The verifier answers in FormVerificaReport (verified 1, not verified 2), which asks the
+        ' password of the 21 CFR modes itself; the other steps sign after the password check.
+        Dim esito As Integer = 1
+        If passo = "ver" Then
+            Info_PDF.fg_ver = 0
+            FormVerificaReport.ShowDialog()
+            esito = Info_PDF.fg_ver
+            If esito = 0 Then Exit Sub
+        ElseIf Not Form_account_user.VerificaPasswordUtente() Then
             MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
         Try
-            Using cmd As New MySqlCommand("update hd35ap_s.documents set fg_" & passo & "=1, date_" & passo & "=@data, status=status+1 where id=@id and login_" & passo & "=@login;", MySQL_Connection)
+            Using cmd As New MySqlCommand("update hd35ap_s.documents set fg_" & passo & "=@esito, date_" & passo & "=@data, status=status+1 where id=@id and login_" & passo & "=@login;", MySQL_Connection)
+                cmd.Parameters.AddWithValue("@esito", esito)
                 cmd.Parameters.AddWithValue("@data", Now)
                 cmd.Parameters.AddWithValue("@id", Info_PDF.id)
                 cmd.Parameters.AddWithValue("@login", utente)
@@ -88,7 +97,7 @@ Public Class FormViewPDF
             MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        AuditTrail.AddTo_AuditTrail_MySQL(Now, Environment.MachineName, utente, Me.Text, Info_PDF.id.ToString & " " & Info_PDF.name, "fg_" & passo & "=0", "fg_" & passo & "=1")
+        AuditTrail.AddTo_AuditTrail_MySQL(Now, Environment.MachineName, utente, Me.Text, Info_PDF.id.ToString & " " & Info_PDF.name, "fg_" & passo & "=0", "fg_" & passo & "=" & esito)
         CaricaDocumenti()
     End Sub
 

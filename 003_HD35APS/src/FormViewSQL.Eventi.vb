@@ -318,6 +318,32 @@ Partial Public Class FormViewSQL
     End Sub
 
     ''' <summary>
+    ''' The files the sections of TableHeader's report read, in cartella: data.csv, the table of the
+    ''' page shown (header and rows, each field followed by ";", an empty field as " " so that the
+    ''' tokens keep their columns), and stat.txt, the statistics of the measures (name, max, min,
+    ''' avg, stddev, mkt), as the viewer's own PDF prints them.
+    ''' </summary>
+    Friend Sub ScriviDatiReport(ByVal cartella As String)
+        IO.Directory.CreateDirectory(cartella)
+        Dim campi = Function(valori As IEnumerable(Of Object)) String.Concat(valori.Select(Function(v) If(Convert.ToString(v) = "", " ", Convert.ToString(v)) & ";"))
+        Dim dati As New System.Text.StringBuilder
+        If TabControl1.SelectedIndex >= 0 AndAlso TabControl1.SelectedIndex < dset.Tables.Count Then
+            Dim tabella As DataTable = dset.Tables(TabControl1.SelectedIndex)
+            dati.AppendLine(campi(tabella.Columns.Cast(Of DataColumn).Select(Function(c) CObj(c.ColumnName))))
+            For Each riga As DataRow In tabella.Rows
+                dati.AppendLine(campi(riga.ItemArray))
+            Next
+        End If
+        IO.File.WriteAllText(cartella & "data.csv", dati.ToString)
+        Dim statistica As New System.Text.StringBuilder(campi({"", "max", "min", "avg", "stddev", "mkt"}) & vbCrLf)
+        For Each riga As DataGridViewRow In dataGridView_Statistics.Rows
+            If riga.IsNewRow Then Continue For
+            statistica.AppendLine(campi({riga.HeaderCell.Value & " " & riga.Cells(3).Value}.Concat(Enumerable.Range(4, 5).Select(Function(c) riga.Cells(c).FormattedValue))))
+        Next
+        IO.File.WriteAllText(cartella & "stat.txt", statistica.ToString)
+    End Sub
+
+    ''' <summary>
     ''' With no curve the chart says so in its middle.
     ''' </summary>
     Private Sub zg1_Paint(sender As Object, e As PaintEventArgs) Handles zg1.Paint
