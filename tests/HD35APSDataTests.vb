@@ -207,20 +207,24 @@ Public Class HD35APSDataTests
         For Each nome As String In {"Report_Measure.rdlc", "logo_ubuntu.bmp"}
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nome), Path.Combine(programma, nome), True)
         Next
-        Dim righe As DataTable = Nothing
-        Dim chiudi As EventHandler = Sub(s, e)
-                                         For Each r As FormReport_Measure In Application.OpenForms.OfType(Of FormReport_Measure)().Where(Function(x) x.Visible).ToList()
-                                             righe = CType(CType(Campo(Of Control)(r, "_ReportViewer1").Controls.OfType(Of DataGridView)().Single().DataSource, DataTable), DataTable)
-                                             r.Close()
-                                         Next
-                                     End Sub
-        Using t As New Timer With {.Interval = 100, .Enabled = True}
-            AddHandler t.Tick, chiudi
-            f.ToolStripButton7.PerformClick()
-        End Using
-        Assert.Equal(3, righe.Rows.Count)
-        Assert.Equal({"22", "23"}, {righe.Rows(1)("meas_1"), righe.Rows(2)("meas_1")}.Select(Function(v) v.ToString).ToArray())
-        Assert.Equal("51", righe.Rows(1)("meas_2").ToString)
+        V.path_image_logo = cartella & "white.png"
+        ' ToolStripButton7 opens FormReport_Measure, ToolStripButton6 FormReport_Measure_1: each shows the rows of the page.
+        For Each pulsante As ToolStripButton In {f.ToolStripButton7, f.ToolStripButton6}
+            Dim righe As DataTable = Nothing
+            Dim chiudi As EventHandler = Sub(s, e)
+                                             For Each r As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Name.StartsWith("FormReport_Measure")).ToList()
+                                                 righe = CType(CType(Campo(Of Control)(r, "_ReportViewer1").Controls.OfType(Of DataGridView)().Single().DataSource, DataTable), DataTable)
+                                                 r.Close()
+                                             Next
+                                         End Sub
+            Using t As New Timer With {.Interval = 100, .Enabled = True}
+                AddHandler t.Tick, chiudi
+                pulsante.PerformClick()
+            End Using
+            Assert.Equal(3, righe.Rows.Count)
+            Assert.Equal({"22", "23"}, {righe.Rows(1)("meas_1"), righe.Rows(2)("meas_1")}.Select(Function(v) v.ToString).ToArray())
+            Assert.Equal("51", righe.Rows(1)("meas_2").ToString)
+        Next
     End Sub
 
     <Fact>
