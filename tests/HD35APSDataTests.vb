@@ -271,14 +271,17 @@ Public Class HD35APSDataTests
     Public Sub DocumentoPdf_DatiEStatisticheDelVisore()
         Dati(4)
         Dim f = Apri()
+        V.FileNameLogo.nome = "white.png"
+        Dim stampa = Sub()
+                         Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf
+                         d.Show()
+                         d.CheckBox_stampa_copertina.Checked = False : d.CheckBox_stampa_grafici.Checked = False
+                         d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = True
+                         d.Button_OK.PerformClick()
+                     End Sub
         Periodo(f, inizio.AddMinutes(10), inizio.AddMinutes(30))
         Leggi(f, Dispositivo(f, 1))
-        V.FileNameLogo.nome = "white.png"
-        Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf
-        d.Show()
-        d.CheckBox_stampa_copertina.Checked = False : d.CheckBox_stampa_grafici.Checked = False
-        d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = True
-        d.Button_OK.PerformClick()
+        stampa()
         Dim lettore As New iTextSharp.text.pdf.PdfReader(cartella & "results/temp_page_x_of_y.pdf")
         Dim testo As String = String.Join("", Enumerable.Range(1, lettore.NumberOfPages).Select(Function(p) Text.Encoding.ASCII.GetString(lettore.GetPageContent(p))))
         Assert.Equal(2, lettore.NumberOfPages)
