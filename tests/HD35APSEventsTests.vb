@@ -167,6 +167,26 @@ Public Class HD35APSEventsTests
         Assert.False(f.Panel1B.Visible)
     End Sub
 
+    <Fact>
+    Public Sub ImpostaAP_ReportDelleImpostazioniMostrate()
+        V.fg_CFR21_part11 = True
+        Dim f = ApriAP(1)
+        f.Button_reportAP.Enabled = True ' as the end of the reading enables it
+        f.Label1B_1A.Text = "SALA1"
+        Dim righe As DataTable = Nothing
+        Using t As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub(s, e)
+                                   For Each r As FormReport_AP In Application.OpenForms.OfType(Of FormReport_AP)().Where(Function(x) x.Visible).ToList()
+                                       Dim visore As Control = CType(GetType(FormReport_AP).GetField("_ReportViewer1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(r), Control)
+                                       righe = CType(visore.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
+                                       r.Close()
+                                   Next
+                               End Sub
+            f.Button_reportAP.PerformClick()
+        End Using
+        Assert.Equal("SALA1", righe.Rows(0)("DataColumn3").ToString)
+    End Sub
+
     Private Function ApriAllarmi() As FormSetup_Alarm
         V.Info_NET(0, 5).Present = True : V.Info_NET(0, 5).InstrType = "ED" : V.Info_NET(0, 5).MacAddress = "5678" : V.Info_NET(0, 5).nMeasure = 2
         V.Info_NET(0, 6).Present = True : V.Info_NET(0, 6).InstrType = "AL" : V.Info_NET(0, 6).MacAddress = "9999" : V.Info_NET(0, 6).nMeasure = 0
