@@ -4,8 +4,9 @@ Imports MySql.Data.MySqlClient
 ''' Signed documents (toolbar "PDF Viewer", IxteNix or 21 CFR Part 11): the rows of
 ''' hd35ap_s.documents where the logged user is the drafter, verifier or approver. Apri opens the
 ''' document's file (column name, under DirectoryIni) in the system PDF viewer. Firma signs the
-''' user's pending step after the password check: drafting first, then verification, then
-''' approval (fg_red, fg_ver, fg_app with their dates); status counts the signatures done.
+''' user's pending step after the password check: drafting first, then verification (verified 1
+''' or not 2, answered in FormVerificaReport), then approval of a verified document (fg_red, fg_ver,
+''' fg_app with their dates); status counts the signatures done.
 ''' </summary>
 Public Class FormViewPDF
 
