@@ -184,6 +184,7 @@ Public Class HD35APSEventsTests
                                End Sub
             f.Button_reportAP.PerformClick()
         End Using
+        V.fg_CFR21_part11 = False
         Assert.Equal("SALA1", righe.Rows(0)("DataColumn3").ToString)
     End Sub
 
