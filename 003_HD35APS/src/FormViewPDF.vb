@@ -4,8 +4,9 @@ Imports MySql.Data.MySqlClient
 ''' Signed documents (toolbar "PDF Viewer", IxteNix or 21 CFR Part 11): the rows of
 ''' hd35ap_s.documents where the logged user is the drafter, verifier or approver. Apri opens the
 ''' document's file (column name, under DirectoryIni) in the system PDF viewer. Firma signs the
-''' user's pending step after the password check: drafting first, then verification, then
-''' approval (fg_red, fg_ver, fg_app with their dates); status counts the signatures done.
+''' user's pending step after the password check: drafting first, then verification (verified 1
+''' or not 2, answered in FormVerificaReport), then approval of a verified document (fg_red, fg_ver,
+''' fg_app with their dates); status counts the signatures done.
 ''' </summary>
 Public Class FormViewPDF
 
@@ -73,12 +74,21 @@ Public Class FormViewPDF
                 Exit Sub
             End If
         End With
-        If Not Form_account_user.VerificaPasswordUtente() Then
+        ' The verifier answers in FormVerificaReport (verified 1, not verified 2), which asks the
+        ' password of the 21 CFR modes itself; the other steps sign after the password check.
+        Dim esito As Integer = 1
+        If passo = "ver" Then
+            Info_PDF.fg_ver = 0
+            FormVerificaReport.ShowDialog()
+            esito = Info_PDF.fg_ver
+            If esito = 0 Then Exit Sub
+        ElseIf Not Form_account_user.VerificaPasswordUtente() Then
             MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
         Try
-            Using cmd As New MySqlCommand("update hd35ap_s.documents set fg_" & passo & "=1, date_" & passo & "=@data, status=status+1 where id=@id and login_" & passo & "=@login;", MySQL_Connection)
+            Using cmd As New MySqlCommand("update hd35ap_s.documents set fg_" & passo & "=@esito, date_" & passo & "=@data, status=status+1 where id=@id and login_" & passo & "=@login;", MySQL_Connection)
+                cmd.Parameters.AddWithValue("@esito", esito)
                 cmd.Parameters.AddWithValue("@data", Now)
                 cmd.Parameters.AddWithValue("@id", Info_PDF.id)
                 cmd.Parameters.AddWithValue("@login", utente)
@@ -88,7 +98,7 @@ Public Class FormViewPDF
             MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
-        AuditTrail.AddTo_AuditTrail_MySQL(Now, Environment.MachineName, utente, Me.Text, Info_PDF.id.ToString & " " & Info_PDF.name, "fg_" & passo & "=0", "fg_" & passo & "=1")
+        AuditTrail.AddTo_AuditTrail_MySQL(Now, Environment.MachineName, utente, Me.Text, Info_PDF.id.ToString & " " & Info_PDF.name, "fg_" & passo & "=0", "fg_" & passo & "=" & esito)
         CaricaDocumenti()
     End Sub
 
