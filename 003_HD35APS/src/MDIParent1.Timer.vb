@@ -34,7 +34,7 @@ Partial Public Class MDIParent1
             If TipoConnessione = "3" Then LetturaInizialeNetwork_HD208() Else LetturaInizialeNetwork()
             Exit Sub
         End If
-        If statoConnessione <> StatoConnessione.Connesso Then Exit Sub
+        If statoConnessione <> StatoConnessione.StopScaricoDati Then Exit Sub
 
         ' MONITOR della rete
         If TipoConnessione = "3" Then LetturaRicorrenteNetwork_HD208() Else Req_monitor_net()
@@ -68,7 +68,7 @@ Partial Public Class MDIParent1
             statoMostrato = statoConnessione
             StatoDellaConnessione()
         End If
-        If fg_req_clock AndAlso statoConnessione = StatoConnessione.Connesso Then
+        If fg_req_clock AndAlso statoConnessione = StatoConnessione.StopScaricoDati Then
             fg_req_clock = False
             Scrivi_orologio()
         End If

@@ -1,0 +1,39 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports HD35AP_S
+Imports V = HD35RAP_S_EMAIL.Variabili
+Imports Xunit
+
+' The monitor windows, the AP memory dump and the other connection types, from the menus.
+Partial Public Class HD35APSDeviceTests
+
+    <Fact>
+    Public Sub Monitor_SetUpStartSeeTheValuesStop()
+        Avvia()
+        Connetti()
+        Gira(Function() f.SetupmonitorToolStripMenuItem1.Enabled)
+        ' Setup monitor: the user ticks the first channel of the second end device and saves.
+        dialoghi.Altro = Sub(finestra)
+                             Dim s = TryCast(finestra, FormMonitorSetup)
+                             If s Is Nothing Then Return
+                             s.TreeView1.Nodes(1).Nodes(0).Checked = True
+                             s.Button_Save.PerformClick()
+                         End Sub
+        f.SetupmonitorToolStripMenuItem1.PerformClick()
+        dialoghi.Altro = Nothing
+        Assert.Equal("ED_00AA0002\ch00 M000", File.ReadAllText(cartella & "monitor_menu_A1B2C3D4.txt").Substring(0, 21))
+        f.StartmonitorToolStripMenuItem.PerformClick()
+        Dim m As FormStartStopMonitor = HD35AP_S.My.MyProject.Forms.FormStartStopMonitor
+        Try
+            Dim g As FormMonitor = m.formMonitor(0)
+            Dim indicatore As Object = CObj(g.Controls.Find("gaugeContainer1", True)(0)).NumericIndicators("Indicator4")
+            indicatore.Value = -1000
+            Gira(Function() CDbl(indicatore.Value) <> -1000)
+            Assert.Equal(ap.Misura(ap.Nodi(1), 0, V.Info_NET(0, 2).Date_Time), CDbl(indicatore.Value), 1)
+        Finally
+            m.ExitToolStripButton.PerformClick()
+        End Try
+        Assert.False(V.fg_Form_Monitor_Attivo)
+    End Sub
+
+End Class
