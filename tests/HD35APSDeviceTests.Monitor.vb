@@ -36,4 +36,30 @@ Partial Public Class HD35APSDeviceTests
         Assert.False(V.fg_Form_Monitor_Attivo)
     End Sub
 
+    <Fact>
+    Public Sub DumpAP_WritesTheAccessPointMemoryToTheFile()
+        Avvia()
+        Connetti()
+        Gira(Function() f.ScaricodatiAPToolStripMenuItem.Enabled)
+        V.SetAP_state = -1 : V.fg_dump_fromAP = -1
+        Dim inizio As Date = If(ap.Inizio > Today, ap.Inizio, Today)
+        Dim avviato As Boolean = False
+        dialoghi.Altro = Sub(finestra)
+                             Dim d = TryCast(finestra, FormScaricoDati_AP)
+                             If d Is Nothing Then Return
+                             If Not avviato Then
+                                 avviato = True
+                                 d.DateTimePicker8B_1.Value = inizio : d.DateTimePicker8B_2.Value = inizio
+                                 d.Button8B_1.PerformClick()
+                             ElseIf V.fg_dump_fromAP = -1 Then
+                                 d.Close()
+                             End If
+                         End Sub
+        f.ScaricodatiAPToolStripMenuItem.PerformClick()
+        dialoghi.Altro = Nothing
+        Dim memoria As String = ap.Rispondi("<000>UT;" & V.dataInizioDumpAP & ";" & V.dataFineDumpAP)
+        Assert.Contains("<002>M;", memoria)
+        Assert.Contains(memoria, File.ReadAllText(cartella & "Download_A1B2C3D4.txt"))
+    End Sub
+
 End Class

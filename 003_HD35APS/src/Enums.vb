@@ -13,8 +13,11 @@ Public Enum ImmaginiTreeView
     VARIABILE_ON = 7
 End Enum
 
-''' <summary>Values of fg_dump_fromED / fg_dump_fromAP while a memory dump is read.</summary>
+''' <summary>
+''' Values of fg_dump_fromED / fg_dump_fromAP while a memory dump is read: 1 the dump asked, 3 its
+''' data arriving (the device accepted it, MDIParent1.DumpAP.vb), as the TCP server path reads them.
+''' </summary>
 Public Enum StatoDumpStrumento
-    RichiediDump = 1
+    RichiediDump = 3
     EseguitoConErrore = 5
 End Enum

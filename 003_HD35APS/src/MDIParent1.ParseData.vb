@@ -105,6 +105,8 @@ Partial Public Class MDIParent1
                     If fg_START_RN = 8 Then fg_START_RN = 9
                 Case "P0"   ' the last command of the connect sequence
                     If fg_CMD_P0 = 1 Then ReteConnessa()
+                Case "UT"   ' UT;start;end;1: a memory dump accepted (MDIParent1.DumpAP.vb)
+                    DumpAccettato(f)
                 Case "RA"   ' RA;count: the alarm lines sent before it go to the alarm list
                     If ListaAllarmiRicevuti IsNot Nothing Then ParsingListaAllarmiRicevuti(ListaAllarmiRicevuti)
                     ListaAllarmiRicevuti = New List(Of String)
