@@ -62,4 +62,25 @@ Partial Public Class HD35APSDeviceTests
         Assert.Contains(memoria, File.ReadAllText(cartella & "Download_A1B2C3D4.txt"))
     End Sub
 
+    ''' <summary>
+    ''' Connection type 1: the program listens on its port and the access point calls in. The
+    ''' access point of Avvia makes way for one that connects to the program.
+    ''' </summary>
+    <Fact>
+    Public Sub ConnectionType1_TheAccessPointCallsIn()
+        Avvia()
+        ap.Ferma()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim porta As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        V.TipoConnessione = "1" : V.TcpPort = porta.ToString
+        ap = HD35APDevice.ApDevice.Carica("connect=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
+        f.Strip_Connet.PerformClick()
+        ap.Avvia()
+        Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+        Assert.Equal("12345678", V.Info_AP(0).InstrSN)
+        Assert.Equal("00AA0002", V.Info_NET(0, 2).MacAddress)
+    End Sub
+
 End Class
