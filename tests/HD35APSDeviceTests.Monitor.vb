@@ -7,6 +7,13 @@ Imports Xunit
 ' The monitor windows, the AP memory dump and the other connection types, from the menus.
 Partial Public Class HD35APSDeviceTests
 
+    Private Shared Function PortaLibera() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        PortaLibera = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+    End Function
+
     <Fact>
     Public Sub Monitor_SetUpStartSeeTheValuesStop()
         Avvia()
@@ -70,10 +77,7 @@ Partial Public Class HD35APSDeviceTests
     Public Sub ConnectionType1_TheAccessPointCallsIn()
         Avvia()
         ap.Ferma()
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim porta As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
+        Dim porta As Integer = PortaLibera()
         V.TipoConnessione = "1" : V.TcpPort = porta.ToString
         ap = HD35APDevice.ApDevice.Carica("connect=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
         f.Strip_Connet.PerformClick()
@@ -81,6 +85,37 @@ Partial Public Class HD35APSDeviceTests
         Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
         Assert.Equal("12345678", V.Info_AP(0).InstrSN)
         Assert.Equal("00AA0002", V.Info_NET(0, 2).MacAddress)
+    End Sub
+
+    ''' <summary>
+    ''' Connection type 4: the program, started with two access points in its list, connects to
+    ''' both and reads each; the status bar shows the list. The window goes, so that the next test
+    ''' starts the program again with one access point.
+    ''' </summary>
+    <Fact>
+    Public Sub ConnectionType4_ReadsEveryAccessPointOfTheList()
+        Sql("DROP DATABASE IF EXISTS ap_a1b2c3d5")
+        Dim porta As Integer = PortaLibera()
+        Dim secondo = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", "").Replace("A1B2C3D4;HD35AP;12345678", "A1B2C3D5;HD35AP;12345679"))
+        secondo.Avvia()
+        FinestraPrincipale.Ritira()
+        f = Nothing
+        Try
+            Avvia(connessione:={"4", "", "", "127.0.0.1:{porta}#127.0.0.1:" & porta})
+            V.TipoConnessione = "4"
+            f.Strip_Connet.PerformClick()
+            Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0 AndAlso V.Info_NET(1, 2).MacAddress = "00AA0002")
+            Assert.Equal("A1B2C3D4", V.Info_AP(0).MacAddress)
+            Assert.Equal("12345679", V.Info_AP(1).InstrSN)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.m_statusBar, {EventArgs.Empty})
+            Assert.Contains("127.0.0.1:" & porta, HD35AP_S.My.MyProject.Forms.Form_multiclient_list.multiTcpAddress.Text)
+            HD35AP_S.My.MyProject.Forms.Form_multiclient_list.Button_Abort.PerformClick()
+        Finally
+            If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
+            FinestraPrincipale.Ritira()
+            f = Nothing
+            secondo.Ferma()
+        End Try
     End Sub
 
 End Class

@@ -51,8 +51,9 @@ Public Class HD35APSDeviceTests
     ''' <summary>
     ''' Starts the access point on a free port and points the program at it (ConnectionType's
     ''' settings). The program starts once, as a user keeps it open from one access point to the next.
+    ''' connessione: the lines of ConnectionType.txt for that start, "{porta}" the access point's port.
     ''' </summary>
-    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "")
+    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "", Optional connessione As String() = Nothing)
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim porta As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
@@ -64,7 +65,7 @@ Public Class HD35APSDeviceTests
             Using b As New Bitmap(8, 8)
                 b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
             End Using
-            File.WriteAllLines(cartella & "ConnectionType.txt", {"2", "127.0.0.1", porta.ToString, ""})
+            File.WriteAllLines(cartella & "ConnectionType.txt", If(connessione, {"2", "127.0.0.1", "{porta}", ""}).Select(Function(r) r.Replace("{porta}", porta.ToString)))
             ' A new start: a main window that other tests left is gone.
             FinestraPrincipale.Ritira()
             HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
