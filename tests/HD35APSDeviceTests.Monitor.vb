@@ -118,4 +118,35 @@ Partial Public Class HD35APSDeviceTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Connection type 0: the access point behind the CP2110 (stubs/SLABHIDtoUART, its UART on the
+    ''' port of CP2110_UART_PORT). The program starts with type 0, finds the device and reads the
+    ''' access point through it; the window goes after.
+    ''' </summary>
+    <Fact>
+    Public Sub ConnectionType0_ReadsTheAccessPointThroughTheCP2110()
+        Dim porta As Integer = PortaLibera()
+        Dim dietro = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
+        dietro.Avvia()
+        Environment.SetEnvironmentVariable("CP2110_UART_PORT", porta.ToString)
+        FinestraPrincipale.Ritira()
+        f = Nothing
+        Try
+            Avvia(connessione:={"0", "", "", ""})
+            V.TipoConnessione = "0"
+            ' The loop's own 100 ms: each read through the CP2110 waits its 50 ms timeout.
+            f.Timer1.Interval = 100
+            Assert.Equal("CP2110-" & porta, f.m_comboDeviceList.Text)
+            f.Strip_Connet.PerformClick()
+            Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0 AndAlso V.Info_NET(0, 2).MacAddress = "00AA0002")
+            Assert.Equal("12345678", V.Info_AP(0).InstrSN)
+        Finally
+            If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
+            FinestraPrincipale.Ritira()
+            f = Nothing
+            Environment.SetEnvironmentVariable("CP2110_UART_PORT", Nothing)
+            dietro.Ferma()
+        End Try
+    End Sub
+
 End Class
