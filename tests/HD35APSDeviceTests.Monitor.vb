@@ -7,6 +7,14 @@ Imports Xunit
 ' The monitor windows, the AP memory dump and the other connection types, from the menus.
 Partial Public Class HD35APSDeviceTests
 
+    ' The program closed, to start again with another connection type (ConnectionType's "at the
+    ' next start"), with the download settings of a first start.
+    Private Shared Sub NuovoAvvio()
+        FinestraPrincipale.Ritira()
+        f = Nothing
+        File.Delete(cartella & "startSetup.txt")
+    End Sub
+
     Private Shared Function PortaLibera() As Integer
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         l.Start()
@@ -98,8 +106,7 @@ Partial Public Class HD35APSDeviceTests
         Dim porta As Integer = PortaLibera()
         Dim secondo = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", "").Replace("A1B2C3D4;HD35AP;12345678", "A1B2C3D5;HD35AP;12345679"))
         secondo.Avvia()
-        FinestraPrincipale.Ritira()
-        f = Nothing
+        NuovoAvvio()
         Try
             Avvia(connessione:={"4", "", "", "127.0.0.1:{porta}#127.0.0.1:" & porta})
             V.TipoConnessione = "4"
@@ -129,8 +136,7 @@ Partial Public Class HD35APSDeviceTests
         Dim dietro = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
         dietro.Avvia()
         Environment.SetEnvironmentVariable("CP2110_UART_PORT", porta.ToString)
-        FinestraPrincipale.Ritira()
-        f = Nothing
+        NuovoAvvio()
         Try
             Avvia(connessione:={"0", "", "", ""})
             V.TipoConnessione = "0"
