@@ -101,7 +101,7 @@ Partial Public Class HD35APSDeviceTests
     ''' starts the program again with one access point.
     ''' </summary>
     <Fact>
-    Public Sub ConnectionType4_ReadsEveryAccessPointOfTheList()
+    Public Sub Start_WithConnectionType4_ReadsEveryAccessPointOfTheList()
         Sql("DROP DATABASE IF EXISTS ap_a1b2c3d5")
         Dim porta As Integer = PortaLibera()
         Dim secondo = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", "").Replace("A1B2C3D4;HD35AP;12345678", "A1B2C3D5;HD35AP;12345679"))
@@ -131,7 +131,7 @@ Partial Public Class HD35APSDeviceTests
     ''' access point through it; the window goes after.
     ''' </summary>
     <Fact>
-    Public Sub ConnectionType0_ReadsTheAccessPointThroughTheCP2110()
+    Public Sub Start_WithConnectionType0_ReadsTheAccessPointThroughTheCP2110()
         Dim porta As Integer = PortaLibera()
         Dim dietro = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
         dietro.Avvia()
