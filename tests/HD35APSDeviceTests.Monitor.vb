@@ -15,6 +15,15 @@ Partial Public Class HD35APSDeviceTests
         File.Delete(cartella & "startSetup.txt")
     End Sub
 
+    ' Disconnected and closed; the connection settings the other tests start from.
+    Private Shared Sub FineNuovoAvvio()
+        If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
+        FinestraPrincipale.Ritira()
+        If f IsNot Nothing Then f.Dispose()
+        f = Nothing
+        V.TipoConnessione = "2" : V.elencoTcpMultiAddress = "" : V.matr = 0
+    End Sub
+
     Private Shared Function PortaLibera() As Integer
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         l.Start()
@@ -118,9 +127,7 @@ Partial Public Class HD35APSDeviceTests
             Assert.Contains("127.0.0.1:" & porta, HD35AP_S.My.MyProject.Forms.Form_multiclient_list.multiTcpAddress.Text)
             HD35AP_S.My.MyProject.Forms.Form_multiclient_list.Button_Abort.PerformClick()
         Finally
-            If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
-            FinestraPrincipale.Ritira()
-            f = Nothing
+            FineNuovoAvvio()
             secondo.Ferma()
         End Try
     End Sub
@@ -147,9 +154,7 @@ Partial Public Class HD35APSDeviceTests
             Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0 AndAlso V.Info_NET(0, 2).MacAddress = "00AA0002")
             Assert.Equal("12345678", V.Info_AP(0).InstrSN)
         Finally
-            If f IsNot Nothing AndAlso Not V.fg_connect Then f.Strip_Connet.PerformClick()
-            FinestraPrincipale.Ritira()
-            f = Nothing
+            FineNuovoAvvio()
             Environment.SetEnvironmentVariable("CP2110_UART_PORT", Nothing)
             dietro.Ferma()
         End Try
