@@ -18,7 +18,7 @@ Public Class HD35APSDeviceTests
     Implements IDisposable, IClassFixture(Of FinestraPrincipale)
 
     Private Const IMPOSTAZIONI As String =
-        "ap=A1B2C3D4;HD35AP;12345678;2.10;2020/01/15;AP_LAB;LAB;{livello};{password}" & vbLf &
+        "ap=A1B2C3D4;{modello};12345678;2.10;2020/01/15;AP_LAB;LAB;{livello};{password}" & vbLf &
         "ed=1;ED;HD35EDW1NTV;20000001;00AA0001;1.50;2019/06/01;LAB;FRIDGE;60;0/0/1/4.5/1.5/5.5,1/2/1/55/10/99" & vbLf &
         "ed=2;ED;HD35EDW1NB;20000002;00AA0002;1.50;2019/06/01;LAB;ROOM;60;0/0/1/21/2/30" & vbLf &
         "history=2"
@@ -52,12 +52,12 @@ Public Class HD35APSDeviceTests
     ''' Starts the access point on a free port and points the program at it (ConnectionType's
     ''' settings). The program starts once, as a user keeps it open from one access point to the next.
     ''' </summary>
-    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "")
+    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "", Optional modello As String = "HD35AP")
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim porta As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
         l.Stop()
-        ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password))
+        ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password).Replace("{modello}", modello))
         ap.Avvia()
         If f Is Nothing Then
             Directory.CreateDirectory(cartella)
@@ -156,6 +156,28 @@ Public Class HD35APSDeviceTests
                  Return V.fg_req_new_Clock = -1
              End Function)
         Assert.Equal(New Date(2030, 1, 2, 3, 4, 5), ap.Orologio(), TimeSpan.FromSeconds(30))
+    End Sub
+
+    <Fact>
+    Public Sub ClockSetup_SyncAndTimeZone_SetOnTheAccessPoint_ShownWhenTheFormOpensAgain()
+        Avvia(modello:="HD35APW")   ' the models that keep their clock in sync
+        Connetti()
+        V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
+        Dim c As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+        c.Show()
+        Application.DoEvents()
+        c.CheckBox2.Checked = True
+        c.ComboBox_fusi.SelectedIndex = 13
+        c.Button_Apply.PerformClick()
+        Gira(Function() V.SetCLOCK_state = -1)
+        c.Close()
+        Assert.Equal("<000>DAA;1;0;13", ap.Rispondi("<000>DAA").Trim)
+        c = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+        c.Show()
+        Application.DoEvents()
+        Assert.True(c.CheckBox2.Checked)
+        Assert.Equal(13, c.ComboBox_fusi.SelectedIndex)
+        c.Close()
     End Sub
 
     <Fact>

@@ -27,6 +27,43 @@ Partial Public Class MDIParent1
         Return GetType(Variabili).GetField("fg_CMD_" & nome, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.IgnoreCase)
     End Function
 
+    ' The setup steps' set commands: each step sets its request flag to 1 when it queues the
+    ' command, and the reply moves the flag that waits to 2 or 3. One command serves several
+    ' setups (D3 the access point, a repeater, an end device or every device); one step runs at a
+    ' time, so only its flag is at 1. DGEMAIL and DGNUM carry their slot, sent one after another.
+    Private Shared ReadOnly FlagImpostazioni As New Dictionary(Of String, String) From {
+        {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code"},
+        {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group"},
+        {"SN", "fg_req_RE_cambio_Addr"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test"},
+        {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
+        {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
+        {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
+        {"Mt", "fg_req_allED_rf_log_interval"},
+        {"DGPRSUSER", "fg_req_GSM_user_code"}, {"DGPRSPSW", "fg_req_GSM_psw"}, {"DGPIN", "fg_req_GSM_pin"},
+        {"DGAPN", "fg_req_GSM_apn"}, {"DGSMSENCODE", "fg_req_GSM_sms_encode"},
+        {"DGRETEMAIL", "fg_req_GSM_ret_email fg_req_APW_ret_email"},
+        {"DGSMTPUSER", "fg_req_GSM_smtp_user fg_req_APW_smtp_user"},
+        {"DGSMTPPSW", "fg_req_GSM_smtp_psw fg_req_APW_smtp_psw"},
+        {"DGSMTPSERVER", "fg_req_GSM_smtp_server fg_req_APW_smtp_server"},
+        {"DGSMTPPORT", "fg_req_GSM_smtp_port fg_req_APW_smtp_port"},
+        {"DGSMTPCFG", "fg_req_GSM_smtp_cfg fg_req_APW_smtp_cfg"},
+        {"DGFTPSERVER", "fg_req_GSM_ftp_server fg_req_APW_ftp_server"},
+        {"DGFTPUSER", "fg_req_GSM_ftp_user fg_req_APW_ftp_user"},
+        {"DGFTPPSW", "fg_req_GSM_ftp_psw fg_req_APW_ftp_psw"},
+        {"DGFTPFILEDEST", "fg_req_GSM_ftp_file_dest fg_req_APW_ftp_file_dest"},
+        {"DGFTPPORT", "fg_req_GSM_ftp_port fg_req_APW_ftp_port"},
+        {"DGLA", "fg_req_GSM_language fg_req_APW_language"},
+        {"DGEMAIL", "fg_req_GSM_email_0 fg_req_GSM_email_1 fg_req_GSM_email_2 fg_req_GSM_email_3 fg_req_APW_email_0 fg_req_APW_email_1 fg_req_APW_email_2 fg_req_APW_email_3"},
+        {"DGNUM", "fg_req_GSM_num_0 fg_req_GSM_num_1 fg_req_GSM_num_2 fg_req_GSM_num_3"},
+        {"lDES", "fg_req_LORA_DeviceEUI"}, {"lJES", "fg_req_LORA_AppEUI"}, {"lJTS", "fg_req_LORA_JOIN_Type"},
+        {"lAKS", "fg_req_LORA_ApplicationKey"}, {"lDAS", "fg_req_LORA_DeviceAddress"},
+        {"lNSKS", "fg_req_LORA_NetworkSessionKey"}, {"lASKS", "fg_req_LORA_ApplicationSessionKey"},
+        {"lJS", "fg_req_LORA_Join fg_req_LORA_UnJoin"}, {"lPS", "fg_req_LORA_Protocol"},
+        {"lINS", "fg_req_LORA_InfoNotification"}, {"lATS", "fg_req_LORA_TimeSync"},
+        {"lCMS", "fg_req_LORA_AckRequest"}, {"lR1DS", "fg_req_LORA_RxWindow1_Delay"},
+        {"lR2DS", "fg_req_LORA_RxWindow2_Delay"}, {"lR2DRS", "fg_req_LORA_RxWindow2_DataRate"},
+        {"lR2FS", "fg_req_LORA_RxWindow2_Frequency"}, {"lDFLT", "fg_req_LORA_SetToDefault"}}
+
     Private Sub ParseRiga(ByVal riga As String)
         Dim f() As String = riga.Split(";"c)
         Dim cmd As String = f(0).Substring(5)
@@ -64,6 +101,10 @@ Partial Public Class MDIParent1
                     DataOraAP = f(1)
                 Case "DA"
                     If fg_req_new_Clock = 1 Then fg_req_new_Clock = 2
+                Case "DAA"  ' DAA;automatic clock sync;automatic time zone;time zone index
+                    Info_AP(matr).net_auto_time_sync = CInt(f(1))
+                    Info_AP(matr).net_auto_time_zone = CInt(f(2))
+                    Info_AP(matr).net_offset_id = CInt(f(3))
                 Case "B0"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;log time (s)
                     Dim a As Integer = CInt(f(1))
                     With Info_NET(matr, a)
@@ -114,10 +155,11 @@ Partial Public Class MDIParent1
         ElseIf cmd = "DA" And fg_req_new_Clock = 1 Then
             fg_req_new_Clock = 3
         End If
-        Dim flag As Reflection.FieldInfo = FlagComando(cmd)
-        If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then
-            flag.SetValue(Nothing, esito)
-        End If
+        Dim flags As New List(Of Reflection.FieldInfo) From {FlagComando(cmd)}
+        If FlagImpostazioni.ContainsKey(cmd) Then flags.AddRange(FlagImpostazioni(cmd).Split(" "c).Select(Function(n) GetType(Variabili).GetField(n)))
+        For Each flag As Reflection.FieldInfo In flags
+            If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then flag.SetValue(Nothing, esito)
+        Next
         ' The monitor step waiting for this command moves on.
         If fg_MonitorState_NET = 1 AndAlso ListaMonitor_YM IsNot Nothing AndAlso MonitorState_NET < ListaMonitor_YM.Count Then
             If ListaMonitor_YM(MonitorState_NET).Substring(5).Split(";"c)(0) = cmd Then fg_MonitorState_NET = esito
