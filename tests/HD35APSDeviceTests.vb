@@ -159,28 +159,6 @@ Public Class HD35APSDeviceTests
     End Sub
 
     <Fact>
-    Public Sub ClockSetup_SyncAndTimeZone_SetOnTheAccessPoint_ShownWhenTheFormOpensAgain()
-        Avvia(modello:="HD35APW")   ' the models that keep their clock in sync
-        Connetti()
-        V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
-        Dim c As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
-        c.Show()
-        Application.DoEvents()
-        c.CheckBox2.Checked = True
-        c.ComboBox_fusi.SelectedIndex = 13
-        c.Button_Apply.PerformClick()
-        Gira(Function() V.SetCLOCK_state = -1)
-        c.Close()
-        Assert.Equal("<000>DAA;1;0;13", ap.Rispondi("<000>DAA").Trim)
-        c = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
-        c.Show()
-        Application.DoEvents()
-        Assert.True(c.CheckBox2.Checked)
-        Assert.Equal(13, c.ComboBox_fusi.SelectedIndex)
-        c.Close()
-    End Sub
-
-    <Fact>
     Public Sub Console_SendsTheTypedCommand()
         Avvia()
         Connetti()

@@ -314,6 +314,31 @@ Partial Public Class MDIParent1
         Variabili.fg_req_APW_language = -1
         Variabili.fg_req_APW_email_modo_trasmissione = -1
         Variabili.fg_req_APW_ftp_modo_trasmissione = -1
+        Variabili.fg_req_APW_add_ip = -1
+        Variabili.fg_req_APW_prioritario_ip = -1
+        Variabili.fg_req_APW_all_ip = -1
+        Variabili.fg_req_APW_parametri_ip = -1
+        Variabili.fg_req_APW_wifi_connetti = -1
+        Variabili.fg_req_APW_wifi_elimina = -1
+        Variabili.fg_req_APW_wifi_lan_tipo_connettivita = -1
+        Variabili.fg_req_APW_tipo_socket = -1
+        Variabili.fg_req_APW_reset_modulo = -1
+        Variabili.fg_req_APW_hard_reset_modulo = -1
+        Variabili.fg_req_APW_ping_internet = -1
+        Variabili.fg_req_APW_erase_net = -1
+        Variabili.fg_req_APW_connect_net = -1
+        Variabili.fg_req_APW_http_host = -1
+        Variabili.fg_req_APW_http_port = -1
+        Variabili.fg_req_APW_http_absoluteLink = -1
+        Variabili.fg_req_APW_http_en_period = -1
+        Variabili.fg_req_APW_http_startdate = -1
+        Variabili.fg_req_APW_http_startstopdate = -1
+        Variabili.fg_req_APW_http_test = -1
+        Variabili.fg_req_APW_Server_AddressPort = -1
+        Variabili.fg_req_APW_Server_en_period = -1
+        Variabili.fg_req_APW_Server_startdate = -1
+        Variabili.fg_req_APW_Server_startstopdate = -1
+        Variabili.fg_req_APW_Server_test = -1
         Variabili.fg_save_cfr21 = -1
     End Sub
     ''' <summary>

@@ -64,6 +64,66 @@ Partial Public Class MDIParent1
         {"lR2DS", "fg_req_LORA_RxWindow2_Delay"}, {"lR2DRS", "fg_req_LORA_RxWindow2_DataRate"},
         {"lR2FS", "fg_req_LORA_RxWindow2_Frequency"}, {"lDFLT", "fg_req_LORA_SetToDefault"}}
 
+    ' The read sequences of the setup forms (LeggiInfoLORA, LeggiInfoAPW, LeggiInfoGSM) send one
+    ' command a step and wait: the reply to that step's command, even a refused one, lets the
+    ' next step go. Step 26 of the Wi-Fi/LAN read sends nothing.
+    Private Shared ReadOnly LetturaLORA() As String = "lDEG lJEG lJTG lAKG lDAG lNSKG lASKG lREG lPG lING lATG lCMG lR1DG lR2DG lR2DRG lR2FG".Split(" "c)
+    Private Shared ReadOnly LetturaAPW() As String = ("GGRETEMAIL GGSMTPUSER GGSMTPPSW GGSMTPSERVER GGSMTPPORT GGSMTPCFG GGFTPSERVER GGFTPUSER " &
+        "GGFTPPSW GGFTPFILEDEST GGFTPPORT GGEMAIL GGEMAIL GGEMAIL GGEMAIL GGLA GGFP BP GMA GW1 JR GPWM GWMAA BMA BMP GWIP - GWN " &
+        "GWR-RP20 GW-!RP10 GWS GWTLSP GURL GGHP GGsWSERVER GGsP GGEP").Split(" "c)
+    Private Shared ReadOnly LetturaGSM() As String = ("GGPRSUSER GGPRSPSW GGPIN GGAPN GGRETEMAIL GGSMTPUSER GGSMTPPSW GGSMTPSERVER GGSMTPPORT " &
+        "GGSMTPCFG GGFTPSERVER GGFTPUSER GGFTPPSW GGFTPFILEDEST GGFTPPORT GGEMAIL GGEMAIL GGEMAIL GGEMAIL GGNUM GGNUM GGNUM GGNUM " &
+        "GGLA GGFP GGEP BP GGTCPSERVER GGTCPSERVERPORT GGTC GGSMSENCODE GURL GGHP GGSMTPSTYLE").Split(" "c)
+
+    ' The Info_AP fields a read reply fills, in the order of its fields; "*" is APW_ or GSM_ as
+    ' the Wi-Fi/LAN or the GSM read asks, and a name ending in "_" takes the slot (GGEMAIL;slot;address).
+    Private Shared ReadOnly CampiLettura As New Dictionary(Of String, String) From {
+        {"lDEG", "LORA_DeviceEui"}, {"lJEG", "LORA_AppEui"}, {"lJTG", "LORA_JoinType"},
+        {"lAKG", "LORA_ApplicationKey"}, {"lDAG", "LORA_DeviceAddress"}, {"lNSKG", "LORA_NetworkSessionKey"},
+        {"lASKG", "LORA_ApplicationSessionKey"}, {"lREG", "LORA_Region"}, {"lPG", "LORA_Protocol"},
+        {"lING", "LORA_InfoNotification"}, {"lATG", "LORA_TimeSync"}, {"lCMG", "LORA_AckRequest"},
+        {"lR1DG", "LORA_Enable_RxWindow1_Delay LORA_RxWindow1_Delay"},
+        {"lR2DG", "LORA_Enable_RxWindow2_Delay LORA_RxWindow2_Delay"},
+        {"lR2DRG", "LORA_Enable_RxWindow2_DataRate LORA_RxWindow2_DataRate"},
+        {"lR2FG", "LORA_Enable_RxWindow2_Frequency LORA_RxWindow2_Frequency"},
+        {"GGPRSUSER", "*user_code"}, {"GGPRSPSW", "*psw"}, {"GGPIN", "*pin"}, {"GGAPN", "*apn"},
+        {"GGRETEMAIL", "*ret_email"}, {"GGSMTPUSER", "*smtp_user"}, {"GGSMTPPSW", "*smtp_psw"},
+        {"GGSMTPSERVER", "*smtp_server"}, {"GGSMTPPORT", "*smtp_port"}, {"GGSMTPCFG", "*smtp_cfg"},
+        {"GGFTPSERVER", "*ftp_server"}, {"GGFTPUSER", "*ftp_user"}, {"GGFTPPSW", "*ftp_psw"},
+        {"GGFTPFILEDEST", "*ftp_file_dest"}, {"GGFTPPORT", "*ftp_port"}, {"GGLA", "*language"},
+        {"GGSMSENCODE", "*sms_encode"}, {"GGEMAIL", "*email_"}, {"GGNUM", "*num_"}}
+
+    ' A reply to the step a read sequence waits on: its fields go to Info_AP, the step moves on.
+    Private Sub LetturaImpostazione(ByVal cmd As String, ByVal f() As String, ByVal esito As Integer)
+        Dim gruppo As String = ""
+        If fg_leggiInfoLORA AndAlso fgLeggiInfoLORA_inviato AndAlso statoLeggiInfoLORA >= 0 AndAlso statoLeggiInfoLORA < LetturaLORA.Length AndAlso LetturaLORA(statoLeggiInfoLORA) = cmd Then
+            statoLeggiInfoLORA += 1
+            fgLeggiInfoLORA_inviato = False
+        ElseIf fg_leggiInfoAPW AndAlso fgLeggiInfoAPW_inviato AndAlso statoLeggiInfoAPW >= 0 AndAlso statoLeggiInfoAPW < LetturaAPW.Length AndAlso LetturaAPW(statoLeggiInfoAPW) = cmd Then
+            gruppo = "APW_"
+            statoLeggiInfoAPW += 1
+            fgLeggiInfoAPW_inviato = False
+        ElseIf fg_leggiInfoGSM AndAlso fgLeggiInfoGSM_inviato AndAlso statoLeggiInfoGSM >= 0 AndAlso statoLeggiInfoGSM < LetturaGSM.Length AndAlso LetturaGSM(statoLeggiInfoGSM) = cmd Then
+            gruppo = "GSM_"
+            statoLeggiInfoGSM += 1
+            fgLeggiInfoGSM_inviato = False
+        Else
+            Exit Sub
+        End If
+        If esito <> 2 OrElse Not CampiLettura.ContainsKey(cmd) Then Exit Sub
+        Dim nomi As String = CampiLettura(cmd).Replace("*", gruppo)
+        Dim valori As IEnumerable(Of String) = f.Skip(1)
+        If nomi.EndsWith("_") Then
+            nomi &= f(1)
+            valori = f.Skip(2)
+        End If
+        Dim ap As ValueType = Info_AP(matr)
+        For Each c As String() In nomi.Split(" "c).Zip(valori, Function(n, v) {n, v})
+            GetType(Struct_info_AP).GetField(c(0)).SetValue(ap, c(1))
+        Next
+        Info_AP(matr) = CType(ap, Struct_info_AP)
+    End Sub
+
     Private Sub ParseRiga(ByVal riga As String)
         Dim f() As String = riga.Split(";"c)
         Dim cmd As String = f(0).Substring(5)
@@ -82,6 +142,7 @@ Partial Public Class MDIParent1
                 varRN += 1
                 Exit Sub
         End Select
+        LetturaImpostazione(cmd, f, esito)
         If esito = 2 Then
             Select Case cmd
                 Case "ND"   ' ND;mac;model;type;serial;firmware version;firmware date;user code;group
@@ -105,7 +166,7 @@ Partial Public Class MDIParent1
                     Info_AP(matr).net_auto_time_sync = CInt(f(1))
                     Info_AP(matr).net_auto_time_zone = CInt(f(2))
                     Info_AP(matr).net_offset_id = CInt(f(3))
-                Case "B0"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;log time (s)
+                Case "B0", "BA"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;log time (s)
                     Dim a As Integer = CInt(f(1))
                     With Info_NET(matr, a)
                         .Present = True
@@ -121,6 +182,21 @@ Partial Public Class MDIParent1
                         .RF_Log_Time = f(10)
                         .Meas_Time = f(10)
                     End With
+                    ' BA is the device the grid's Setup column or a setup form's Reload asked for
+                    ' (LeggiInfoED): its setup form opens, or shows it again.
+                    If cmd = "BA" Then
+                        Select Case f(2)
+                            Case "RE"
+                                FormImposta_RE.Show()
+                                AggiornaImpostaRE(a)
+                            Case "AL"
+                                FormImposta_AL.Show()
+                                AggiornaImpostaAL(a)
+                            Case Else
+                                FormImposta_ED.Show()
+                                AggiornaImpostaED(a)
+                        End Select
+                    End If
                 Case "B3"   ' B3;addr;(type;unit;resolution) per channel, 255 for a channel that is absent
                     Dim a As Integer = CInt(f(1))
                     For ch As Integer = 0 To (f.Length - 2) \ 3 - 1
@@ -157,6 +233,11 @@ Partial Public Class MDIParent1
         End If
         Dim flags As New List(Of Reflection.FieldInfo) From {FlagComando(cmd)}
         If FlagImpostazioni.ContainsKey(cmd) Then flags.AddRange(FlagImpostazioni(cmd).Split(" "c).Select(Function(n) GetType(Variabili).GetField(n)))
+        ' Any other set command, the last one sent (ListBoxTx): the step that sent it waits on its
+        ' own request flag, the one at 1.
+        If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso ListBoxTx.Items.Count > 0 AndAlso CStr(ListBoxTx.Items(ListBoxTx.Items.Count - 1)).StartsWith(f(0) & ";") Then
+            flags.AddRange(GetType(Variabili).GetFields.Where(Function(c) c.Name.StartsWith("fg_req_") AndAlso c.FieldType Is GetType(Integer)))
+        End If
         For Each flag As Reflection.FieldInfo In flags
             If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then flag.SetValue(Nothing, esito)
         Next

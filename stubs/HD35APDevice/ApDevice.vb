@@ -4,8 +4,9 @@
 ' with (HD35APDevice.txt) and was told since. End devices measure simulated values (a slow wave
 ' around each channel's base), log them every "log seconds" since "history" hours before the start,
 ' and the download (RP/RT, RN) returns those stored records; readings above a channel's upper
-' threshold are the alarm list (RA). A set command the stand-in does not model is stored, and the
-' same command without arguments reads it back.
+' threshold are the alarm list (RA); a device without channels is a repeater and logs nothing.
+' A set command the stand-in does not model is stored, and its read command reads it back: the
+' same command without arguments, GGxxx for DGxxx, lxxG for lxxS, GGEMAIL;slot for DGEMAIL;slot;address.
 
 Partial Public Class ApDevice
 
@@ -52,7 +53,7 @@ Partial Public Class ApDevice
                 Case "ed"
                     Dim n As New Nodo With {.Indirizzo = CInt(v(0)), .Tipo = v(1), .Modello = v(2), .Seriale = v(3), .Mac = v(4),
                         .Firmware = v(5), .DataFirmware = v(6), .Gruppo = v(7), .UserCode = v(8), .LogSecondi = CInt(v(9))}
-                    For Each c As String In v(10).Split(","c)
+                    For Each c As String In v(10).Split({","c}, StringSplitOptions.RemoveEmptyEntries)
                         Dim p() As String = c.Split("/"c)
                         n.Canali.Add(New Canale With {.Tipo = CInt(p(0)), .Unita = CInt(p(1)), .Risoluzione = CInt(p(2)),
                             .Base = Val(p(3)), .Ampiezza = Val(p(4)), .Soglia = If(p.Length > 5, Val(p(5)), Double.MaxValue)})
@@ -99,7 +100,7 @@ Partial Public Class ApDevice
     Private Function Registrati(ByVal da As DateTime, ByVal massimo As Integer) As List(Of KeyValuePair(Of DateTime, Nodo))
         Dim lista As New List(Of KeyValuePair(Of DateTime, Nodo))
         Dim fino As DateTime = Orologio()
-        For Each n As Nodo In Nodi
+        For Each n As Nodo In Nodi.Where(Function(d) d.Canali.Count > 0)
             Dim k As Long = Math.Max(0, CLng(Math.Ceiling((da - Inizio).TotalSeconds / n.LogSecondi)))
             Dim t As DateTime = Inizio.AddSeconds(k * n.LogSecondi)
             Dim conta As Integer = 0
@@ -125,6 +126,12 @@ Partial Public Class ApDevice
         Dim arg As String = If(args.Length > 0, args(0), "")
         Dim righe As New List(Of String)
         SyncLock Me
+            ' An end device or repeater keeps its own user code and group.
+            Dim nodo As Nodo = Nodi.FirstOrDefault(Function(n) pre = String.Format("<{0:000}>", n.Indirizzo))
+            If nodo IsNot Nothing AndAlso args.Length > 0 AndAlso (cmd = "D3" OrElse cmd = "D6") Then
+                If cmd = "D3" Then nodo.UserCode = arg Else nodo.Gruppo = arg
+                Return pre & cmd & ";" & arg & vbCrLf
+            End If
             Select Case If(pre = "<000>", cmd, "")
                 Case "ND" : righe.Add(String.Join(";", "ND", Mac, Modello, "AP", Seriale, Firmware, DataFirmware, UserCode, Gruppo))
                 Case "P1" : righe.Add("P1;" & Livello)
@@ -133,6 +140,7 @@ Partial Public Class ApDevice
                     righe.Add("PC;" & If(Password = "", "1", If(arg = Password, "2", "0")))
                 Case "PW" : righe.Add(If(arg = "9876" Or arg = "9999", "PW;" & arg, "PW;?"))
                 Case "APDB" : Password = arg : Livello = If(arg = "", "0", "1") : righe.Add("APDB;" & arg)
+                Case "D3" : UserCode = arg : righe.Add("D3;" & arg)
                 Case "D6" : Gruppo = arg : righe.Add("D6;" & arg)
                 Case "GA" : righe.Add("GA;" & Orologio().ToString("yyMMddHHmmss"))
                 Case "DA"
@@ -143,9 +151,9 @@ Partial Public Class ApDevice
                     Else
                         righe.Add("DA;?")
                     End If
-                Case "B0"
-                    For Each n As Nodo In Nodi
-                        righe.Add(String.Join(";", "B0", n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, n.LogSecondi))
+                Case "B0", "BA"     ' BA;addr: the one device a setup form reads again
+                    For Each n As Nodo In Nodi.Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
+                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, n.LogSecondi))
                     Next
                 Case "B3"
                     For Each n As Nodo In Nodi
@@ -157,7 +165,7 @@ Partial Public Class ApDevice
                         righe.Add(String.Join(";", "B4", n.Indirizzo, "1", "100", "-60", "1", ultimo.ToString("yyMMddHHmmss")))
                     Next
                 Case "BYM"
-                    For Each n As Nodo In Nodi
+                    For Each n As Nodo In Nodi.Where(Function(d) d.Canali.Count > 0)
                         righe.Add(String.Format("<{0:000}>YM;", n.Indirizzo) & Record(n, Orologio()))
                     Next
                     righe.Add("BYM")
@@ -202,8 +210,14 @@ Partial Public Class ApDevice
                     Next
                     righe.Add("RA;" & conta)
                 Case Else
-                    Dim chiave As String = pre & cmd
-                    If args.Length > 0 Then
+                    ' A setting is read back by its read command: DGxxx by GGxxx, lxxS by lxxG.
+                    Dim chiave As String = pre & If(cmd.StartsWith("DG"), "G" & cmd.Substring(1), If(cmd.StartsWith("l") AndAlso cmd.EndsWith("S"), cmd.Substring(0, cmd.Length - 1) & "G", cmd))
+                    ' E-mail addresses and phone numbers are kept by slot: DGEMAIL;slot;address, read by GGEMAIL;slot.
+                    Dim conSlot As Boolean = chiave.EndsWith("GGEMAIL") OrElse chiave.EndsWith("GGNUM")
+                    If conSlot Then chiave &= ";" & arg
+                    If conSlot AndAlso args.Length = 1 Then
+                        righe.Add(cmd & ";" & If(impostazioni.ContainsKey(chiave), impostazioni(chiave), arg & ";"))
+                    ElseIf args.Length > 0 Then
                         impostazioni(chiave) = String.Join(";", args)
                         righe.Add(cmd & ";" & impostazioni(chiave))
                     ElseIf impostazioni.ContainsKey(chiave) Then

@@ -1,0 +1,185 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports HD35AP_S
+Imports HD35APDevice
+Imports Xunit
+Imports V = HD35RAP_S_EMAIL.Variabili
+
+''' <summary>
+''' The device setup forms against the access point stand-in: two settings changed, Apply sends
+''' them through MDIParent1's setup step, the stand-in holds them, and Reload reads back what it
+''' holds into the form. Each test closes its form.
+''' </summary>
+Partial Public Class HD35APSDeviceTests
+
+    ''' <summary>A click as the user's, also on a button the form keeps disabled while it reads.</summary>
+    Private Shared Sub Premi(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The grid's Setup column of a device, as the user clicks it.</summary>
+    Private Sub SetupDallaGriglia(indirizzo As Integer)
+        Dim g As DataGridView = f.dataGridView_Principale
+        Dim riga As Integer = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("AddrID").Value) = CStr(indirizzo)).Index
+        GetType(MDIParent1).GetMethod("dataGridView1_CellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {g, New DataGridViewCellEventArgs(g.Columns("Setup").Index, riga)})
+    End Sub
+
+    <Fact>
+    Public Sub Setup_Lora_TwoKeysOnTheAccessPoint_ReadBackOnReload()
+        Avvia()
+        Connetti()
+        V.statoLeggiInfoLORA = 0 : V.fgLeggiInfoLORA_inviato = False   ' as the menu leaves them
+        Dim c As FormImposta_LORA = HD35AP_S.My.MyProject.Forms.FormImposta_LORA
+        Try
+            c.Show()
+            Gira(Function() Not V.fg_leggiInfoLORA)
+            c.TextBox3B.Text = "0011223344556677"
+            c.TextBox4B.Text = "8899AABBCCDDEEFF"
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetLORA_state = -1 AndAlso Not V.fg_leggiInfoLORA)
+            Assert.Equal("<000>lDEG;0011223344556677", ap.Rispondi("<000>lDEG").Trim)
+            Assert.Equal("<000>lJEG;8899AABBCCDDEEFF", ap.Rispondi("<000>lJEG").Trim)
+            c.TextBox3B.Text = "" : c.TextBox4B.Text = ""
+            Premi(c.Button_Reload)
+            Gira(Function() Not V.fg_leggiInfoLORA)
+            Assert.Equal("0011223344556677", c.TextBox3B.Text)
+            Assert.Equal("8899AABBCCDDEEFF", c.TextBox4B.Text)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Setup_WiFiLan_SmtpUserAndServerOnTheAccessPoint_ReadBackOnReload()
+        Avvia(modello:="HD35APW")
+        Connetti()
+        V.statoLeggiInfoAPW = 0 : V.fgLeggiInfoAPW_inviato = False
+        Dim c As FormImposta_APW = HD35AP_S.My.MyProject.Forms.FormImposta_APW
+        Try
+            c.Show()
+            Gira(Function() Not V.fg_leggiInfoAPW)
+            c.TextBox1.Text = "logger@lab"
+            c.TextBox5.Text = "127.0.0.1"
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetAPW_state = -1 AndAlso Not V.fg_leggiInfoAPW)
+            Assert.Equal("<000>GGSMTPUSER;logger@lab", ap.Rispondi("<000>GGSMTPUSER").Trim)
+            Assert.Equal("<000>GGSMTPSERVER;127.0.0.1", ap.Rispondi("<000>GGSMTPSERVER").Trim)
+            c.TextBox1.Text = "" : c.TextBox5.Text = ""
+            Premi(c.Button_Reload)
+            Gira(Function() Not V.fg_leggiInfoAPW)
+            Assert.Equal("logger@lab", c.TextBox1.Text)
+            Assert.Equal("127.0.0.1", c.TextBox5.Text)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Setup_Gsm_UserAndApnOnTheAccessPoint_ReadBackOnReload()
+        Avvia(modello:="HD35APG")
+        Connetti()
+        V.statoLeggiInfoGSM = 0 : V.fgLeggiInfoGSM_inviato = False
+        Dim c As FormImposta_GSM = HD35AP_S.My.MyProject.Forms.FormImposta_GSM
+        Try
+            c.Show()
+            Gira(Function() Not V.fg_leggiInfoGSM)
+            c.TextBox29.Text = "U2"
+            c.TextBox4.Text = "internet"
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetGSM_state = -1 AndAlso Not V.fg_leggiInfoGSM)
+            Assert.Equal("<000>GGPRSUSER;U2", ap.Rispondi("<000>GGPRSUSER").Trim)
+            Assert.Equal("<000>GGAPN;internet", ap.Rispondi("<000>GGAPN").Trim)
+            c.TextBox29.Text = "" : c.TextBox4.Text = ""
+            Premi(c.Button_Reload)
+            Gira(Function() Not V.fg_leggiInfoGSM)
+            Assert.Equal("U2", c.TextBox29.Text)
+            Assert.Equal("internet", c.TextBox4.Text)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Setup_Clock_SyncAndTimeZoneOnTheAccessPoint_ShownAgain()
+        Avvia(modello:="HD35APW")   ' the models that keep their clock in sync
+        Connetti()
+        V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
+        V.SetCLOCK_state = -1
+        Dim c As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+        Try
+            c.Show()
+            Application.DoEvents()
+            c.CheckBox2.Checked = True
+            c.ComboBox_fusi.SelectedIndex = 13
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetCLOCK_state = -1)
+            Assert.Equal("<000>DAA;1;0;13", ap.Rispondi("<000>DAA").Trim)
+            V.DataOraAP = ""
+            Premi(c.Button_Reload)
+            Gira(Function() V.SetCLOCK_state = -1 AndAlso V.DataOraAP <> "")
+            c.Dispose()
+            c = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+            c.Show()
+            Application.DoEvents()
+            Assert.True(c.CheckBox2.Checked)
+            Assert.Equal(13, c.ComboBox_fusi.SelectedIndex)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Setup_EndDevice_UserCodeAndGroupOnTheDevice_ReadBackOnReload()
+        Avvia()
+        Connetti()
+        V.SetED_state = -1
+        V.fg_req_ED_email_thdu = -1   ' the e-mail alarm channels stay as they are
+        SetupDallaGriglia(1)
+        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
+        Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
+        Try
+            Assert.Equal("FRIDGE", c.TextBox2B_1.Text)
+            c.TextBox2B_1.Text = "CELLA2"
+            c.TextBox2B_2.Text = "FRIGO"
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetED_state = -1 AndAlso V.fg_load_setupED AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("CELLA2", ap.Nodi(0).UserCode)
+            Assert.Equal("FRIGO", ap.Nodi(0).Gruppo)
+            c.TextBox2B_1.Text = "" : c.TextBox2B_2.Text = ""
+            Premi(c.Button_Reload)
+            Gira(Function() c.TextBox2B_1.Text <> "")
+            Assert.Equal("CELLA2", c.TextBox2B_1.Text)
+            Assert.Equal("FRIGO", c.TextBox2B_2.Text)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Setup_Repeater_UserCodeAndGroupOnTheDevice_ReadBackOnReload()
+        Avvia()
+        Connetti()
+        ap.Nodi(1).Tipo = "RE"   ' the device the grid shows at address 2 answers as a repeater
+        V.SetRE_state = -1
+        SetupDallaGriglia(2)
+        Gira(Function() Application.OpenForms.OfType(Of FormImposta_RE).Any AndAlso V.fg_load_setupRE)
+        Dim c As FormImposta_RE = Application.OpenForms.OfType(Of FormImposta_RE).First
+        Try
+            Assert.Equal("ROOM", c.TextBox2B_1.Text)
+            c.TextBox2B_1.Text = "RIP2"
+            c.TextBox2B_2.Text = "PIANO2"
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetRE_state = -1 AndAlso V.fg_load_setupRE AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("RIP2", ap.Nodi(1).UserCode)
+            Assert.Equal("PIANO2", ap.Nodi(1).Gruppo)
+            c.TextBox2B_1.Text = "" : c.TextBox2B_2.Text = ""
+            Premi(c.Button_Reload)
+            Gira(Function() c.TextBox2B_1.Text <> "")
+            Assert.Equal("RIP2", c.TextBox2B_1.Text)
+            Assert.Equal("PIANO2", c.TextBox2B_2.Text)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+End Class
