@@ -25,6 +25,31 @@ Partial Public Class HD35APSDeviceTests
     End Sub
 
     <Fact>
+    Public Sub Setup_AccessPoint_UserCodeAndGroupOnTheAccessPoint_ReadBackOnReload()
+        Avvia()
+        Connetti()
+        Dim c As FormImposta_AP = HD35AP_S.My.MyProject.Forms.FormImposta_AP
+        Try
+            c.CaricaLabel()   ' as the menu does before it opens the form
+            c.Show()
+            Application.DoEvents()
+            c.TextBox2B_1.Text = "AP_NUOVO"
+            c.TextBox2B_2.Text = "CELLA"
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetAP_state = -1 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("AP_NUOVO", ap.UserCode)
+            Assert.Equal("CELLA", ap.Gruppo)
+            V.Info_AP(0).UserCode = "" : V.Info_AP(0).GroupName = ""
+            Premi(c.Button_Reload)
+            Gira(Function() V.Info_AP(0).UserCode <> "")
+            Assert.Equal("AP_NUOVO", V.Info_AP(0).UserCode)
+            Assert.Equal("CELLA", V.Info_AP(0).GroupName)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Setup_Lora_TwoKeysOnTheAccessPoint_ReadBackOnReload()
         Avvia()
         Connetti()

@@ -57,6 +57,9 @@ Partial Public Class FormImposta_AP
         parita_MODBUS(5) = StringaTesto(1530)
         attesa_MODBUS(0) = StringaTesto(1540)
         attesa_MODBUS(1) = StringaTesto(1541)
+        ' The Modbus rates and interfaces of the access point: ModBaud sends the position in the list.
+        baud_MODBUS = {"9600", "19200", "38400", "57600", "115200"}
+        interfaccia_MODBUS = {"RS232", "RS485"}
 
         '-------------------------   PAGINE STRUMENTO    ----------------------------
         '------ PAGINA SELEZIONE SONDE ------

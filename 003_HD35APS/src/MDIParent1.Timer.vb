@@ -40,7 +40,7 @@ Partial Public Class MDIParent1
         If TipoConnessione = "3" Then LetturaRicorrenteNetwork_HD208() Else Req_monitor_net()
 
         ' IMPOSTAZIONI: each setup runs from state 0 (set by its form) and is idle at -1.
-        If SetAP_state >= 0 Then ImpostazioniAP()
+        If SetAP_state >= 0 OrElse fg_leggiInfoAP Then ImpostazioniAP()
         If SetAL_state >= 0 Then ImpostazioniAL()
         If SetAL_In_Out_state >= 0 Then ImpostazioniAL_In_Out()
         If fg_req_ViewStatistics >= 0 Then ImpostazioniAPViewStat()
