@@ -207,4 +207,23 @@ Partial Public Class HD35APSDeviceTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ParseData_TheReadStepMovesOnOnlyOnItsOwnReply_IntoTheFieldsOfTheReadingForm()
+        Avvia()
+        V.fg_leggiInfoAPW = False : V.fg_leggiInfoLORA = False
+        V.fg_leggiInfoGSM = True : V.fgLeggiInfoGSM_inviato = True : V.statoLeggiInfoGSM = 16
+        V.Info_AP(0).GSM_email_1 = "" : V.Info_AP(0).APW_email_1 = ""
+        Analizza("<000>GGAPN;web" & vbCrLf)
+        Assert.Equal(16, V.statoLeggiInfoGSM)
+        Analizza("<000>GGEMAIL;1;a@lab" & vbCrLf)
+        Assert.Equal(17, V.statoLeggiInfoGSM)
+        Assert.False(V.fgLeggiInfoGSM_inviato)
+        Assert.Equal("a@lab", V.Info_AP(0).GSM_email_1)
+        Assert.Equal("", V.Info_AP(0).APW_email_1)
+        V.fgLeggiInfoGSM_inviato = True
+        Analizza("<000>GGEMAIL;?" & vbCrLf)   ' refused: the next read goes, nothing is filled
+        Assert.Equal(18, V.statoLeggiInfoGSM)
+        V.fg_leggiInfoGSM = False : V.statoLeggiInfoGSM = -1 : V.fgLeggiInfoGSM_inviato = False
+    End Sub
+
 End Class

@@ -234,8 +234,10 @@ Partial Public Class MDIParent1
         Dim flags As New List(Of Reflection.FieldInfo) From {FlagComando(cmd)}
         If FlagImpostazioni.ContainsKey(cmd) Then flags.AddRange(FlagImpostazioni(cmd).Split(" "c).Select(Function(n) GetType(Variabili).GetField(n)))
         ' Any other set command, the last one sent (ListBoxTx): the step that sent it waits on its
-        ' own request flag, the one at 1.
-        If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso ListBoxTx.Items.Count > 0 AndAlso CStr(ListBoxTx.Items(ListBoxTx.Items.Count - 1)).StartsWith(f(0) & ";") Then
+        ' own request flag, the one at 1. The monitor's, download's and clock's commands are not
+        ' a setup step's.
+        Dim propri As Boolean = {"RA", "RN", "RP", "RT", "DA"}.Contains(cmd) OrElse (ListaMonitor_YM IsNot Nothing AndAlso ListaMonitor_YM.Any(Function(m) m.Length > 5 AndAlso m.Substring(5).Split(";"c)(0) = cmd))
+        If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso Not propri AndAlso ListBoxTx.Items.Count > 0 AndAlso CStr(ListBoxTx.Items(ListBoxTx.Items.Count - 1)).StartsWith(f(0) & ";") Then
             flags.AddRange(GetType(Variabili).GetFields.Where(Function(c) c.Name.StartsWith("fg_req_") AndAlso c.FieldType Is GetType(Integer)))
         End If
         For Each flag As Reflection.FieldInfo In flags
