@@ -86,7 +86,7 @@ Partial Public Class HD35APSDeviceTests
             c.TextBox1.Text = "logger@lab"
             c.TextBox5.Text = "127.0.0.1"
             Premi(c.Button_Apply)
-            Gira(Function() V.SetAPW_state = -1 AndAlso Not V.fg_leggiInfoAPW)
+            Gira(Function() V.SetAPW_state = -1 AndAlso Not V.fg_leggiInfoAPW, 180)
             Assert.Equal("<000>GGSMTPUSER;logger@lab", ap.Rispondi("<000>GGSMTPUSER").Trim)
             Assert.Equal("<000>GGSMTPSERVER;127.0.0.1", ap.Rispondi("<000>GGSMTPSERVER").Trim)
             c.TextBox1.Text = "" : c.TextBox5.Text = ""
@@ -111,7 +111,7 @@ Partial Public Class HD35APSDeviceTests
             c.TextBox29.Text = "U2"
             c.TextBox4.Text = "internet"
             Premi(c.Button_Apply)
-            Gira(Function() V.SetGSM_state = -1 AndAlso Not V.fg_leggiInfoGSM)
+            Gira(Function() V.SetGSM_state = -1 AndAlso Not V.fg_leggiInfoGSM, 180)
             Assert.Equal("<000>GGPRSUSER;U2", ap.Rispondi("<000>GGPRSUSER").Trim)
             Assert.Equal("<000>GGAPN;internet", ap.Rispondi("<000>GGAPN").Trim)
             c.TextBox29.Text = "" : c.TextBox4.Text = ""

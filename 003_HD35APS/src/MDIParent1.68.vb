@@ -249,6 +249,13 @@ Partial Public Class MDIParent1
         Variabili.fg_req_GSM_tcpserver_port = -1
         Variabili.fg_req_GSM_attiva_modalita_server = -1
 
+        Variabili.fg_req_GSM_http_host = -1
+        Variabili.fg_req_GSM_http_port = -1
+        Variabili.fg_req_GSM_http_absoluteLink = -1
+        Variabili.fg_req_GSM_http_en_period = -1
+        Variabili.fg_req_GSM_http_startdate = -1
+        Variabili.fg_req_GSM_http_startstopdate = -1
+        Variabili.fg_req_GSM_http_test = -1
     End Sub
     ''' <summary>
     ''' Clears the LoRa state and all LoRa request flags to -1.

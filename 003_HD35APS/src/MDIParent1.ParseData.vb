@@ -241,11 +241,11 @@ Partial Public Class MDIParent1
         End If
         Dim flags As New List(Of Reflection.FieldInfo) From {FlagComando(cmd)}
         If FlagImpostazioni.ContainsKey(cmd) Then flags.AddRange(FlagImpostazioni(cmd).Split(" "c).Select(Function(n) GetType(Variabili).GetField(n)))
-        ' Any other set command, the last one sent (ListBoxTx): the step that sent it waits on its
-        ' own request flag, the one at 1. The monitor's, download's and clock's commands are not
-        ' a setup step's.
+        ' Any other set command, one of the last sent (ListBoxTx; a slow reply may come after the
+        ' next command went out): the step that sent it waits on its own request flag, the one at
+        ' 1. The monitor's, download's and clock's commands are not a setup step's.
         Dim propri As Boolean = {"RA", "RN", "RP", "RT", "DA"}.Contains(cmd) OrElse (ListaMonitor_YM IsNot Nothing AndAlso ListaMonitor_YM.Any(Function(m) m.Length > 5 AndAlso m.Substring(5).Split(";"c)(0) = cmd))
-        If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso Not propri AndAlso ListBoxTx.Items.Count > 0 AndAlso CStr(ListBoxTx.Items(ListBoxTx.Items.Count - 1)).StartsWith(f(0) & ";") Then
+        If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso Not propri AndAlso ListBoxTx.Items.Cast(Of Object).Skip(ListBoxTx.Items.Count - 3).Any(Function(t) CStr(t) = f(0) OrElse CStr(t).StartsWith(f(0) & ";")) Then
             flags.AddRange(GetType(Variabili).GetFields.Where(Function(c) c.Name.StartsWith("fg_req_") AndAlso c.FieldType Is GetType(Integer)))
         End If
         For Each flag As Reflection.FieldInfo In flags
