@@ -18,7 +18,7 @@ Partial Public Class HD35APSDeviceTests
     Implements IDisposable, IClassFixture(Of FinestraPrincipale)
 
     Private Const IMPOSTAZIONI As String =
-        "ap=A1B2C3D4;HD35AP;12345678;2.10;2020/01/15;AP_LAB;LAB;{livello};{password}" & vbLf &
+        "ap=A1B2C3D4;{modello};12345678;2.10;2020/01/15;AP_LAB;LAB;{livello};{password}" & vbLf &
         "ed=1;ED;HD35EDW1NTV;20000001;00AA0001;1.50;2019/06/01;LAB;FRIDGE;60;0/0/1/4.5/1.5/5.5,1/2/1/55/10/99" & vbLf &
         "ed=2;ED;HD35EDW1NB;20000002;00AA0002;1.50;2019/06/01;LAB;ROOM;60;0/0/1/21/2/30" & vbLf &
         "history=2"
@@ -53,12 +53,12 @@ Partial Public Class HD35APSDeviceTests
     ''' settings). The program starts once, as a user keeps it open from one access point to the next.
     ''' connessione: the lines of ConnectionType.txt for that start, "{porta}" the access point's port.
     ''' </summary>
-    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "", Optional connessione As String() = Nothing)
+    Private Sub Avvia(Optional livello As String = "0", Optional password As String = "", Optional connessione As String() = Nothing, Optional modello As String = "HD35AP")
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim porta As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
         l.Stop()
-        ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password))
+        ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password).Replace("{modello}", modello))
         ap.Avvia()
         If f Is Nothing Then
             Directory.CreateDirectory(cartella)

@@ -27,6 +27,103 @@ Partial Public Class MDIParent1
         Return GetType(Variabili).GetField("fg_CMD_" & nome, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.IgnoreCase)
     End Function
 
+    ' The setup steps' set commands: each step sets its request flag to 1 when it queues the
+    ' command, and the reply moves the flag that waits to 2 or 3. One command serves several
+    ' setups (D3 the access point, a repeater, an end device or every device); one step runs at a
+    ' time, so only its flag is at 1. DGEMAIL and DGNUM carry their slot, sent one after another.
+    Private Shared ReadOnly FlagImpostazioni As New Dictionary(Of String, String) From {
+        {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code"},
+        {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group"},
+        {"SN", "fg_req_RE_cambio_Addr"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test"},
+        {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
+        {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
+        {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
+        {"Mt", "fg_req_allED_rf_log_interval"},
+        {"DGPRSUSER", "fg_req_GSM_user_code"}, {"DGPRSPSW", "fg_req_GSM_psw"}, {"DGPIN", "fg_req_GSM_pin"},
+        {"DGAPN", "fg_req_GSM_apn"}, {"DGSMSENCODE", "fg_req_GSM_sms_encode"},
+        {"DGRETEMAIL", "fg_req_GSM_ret_email fg_req_APW_ret_email"},
+        {"DGSMTPUSER", "fg_req_GSM_smtp_user fg_req_APW_smtp_user"},
+        {"DGSMTPPSW", "fg_req_GSM_smtp_psw fg_req_APW_smtp_psw"},
+        {"DGSMTPSERVER", "fg_req_GSM_smtp_server fg_req_APW_smtp_server"},
+        {"DGSMTPPORT", "fg_req_GSM_smtp_port fg_req_APW_smtp_port"},
+        {"DGSMTPCFG", "fg_req_GSM_smtp_cfg fg_req_APW_smtp_cfg"},
+        {"DGFTPSERVER", "fg_req_GSM_ftp_server fg_req_APW_ftp_server"},
+        {"DGFTPUSER", "fg_req_GSM_ftp_user fg_req_APW_ftp_user"},
+        {"DGFTPPSW", "fg_req_GSM_ftp_psw fg_req_APW_ftp_psw"},
+        {"DGFTPFILEDEST", "fg_req_GSM_ftp_file_dest fg_req_APW_ftp_file_dest"},
+        {"DGFTPPORT", "fg_req_GSM_ftp_port fg_req_APW_ftp_port"},
+        {"DGLA", "fg_req_GSM_language fg_req_APW_language"},
+        {"DGEMAIL", "fg_req_GSM_email_0 fg_req_GSM_email_1 fg_req_GSM_email_2 fg_req_GSM_email_3 fg_req_APW_email_0 fg_req_APW_email_1 fg_req_APW_email_2 fg_req_APW_email_3"},
+        {"DGNUM", "fg_req_GSM_num_0 fg_req_GSM_num_1 fg_req_GSM_num_2 fg_req_GSM_num_3"},
+        {"lDES", "fg_req_LORA_DeviceEUI"}, {"lJES", "fg_req_LORA_AppEUI"}, {"lJTS", "fg_req_LORA_JOIN_Type"},
+        {"lAKS", "fg_req_LORA_ApplicationKey"}, {"lDAS", "fg_req_LORA_DeviceAddress"},
+        {"lNSKS", "fg_req_LORA_NetworkSessionKey"}, {"lASKS", "fg_req_LORA_ApplicationSessionKey"},
+        {"lJS", "fg_req_LORA_Join fg_req_LORA_UnJoin"}, {"lPS", "fg_req_LORA_Protocol"},
+        {"lINS", "fg_req_LORA_InfoNotification"}, {"lATS", "fg_req_LORA_TimeSync"},
+        {"lCMS", "fg_req_LORA_AckRequest"}, {"lR1DS", "fg_req_LORA_RxWindow1_Delay"},
+        {"lR2DS", "fg_req_LORA_RxWindow2_Delay"}, {"lR2DRS", "fg_req_LORA_RxWindow2_DataRate"},
+        {"lR2FS", "fg_req_LORA_RxWindow2_Frequency"}, {"lDFLT", "fg_req_LORA_SetToDefault"}}
+
+    ' The read sequences of the setup forms (LeggiInfoLORA, LeggiInfoAPW, LeggiInfoGSM) send one
+    ' command a step and wait: the reply to that step's command, even a refused one, lets the
+    ' next step go. Step 26 of the Wi-Fi/LAN read sends nothing.
+    Private Shared ReadOnly LetturaLORA() As String = "lDEG lJEG lJTG lAKG lDAG lNSKG lASKG lREG lPG lING lATG lCMG lR1DG lR2DG lR2DRG lR2FG".Split(" "c)
+    Private Shared ReadOnly LetturaAPW() As String = ("GGRETEMAIL GGSMTPUSER GGSMTPPSW GGSMTPSERVER GGSMTPPORT GGSMTPCFG GGFTPSERVER GGFTPUSER " &
+        "GGFTPPSW GGFTPFILEDEST GGFTPPORT GGEMAIL GGEMAIL GGEMAIL GGEMAIL GGLA GGFP BP GMA GW1 JR GPWM GWMAA BMA BMP GWIP - GWN " &
+        "GWR-RP20 GW-!RP10 GWS GWTLSP GURL GGHP GGsWSERVER GGsP GGEP").Split(" "c)
+    Private Shared ReadOnly LetturaGSM() As String = ("GGPRSUSER GGPRSPSW GGPIN GGAPN GGRETEMAIL GGSMTPUSER GGSMTPPSW GGSMTPSERVER GGSMTPPORT " &
+        "GGSMTPCFG GGFTPSERVER GGFTPUSER GGFTPPSW GGFTPFILEDEST GGFTPPORT GGEMAIL GGEMAIL GGEMAIL GGEMAIL GGNUM GGNUM GGNUM GGNUM " &
+        "GGLA GGFP GGEP BP GGTCPSERVER GGTCPSERVERPORT GGTC GGSMSENCODE GURL GGHP GGSMTPSTYLE").Split(" "c)
+
+    ' The Info_AP fields a read reply fills, in the order of its fields; "*" is APW_ or GSM_ as
+    ' the Wi-Fi/LAN or the GSM read asks, and a name ending in "_" takes the slot (GGEMAIL;slot;address).
+    Private Shared ReadOnly CampiLettura As New Dictionary(Of String, String) From {
+        {"lDEG", "LORA_DeviceEui"}, {"lJEG", "LORA_AppEui"}, {"lJTG", "LORA_JoinType"},
+        {"lAKG", "LORA_ApplicationKey"}, {"lDAG", "LORA_DeviceAddress"}, {"lNSKG", "LORA_NetworkSessionKey"},
+        {"lASKG", "LORA_ApplicationSessionKey"}, {"lREG", "LORA_Region"}, {"lPG", "LORA_Protocol"},
+        {"lING", "LORA_InfoNotification"}, {"lATG", "LORA_TimeSync"}, {"lCMG", "LORA_AckRequest"},
+        {"lR1DG", "LORA_Enable_RxWindow1_Delay LORA_RxWindow1_Delay"},
+        {"lR2DG", "LORA_Enable_RxWindow2_Delay LORA_RxWindow2_Delay"},
+        {"lR2DRG", "LORA_Enable_RxWindow2_DataRate LORA_RxWindow2_DataRate"},
+        {"lR2FG", "LORA_Enable_RxWindow2_Frequency LORA_RxWindow2_Frequency"},
+        {"GGPRSUSER", "*user_code"}, {"GGPRSPSW", "*psw"}, {"GGPIN", "*pin"}, {"GGAPN", "*apn"},
+        {"GGRETEMAIL", "*ret_email"}, {"GGSMTPUSER", "*smtp_user"}, {"GGSMTPPSW", "*smtp_psw"},
+        {"GGSMTPSERVER", "*smtp_server"}, {"GGSMTPPORT", "*smtp_port"}, {"GGSMTPCFG", "*smtp_cfg"},
+        {"GGFTPSERVER", "*ftp_server"}, {"GGFTPUSER", "*ftp_user"}, {"GGFTPPSW", "*ftp_psw"},
+        {"GGFTPFILEDEST", "*ftp_file_dest"}, {"GGFTPPORT", "*ftp_port"}, {"GGLA", "*language"},
+        {"GGSMSENCODE", "*sms_encode"}, {"GGEMAIL", "*email_"}, {"GGNUM", "*num_"}}
+
+    ' A reply to the step a read sequence waits on: its fields go to Info_AP, the step moves on.
+    Private Sub LetturaImpostazione(ByVal cmd As String, ByVal f() As String, ByVal esito As Integer)
+        Dim gruppo As String = ""
+        If fg_leggiInfoLORA AndAlso fgLeggiInfoLORA_inviato AndAlso statoLeggiInfoLORA >= 0 AndAlso statoLeggiInfoLORA < LetturaLORA.Length AndAlso LetturaLORA(statoLeggiInfoLORA) = cmd Then
+            statoLeggiInfoLORA += 1
+            fgLeggiInfoLORA_inviato = False
+        ElseIf fg_leggiInfoAPW AndAlso fgLeggiInfoAPW_inviato AndAlso statoLeggiInfoAPW >= 0 AndAlso statoLeggiInfoAPW < LetturaAPW.Length AndAlso LetturaAPW(statoLeggiInfoAPW) = cmd Then
+            gruppo = "APW_"
+            statoLeggiInfoAPW += 1
+            fgLeggiInfoAPW_inviato = False
+        ElseIf fg_leggiInfoGSM AndAlso fgLeggiInfoGSM_inviato AndAlso statoLeggiInfoGSM >= 0 AndAlso statoLeggiInfoGSM < LetturaGSM.Length AndAlso LetturaGSM(statoLeggiInfoGSM) = cmd Then
+            gruppo = "GSM_"
+            statoLeggiInfoGSM += 1
+            fgLeggiInfoGSM_inviato = False
+        Else
+            Exit Sub
+        End If
+        If esito <> 2 OrElse Not CampiLettura.ContainsKey(cmd) Then Exit Sub
+        Dim nomi As String = CampiLettura(cmd).Replace("*", gruppo)
+        Dim valori As IEnumerable(Of String) = f.Skip(1)
+        If nomi.EndsWith("_") Then
+            nomi &= f(1)
+            valori = f.Skip(2)
+        End If
+        Dim ap As ValueType = Info_AP(matr)
+        For Each c As String() In nomi.Split(" "c).Zip(valori, Function(n, v) {n, v})
+            GetType(Struct_info_AP).GetField(c(0)).SetValue(ap, c(1))
+        Next
+        Info_AP(matr) = CType(ap, Struct_info_AP)
+    End Sub
+
     Private Sub ParseRiga(ByVal riga As String)
         Dim f() As String = riga.Split(";"c)
         Dim cmd As String = f(0).Substring(5)
@@ -53,6 +150,7 @@ Partial Public Class MDIParent1
                 If fg_req_GI = 1 Then fg_req_GI = esito
                 Exit Sub
         End Select
+        LetturaImpostazione(cmd, f, esito)
         If esito = 2 Then
             Select Case cmd
                 Case "ND"   ' ND;mac;model;type;serial;firmware version;firmware date;user code;group
@@ -72,7 +170,11 @@ Partial Public Class MDIParent1
                     DataOraAP = f(1)
                 Case "DA"
                     If fg_req_new_Clock = 1 Then fg_req_new_Clock = 2
-                Case "B0"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;log time (s)
+                Case "DAA"  ' DAA;automatic clock sync;automatic time zone;time zone index
+                    Info_AP(matr).net_auto_time_sync = CInt(f(1))
+                    Info_AP(matr).net_auto_time_zone = CInt(f(2))
+                    Info_AP(matr).net_offset_id = CInt(f(3))
+                Case "B0", "BA"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;log time (s)
                     Dim a As Integer = CInt(f(1))
                     With Info_NET(matr, a)
                         .Present = True
@@ -88,6 +190,21 @@ Partial Public Class MDIParent1
                         .RF_Log_Time = f(10)
                         .Meas_Time = f(10)
                     End With
+                    ' BA is the device the grid's Setup column or a setup form's Reload asked for
+                    ' (LeggiInfoED): its setup form opens, or shows it again.
+                    If cmd = "BA" Then
+                        Select Case f(2)
+                            Case "RE"
+                                FormImposta_RE.Show()
+                                AggiornaImpostaRE(a)
+                            Case "AL"
+                                FormImposta_AL.Show()
+                                AggiornaImpostaAL(a)
+                            Case Else
+                                FormImposta_ED.Show()
+                                AggiornaImpostaED(a)
+                        End Select
+                    End If
                 Case "B3"   ' B3;addr;(type;unit;resolution) per channel, 255 for a channel that is absent
                     Dim a As Integer = CInt(f(1))
                     For ch As Integer = 0 To (f.Length - 2) \ 3 - 1
@@ -124,10 +241,18 @@ Partial Public Class MDIParent1
         ElseIf cmd = "DA" And fg_req_new_Clock = 1 Then
             fg_req_new_Clock = 3
         End If
-        Dim flag As Reflection.FieldInfo = FlagComando(cmd)
-        If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then
-            flag.SetValue(Nothing, esito)
+        Dim flags As New List(Of Reflection.FieldInfo) From {FlagComando(cmd)}
+        If FlagImpostazioni.ContainsKey(cmd) Then flags.AddRange(FlagImpostazioni(cmd).Split(" "c).Select(Function(n) GetType(Variabili).GetField(n)))
+        ' Any other set command, one of the last sent (ListBoxTx; a slow reply may come after the
+        ' next command went out): the step that sent it waits on its own request flag, the one at
+        ' 1. The monitor's, download's and clock's commands are not a setup step's.
+        Dim propri As Boolean = {"RA", "RN", "RP", "RT", "DA"}.Contains(cmd) OrElse (ListaMonitor_YM IsNot Nothing AndAlso ListaMonitor_YM.Any(Function(m) m.Length > 5 AndAlso m.Substring(5).Split(";"c)(0) = cmd))
+        If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso Not propri AndAlso ListBoxTx.Items.Cast(Of Object).Skip(ListBoxTx.Items.Count - 3).Any(Function(t) CStr(t) = f(0) OrElse CStr(t).StartsWith(f(0) & ";")) Then
+            flags.AddRange(GetType(Variabili).GetFields.Where(Function(c) c.Name.StartsWith("fg_req_") AndAlso c.FieldType Is GetType(Integer)))
         End If
+        For Each flag As Reflection.FieldInfo In flags
+            If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then flag.SetValue(Nothing, esito)
+        Next
         ' The monitor step waiting for this command moves on.
         If fg_MonitorState_NET = 1 AndAlso ListaMonitor_YM IsNot Nothing AndAlso MonitorState_NET < ListaMonitor_YM.Count Then
             If ListaMonitor_YM(MonitorState_NET).Substring(5).Split(";"c)(0) = cmd Then fg_MonitorState_NET = esito
