@@ -96,7 +96,7 @@ Partial Public Class HD35APSDeviceTests
         ap.Ferma()
         Dim porta As Integer = PortaLibera()
         V.TipoConnessione = "1" : V.TcpPort = porta.ToString
-        ap = HD35APDevice.ApDevice.Carica("connect=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
+        ap = HD35APDevice.ApDevice.Carica("connect=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{modello}", "HD35AP").Replace("{livello}", "0").Replace("{password}", ""))
         f.Strip_Connet.PerformClick()
         ap.Avvia()
         Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
@@ -113,7 +113,7 @@ Partial Public Class HD35APSDeviceTests
     Public Sub Start_WithConnectionType4_ReadsEveryAccessPointOfTheList()
         Sql("DROP DATABASE IF EXISTS ap_a1b2c3d5")
         Dim porta As Integer = PortaLibera()
-        Dim secondo = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", "").Replace("A1B2C3D4;HD35AP;12345678", "A1B2C3D5;HD35AP;12345679"))
+        Dim secondo = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{modello}", "HD35AP").Replace("{livello}", "0").Replace("{password}", "").Replace("A1B2C3D4;HD35AP;12345678", "A1B2C3D5;HD35AP;12345679"))
         secondo.Avvia()
         NuovoAvvio()
         Try
@@ -140,7 +140,7 @@ Partial Public Class HD35APSDeviceTests
     <Fact>
     Public Sub Start_WithConnectionType0_ReadsTheAccessPointThroughTheCP2110()
         Dim porta As Integer = PortaLibera()
-        Dim dietro = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", "0").Replace("{password}", ""))
+        Dim dietro = HD35APDevice.ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{modello}", "HD35AP").Replace("{livello}", "0").Replace("{password}", ""))
         dietro.Avvia()
         Environment.SetEnvironmentVariable("CP2110_UART_PORT", porta.ToString)
         NuovoAvvio()
