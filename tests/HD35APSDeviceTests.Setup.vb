@@ -158,7 +158,6 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         V.SetED_state = -1
-        V.fg_req_ED_email_thdu = -1   ' the e-mail alarm channels stay as they are
         SetupDallaGriglia(1)
         Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
         Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First

@@ -373,6 +373,7 @@ Partial Public Class MDIParent1
         Variabili.fg_req_ED_buzzer_meas = -1
         Variabili.fg_req_ED_thd = -1
         Variabili.fg_req_ED_thu = -1
+        Variabili.fg_req_ED_email_thdu = -1
         Variabili.fg_req_ED_log_oldest = -1
         Variabili.fg_req_ED_genera_pdf = -1
         Variabili.fg_req_ED_cambio_umT = -1
