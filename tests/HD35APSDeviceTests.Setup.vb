@@ -207,6 +207,28 @@ Partial Public Class HD35APSDeviceTests
     End Sub
 
     <Fact>
+    Public Sub Setup_UserCode_OneNodeChosenByAddress_HeldByTheDevice()
+        Avvia()
+        Connetti()
+        V.set_All_userCode = -1 : V.fg_req_All_user_code = -1
+        Dim c As FormUsercode = HD35AP_S.My.MyProject.Forms.FormUsercode
+        Try
+            c.Show()
+            Application.DoEvents()
+            c.ComboBox1.SelectedIndex = c.ComboBox1.Items.Cast(Of Object).ToList.FindIndex(Function(i) CStr(i).StartsWith("002 "))
+            Assert.Equal(V.Info_NET(0, 2).UserCode, c.TextBox2B_1.Text)
+            Dim altro As String = ap.Nodi(0).UserCode
+            c.TextBox2B_1.Text = "SALA3"
+            Premi(c.Button_Apply)
+            Gira(Function() V.set_All_userCode = -1 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("SALA3", ap.Nodi(1).UserCode)
+            Assert.Equal(altro, ap.Nodi(0).UserCode)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ParseData_TheReadStepMovesOnOnlyOnItsOwnReply_IntoTheFieldsOfTheReadingForm()
         Avvia()
         V.fg_leggiInfoAPW = False : V.fg_leggiInfoLORA = False
