@@ -22,6 +22,8 @@ Partial Public Class ApDevice
         Public Canali As New List(Of Canale)
     End Class
 
+    ' The log intervals a device offers, in seconds, in the order the program numbers them.
+    Public Shared ReadOnly Intervalli() As Integer = {1, 2, 5, 10, 15, 30, 60, 120, 300, 600, 900, 1800, 3600}
     Public Mac, Modello, Seriale, Firmware, DataFirmware, UserCode, Gruppo, Livello, Password As String
     Public Nodi As New List(Of Nodo)
     Public Ascolta As New List(Of IPEndPoint)
@@ -151,9 +153,9 @@ Partial Public Class ApDevice
                     Else
                         righe.Add("DA;?")
                     End If
-                Case "B0", "BA"     ' BA;addr: the one device a setup form reads again
+                Case "B0", "BA"     ' BA;addr: the one device a setup form reads again; the log interval goes as its index in Intervalli
                     For Each n As Nodo In Nodi.Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
-                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, n.LogSecondi))
+                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)))
                     Next
                 Case "B3"
                     For Each n As Nodo In Nodi
