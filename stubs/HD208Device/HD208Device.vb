@@ -13,8 +13,6 @@ Public Class HD208Device
 
     Public ReadOnly Ap As ApDevice
     Public ReadOnly Sessioni As New List(Of DateTime)
-    Private ReadOnly ascoltatori As New List(Of TcpListener)
-    Private ReadOnly connessioni As New List(Of TcpClient)
 
     Public Sub New(impostazioni As String)
         Ap = ApDevice.Carica(impostazioni)
@@ -52,62 +50,14 @@ Public Class HD208Device
         Return Ap.Rispondi(comando)
     End Function
 
-    ''' <summary>Waits on each listen address in the background; each line ending in CR is a command.</summary>
+    ''' <summary>Waits on each listen address in the background, as ApDevice does, answering through Rispondi.</summary>
     Public Sub Avvia()
-        For Each ep As IPEndPoint In Ap.Ascolta
-            Dim l As New TcpListener(ep)
-            l.Start()
-            ascoltatori.Add(l)
-            Dim t As New Thread(Sub()
-                                    Try
-                                        While True
-                                            Servi(l.AcceptTcpClient())
-                                        End While
-                                    Catch ex As Exception
-                                    End Try
-                                End Sub) With {.IsBackground = True}
-            t.Start()
-        Next
-    End Sub
-
-    Private Sub Servi(c As TcpClient)
-        SyncLock connessioni
-            connessioni.Add(c)
-        End SyncLock
-        Dim t As New Thread(Sub()
-                                Dim s As NetworkStream = c.GetStream
-                                Dim buf(4095) As Byte
-                                Dim ricevuto As String = ""
-                                Try
-                                    While True
-                                        Dim n As Integer = s.Read(buf, 0, buf.Length)
-                                        If n = 0 Then Exit While
-                                        ricevuto &= Encoding.GetEncoding(28591).GetString(buf, 0, n)
-                                        While ricevuto.Contains(vbCr)
-                                            Dim risposta As String = Rispondi(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
-                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1)
-                                            If risposta <> "" Then
-                                                Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
-                                                s.Write(b, 0, b.Length)
-                                            End If
-                                        End While
-                                    End While
-                                Catch ex As Exception
-                                End Try
-                                c.Close()
-                            End Sub) With {.IsBackground = True}
-        t.Start()
+        Ap.Risponditore = AddressOf Rispondi
+        Ap.Avvia()
     End Sub
 
     Public Sub Ferma()
-        For Each l As TcpListener In ascoltatori
-            l.Stop()
-        Next
-        SyncLock connessioni
-            For Each c As TcpClient In connessioni
-                c.Close()
-            Next
-        End SyncLock
+        Ap.Ferma()
     End Sub
 End Class
 

@@ -36,6 +36,8 @@ Partial Public Class ApDevice
     Private ReadOnly impostazioni As New Dictionary(Of String, String)
     Private ReadOnly ascoltatori As New List(Of TcpListener)
     Private ReadOnly connessioni As New List(Of TcpClient)
+    ''' <summary>What answers the lines that arrive, when a device built on this one answers more (HD208Device).</summary>
+    Public Risponditore As Func(Of String, String)
 
     ' Reads "key=value" lines; "#" starts a comment.
     Public Shared Function Carica(ByVal testo As String) As ApDevice
@@ -272,7 +274,7 @@ Partial Public Class ApDevice
                                         If n = 0 Then Exit While
                                         ricevuto &= Encoding.GetEncoding(28591).GetString(buf, 0, n)
                                         While ricevuto.Contains(vbCr)
-                                            Dim risposta As String = Rispondi(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
+                                            Dim risposta As String = If(Risponditore, AddressOf Rispondi)(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
                                             ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1)
                                             If risposta <> "" Then
                                                 Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
