@@ -61,24 +61,7 @@ Partial Public Class HD35APSDeviceTests
         ap = ApDevice.Carica("listen=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{livello}", livello).Replace("{password}", password).Replace("{modello}", modello))
         ap.Avvia()
         If f Is Nothing Then
-            Directory.CreateDirectory(cartella)
-            Using b As New Bitmap(8, 8)
-                b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
-            End Using
-            File.WriteAllLines(cartella & "ConnectionType.txt", If(connessione, {"2", "127.0.0.1", "{porta}", ""}).Select(Function(r) r.Replace("{porta}", porta.ToString)))
-            ' A new start: a main window that other tests left is gone.
-            FinestraPrincipale.Ritira()
-            HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
-            V.DirectoryDati = cartella
-            V.fg_first_Mysql_connection = False
-            V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
-            V.fg_user_on = False
-            V.fg_connect = True
-            f = HD35AP_S.My.MyProject.Forms.MDIParent1
-            f.Show()
-            Gira(Function() V.fg_user_on)
-            ' The main loop's 100 ms, shortened so that a test runs the connect sequence in seconds.
-            f.Timer1.Interval = 10
+            f = AvviaProgramma(cartella, If(connessione, {"2", "127.0.0.1", "{porta}", ""}).Select(Function(r) r.Replace("{porta}", porta.ToString)))
         Else
             f.Timer1.Start() : f.Timer3.Start()
         End If
@@ -91,6 +74,11 @@ Partial Public Class HD35APSDeviceTests
 
     ''' <summary>Lets the program run (its timers, the replies) until the condition holds.</summary>
     Private Sub Gira(condizione As Func(Of Boolean), Optional secondi As Integer = 90)
+        Gira(f, condizione, secondi)
+    End Sub
+
+    ''' <summary>Lets the program of the main window f run until the condition holds (also the HD208 tests').</summary>
+    Friend Shared Sub Gira(f As MDIParent1, condizione As Func(Of Boolean), secondi As Integer)
         Dim limite As Date = Now.AddSeconds(secondi)
         Do Until condizione() OrElse Now > limite
             Try
@@ -104,6 +92,31 @@ Partial Public Class HD35APSDeviceTests
         Loop
         Assert.True(condizione())
     End Sub
+
+    ''' <summary>
+    ''' The program's start on a fresh DirectoryIni (its connection type lines given), shown until its
+    ''' Shown has run; the main loop's 100 ms shortened so that a test runs the connect sequence in seconds.
+    ''' A main window that other tests left is gone.
+    ''' </summary>
+    Friend Shared Function AvviaProgramma(cartella As String, connessione As IEnumerable(Of String)) As MDIParent1
+        Directory.CreateDirectory(cartella)
+        Using b As New Bitmap(8, 8)
+            b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
+        End Using
+        File.WriteAllLines(cartella & "ConnectionType.txt", connessione)
+        FinestraPrincipale.Ritira()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        V.DirectoryDati = cartella
+        V.fg_first_Mysql_connection = False
+        V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
+        V.fg_user_on = False
+        V.fg_connect = True
+        Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
+        f.Show()
+        Gira(f, Function() V.fg_user_on, 90)
+        f.Timer1.Interval = 10
+        Return f
+    End Function
 
     Friend Shared Sub Ripristina(c As Control)
         Const nascosto As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static

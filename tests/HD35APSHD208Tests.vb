@@ -65,22 +65,7 @@ Public Class HD35APSHD208Tests
         If originale Is Nothing Then originale = HidSharp.DeviceList.Local
         Environment.SetEnvironmentVariable("HD208_PORT", porta.ToString)
         If f Is Nothing Then
-            Directory.CreateDirectory(cartella)
-            Using b As New Bitmap(8, 8)
-                b.Save(cartella & "white.png", Imaging.ImageFormat.Png)
-            End Using
-            File.WriteAllLines(cartella & "ConnectionType.txt", {"3", "127.0.0.1", "0", ""})
-            FinestraPrincipale.Ritira()
-            HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
-            V.DirectoryDati = cartella
-            V.fg_first_Mysql_connection = False
-            V.Server_MySQL_Text = "127.0.0.1" : V.Port_MySQL_Text = "3306" : V.UserId_MySQL_Text = "root" : V.Password_MySQL_Text = "root"
-            V.fg_user_on = False
-            V.fg_connect = True
-            f = HD35AP_S.My.MyProject.Forms.MDIParent1
-            f.Show()
-            Gira(Function() V.fg_user_on)
-            f.Timer1.Interval = 10
+            f = HD35APSDeviceTests.AvviaProgramma(cartella, {"3", "127.0.0.1", "0", ""})
         Else
             HD208Usb.Collega(HD35AP_S.HD208.VID_HD208, HD35AP_S.HD208.PID_HD208_B)
             f.UpdateDeviceList()
@@ -91,16 +76,7 @@ Public Class HD35APSHD208Tests
     End Sub
 
     Private Sub Gira(condizione As Func(Of Boolean), Optional secondi As Integer = 90)
-        Dim limite As Date = Now.AddSeconds(secondi)
-        Do Until condizione() OrElse Now > limite
-            Try
-                Application.DoEvents()
-            Catch ex As NullReferenceException When ex.TargetSite IsNot Nothing AndAlso ex.TargetSite.DeclaringType.Name = "XplatUIX11"
-                HD35APSDeviceTests.Ripristina(f)   ' Mono's X11 driver lost a control, as in the device tests
-            End Try
-            Threading.Thread.Sleep(5)
-        Loop
-        Assert.True(condizione())
+        HD35APSDeviceTests.Gira(f, condizione, secondi)
     End Sub
 
     Private Sub Connetti()
