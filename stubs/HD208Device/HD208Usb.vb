@@ -4,7 +4,6 @@
 ' 127.0.0.1:<port> (HD208Device.exe). As the program writes and reads them, a report is byte 0 "?"
 ' (3F), byte 1 the text's length and then the text; each read gives one report of at most the
 ' input report length. A read with nothing to give waits its ReadTimeout, then throws TimeoutException.
-Imports HidSharp
 
 Public Class HD208Usb
     Inherits DeviceList
