@@ -13,12 +13,16 @@ Imports V = HD35RAP_S_EMAIL.Variabili
 Partial Public Class HD35APSDeviceTests
 
     ''' <summary>A click as the user's, also on a button the form keeps disabled while it reads.</summary>
-    Private Shared Sub Premi(c As Control)
+    Friend Shared Sub Premi(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>The grid's Setup column of a device, as the user clicks it.</summary>
     Private Sub SetupDallaGriglia(indirizzo As Integer)
+        SetupDallaGriglia(f, indirizzo)
+    End Sub
+
+    ''' <summary>The grid's Setup column of a device, as the user clicks it.</summary>
+    Friend Shared Sub SetupDallaGriglia(f As MDIParent1, indirizzo As Integer)
         Dim g As DataGridView = f.dataGridView_Principale
         Dim riga As Integer = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("AddrID").Value) = CStr(indirizzo)).Index
         GetType(MDIParent1).GetMethod("dataGridView1_CellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {g, New DataGridViewCellEventArgs(g.Columns("Setup").Index, riga)})

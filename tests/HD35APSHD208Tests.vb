@@ -97,6 +97,42 @@ Public Class HD35APSHD208Tests
         Assert.Equal(0, V.statoConnessione)
     End Sub
 
+    ''' <summary>The HD208's setup window from the grid's Setup column, as the user opens it.</summary>
+    Private Function ApriSetup() As FormImposta_ED_HD208
+        V.fg_load_setupED = False
+        HD35APSDeviceTests.SetupDallaGriglia(f, 1)
+        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED_HD208).Any AndAlso V.fg_load_setupED)
+        Return Application.OpenForms.OfType(Of FormImposta_ED_HD208).First
+    End Function
+
+    <Fact>
+    Public Sub Setup_UserCodeAndGroupFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
+        Avvia()
+        Connetti()
+        V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
+        Dim c As FormImposta_ED_HD208 = ApriSetup()
+        Try
+            Assert.Equal("HD208_LAB", c.TextBox2B_1.Text)
+            c.TextBox2B_1.Text = "HD208_CELLA"
+            c.TextBox2B_2.Text = "FRIGO"
+            HD35APSDeviceTests.Premi(c.Button_Apply)
+            ' the end of the sequence reads the HD208 again into the form
+            Gira(Function() V.SetHD208_state = -1 AndAlso c.Label1B_5B.Text = "HD208_CELLA" AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("HD208_CELLA", hd208.Ap.Nodi(0).UserCode)
+            Assert.Equal("FRIGO", hd208.Ap.Nodi(0).Gruppo)
+        Finally
+            c.Dispose()
+        End Try
+        V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).GroupName = ""
+        c = ApriSetup()
+        Try
+            Assert.Equal("HD208_CELLA", c.TextBox2B_1.Text)
+            Assert.Equal("FRIGO", c.TextBox2B_2.Text)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DumpMenu_ListsTheLogSessionsOfTheHD208()
         Avvia()

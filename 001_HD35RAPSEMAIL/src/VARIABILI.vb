@@ -277,7 +277,7 @@ Module Variabili
         Public fg_LogStatus As Boolean
         Public fg_LogMode As Boolean
     End Structure
-    Public table_RFTime_sec() As Integer
+    Public table_RFTime_sec() As Integer = {1, 2, 5, 10, 15, 30, 60, 120, 300, 600, 900, 1800, 3600}
     Public table_Logging() As String
 
 

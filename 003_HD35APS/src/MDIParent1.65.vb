@@ -488,6 +488,7 @@ Partial Public Class MDIParent1
         SetAL_In_Out_state = -1
         SetNET_state = -1
         SetED_state = -1
+        SetHD208_state = -1
         SetRE_state = -1
 
         SetAL_state = -1

@@ -191,8 +191,11 @@ Partial Public Class MDIParent1
                         .Meas_Time = f(10)
                     End With
                     ' BA is the device the grid's Setup column or a setup form's Reload asked for
-                    ' (LeggiInfoED): its setup form opens, or shows it again.
-                    If cmd = "BA" Then
+                    ' (LeggiInfoED; with an HD208, getCMD_BA): its setup form opens, or shows it again.
+                    If cmd = "BA" AndAlso TipoConnessione = "3" Then
+                        FormImposta_ED_HD208.Show()
+                        AggiornaImpostaED_HD208(a)
+                    ElseIf cmd = "BA" Then
                         Select Case f(2)
                             Case "RE"
                                 FormImposta_RE.Show()

@@ -51,6 +51,7 @@ Partial Public Class MDIParent1
         If SetLORA_state >= 0 OrElse fg_leggiInfoLORA Then ImpostazioniLORA()
         If SetRE_state >= 0 Then ImpostazioniRE()
         If SetED_state >= 0 Then ImpostazioniED()
+        If TipoConnessione = "3" AndAlso SetHD208_state >= 0 Then ImpostazioniHD208()
         If SetAllED_state >= 0 Then ImpostazioniAllED()
         If set_All_userCode >= 0 Then ImpostazioniAllUserCode()
         If fg_leggiInfo_SetupUser <> 0 Then ImpostazioniUSER()
