@@ -106,28 +106,32 @@ Public Class HD35APSHD208Tests
     End Function
 
     <Fact>
-    Public Sub Setup_UserCodeAndGroupFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
+    Public Sub Setup_UserCodeGroupAndLogTimeFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
         Avvia()
         Connetti()
         V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
         Dim c As FormImposta_ED_HD208 = ApriSetup()
         Try
             Assert.Equal("HD208_LAB", c.TextBox2B_1.Text)
+            Assert.Equal("1 min", c.ComboBox3B_1.Text)   ' the stand-in logs every 60 s
             c.TextBox2B_1.Text = "HD208_CELLA"
             c.TextBox2B_2.Text = "FRIGO"
+            c.ComboBox3B_1.SelectedIndex = 7
             HD35APSDeviceTests.Premi(c.Button_Apply)
             ' the end of the sequence reads the HD208 again into the form
             Gira(Function() V.SetHD208_state = -1 AndAlso c.Label1B_5B.Text = "HD208_CELLA" AndAlso f.ListBox_SerCmd.Items.Count = 0)
             Assert.Equal("HD208_CELLA", hd208.Ap.Nodi(0).UserCode)
             Assert.Equal("FRIGO", hd208.Ap.Nodi(0).Gruppo)
+            Assert.Equal(120, hd208.Ap.Nodi(0).LogSecondi)
         Finally
             c.Dispose()
         End Try
-        V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).GroupName = ""
+        V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).GroupName = "" : V.Info_NET(0, 1).RF_Log_Time = "0"
         c = ApriSetup()
         Try
             Assert.Equal("HD208_CELLA", c.TextBox2B_1.Text)
             Assert.Equal("FRIGO", c.TextBox2B_2.Text)
+            Assert.Equal("2 min", c.ComboBox3B_1.Text)
         Finally
             c.Dispose()
         End Try

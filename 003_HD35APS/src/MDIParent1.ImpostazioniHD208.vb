@@ -51,4 +51,13 @@ Partial Public Class MDIParent1
         End Select
     End Sub
 
+    ''' <summary>
+    ''' The reply to MT;addr;index, a device's log interval (FormImposta_ED, FormImposta_AL and
+    ''' FormImposta_ED_HD208 send it): the step that sent it waits for 5, done, or 3, refused.
+    ''' </summary>
+    Private Sub IntervalloLogImpostato(ByVal esito As Integer)
+        If Variabili.fg_req_ED_rf_log_interval = 1 Then Variabili.fg_req_ED_rf_log_interval = If(esito = 2, 5, 3)
+        If Variabili.fg_req_AL_rf_log_interval = 1 Then Variabili.fg_req_AL_rf_log_interval = If(esito = 2, 5, 3)
+    End Sub
+
 End Class

@@ -197,6 +197,7 @@ Partial Public Class ApDevice
                     Next
                     If lista.Count > 0 Then Puntatore = lista.Last.Key.AddSeconds(1)
                     righe.Add("RN;" & lista.Count)
+                Case "MT" : righe.Add(IntervalloLog(args))   ' a device's log interval: ApDevice.IntervalloLog.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
                     If arg = "1" Then AllarmiFinoA = ultimoAllarmeInviato
