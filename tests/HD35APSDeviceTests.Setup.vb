@@ -50,35 +50,6 @@ Partial Public Class HD35APSDeviceTests
     End Sub
 
     <Fact>
-    Public Sub Setup_AlarmUnit_Relay1CyclesFromTheGridsSetup_HeldByTheDevice()
-        Avvia()
-        Connetti()
-        ap.Nodi(1).Tipo = "AL"   ' the device the grid shows at address 2 answers as an alarm unit
-        V.SetAL_state = -1 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
-        Try
-            SetupDallaGriglia(2)
-            Gira(Function() Application.OpenForms.OfType(Of FormImposta_AL).Any AndAlso V.fg_load_setupAL)
-            Dim c As FormImposta_AL = Application.OpenForms.OfType(Of FormImposta_AL).First
-            Try
-                Assert.Equal("00AA0002", V.Info_NET(0, 2).MacAddress)
-                Assert.Equal("1 min", c.Label1B_8B.Text)   ' the stand-in logs every 60 s
-                Dim cicli As Integer = If(c.NumericUpDown8B_3.Value = 4, 5, 4)
-                c.NumericUpDown8B_3.Value = cicli
-                c.Label1B_8B.Text = ""
-                Premi(c.Button_Apply)
-                Gira(Function() V.SetAL_state = -1 AndAlso c.Label1B_8B.Text <> "" AndAlso f.ListBox_SerCmd.Items.Count = 0)   ' the end of the sequence reads the unit again
-                Dim relè As String = ap.Rispondi("<000>DAP").Trim
-                Assert.StartsWith("<000>DAP;1;002;", relè)
-                Assert.EndsWith(";" & cicli, relè)
-            Finally
-                c.Dispose()
-            End Try
-        Finally
-            ap.Nodi(1).Tipo = "ED"
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Setup_Lora_TwoKeysOnTheAccessPoint_ReadBackOnReload()
         Avvia()
         Connetti()

@@ -81,8 +81,8 @@ Partial Public Class FormImposta_AL
     End Sub
 
     ''' <summary>
-    ''' A change made by the user marks its request for the next Apply (the buzzer setting, relay 1 or
-    ''' relay 2, each sent whole), shows the marker beside the control and enables Apply; changes made
+    ''' A change made by the user marks its request for the next Apply (the user code, the group, the
+    ''' buzzer setting, relay 1 or relay 2, each sent whole), shows the marker beside the control and enables Apply; changes made
     ''' while the form is filled (fg_load_setupAL False) do not. A key typed in a number field counts
     ''' as a change before the field is left. "Always active" locks the timing of its relay.
     ''' </summary>
@@ -90,12 +90,14 @@ Partial Public Class FormImposta_AL
             CheckBox8B_1.CheckedChanged, CheckBox8B_2.CheckedChanged, CheckBox1.CheckedChanged, NumericUpDown8B_1.ValueChanged, NumericUpDown8B_2.ValueChanged, NumericUpDown8B_3.ValueChanged,
             NumericUpDown8B_1.KeyPress, NumericUpDown8B_2.KeyPress, NumericUpDown8B_3.KeyPress,
             CheckBox8B_3.CheckedChanged, CheckBox8B_4.CheckedChanged, CheckBox2.CheckedChanged, NumericUpDown8B_4.ValueChanged, NumericUpDown8B_5.ValueChanged, NumericUpDown8B_6.ValueChanged,
-            NumericUpDown8B_4.KeyPress, NumericUpDown8B_5.KeyPress, NumericUpDown8B_6.KeyPress
+            NumericUpDown8B_4.KeyPress, NumericUpDown8B_5.KeyPress, NumericUpDown8B_6.KeyPress, TextBox2B_1.TextChanged, TextBox2B_2.TextChanged
         ReinizializzaTimeoutScreenSaver()
         If sender Is CheckBox1 Then TableLayoutPanel8B_2.Enabled = Not CheckBox1.Checked
         If sender Is CheckBox2 Then TableLayoutPanel8B_3.Enabled = Not CheckBox2.Checked
         If fg_load_setupAL = False Then Exit Sub
         Select Case CType(sender, Control).Name
+            Case "TextBox2B_1" : fg_req_AL_user_code = 0 : PictureBox2B_2.Visible = True
+            Case "TextBox2B_2" : fg_req_AL_group = 0 : PictureBox2B_3.Visible = True
             Case "RadioButton4B_1", "RadioButton4B_2" : fg_req_AL_buzzer_meas = 0 : PictureBox4B_13.Visible = True
             Case "CheckBox8B_1" : fg_req_AL_rele1 = 0 : PictureBox8B_1.Visible = True
             Case "CheckBox8B_2" : fg_req_AL_rele1 = 0 : PictureBox8B_2.Visible = True

@@ -29,12 +29,12 @@ Partial Public Class MDIParent1
 
     ' The setup steps' set commands: each step sets its request flag to 1 when it queues the
     ' command, and the reply moves the flag that waits to 2 or 3. One command serves several
-    ' setups (D3 the access point, a repeater, an end device or every device); one step runs at a
+    ' setups (D3 the access point, a repeater, an end device, an alarm unit or every device); one step runs at a
     ' time, so only its flag is at 1. DGEMAIL and DGNUM carry their slot, sent one after another.
     Private Shared ReadOnly FlagImpostazioni As New Dictionary(Of String, String) From {
-        {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code"},
-        {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group"},
-        {"SN", "fg_req_RE_cambio_Addr"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test"},
+        {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code fg_req_AL_user_code"},
+        {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group fg_req_AL_group"},
+        {"SN", "fg_req_RE_cambio_Addr"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test fg_req_AL_buzzer_test"},
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
         {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
         {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
@@ -190,6 +190,7 @@ Partial Public Class MDIParent1
                         .RF_Log_Time = f(10)
                         .Meas_Time = f(10)
                     End With
+                    If f(2) = "AL" Then LetturaAL(a, f)
                     ' BA is the device the grid's Setup column or a setup form's Reload asked for
                     ' (LeggiInfoED): its setup form opens, or shows it again.
                     If cmd = "BA" Then

@@ -157,7 +157,7 @@ Partial Public Class ApDevice
                     End If
                 Case "B0", "BA"     ' BA;addr: the one device a setup form reads again; the log interval goes as its index in Intervalli
                     For Each n As Nodo In Nodi.Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
-                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)))
+                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)) & CampiAllarme(n))
                     Next
                 Case "B3"
                     For Each n As Nodo In Nodi
@@ -197,6 +197,7 @@ Partial Public Class ApDevice
                     Next
                     If lista.Count > 0 Then Puntatore = lista.Last.Key.AddSeconds(1)
                     righe.Add("RN;" & lista.Count)
+                Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
                     If arg = "1" Then AllarmiFinoA = ultimoAllarmeInviato
