@@ -12,8 +12,8 @@ Partial Public Class HD35APSDeviceTests
     <Fact>
     Public Sub Setup_AlarmUnit_UserCodeRelayAndBuzzerFromTheGridsSetup_ReadBackOnReload()
         Avvia()
+        ap.Nodi(1).Tipo = "AL"   ' the device at address 2 is an alarm unit
         Connetti()
-        ap.Nodi(1).Tipo = "AL"   ' the device the grid shows at address 2 answers as an alarm unit
         V.SetAL_state = -1 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
         Try
             SetupDallaGriglia(2)
