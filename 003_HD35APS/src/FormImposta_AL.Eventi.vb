@@ -82,9 +82,10 @@ Partial Public Class FormImposta_AL
 
     ''' <summary>
     ''' A change made by the user marks its request for the next Apply (the user code, the group, the
-    ''' buzzer setting, relay 1 or relay 2, each sent whole), shows the marker beside the control and enables Apply; changes made
-    ''' while the form is filled (fg_load_setupAL False) do not. A key typed in a number field counts
-    ''' as a change before the field is left. "Always active" locks the timing of its relay.
+    ''' buzzer setting, relay 1 or relay 2, each sent whole), shows the marker beside the control and
+    ''' enables Apply; changes made while the form is filled (fg_load_setupAL False) do not. A key typed
+    ''' in a number field counts as a change before the field is left. "Always active" locks the timing
+    ''' of its relay.
     ''' </summary>
     Private Sub CheckBox8B_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4B_1.CheckedChanged, RadioButton4B_2.CheckedChanged,
             CheckBox8B_1.CheckedChanged, CheckBox8B_2.CheckedChanged, CheckBox1.CheckedChanged, NumericUpDown8B_1.ValueChanged, NumericUpDown8B_2.ValueChanged, NumericUpDown8B_3.ValueChanged,

@@ -29,8 +29,8 @@ Partial Public Class MDIParent1
 
     ' The setup steps' set commands: each step sets its request flag to 1 when it queues the
     ' command, and the reply moves the flag that waits to 2 or 3. One command serves several
-    ' setups (D3 the access point, a repeater, an end device, an alarm unit or every device); one step runs at a
-    ' time, so only its flag is at 1. DGEMAIL and DGNUM carry their slot, sent one after another.
+    ' setups (D3 the access point, a repeater, an end device, an alarm unit or every device); one
+    ' step runs at a time, so only its flag is at 1. DGEMAIL and DGNUM carry their slot, sent one after another.
     Private Shared ReadOnly FlagImpostazioni As New Dictionary(Of String, String) From {
         {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code fg_req_AL_user_code"},
         {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group fg_req_AL_group"},
