@@ -138,6 +138,22 @@ Public Class HD35APSHD208Tests
     End Sub
 
     <Fact>
+    Public Sub Setup_ProbeChange_TheHD208AcceptsTheCalibrationPassword_WizardGoesOn()
+        Avvia()
+        Connetti()
+        V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
+        Dim c As FormImposta_ED_HD208 = ApriSetup()
+        Try
+            Assert.Equal(0, V.start_cal)
+            HD35APSDeviceTests.Premi(c.Button5B_1)
+            Gira(Function() V.SetHD208_state = -1 AndAlso V.start_cal = 1)
+            Assert.True(c.Button_Prev.Enabled)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DumpMenu_ListsTheLogSessionsOfTheHD208()
         Avvia()
         hd208.Rispondi("<001>LE")   ' the memory erased once on the device: a second session

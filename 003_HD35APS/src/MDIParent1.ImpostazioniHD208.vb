@@ -52,10 +52,16 @@ Partial Public Class MDIParent1
     End Sub
 
     ''' <summary>
-    ''' The reply to MT;addr;index, a device's log interval (FormImposta_ED, FormImposta_AL and
-    ''' FormImposta_ED_HD208 send it): the step that sent it waits for 5, done, or 3, refused.
+    ''' Replies whose setup steps wait for their own values: MT;addr;index, a device's log interval
+    ''' (FormImposta_ED, FormImposta_AL and FormImposta_ED_HD208 send it), 5 done or 3 refused; PW,
+    ''' the calibration password the probe change sends first (setED_new_probe_sn and
+    ''' SetHD208_new_probe_sn), 4 accepted.
     ''' </summary>
-    Private Sub IntervalloLogImpostato(ByVal esito As Integer)
+    Private Sub EsitoPasso(ByVal cmd As String, ByVal esito As Integer)
+        If cmd = "PW" Then
+            If Variabili.fg_req_ED_new_probe_sn = 1 AndAlso esito = 2 Then Variabili.fg_req_ED_new_probe_sn = 4
+            Exit Sub
+        End If
         If Variabili.fg_req_ED_rf_log_interval = 1 Then Variabili.fg_req_ED_rf_log_interval = If(esito = 2, 5, 3)
         If Variabili.fg_req_AL_rf_log_interval = 1 Then Variabili.fg_req_AL_rf_log_interval = If(esito = 2, 5, 3)
     End Sub
