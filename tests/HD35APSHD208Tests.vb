@@ -154,6 +154,22 @@ Public Class HD35APSHD208Tests
     End Sub
 
     <Fact>
+    Public Sub Setup_MemoryErase_ConfirmedStartsANewLogSessionOnTheHD208()
+        Avvia()
+        Connetti()
+        V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
+        Dim c As FormImposta_ED_HD208 = ApriSetup()
+        Try
+            HD35APSDeviceTests.Premi(c.Button3B_1)
+            Assert.Contains(c.Button3B_1.Text & " ?", dialoghi.Testi)   ' answered Yes
+            Gira(Function() V.SetHD208_state = -1)
+            Assert.Equal(2, hd208.Sessioni.Count)
+        Finally
+            c.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DumpMenu_ListsTheLogSessionsOfTheHD208()
         Avvia()
         hd208.Rispondi("<001>LE")   ' the memory erased once on the device: a second session

@@ -49,6 +49,7 @@ Partial Class FormImposta_ED_HD208
         Me.Label2B_6 = New System.Windows.Forms.Label()
         Me.ComboBox2B_6 = New System.Windows.Forms.ComboBox()
         Me.Label3B_3 = New System.Windows.Forms.Label()
+        Me.Button3B_1 = New System.Windows.Forms.Button()
         Me.ComboBox3B_1 = New System.Windows.Forms.ComboBox()
         Me.PictureBox3B_4 = New System.Windows.Forms.PictureBox()
         Me.NumericUpDown3B_1 = New System.Windows.Forms.NumericUpDown()
@@ -479,6 +480,10 @@ Partial Class FormImposta_ED_HD208
         Me.DateTimePicker3B_4.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.DateTimePicker3B_4.ShowUpDown = True
         Me.TabPage3.Controls.Add(Me.DateTimePicker3B_4)
+        Me.Button3B_1.Location = New System.Drawing.Point(8, 210)
+        Me.Button3B_1.Name = "Button3B_1"
+        Me.Button3B_1.Size = New System.Drawing.Size(165, 23)
+        Me.TabPage3.Controls.Add(Me.Button3B_1)
         Me.PictureBox4B_1DW.Location = New System.Drawing.Point(8, 6)
         Me.PictureBox4B_1DW.Name = "PictureBox4B_1DW"
         Me.PictureBox4B_1DW.Size = New System.Drawing.Size(14, 14)
@@ -1420,6 +1425,7 @@ Partial Class FormImposta_ED_HD208
     Friend WithEvents Label2B_6 As System.Windows.Forms.Label
     Friend WithEvents ComboBox2B_6 As System.Windows.Forms.ComboBox
     Friend WithEvents Label3B_3 As System.Windows.Forms.Label
+    Friend WithEvents Button3B_1 As System.Windows.Forms.Button
     Friend WithEvents ComboBox3B_1 As System.Windows.Forms.ComboBox
     Friend WithEvents PictureBox3B_4 As System.Windows.Forms.PictureBox
     Friend WithEvents NumericUpDown3B_1 As System.Windows.Forms.NumericUpDown

@@ -4,7 +4,7 @@
 ''' change, channel names and enables, alarm thresholds and delays. MDIParent1.AggiornaImpostaED_HD208
 ''' fills it from Info_NET; each edit marks its setting (request flag at 0, per-channel flag set,
 ''' field highlighted) and Apply starts the SetHD208_* steps at SetHD208_state 0, as FormImposta_ED
-''' does with SetED_state. The calibration buttons start their single step.
+''' does with SetED_state. The calibration buttons and the memory erase start their single step.
 ''' </summary>
 Public Class FormImposta_ED_HD208
 
@@ -56,6 +56,7 @@ Public Class FormImposta_ED_HD208
         Button_Exit.Text = StringaTesto(1007)
         Button_Open.Text = StringaTesto(1544)
         Button_Save.Text = StringaTesto(1545)
+        Button3B_1.Text = StringaTesto(2487)
         RiempiLista(ComboBox3B_1, table_RFTime)
         RiempiLista(ComboBox2B_6, strUmTemperature)
         For Each cb As ComboBox In isteresi
@@ -263,6 +264,12 @@ Public Class FormImposta_ED_HD208
 
     Private Sub Button5B_1_Click(sender As Object, e As EventArgs) Handles Button5B_1.Click
         AvviaPasso(fg_req_ED_new_probe_sn, 18, Button5B_1)
+    End Sub
+
+    ''' <summary>The memory erase (LE, a new log session), once the user confirms it.</summary>
+    Private Sub Button3B_1_Click(sender As Object, e As EventArgs) Handles Button3B_1.Click
+        If MessageBox.Show(Button3B_1.Text & " ?", NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
+        AvviaPasso(fg_req_ED_del_memory, 35, Button3B_1)
     End Sub
 #End Region
 
