@@ -38,7 +38,7 @@ Partial Public Class MDIParent1
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
         {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
         {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
-        {"Mt", "fg_req_allED_rf_log_interval"},
+        {"Mt", "fg_req_allED_rf_log_interval"}, {"SRW", "fg_lowpowerParametri"}, {"Wd", "fg_sincronizzaNetAP"},
         {"DGPRSUSER", "fg_req_GSM_user_code"}, {"DGPRSPSW", "fg_req_GSM_psw"}, {"DGPIN", "fg_req_GSM_pin"},
         {"DGAPN", "fg_req_GSM_apn"}, {"DGSMSENCODE", "fg_req_GSM_sms_encode"},
         {"DGRETEMAIL", "fg_req_GSM_ret_email fg_req_APW_ret_email"},
@@ -232,6 +232,7 @@ Partial Public Class MDIParent1
                     If fg_CMD_P0 = 1 Then ReteConnessa()
                 Case "UT"   ' UT;start;end;1: a memory dump accepted (MDIParent1.DumpAP.vb)
                     DumpAccettato(f)
+                Case "JZ", "JH", "Jl", "JRW", "Mt", "BT", "BL" : RispostaRete(cmd, f)   ' MDIParent1.LetturaNET.vb
                 Case "RA"   ' RA;count: the alarm lines sent before it go to the alarm list
                     If ListaAllarmiRicevuti IsNot Nothing Then ParsingListaAllarmiRicevuti(ListaAllarmiRicevuti)
                     ListaAllarmiRicevuti = New List(Of String)

@@ -45,6 +45,7 @@ Partial Public Class MDIParent1
         If SetAL_In_Out_state >= 0 Then ImpostazioniAL_In_Out()
         If fg_req_ViewStatistics >= 0 Then ImpostazioniAPViewStat()
         If SetNET_state >= 0 Then ImpostazioniNET()
+        If fg_leggiInfoNET Then LetturaNETFinita()
         If SetCLOCK_state >= 0 Then ImpostazioniClock()
         If SetAPW_state >= 0 OrElse fg_leggiInfoAPW Then ImpostazioniAPW()
         If SetGSM_state >= 0 OrElse fg_leggiInfoGSM Then ImpostazioniGSM()

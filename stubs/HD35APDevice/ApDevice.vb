@@ -198,6 +198,7 @@ Partial Public Class ApDevice
                     If lista.Count > 0 Then Puntatore = lista.Last.Key.AddSeconds(1)
                     righe.Add("RN;" & lista.Count)
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
+                Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
                     If arg = "1" Then AllarmiFinoA = ultimoAllarmeInviato
                     Dim conta As Integer = 0
@@ -273,13 +274,13 @@ Partial Public Class ApDevice
                                         Dim n As Integer = s.Read(buf, 0, buf.Length)
                                         If n = 0 Then Exit While
                                         ricevuto &= Encoding.GetEncoding(28591).GetString(buf, 0, n)
-                                        While ricevuto.Contains(vbCr)
-                                            Dim risposta As String = If(Risponditore, AddressOf Rispondi)(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
-                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1)
+                                        Dim risposta As String = ProssimaRisposta(ricevuto)
+                                        While risposta IsNot Nothing
                                             If risposta <> "" Then
                                                 Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
                                                 s.Write(b, 0, b.Length)
                                             End If
+                                            risposta = ProssimaRisposta(ricevuto)
                                         End While
                                     End While
                                 Catch ex As Exception
