@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports HD35AP_S
 Imports Xunit
@@ -12,8 +11,8 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         V.SetNET_state = -1 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
-        ' The menu's handler (Info_AP's Environment, which nothing fills, keeps the menu item off).
-        GetType(MDIParent1).GetMethod("ToolStripButton7_Click_1", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+        Gira(Function() f.ReteToolStripMenuItem.Enabled)   ' as the connected state shows (Timer3)
+        f.ReteToolStripMenuItem.PerformClick()
         Dim c As FormImposta_NET = HD35AP_S.My.MyProject.Forms.FormImposta_NET
         Try
             Gira(Function() c.Button_Reload.Enabled)
@@ -40,6 +39,7 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         V.SetAllED_state = -1
+        Gira(Function() f.SetuploggingToolStripMenuItem.Enabled)   ' the menu's modal dialog, shown here modeless
         Dim c As FormRF_LOG_time = HD35AP_S.My.MyProject.Forms.FormRF_LOG_time
         Try
             c.Show()

@@ -8,6 +8,9 @@ Partial Public Class MDIParent1
     '   <000>Mt;checksum: SetallED_RfLogTime's frame taken (1 -> 2, FlagImpostazioni), then
     '   <000>Mt;devices: its INFO, the devices took the intervals sent (2 -> 4).
     '   BT and BL: the reads the two steps send last, that they wait for in 5 (5 -> 6).
+    '   <000>PW;&;level: the password of the connect sequence taken, with the access level it
+    '   gives (3 factory, 2 admin, 1 user, as the CP2110 terminal reads it): Info_AP's Environment,
+    '   that opens the network, logging, clock and FTP menus (AbilitaTasti_Ambiente) at 2 or 3.
     Private Sub RispostaRete(ByVal cmd As String, ByVal f() As String)
         Select Case cmd
             Case "JZ" : Info_AP(matr).JoinToken = f(1)
@@ -28,6 +31,8 @@ Partial Public Class MDIParent1
                 If fg_req_allED_rf_log_interval = 5 Then fg_req_allED_rf_log_interval = 6
             Case "BL"
                 If fg_req_allED_meas_log = 5 Then fg_req_allED_meas_log = 6
+            Case "PW"
+                If f.Length > 2 AndAlso f(1) = "&" Then Info_AP(matr).Environment = f(2)
         End Select
     End Sub
 

@@ -142,7 +142,7 @@ Partial Public Class ApDevice
                 Case "VI" : righe.Add("VI;" & Firmware)
                 Case "PC"   ' 1: no CFR password kept; 2: the right one; 0: a wrong one
                     righe.Add("PC;" & If(Password = "", "1", If(arg = Password, "2", "0")))
-                Case "PW" : righe.Add(If(arg = "9876" Or arg = "9999", "PW;" & arg, "PW;?"))
+                Case "PW" : righe.Add(If(arg = "9876" Or arg = "9999", "PW;&;2", "PW;?"))   ' taken, with the admin level
                 Case "APDB" : Password = arg : Livello = If(arg = "", "0", "1") : righe.Add("APDB;" & arg)
                 Case "D3" : UserCode = arg : righe.Add("D3;" & arg)
                 Case "D6" : Gruppo = arg : righe.Add("D6;" & arg)
