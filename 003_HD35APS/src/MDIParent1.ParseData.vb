@@ -164,6 +164,7 @@ Partial Public Class MDIParent1
                     Info_AP(matr).GroupName = f(8)
                 Case "P1"   ' P1;level (0 standard, 1 plus)
                     Info_AP(matr).Level = f(1)
+                Case "JZ", "JH", "Jl", "JRW", "Mt", "BT", "BL", "PW" : RispostaRete(cmd, f)   ' MDIParent1.LetturaNET.vb
                 Case "PC"   ' PC;0 wrong password, 1 registered, 2 database format
                     fg_activation = CInt(f(1))
                 Case "GA"   ' GA;yyMMddHHmmss, the clock of the access point
@@ -232,7 +233,6 @@ Partial Public Class MDIParent1
                     If fg_CMD_P0 = 1 Then ReteConnessa()
                 Case "UT"   ' UT;start;end;1: a memory dump accepted (MDIParent1.DumpAP.vb)
                     DumpAccettato(f)
-                Case "JZ", "JH", "Jl", "JRW", "Mt", "BT", "BL", "PW" : RispostaRete(cmd, f)   ' MDIParent1.LetturaNET.vb
                 Case "RA"   ' RA;count: the alarm lines sent before it go to the alarm list
                     If ListaAllarmiRicevuti IsNot Nothing Then ParsingListaAllarmiRicevuti(ListaAllarmiRicevuti)
                     ListaAllarmiRicevuti = New List(Of String)
