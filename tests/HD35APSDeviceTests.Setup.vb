@@ -25,25 +25,25 @@ Partial Public Class HD35APSDeviceTests
     End Sub
 
     <Fact>
-    Public Sub Setup_AccessPoint_UserCodeAndGroupOnTheAccessPoint_ReadBackOnReload()
+    Public Sub Setup_AccessPoint_UserCodeAndTemperatureUnitOnTheAccessPoint_ReadBackOnReload()
         Avvia()
         Connetti()
         Dim c As FormImposta_AP = HD35AP_S.My.MyProject.Forms.FormImposta_AP
         Try
             c.CaricaLabel()   ' as the menu does before it opens the form
             c.Show()
-            Application.DoEvents()
+            Gira(Function() c.Label1B_5B.Text = "AP_LAB")   ' opening reads the access point into the form
             c.TextBox2B_1.Text = "AP_NUOVO"
-            c.TextBox2B_2.Text = "CELLA"
+            c.ComboBox3B_1.SelectedIndex = 1
             Premi(c.Button_Apply)
-            Gira(Function() V.SetAP_state = -1 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Gira(Function() V.SetAP_state = -1 AndAlso f.ListBox_SerCmd.Items.Count = 0 AndAlso c.Label1B_5B.Text <> "")
             Assert.Equal("AP_NUOVO", ap.UserCode)
-            Assert.Equal("CELLA", ap.Gruppo)
-            V.Info_AP(0).UserCode = "" : V.Info_AP(0).GroupName = ""
+            Assert.Equal("<000>HT;1", ap.Rispondi("<000>HT").Trim)
+            c.TextBox2B_1.Text = "" : c.ComboBox3B_1.SelectedIndex = 0 : c.Label1B_5B.Text = ""
             Premi(c.Button_Reload)
-            Gira(Function() V.Info_AP(0).UserCode <> "")
-            Assert.Equal("AP_NUOVO", V.Info_AP(0).UserCode)
-            Assert.Equal("CELLA", V.Info_AP(0).GroupName)
+            Gira(Function() c.Label1B_5B.Text <> "")
+            Assert.Equal("AP_NUOVO", c.TextBox2B_1.Text)
+            Assert.Equal(1, c.ComboBox3B_1.SelectedIndex)
         Finally
             c.Dispose()
         End Try

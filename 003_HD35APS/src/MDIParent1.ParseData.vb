@@ -151,6 +151,7 @@ Partial Public Class MDIParent1
                 Exit Sub
         End Select
         LetturaImpostazione(cmd, f, esito)
+        LetturaAP(cmd, f, esito)
         If esito = 2 Then
             Select Case cmd
                 Case "ND"   ' ND;mac;model;type;serial;firmware version;firmware date;user code;group
