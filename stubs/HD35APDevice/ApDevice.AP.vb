@@ -16,8 +16,12 @@ Partial Public Class ApDevice
         {"NC", {"SC", "0", "16;"}}, {"NE", {"", "0"}}, {"YB", {"", "1;100;24.0"}}, {"YP", {"", "0"}}, {"YF", {"", "868"}},
         {"JTT", {"", "1"}}, {"JTP", {"", "1"}}, {"JTWS", {"", "1"}}, {"JTr", {"", "1"}}, {"JTPD4", {"", "1"}}, {"JTPDD", {"", "1"}}}
 
-    ''' <summary>The reply line to a read of the access point's settings; Nothing for any other command.</summary>
+    ''' <summary>
+    ''' The reply line to a read of the access point's settings; Nothing for any other command. A unit
+    ''' set for every device ("&lt;255&gt;TT;1") is the access point's too.
+    ''' </summary>
     Private Function LetturaAP(ByVal pre As String, ByVal cmd As String, ByVal args() As String) As String
+        If pre = "<255>" AndAlso args.Length > 0 AndAlso LettureAP.Values.Any(Function(x) x(0) = cmd) Then impostazioni("<000>" & cmd) = String.Join(";", args)
         If pre <> "<000>" OrElse args.Length > 0 OrElse Not LettureAP.ContainsKey(cmd) Then Return Nothing
         Dim l() As String = LettureAP(cmd)
         Dim v As String = Nothing
