@@ -508,13 +508,13 @@ Partial Public Class MDIParent1
 
             ' A start address that cannot be converted falls back to 2, an end address to 247.
             Try
-                .ComboBox7B_7.Text = Convert.ToDecimal(Info_AP(matr).Modbus_startAddr)
+                .ComboBox7B_7.Text = String.Format("{0:000}", Convert.ToDecimal(Info_AP(matr).Modbus_startAddr))
             Catch ex As Exception
                 .ComboBox7B_7.Text = 2
             End Try
 
             Try
-                .ComboBox7B_8.Text = Convert.ToDecimal(Info_AP(matr).Modbus_endAddr)
+                .ComboBox7B_8.Text = String.Format("{0:000}", Convert.ToDecimal(Info_AP(matr).Modbus_endAddr))
             Catch ex As Exception
                 .ComboBox7B_8.Text = 247
             End Try
