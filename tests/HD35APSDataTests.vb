@@ -291,6 +291,24 @@ Public Class HD35APSDataTests
         Assert.DoesNotContain("(50)", testo)
     End Sub
 
+    ''' <summary>A range with no rows gives a report of its empty table: one page, numbered.</summary>
+    <Fact>
+    Public Sub DocumentoPdf_PeriodoSenzaRighe_UnaPagina()
+        Dati(2)
+        Dim f = Apri()
+        V.FileNameLogo.nome = "white.png"
+        Periodo(f, inizio.AddHours(2), inizio.AddHours(3))
+        Leggi(f, Dispositivo(f, 0))
+        Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf
+        d.Show()
+        d.CheckBox_stampa_copertina.Checked = False : d.CheckBox_stampa_grafici.Checked = False
+        d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = False
+        d.Button_OK.PerformClick()
+        Dim lettore As New iTextSharp.text.pdf.PdfReader(cartella & "results/temp_page_x_of_y.pdf")
+        Assert.Equal(1, lettore.NumberOfPages)
+        Assert.Contains("(1/1)", Text.Encoding.ASCII.GetString(lettore.GetPageContent(1)))
+    End Sub
+
     Private Shared Sub Periodo(f As FormViewSQL, da As Date, a As Date)
         ' Pickers 1 and 3 give the day, 2 and 4 the time of day.
         f.DateTimePicker1.Value = da.Date.AddHours(3) : f.DateTimePicker2.Value = Date.Today.AddYears(-1).Add(da.TimeOfDay)

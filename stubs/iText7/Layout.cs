@@ -109,6 +109,9 @@ namespace iText.Layout
         {
             Sharp.Document d = Open();
             d.Add(SharpElements.ToSharp(element, new Inherited(), d.PageSize.Width - left - right));
+            // The page is made as soon as an element is laid out on it, even one that draws nothing (a
+            // table of header cells only, as a report of no rows gives).
+            pdf.SharpWriter.PageEmpty = false;
             return this;
         }
 
@@ -132,14 +135,17 @@ namespace iText.Layout
             return this;
         }
 
-        /// <summary>Finishes the PDF; a second call does nothing.</summary>
+        /// <summary>Finishes the PDF and lets go of its file, also when that fails; a second call does nothing.</summary>
         public void Close()
         {
             if (closed) return;
             closed = true;
-            if (pdf.Stamper != null) pdf.Stamper.Close();
-            else Open().Close();
-            pdf.Writer.Output.Dispose();
+            try
+            {
+                if (pdf.Stamper != null) pdf.Stamper.Close();
+                else Open().Close();
+            }
+            finally { pdf.Writer.Output.Dispose(); }
         }
 
         public void Dispose() => Close();
