@@ -3,6 +3,7 @@ Partial Class FormImposta_ED
 
     Public Sub New()
         InitializeComponent()
+        CreaRigheCanali()
     End Sub
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.

@@ -407,7 +407,7 @@ Partial Public Class MDIParent1
                 Dim f2 As Integer = 0
 
                 ' Checkbox i sets bit i of f1, so channels 1 and 3 checked give 1 + 4 = 5.
-                For i = 0 To 35
+                For i = 0 To f.CheckBoxM_x.Length - 1
                     If f.CheckBoxM_x(i).Checked = True Then
                         f1 = f1 + 2 ^ i
                         If i < 10 Then

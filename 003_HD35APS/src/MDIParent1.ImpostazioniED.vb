@@ -80,8 +80,8 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Fills FormImposta_ED from Info_NET(matr, addrED) once the device's info was read (BA), as
-    ''' AggiornaImpostaRE does for a repeater: the address list, the user code and the group, with
-    ''' no request pending. Changes made by the user count from here on (fg_load_setupED).
+    ''' AggiornaImpostaRE does for a repeater: the address list, the user code, the group and the
+    ''' channel rows (CaricaCanaliED), with no request pending. Changes made by the user count from here on (fg_load_setupED).
     ''' </summary>
     Public Sub AggiornaImpostaED(ByVal addrED As Integer)
         Dim panelconfED = FormImposta_ED
@@ -90,6 +90,7 @@ Partial Public Class MDIParent1
         panelconfED.LoadAdressID()
         panelconfED.TextBox2B_1.Text = Info_NET(matr, addrED).UserCode
         panelconfED.TextBox2B_2.Text = Info_NET(matr, addrED).GroupName
+        CaricaCanaliED(addrED)
         Reset_ED()
         panelconfED.Reset_BackColor()
         panelconfED.Button_Apply.Enabled = False

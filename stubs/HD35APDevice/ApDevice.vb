@@ -136,6 +136,7 @@ Partial Public Class ApDevice
                 If cmd = "D3" Then nodo.UserCode = arg Else nodo.Gruppo = arg
                 Return pre & cmd & ";" & arg & vbCrLf
             End If
+            If RispostaCanali(nodo, cmd, args, righe) Then Return pre & righe(0) & vbCrLf   ' per-channel settings: ApDevice.Canali.vb
             Select Case If(pre = "<000>", cmd, "")
                 Case "ND" : righe.Add(String.Join(";", "ND", Mac, Modello, "AP", Seriale, Firmware, DataFirmware, UserCode, Gruppo))
                 Case "P1" : righe.Add("P1;" & Livello)

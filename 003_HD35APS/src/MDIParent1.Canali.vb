@@ -1,0 +1,54 @@
+Partial Public Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' An end device's per-channel settings as it holds them: its reply to TD, TU, TH, Td and DL,
+    ''' also sent before its BA. TD and TU give ";channel;raw;minimum;maximum;step" (the raw
+    ''' threshold through inserisci_SogliaAllarme_NET, the range and step in the channel's unit),
+    ''' TH and Td ";channel;value" (alarm threshold, alarm delay index), DL the enabled channels as
+    ''' two masks (bits 0-11 channels 1-12, bits 0-1 of the second 13 and 14; fgCheck 1 or 0).
+    ''' </summary>
+    Private Sub LetturaCanali(ByVal riga As String, ByVal f() As String)
+        Dim a As Integer = CInt(riga.Substring(1, 3))
+        Dim cmd As String = f(0).Substring(5)
+        If cmd = "DL" Then
+            For ch As Integer = 0 To 13
+                Info_NET(matr, a).ch_vect(ch).fgCheck = (CInt(f(If(ch < 12, 1, 2))) >> (ch Mod 12)) And 1
+            Next
+            Exit Sub
+        End If
+        Dim campi As Integer = If(cmd = "TD" OrElse cmd = "TU", 5, 2)
+        For i As Integer = 1 To f.Length - campi Step campi
+            Dim ch As Integer = CInt(f(i))
+            With Info_NET(matr, a).ch_vect(ch)
+                Select Case cmd
+                    Case "TD", "TU"
+                        inserisci_SogliaAllarme_NET(a, cmd = "TU", ch, f(i + 1))
+                        .MinTh = Val(f(i + 2))
+                        .MaxTh = Val(f(i + 3))
+                        .Increment = Val(f(i + 4))
+                    Case "TH" : .isteresi_soglia = CInt(f(i + 1))
+                    Case "Td" : .isteresi_temporale = CInt(f(i + 1))
+                End Select
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Fills the channel rows of FormImposta_ED from the device's channels: a present channel's
+    ''' row shows its measure, thresholds (LoadValueMeas), alarm threshold and delay (LoadIsteresi)
+    ''' and whether it is enabled; the rows of absent channels are hidden.
+    ''' </summary>
+    Private Sub CaricaCanaliED(ByVal addrED As Integer)
+        For ch As Integer = 0 To FormImposta_ED.CheckBoxM_x.Length - 1
+            Dim presente As Boolean = Info_NET(matr, addrED).ch_vect(ch).fgChPresent
+            FormImposta_ED.MostraCanale(ch, presente)
+            If presente Then
+                LoadValueMeas(addrED, ch)
+                LoadIsteresi(addrED, ch)
+                FormImposta_ED.CheckBoxM_x(ch).Checked = (Info_NET(matr, addrED).ch_vect(ch).fgCheck = 1)
+            End If
+        Next
+    End Sub
+
+End Class
