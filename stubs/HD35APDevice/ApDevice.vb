@@ -136,6 +136,8 @@ Partial Public Class ApDevice
                 If cmd = "D3" Then nodo.UserCode = arg Else nodo.Gruppo = arg
                 Return pre & cmd & ";" & arg & vbCrLf
             End If
+            Dim lettura As String = LetturaAP(pre, cmd, args) : If lettura IsNot Nothing Then Return lettura   ' ApDevice.AP.vb
+            If RispostaCanali(nodo, cmd, args, righe) Then Return pre & righe(0) & vbCrLf   ' per-channel settings: ApDevice.Canali.vb
             Select Case If(pre = "<000>", cmd, "")
                 Case "ND" : righe.Add(String.Join(";", "ND", Mac, Modello, "AP", Seriale, Firmware, DataFirmware, UserCode, Gruppo))
                 Case "P1" : righe.Add("P1;" & Livello)
@@ -157,7 +159,7 @@ Partial Public Class ApDevice
                     End If
                 Case "B0", "BA"     ' BA;addr: the one device a setup form reads again; the log interval goes as its index in Intervalli
                     For Each n As Nodo In Nodi.Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
-                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)))
+                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)) & CampiAllarme(n))
                     Next
                 Case "B3"
                     For Each n As Nodo In Nodi
@@ -197,6 +199,7 @@ Partial Public Class ApDevice
                     Next
                     If lista.Count > 0 Then Puntatore = lista.Last.Key.AddSeconds(1)
                     righe.Add("RN;" & lista.Count)
+                Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
