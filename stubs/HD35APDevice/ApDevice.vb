@@ -136,13 +136,15 @@ Partial Public Class ApDevice
                 If cmd = "D3" Then nodo.UserCode = arg Else nodo.Gruppo = arg
                 Return pre & cmd & ";" & arg & vbCrLf
             End If
+            Dim lettura As String = LetturaAP(pre, cmd, args) : If lettura IsNot Nothing Then Return lettura   ' ApDevice.AP.vb
+            If RispostaCanali(nodo, cmd, args, righe) Then Return pre & righe(0) & vbCrLf   ' per-channel settings: ApDevice.Canali.vb
             Select Case If(pre = "<000>", cmd, "")
                 Case "ND" : righe.Add(String.Join(";", "ND", Mac, Modello, "AP", Seriale, Firmware, DataFirmware, UserCode, Gruppo))
                 Case "P1" : righe.Add("P1;" & Livello)
                 Case "VI" : righe.Add("VI;" & Firmware)
                 Case "PC"   ' 1: no CFR password kept; 2: the right one; 0: a wrong one
                     righe.Add("PC;" & If(Password = "", "1", If(arg = Password, "2", "0")))
-                Case "PW" : righe.Add(If(arg = "9876" Or arg = "9999", "PW;" & arg, "PW;?"))
+                Case "PW" : righe.Add(If(arg = "9876" Or arg = "9999", "PW;&;2", "PW;?"))   ' taken, with the admin level
                 Case "APDB" : Password = arg : Livello = If(arg = "", "0", "1") : righe.Add("APDB;" & arg)
                 Case "D3" : UserCode = arg : righe.Add("D3;" & arg)
                 Case "D6" : Gruppo = arg : righe.Add("D6;" & arg)
@@ -200,6 +202,7 @@ Partial Public Class ApDevice
                 Case "MT" : righe.Add(IntervalloLog(args))   ' a device's log interval: ApDevice.IntervalloLog.vb
                 Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
+                Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
                     If arg = "1" Then AllarmiFinoA = ultimoAllarmeInviato
                     Dim conta As Integer = 0
@@ -275,13 +278,13 @@ Partial Public Class ApDevice
                                         Dim n As Integer = s.Read(buf, 0, buf.Length)
                                         If n = 0 Then Exit While
                                         ricevuto &= Encoding.GetEncoding(28591).GetString(buf, 0, n)
-                                        While ricevuto.Contains(vbCr)
-                                            Dim risposta As String = If(Risponditore, AddressOf Rispondi)(ricevuto.Substring(0, ricevuto.IndexOf(vbCr)))
-                                            ricevuto = ricevuto.Substring(ricevuto.IndexOf(vbCr) + 1)
+                                        Dim risposta As String = ProssimaRisposta(ricevuto)
+                                        While risposta IsNot Nothing
                                             If risposta <> "" Then
                                                 Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
                                                 s.Write(b, 0, b.Length)
                                             End If
+                                            risposta = ProssimaRisposta(ricevuto)
                                         End While
                                     End While
                                 Catch ex As Exception
