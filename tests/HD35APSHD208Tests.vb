@@ -106,7 +106,7 @@ Public Class HD35APSHD208Tests
     End Function
 
     <Fact>
-    Public Sub Setup_UserCodeGroupAndLogTimeFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
+    Public Sub Setup_UserCodeLogTimeAndThresholdFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
         Avvia()
         Connetti()
         V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
@@ -115,23 +115,24 @@ Public Class HD35APSHD208Tests
             Assert.Equal("HD208_LAB", c.TextBox2B_1.Text)
             Assert.Equal("1 min", c.ComboBox3B_1.Text)   ' the stand-in logs every 60 s
             c.TextBox2B_1.Text = "HD208_CELLA"
-            c.TextBox2B_2.Text = "FRIGO"
             c.ComboBox3B_1.SelectedIndex = 7
+            Assert.Equal(40D, c.NumericUpDown4B_1B.Value)   ' channel 1's upper threshold
+            c.NumericUpDown4B_1B.Value = 35.5D
             HD35APSDeviceTests.Premi(c.Button_Apply)
             ' the end of the sequence reads the HD208 again into the form
             Gira(Function() V.SetHD208_state = -1 AndAlso c.Label1B_5B.Text = "HD208_CELLA" AndAlso f.ListBox_SerCmd.Items.Count = 0)
             Assert.Equal("HD208_CELLA", hd208.Ap.Nodi(0).UserCode)
-            Assert.Equal("FRIGO", hd208.Ap.Nodi(0).Gruppo)
+            Assert.Equal(35.5, hd208.Ap.Nodi(0).Canali(0).Soglia)
             Assert.Equal(120, hd208.Ap.Nodi(0).LogSecondi)
         Finally
             c.Dispose()
         End Try
-        V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).GroupName = "" : V.Info_NET(0, 1).RF_Log_Time = "0"
+        V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).ch_vect(0).UpTh = 0 : V.Info_NET(0, 1).RF_Log_Time = "0"
         c = ApriSetup()
         Try
             Assert.Equal("HD208_CELLA", c.TextBox2B_1.Text)
-            Assert.Equal("FRIGO", c.TextBox2B_2.Text)
             Assert.Equal("2 min", c.ComboBox3B_1.Text)
+            Assert.Equal(35.5D, c.NumericUpDown4B_1B.Value)
         Finally
             c.Dispose()
         End Try
