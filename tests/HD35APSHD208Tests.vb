@@ -170,6 +170,27 @@ Public Class HD35APSHD208Tests
         End Try
     End Sub
 
+    ''' <summary>The replies whose steps wait for values of their own: MT 5 or 3, PDF 3 done or 2 refused.</summary>
+    <Fact>
+    Public Sub Replies_LogIntervalAndPdfSwitch_EndTheirStepsWithTheValuesTheyWaitFor()
+        Avvia()
+        Dim analizza As Reflection.MethodInfo = GetType(MDIParent1).GetMethod("ParseData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            For Each caso In {Tuple.Create("<000>MT;001;7", 5), Tuple.Create("<000>MT;?", 3)}
+                V.fg_req_ED_rf_log_interval = 1
+                analizza.Invoke(f, {caso.Item1 & vbCrLf})
+                Assert.Equal(caso.Item2, V.fg_req_ED_rf_log_interval)
+            Next
+            For Each caso In {Tuple.Create("<000>PDF;1", 3), Tuple.Create("<000>PDF;?", 2)}
+                V.fg_req_ED_genera_pdf = 1
+                analizza.Invoke(f, {caso.Item1 & vbCrLf})
+                Assert.Equal(caso.Item2, V.fg_req_ED_genera_pdf)
+            Next
+        Finally
+            V.fg_req_ED_rf_log_interval = -1 : V.fg_req_ED_genera_pdf = -1
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DumpMenu_ListsTheLogSessionsOfTheHD208()
         Avvia()

@@ -55,11 +55,16 @@ Partial Public Class MDIParent1
     ''' Replies whose setup steps wait for their own values: MT;addr;index, a device's log interval
     ''' (FormImposta_ED, FormImposta_AL and FormImposta_ED_HD208 send it), 5 done or 3 refused; PW,
     ''' the calibration password the probe change sends first (setED_new_probe_sn and
-    ''' SetHD208_new_probe_sn), 4 accepted.
+    ''' SetHD208_new_probe_sn), 4 accepted; PDF, the HD208's report switch (SetHD208_genera_pdf), 3
+    ''' done and 2 refused.
     ''' </summary>
     Private Sub EsitoPasso(ByVal cmd As String, ByVal esito As Integer)
         If cmd = "PW" Then
             If Variabili.fg_req_ED_new_probe_sn = 1 AndAlso esito = 2 Then Variabili.fg_req_ED_new_probe_sn = 4
+            Exit Sub
+        End If
+        If cmd = "PDF" Then
+            If Variabili.fg_req_ED_genera_pdf = 1 Then Variabili.fg_req_ED_genera_pdf = If(esito = 2, 3, 2)
             Exit Sub
         End If
         If Variabili.fg_req_ED_rf_log_interval = 1 Then Variabili.fg_req_ED_rf_log_interval = If(esito = 2, 5, 3)

@@ -144,7 +144,7 @@ Partial Public Class MDIParent1
             Case "0"    ' "<000>0;P0": the HD208 answers P0 so (Connecting_HID_208 waits for it)
                 If f.Length > 1 AndAlso f(1) = "P0" Then ParseRiga(f(0).Substring(0, 5) & "P0;0")
                 Exit Sub
-            Case "MT", "PW" : EsitoPasso(cmd, esito)   ' a device's log interval set; the calibration password (MDIParent1.ImpostazioniHD208.vb)
+            Case "MT", "PW", "PDF" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
             Case "GI"   ' GI;session;session...: the HD208's log sessions, listed by FormScaricoDati_HD208
                 listaSessioniLog = String.Join(";", f.Skip(1))
                 varGI = f.Length - 1
