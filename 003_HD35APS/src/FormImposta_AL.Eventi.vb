@@ -81,22 +81,25 @@ Partial Public Class FormImposta_AL
     End Sub
 
     ''' <summary>
-    ''' A change made by the user marks its request for the next Apply (the user code, the group, the
-    ''' buzzer setting, relay 1 or relay 2, each sent whole), shows the marker beside the control and
-    ''' enables Apply; changes made while the form is filled (fg_load_setupAL False) do not. A key typed
-    ''' in a number field counts as a change before the field is left. "Always active" locks the timing
-    ''' of its relay.
+    ''' A change made by the user marks its request for the next Apply (the address, the Modbus
+    ''' membership, the user code, the group, the buzzer setting, relay 1 or relay 2, each sent whole),
+    ''' shows the marker beside the control and enables Apply; changes made while the form is filled
+    ''' (fg_load_setupAL False) do not. A key typed in a number field counts as a change before the
+    ''' field is left. "Always active" locks the timing of its relay.
     ''' </summary>
     Private Sub CheckBox8B_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4B_1.CheckedChanged, RadioButton4B_2.CheckedChanged,
             CheckBox8B_1.CheckedChanged, CheckBox8B_2.CheckedChanged, CheckBox1.CheckedChanged, NumericUpDown8B_1.ValueChanged, NumericUpDown8B_2.ValueChanged, NumericUpDown8B_3.ValueChanged,
             NumericUpDown8B_1.KeyPress, NumericUpDown8B_2.KeyPress, NumericUpDown8B_3.KeyPress,
             CheckBox8B_3.CheckedChanged, CheckBox8B_4.CheckedChanged, CheckBox2.CheckedChanged, NumericUpDown8B_4.ValueChanged, NumericUpDown8B_5.ValueChanged, NumericUpDown8B_6.ValueChanged,
-            NumericUpDown8B_4.KeyPress, NumericUpDown8B_5.KeyPress, NumericUpDown8B_6.KeyPress, TextBox2B_1.TextChanged, TextBox2B_2.TextChanged
+            NumericUpDown8B_4.KeyPress, NumericUpDown8B_5.KeyPress, NumericUpDown8B_6.KeyPress, TextBox2B_1.TextChanged, TextBox2B_2.TextChanged,
+            comboBox2B_1.SelectedIndexChanged, RadioButton2B_4.CheckedChanged, RadioButton2B_5.CheckedChanged
         ReinizializzaTimeoutScreenSaver()
         If sender Is CheckBox1 Then TableLayoutPanel8B_2.Enabled = Not CheckBox1.Checked
         If sender Is CheckBox2 Then TableLayoutPanel8B_3.Enabled = Not CheckBox2.Checked
         If fg_load_setupAL = False Then Exit Sub
         Select Case CType(sender, Control).Name
+            Case "comboBox2B_1" : fg_req_AL_cambio_Addr = 0 : PictureBox2B_5.Visible = True
+            Case "RadioButton2B_4", "RadioButton2B_5" : fg_req_AL_Appartiene_Modbus = 0 : PictureBox2B_1.Visible = True
             Case "TextBox2B_1" : fg_req_AL_user_code = 0 : PictureBox2B_2.Visible = True
             Case "TextBox2B_2" : fg_req_AL_group = 0 : PictureBox2B_3.Visible = True
             Case "RadioButton4B_1", "RadioButton4B_2" : fg_req_AL_buzzer_meas = 0 : PictureBox4B_13.Visible = True

@@ -34,7 +34,7 @@ Partial Public Class MDIParent1
     Private Shared ReadOnly FlagImpostazioni As New Dictionary(Of String, String) From {
         {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code fg_req_AL_user_code"},
         {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group fg_req_AL_group"},
-        {"SN", "fg_req_RE_cambio_Addr"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test fg_req_AL_buzzer_test"},
+        {"SN", "fg_req_RE_cambio_Addr fg_req_ED_cambio_Addr fg_req_ED_Appartiene_Modbus fg_req_ED_recovery_data fg_req_AL_cambio_Addr fg_req_AL_Appartiene_Modbus"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test fg_req_AL_buzzer_test"},
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
         {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
         {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
@@ -166,6 +166,7 @@ Partial Public Class MDIParent1
                 Case "P1"   ' P1;level (0 standard, 1 plus)
                     Info_AP(matr).Level = f(1)
                 Case "JZ", "JH", "Jl", "JRW", "Mt", "BT", "BL", "PW" : RispostaRete(cmd, f)   ' MDIParent1.LetturaNET.vb
+                Case "SN" : RispostaIndirizzo(f)   ' an address change or Modbus membership taken: MDIParent1.Indirizzo.vb
                 Case "PC"   ' PC;0 wrong password, 1 registered, 2 database format
                     fg_activation = CInt(f(1))
                 Case "GA"   ' GA;yyMMddHHmmss, the clock of the access point

@@ -199,6 +199,7 @@ Partial Public Class ApDevice
                     Next
                     If lista.Count > 0 Then Puntatore = lista.Last.Key.AddSeconds(1)
                     righe.Add("RN;" & lista.Count)
+                Case "SN" : righe.Add(NuovoIndirizzo(args))   ' a device's new address: ApDevice.Indirizzo.vb
                 Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
