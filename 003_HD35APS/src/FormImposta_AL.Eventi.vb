@@ -27,6 +27,11 @@ Partial Public Class FormImposta_AL
         form_help_view.Show()
     End Sub
 
+    ''' <summary>The RF log interval list, indexed as the unit's RF_Log_Time (table_RFTime).</summary>
+    Private Sub FormImposta_AL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If ComboBox3B_1.Items.Count = 0 Then ComboBox3B_1.Items.AddRange(table_RFTime)
+    End Sub
+
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         ReinizializzaTimeoutScreenSaver()
         FormReport_AL.ShowDialog()
@@ -82,7 +87,7 @@ Partial Public Class FormImposta_AL
 
     ''' <summary>
     ''' A change made by the user marks its request for the next Apply (the address, the Modbus
-    ''' membership, the user code, the group, the buzzer setting, relay 1 or relay 2, each sent whole),
+    ''' membership, the user code, the group, the RF log interval, the buzzer setting, relay 1 or relay 2, each sent whole),
     ''' shows the marker beside the control and enables Apply; changes made while the form is filled
     ''' (fg_load_setupAL False) do not. A key typed in a number field counts as a change before the
     ''' field is left. "Always active" locks the timing of its relay.
@@ -92,7 +97,7 @@ Partial Public Class FormImposta_AL
             NumericUpDown8B_1.KeyPress, NumericUpDown8B_2.KeyPress, NumericUpDown8B_3.KeyPress,
             CheckBox8B_3.CheckedChanged, CheckBox8B_4.CheckedChanged, CheckBox2.CheckedChanged, NumericUpDown8B_4.ValueChanged, NumericUpDown8B_5.ValueChanged, NumericUpDown8B_6.ValueChanged,
             NumericUpDown8B_4.KeyPress, NumericUpDown8B_5.KeyPress, NumericUpDown8B_6.KeyPress, TextBox2B_1.TextChanged, TextBox2B_2.TextChanged,
-            comboBox2B_1.SelectedIndexChanged, RadioButton2B_4.CheckedChanged, RadioButton2B_5.CheckedChanged
+            comboBox2B_1.SelectedIndexChanged, RadioButton2B_4.CheckedChanged, RadioButton2B_5.CheckedChanged, ComboBox3B_1.SelectedIndexChanged
         ReinizializzaTimeoutScreenSaver()
         If sender Is CheckBox1 Then TableLayoutPanel8B_2.Enabled = Not CheckBox1.Checked
         If sender Is CheckBox2 Then TableLayoutPanel8B_3.Enabled = Not CheckBox2.Checked
@@ -102,6 +107,7 @@ Partial Public Class FormImposta_AL
             Case "RadioButton2B_4", "RadioButton2B_5" : fg_req_AL_Appartiene_Modbus = 0 : PictureBox2B_1.Visible = True
             Case "TextBox2B_1" : fg_req_AL_user_code = 0 : PictureBox2B_2.Visible = True
             Case "TextBox2B_2" : fg_req_AL_group = 0 : PictureBox2B_3.Visible = True
+            Case "ComboBox3B_1" : new_RF_Log_time = ComboBox3B_1.SelectedIndex : fg_req_AL_rf_log_interval = 0 : PictureBox3B_1.Visible = True
             Case "RadioButton4B_1", "RadioButton4B_2" : fg_req_AL_buzzer_meas = 0 : PictureBox4B_13.Visible = True
             Case "CheckBox8B_1" : fg_req_AL_rele1 = 0 : PictureBox8B_1.Visible = True
             Case "CheckBox8B_2" : fg_req_AL_rele1 = 0 : PictureBox8B_2.Visible = True
