@@ -21,12 +21,14 @@ Partial Public Class HD35APSDeviceTests
             c.NumericUpDown6B_2.Value = 3
             Premi(c.Button_Apply)
             Gira(Function() V.SetNET_state = -1 AndAlso c.Button_Reload.Enabled)
-            Assert.Equal("<000>JZ;4321", ap.Rispondi("<000>JZ").Trim)
+            Assert.Equal("<000>JZ;4321;1", ap.Rispondi("<000>JZ").Trim)
             Assert.Equal("<000>JH;3", ap.Rispondi("<000>JH").Trim)
             c.NumericUpDown6B_1.Value = 0 : c.NumericUpDown6B_2.Value = 1
+            ap.TokenModificabile = "0"   ' the access point locks its join token
             Premi(c.Button_Reload)
             Gira(Function() c.Button_Reload.Enabled)
             Assert.Equal(4321D, c.NumericUpDown6B_1.Value)
+            Assert.False(c.NumericUpDown6B_1.Enabled)
             Assert.Equal(3D, c.NumericUpDown6B_2.Value)
             Assert.False(c.Button_Apply.Enabled)
         Finally

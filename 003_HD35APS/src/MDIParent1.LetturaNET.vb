@@ -3,8 +3,10 @@ Partial Public Class MDIParent1
 
     ' Replies of the radio network's settings and of the logging setup of every device (ParseRiga
     ' hands them on):
-    '   <000>JZ;token  JH;hops  Jl;latency index  JRW;mode;threshold;reliability: the reads of
+    '   <000>JZ;token;enable  JH;hops  Jl;latency index  JRW;mode;threshold;reliability: the reads of
     '   LeggiInfoAP (JH also of the connect sequence and the monitor) of what SZ, SH, Sl, SRW set.
+    '   JZ's enable (0: the token can't be changed) is Info_AP's JoinToken_Enable: LeggiInfoAP's
+    '   JZ, JTWS, JTT, JTP, JTPD4, JTPDD, JTr go in the order of its _Enable fields.
     '   <000>Mt;checksum: SetallED_RfLogTime's frame taken (1 -> 2, FlagImpostazioni), then
     '   <000>Mt;devices: its INFO, the devices took the intervals sent (2 -> 4).
     '   BT and BL: the reads the two steps send last, that they wait for in 5 (5 -> 6).
@@ -13,7 +15,7 @@ Partial Public Class MDIParent1
     '   that opens the network, logging, clock and FTP menus (AbilitaTasti_Ambiente) at 2 or 3.
     Private Sub RispostaRete(ByVal cmd As String, ByVal f() As String)
         Select Case cmd
-            Case "JZ" : Info_AP(matr).JoinToken = f(1)
+            Case "JZ" : Info_AP(matr).JoinToken = f(1) : Info_AP(matr).JoinToken_Enable = f(2)
             Case "JH" : Info_AP(matr).HopMax = CInt(f(1))
             Case "Jl" : Info_AP(matr).latenza = f(1)
             Case "JRW"
@@ -46,6 +48,7 @@ Partial Public Class MDIParent1
         fg_leggiInfoNET = False
         With FormImposta_NET
             .NumericUpDown6B_1.Value = Convert.ToDecimal(Info_AP(matr).JoinToken)
+            .NumericUpDown6B_1.Enabled = Info_AP(matr).JoinToken_Enable <> "0"   ' CaricaLabel's rule
             .NumericUpDown6B_2.Value = Convert.ToDecimal(Info_AP(matr).HopMax)
             .RadioButton1.Checked = Info_AP(matr).AutoSync_RW = "0"
             .RadioButton2.Checked = Not .RadioButton1.Checked

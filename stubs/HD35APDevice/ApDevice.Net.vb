@@ -1,7 +1,8 @@
 ' STAND-IN (part of the access point stand-in, see ApDevice.vb): the radio network's settings and
 ' the log interval of every device at once.
 ' SZ;token, SH;hops, Sl;latency index;1 and SRW;mode;threshold;reliability are kept and echoed;
-' JZ, JH, Jl and JRW read them back. The Mt frame ("<NNN>Mt;", 128 bytes: byte p the index in
+' JZ, JH, Jl and JRW read them back; JZ adds whether the token may be changed (TokenModificabile).
+' The Mt frame ("<NNN>Mt;", 128 bytes: byte p the index in
 ' Intervalli for the device at address p, 255 for none; then the low byte of their sum) is binary,
 ' with no CR after it: the devices take their intervals, and two lines answer it, the frame taken
 ' (its checksum, "?" when it does not match) and the INFO of how many devices took one.
@@ -11,10 +12,13 @@ Partial Public Class ApDevice
     ' The network settings by the command that sets them, as a new access point holds them.
     Private ReadOnly valoriRete As New Dictionary(Of String, String) From {{"SZ", "0"}, {"SH", "1"}, {"Sl", "0;1"}, {"SRW", "0;0;0"}}
 
+    ' 1: the join token may be changed; 0: it can't.
+    Public TokenModificabile As String = "1"
+
     Private Function Rete(ByVal cmd As String, ByVal args() As String) As String
         Dim chiave As String = If(cmd.StartsWith("J"), "S" & cmd.Substring(1), cmd)
         If cmd.StartsWith("S") AndAlso args.Length > 0 Then valoriRete(chiave) = String.Join(";", args)
-        Return cmd & ";" & valoriRete(chiave)
+        Return cmd & ";" & valoriRete(chiave) & If(cmd = "JZ", ";" & TokenModificabile, "")
     End Function
 
     ' The next command of what arrived, taken off it, and its reply; Nothing while none is whole.
