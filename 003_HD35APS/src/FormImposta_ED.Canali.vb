@@ -37,6 +37,8 @@ Partial Class FormImposta_ED
             AddHandler CheckBoxM_x(ch).CheckedChanged, AddressOf Canale_Changed
             AddHandler NumericUpDown_9B_Sx(ch).ValueChanged, AddressOf Canale_Changed
             AddHandler ComboBox_9B_Ix(ch).SelectedIndexChanged, AddressOf Canale_Changed
+            AddHandler ChkBox_A(ch).CheckedChanged, AddressOf Canale_Changed
+            AddHandler ChkBox_B(ch).CheckedChanged, AddressOf Canale_Changed
         Next
     End Sub
 
@@ -57,7 +59,7 @@ Partial Class FormImposta_ED
     End Sub
 
     ''' <summary>
-    ''' A channel's threshold, enable, alarm threshold or delay changed by the user marks its request
+    ''' A channel's threshold, e-mail alarm box, enable, alarm threshold or delay changed by the user marks its request
     ''' (and the channel's entry of the per-channel flags) for the next Apply, as Modificato_Changed
     ''' does for the other settings.
     ''' </summary>
@@ -69,6 +71,7 @@ Partial Class FormImposta_ED
             If sender Is NumUpDw_B(ch) Then fg_req_ED_thu = 0 : fg_req_ED_thu_x(ch) = True : Pict4B(ch).Visible = True
             If sender Is CheckBoxM_x(ch) Then fg_req_ED_ch_check = 0 : Label8B_x(ch).BackColor = Color.LightGreen
             If sender Is NumericUpDown_9B_Sx(ch) Then fg_req_ED_soglia = 0 : fg_req_ED_soglia_x(ch) = True : PictureBox9B_Sx(ch).Visible = True
+            If sender Is ChkBox_A(ch) OrElse sender Is ChkBox_B(ch) Then fg_req_ED_email_thdu = 0 : Pict4B(ch).Visible = True
             If sender Is ComboBox_9B_Ix(ch) Then fg_req_ED_isteresi = 0 : fg_req_ED_isteresi_x(ch) = True : PictureBox9B_Sx(ch).Visible = True
         Next
         Button_Apply.Enabled = True

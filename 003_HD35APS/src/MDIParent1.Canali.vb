@@ -37,7 +37,7 @@ Partial Public Class MDIParent1
     ''' <summary>
     ''' Fills the channel rows of FormImposta_ED from the device's channels: a present channel's
     ''' row shows its measure, thresholds (LoadValueMeas), alarm threshold and delay (LoadIsteresi)
-    ''' and whether it is enabled; the rows of absent channels are hidden.
+    ''' and whether it is enabled (also channels 13 and 14, the designer's own rows); the rows of absent channels are hidden.
     ''' </summary>
     Private Sub CaricaCanaliED(ByVal addrED As Integer)
         For ch As Integer = 0 To FormImposta_ED.CheckBoxM_x.Length - 1
@@ -49,6 +49,7 @@ Partial Public Class MDIParent1
                 FormImposta_ED.CheckBoxM_x(ch).Checked = (Info_NET(matr, addrED).ch_vect(ch).fgCheck = 1)
             End If
         Next
+        FormImposta_ED.CheckBoxM_13.Checked = (Info_NET(matr, addrED).ch_vect(12).fgCheck = 1) : FormImposta_ED.CheckBoxM_14.Checked = (Info_NET(matr, addrED).ch_vect(13).fgCheck = 1)
     End Sub
 
 End Class

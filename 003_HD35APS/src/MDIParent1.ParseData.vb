@@ -38,7 +38,7 @@ Partial Public Class MDIParent1
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
         {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
         {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
-        {"Mt", "fg_req_allED_rf_log_interval"}, {"SRW", "fg_lowpowerParametri"}, {"Wd", "fg_sincronizzaNetAP"},
+        {"Mt", "fg_req_allED_rf_log_interval"}, {"DAb", "fg_SetAlarm_measuresEmail"}, {"SRW", "fg_lowpowerParametri"}, {"Wd", "fg_sincronizzaNetAP"},
         {"DGPRSUSER", "fg_req_GSM_user_code"}, {"DGPRSPSW", "fg_req_GSM_psw"}, {"DGPIN", "fg_req_GSM_pin"},
         {"DGAPN", "fg_req_GSM_apn"}, {"DGSMSENCODE", "fg_req_GSM_sms_encode"},
         {"DGRETEMAIL", "fg_req_GSM_ret_email fg_req_APW_ret_email"},
@@ -224,6 +224,7 @@ Partial Public Class MDIParent1
                         End With
                     Next
                     Info_NET(matr, a).nMeasure = (f.Length - 2) \ 3
+                    Info_NET(matr, a).NumeroMaxMisureSupportabili = Info_NET(matr, a).nMeasure - 1   ' its last channel: the inclusive bound of the e-mail flags and of the channel list
                 Case "B4"   ' B4;addr;connection status;battery level;rx power;hops;last packet
                     Dim a As Integer = CInt(f(1))
                     With Info_NET(matr, a)
