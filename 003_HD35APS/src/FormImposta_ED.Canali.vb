@@ -39,6 +39,7 @@ Partial Class FormImposta_ED
             AddHandler ComboBox_9B_Ix(ch).SelectedIndexChanged, AddressOf Canale_Changed
             AddHandler ChkBox_A(ch).CheckedChanged, AddressOf Canale_Changed
             AddHandler ChkBox_B(ch).CheckedChanged, AddressOf Canale_Changed
+            AddHandler TextBox8B_x(ch).TextChanged, AddressOf Canale_Changed
         Next
     End Sub
 
@@ -59,7 +60,7 @@ Partial Class FormImposta_ED
     End Sub
 
     ''' <summary>
-    ''' A channel's threshold, e-mail alarm box, enable, alarm threshold or delay changed by the user marks its request
+    ''' A channel's threshold, e-mail alarm box, name, enable, alarm threshold or delay changed by the user marks its request
     ''' (and the channel's entry of the per-channel flags) for the next Apply, as Modificato_Changed
     ''' does for the other settings.
     ''' </summary>
@@ -69,6 +70,7 @@ Partial Class FormImposta_ED
         For ch As Integer = 0 To CheckBoxM_x.Length - 1
             If sender Is NumUpDw_A(ch) Then fg_req_ED_thd = 0 : fg_req_ED_thd_x(ch) = True : Pict4B(ch).Visible = True
             If sender Is NumUpDw_B(ch) Then fg_req_ED_thu = 0 : fg_req_ED_thu_x(ch) = True : Pict4B(ch).Visible = True
+            If sender Is TextBox8B_x(ch) Then fg_req_ED_chx_userCode(ch) = 0 : Label8B_x(ch).BackColor = Color.LightGreen
             If sender Is CheckBoxM_x(ch) Then fg_req_ED_ch_check = 0 : Label8B_x(ch).BackColor = Color.LightGreen
             If sender Is NumericUpDown_9B_Sx(ch) Then fg_req_ED_soglia = 0 : fg_req_ED_soglia_x(ch) = True : PictureBox9B_Sx(ch).Visible = True
             If sender Is ChkBox_A(ch) OrElse sender Is ChkBox_B(ch) Then fg_req_ED_email_thdu = 0 : Pict4B(ch).Visible = True

@@ -48,8 +48,27 @@ Partial Public Class MDIParent1
                 LoadIsteresi(addrED, ch)
                 FormImposta_ED.CheckBoxM_x(ch).Checked = (Info_NET(matr, addrED).ch_vect(ch).fgCheck = 1)
             End If
+            fg_req_ED_chx_userCode(ch) = -1
         Next
         FormImposta_ED.CheckBoxM_13.Checked = (Info_NET(matr, addrED).ch_vect(12).fgCheck = 1) : FormImposta_ED.CheckBoxM_14.Checked = (Info_NET(matr, addrED).ch_vect(13).fgCheck = 1)
+    End Sub
+
+    ''' <summary>
+    ''' Step 19 of the end device setup, the one setED_new_probe_sn hands on to (the HD208's setup
+    ''' sends its channel names at 19 to 30): the channel names through SetED_chx_userCode, one
+    ''' channel after another as its sub-state Sub_SetED_state hands on, then step 20.
+    ''' </summary>
+    Private Sub NomiCanaliED()
+        If Sub_SetED_state < FormImposta_ED.TextBox8B_x.Length Then SetED_chx_userCode(Sub_SetED_state, Sub_SetED_state + 1) : Exit Sub
+        Sub_SetED_state = 0
+        SetED_state = 20
+    End Sub
+
+    ''' <summary>The reply to a channel name (Dm;channel;name, Dm;? refused) ends the step that waits on it.</summary>
+    Private Sub EsitoNomeCanale(ByVal esito As Integer)
+        For ch As Integer = 0 To fg_req_ED_chx_userCode.Length - 1
+            If fg_req_ED_chx_userCode(ch) = 1 Then fg_req_ED_chx_userCode(ch) = esito
+        Next
     End Sub
 
 End Class

@@ -5,7 +5,7 @@ Partial Public Class MDIParent1
     ''' Runs one step of the end device setup per call, as ImpostazioniAL does for the alarm module.
     ''' Each setED_* step moves SetED_state on to the next one, also when it has nothing pending
     ''' (-1); FormImposta_ED starts Apply at 0 and each of its buttons at its own step. Steps 20 and
-    ''' 30 are the e-mail flags (Timer1 runs them), the numbers without a step are passed over, and
+    ''' 30 are the e-mail flags (Timer1 runs them), step 19 the channel names (MDIParent1.Canali.vb), the numbers without a step are passed over, and
     ''' after the last step the device's info is read again (Reload).
     ''' </summary>
     Private Sub ImpostazioniED()
@@ -29,6 +29,7 @@ Partial Public Class MDIParent1
             Case 16 : setED_CalRH33()
             Case 17 : setED_CalType()
             Case 18 : setED_new_probe_sn()
+            Case 19 : NomiCanaliED()
             Case 20, 30
             Case 31 : setED_del_memory()
             Case 32 : setED_dump_lista_Modbus()
@@ -73,7 +74,7 @@ Partial Public Class MDIParent1
             Case 71, 99
                 Variabili.fg_leggiInfoED = True
                 Variabili.SetED_state = -1
-            Case 19, 21 To 29
+            Case 21 To 29
                 Variabili.SetED_state += 1
         End Select
     End Sub

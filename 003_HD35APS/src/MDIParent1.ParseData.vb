@@ -145,6 +145,7 @@ Partial Public Class MDIParent1
                 If f.Length > 1 AndAlso f(1) = "P0" Then ParseRiga(f(0).Substring(0, 5) & "P0;0")
                 Exit Sub
             Case "MT", "PW", "PDF" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
+            Case "Dm" : EsitoNomeCanale(esito)   ' an end device's channel name (MDIParent1.Canali.vb)
             Case "GI"   ' GI;session;session...: the HD208's log sessions, listed by FormScaricoDati_HD208
                 listaSessioniLog = String.Join(";", f.Skip(1))
                 varGI = f.Length - 1
