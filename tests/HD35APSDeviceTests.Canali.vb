@@ -10,7 +10,7 @@ Partial Public Class HD35APSDeviceTests
     Public Sub Setup_EndDevice_ThresholdEnableEmailAlarmNameAndAlarmDelayOnTheDevice_ReadBackOnReload()
         Avvia()
         Connetti()
-        V.SetED_state = -1 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
+        V.SetED_state = -1 : V.Sub_SetED_state = 0 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
         SetupDallaGriglia(1)
         Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
         Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
