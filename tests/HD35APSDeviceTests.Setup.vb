@@ -158,7 +158,7 @@ Partial Public Class HD35APSDeviceTests
     End Sub
 
     <Fact>
-    Public Sub Setup_EndDevice_UserCodeAndGroupOnTheDevice_ReadBackOnReload()
+    Public Sub Setup_EndDevice_UserCodeAndLogIntervalOnTheDevice_ReadBackOnReload()
         Avvia()
         Connetti()
         V.SetED_state = -1
@@ -168,16 +168,16 @@ Partial Public Class HD35APSDeviceTests
         Try
             Assert.Equal("FRIDGE", c.TextBox2B_1.Text)
             c.TextBox2B_1.Text = "CELLA2"
-            c.TextBox2B_2.Text = "FRIGO"
+            c.ComboBox3B_1.SelectedIndex = 7   ' 2 min
             Premi(c.Button_Apply)
             Gira(Function() V.SetED_state = -1 AndAlso V.fg_load_setupED AndAlso f.ListBox_SerCmd.Items.Count = 0)
             Assert.Equal("CELLA2", ap.Nodi(0).UserCode)
-            Assert.Equal("FRIGO", ap.Nodi(0).Gruppo)
-            c.TextBox2B_1.Text = "" : c.TextBox2B_2.Text = ""
+            Assert.Equal(120, ap.Nodi(0).LogSecondi)
+            c.TextBox2B_1.Text = "" : c.ComboBox3B_1.SelectedIndex = 0
             Premi(c.Button_Reload)
             Gira(Function() c.TextBox2B_1.Text <> "")
             Assert.Equal("CELLA2", c.TextBox2B_1.Text)
-            Assert.Equal("FRIGO", c.TextBox2B_2.Text)
+            Assert.Equal(7, c.ComboBox3B_1.SelectedIndex)
         Finally
             c.Dispose()
         End Try

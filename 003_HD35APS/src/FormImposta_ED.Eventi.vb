@@ -3,11 +3,15 @@ Partial Public Class FormImposta_ED
     ''' <summary>
     ''' The channel count numMeas is that of the channel rows present on every page (Pict4B,
     ''' PictureBox9B_Sx, Label8B_x, CheckBoxM_x), which Reset_BackColor and Apply go through; then the
-    ''' e-mail lists, the rights of the 21 CFR mode and the first page.
+    ''' interval lists, the e-mail lists, the rights of the 21 CFR mode and the first page.
     ''' </summary>
     Private Sub FormImposta_ED_Load(sender As Object, e As EventArgs) Handles Me.Load
         ReinizializzaTimeoutScreenSaver()
         numMeas = {CheckBoxM_x.Length, Pict4B.Length, PictureBox9B_Sx.Length, Label8B_x.Length}.Min - 1
+        ' The RF log and measurement interval lists, indexed as the device's RF_Log_Time and Meas_Time (table_RFTime).
+        For Each cb As ComboBox In {ComboBox3B_1, ComboBox3B_2}
+            If cb.Items.Count = 0 Then cb.Items.AddRange(table_RFTime)
+        Next
         LoadEmailList()
         Abilitazioni_cfr()
         Seleziona(1)

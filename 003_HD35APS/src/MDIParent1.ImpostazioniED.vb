@@ -81,8 +81,8 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Fills FormImposta_ED from Info_NET(matr, addrED) once the device's info was read (BA), as
-    ''' AggiornaImpostaRE does for a repeater: the address list, the user code, the group and the
-    ''' channel rows (CaricaCanaliED), with no request pending. Changes made by the user count from here on (fg_load_setupED).
+    ''' AggiornaImpostaRE does for a repeater: the address list, the user code, the group, the RF log
+    ''' interval and the channel rows (CaricaCanaliED), with no request pending. Changes made by the user count from here on (fg_load_setupED).
     ''' </summary>
     Public Sub AggiornaImpostaED(ByVal addrED As Integer)
         Dim panelconfED = FormImposta_ED
@@ -91,6 +91,7 @@ Partial Public Class MDIParent1
         panelconfED.LoadAdressID()
         panelconfED.TextBox2B_1.Text = Info_NET(matr, addrED).UserCode
         panelconfED.TextBox2B_2.Text = Info_NET(matr, addrED).GroupName
+        panelconfED.ComboBox3B_1.Text = table_RFTime(Info_NET(matr, addrED).RF_Log_Time)
         CaricaCanaliED(addrED)
         Reset_ED()
         panelconfED.Reset_BackColor()
