@@ -106,7 +106,7 @@ Public Class HD35APSHD208Tests
     End Function
 
     <Fact>
-    Public Sub Setup_UserCodeLogTimeAndThresholdFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
+    Public Sub Setup_UserCodeLogTimeThresholdLimitEnableAndUnitFromTheGridsSetup_HeldByTheHD208_ShownOnReopen()
         Avvia()
         Connetti()
         V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
@@ -118,6 +118,9 @@ Public Class HD35APSHD208Tests
             c.ComboBox3B_1.SelectedIndex = 7
             Assert.Equal(40D, c.NumericUpDown4B_1B.Value)   ' channel 1's upper threshold
             c.NumericUpDown4B_1B.Value = 35.5D
+            Assert.True(c.Ch_4B_1_D.Checked)   ' the HD208's limits are enabled
+            c.Ch_4B_1_D.Checked = False
+            c.ComboBox2B_6.SelectedIndex = 1   ' the second temperature unit
             HD35APSDeviceTests.Premi(c.Button_Apply)
             ' the end of the sequence reads the HD208 again into the form
             Gira(Function() V.SetHD208_state = -1 AndAlso c.Label1B_5B.Text = "HD208_CELLA" AndAlso f.ListBox_SerCmd.Items.Count = 0)
@@ -128,11 +131,15 @@ Public Class HD35APSHD208Tests
             c.Dispose()
         End Try
         V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).ch_vect(0).UpTh = 0 : V.Info_NET(0, 1).RF_Log_Time = "0"
+        V.Info_NET(0, 1).ch_vect(0).en_D = True : V.Info_AP(0).UmTemp = "0"
         c = ApriSetup()
         Try
             Assert.Equal("HD208_CELLA", c.TextBox2B_1.Text)
             Assert.Equal("2 min", c.ComboBox3B_1.Text)
             Assert.Equal(35.5D, c.NumericUpDown4B_1B.Value)
+            Assert.False(c.Ch_4B_1_D.Checked)
+            Assert.True(c.Ch_4B_1_U.Checked)
+            Assert.Equal(V.strUmTemperature(1), c.ComboBox2B_6.Text)
         Finally
             c.Dispose()
         End Try

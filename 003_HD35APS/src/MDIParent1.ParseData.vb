@@ -240,6 +240,7 @@ Partial Public Class MDIParent1
                     If fg_CMD_P0 = 1 Then ReteConnessa()
                 Case "UT"   ' UT;start;end;1: a memory dump accepted (MDIParent1.DumpAP.vb)
                     DumpAccettato(f)
+                Case "TED", "TEU", "PDF", "SLP" : LetturaHD208(riga, f)   ' the HD208's own settings (MDIParent1.LetturaHD208.vb)
                 Case "TD", "TU", "TH", "Td", "DL" : LetturaCanali(riga, f)   ' an end device's channel settings (MDIParent1.Canali.vb)
                 Case "RA"   ' RA;count: the alarm lines sent before it go to the alarm list
                     If ListaAllarmiRicevuti IsNot Nothing Then ParsingListaAllarmiRicevuti(ListaAllarmiRicevuti)

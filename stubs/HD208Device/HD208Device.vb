@@ -30,6 +30,7 @@ Public Class HD208Device
             Select Case parti(0)
                 Case "P0"   ' the link check: "<000>0;P0", as the program reads it
                     If pre = "<000>" Then Return pre & "0;P0" & vbCrLf
+                Case "BA" : If pre = "<000>" Then Return Ap.LetturaHD208(comando)   ' its own settings first: ApDevice.HD208.vb
                 Case "GI"
                     If pre = "<000>" Then Return pre & "GI;" & String.Join(";", Sessioni.Select(Function(t) t.ToString("yyyy/MM/dd HH:mm:ss"))) & vbCrLf
                 Case "D3", "D6"
