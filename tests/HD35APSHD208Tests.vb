@@ -121,6 +121,7 @@ Public Class HD35APSHD208Tests
             Assert.True(c.Ch_4B_1_D.Checked)   ' the HD208's limits are enabled
             c.Ch_4B_1_D.Checked = False
             c.ComboBox2B_6.SelectedIndex = 1   ' the second temperature unit
+            c.RadioButton2B_1.Checked = True   ' the report switch on
             HD35APSDeviceTests.Premi(c.Button_Apply)
             ' the end of the sequence reads the HD208 again into the form
             Gira(Function() V.SetHD208_state = -1 AndAlso c.Label1B_5B.Text = "HD208_CELLA" AndAlso f.ListBox_SerCmd.Items.Count = 0)
@@ -131,7 +132,7 @@ Public Class HD35APSHD208Tests
             c.Dispose()
         End Try
         V.Info_NET(0, 1).UserCode = "" : V.Info_NET(0, 1).ch_vect(0).UpTh = 0 : V.Info_NET(0, 1).RF_Log_Time = "0"
-        V.Info_NET(0, 1).ch_vect(0).en_D = True : V.Info_AP(0).UmTemp = "0"
+        V.Info_NET(0, 1).ch_vect(0).en_D = True : V.Info_AP(0).UmTemp = "0" : V.Info_NET(0, 1).pdf_en = "0"
         c = ApriSetup()
         Try
             Assert.Equal("HD208_CELLA", c.TextBox2B_1.Text)
@@ -140,6 +141,7 @@ Public Class HD35APSHD208Tests
             Assert.False(c.Ch_4B_1_D.Checked)
             Assert.True(c.Ch_4B_1_U.Checked)
             Assert.Equal(V.strUmTemperature(1), c.ComboBox2B_6.Text)
+            Assert.True(c.RadioButton2B_1.Checked)
         Finally
             c.Dispose()
         End Try
