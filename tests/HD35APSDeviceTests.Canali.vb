@@ -1,8 +1,3 @@
-Imports System.Windows.Forms
-Imports HD35AP_S
-Imports Xunit
-Imports V = HD35RAP_S_EMAIL.Variabili
-
 ''' <summary>The channel rows of the end device setup against the access point stand-in.</summary>
 Partial Public Class HD35APSDeviceTests
 

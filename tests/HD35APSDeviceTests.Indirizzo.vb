@@ -1,8 +1,3 @@
-Imports System.Windows.Forms
-Imports HD35AP_S
-Imports Xunit
-Imports V = HD35RAP_S_EMAIL.Variabili
-
 ''' <summary>
 ''' A device's address changed from its setup form (SN through the access point): the device
 ''' answers at the new address and the program moves it there. Each test's access point is new.

@@ -41,7 +41,7 @@ Partial Public Class HD35APSDeviceTests
         If ap IsNot Nothing Then ap.Ferma()
     End Sub
 
-    Private Shared Function Sql(testo As String) As Object
+    Friend Shared Function Sql(testo As String) As Object
         Using c As New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=root;Allow User Variables=True")
             c.Open()
             Return New MySqlCommand(testo, c).ExecuteScalar()

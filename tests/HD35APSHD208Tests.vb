@@ -1,13 +1,7 @@
-Imports System.Drawing
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Windows.Forms
-Imports MySql.Data.MySqlClient
-Imports HD35AP_S
 Imports HD208Device
-Imports Xunit
-Imports V = HD35RAP_S_EMAIL.Variabili
 
 ''' <summary>
 ''' 003's jobs with an HD208 (connection type 3, USB HID through HidSharp): MDIParent1 against the
@@ -28,7 +22,7 @@ Public Class HD35APSHD208Tests
     Private hd208 As HD208Device.HD208Device
 
     Public Sub New()
-        Sql("DROP DATABASE IF EXISTS ap_00d208a1")
+        HD35APSDeviceTests.Sql("DROP DATABASE IF EXISTS ap_00d208a1")
     End Sub
 
     ''' <summary>Disconnects as the user does, stops the HD208 and unplugs it.</summary>
@@ -43,13 +37,6 @@ Public Class HD35APSHD208Tests
         Environment.SetEnvironmentVariable("HD208_PORT", Nothing)
         GetType(HidSharp.DeviceList).GetProperty("Local").GetSetMethod(True).Invoke(Nothing, {originale})
     End Sub
-
-    Private Shared Function Sql(testo As String) As Object
-        Using c As New MySqlConnection("server=127.0.0.1;port=3306;user id=root;password=root;Allow User Variables=True")
-            c.Open()
-            Return New MySqlCommand(testo, c).ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>
     ''' Starts the HD208 on a free port and plugs it in as the program's start does with HD208_PORT
@@ -92,7 +79,7 @@ Public Class HD35APSHD208Tests
         Assert.Equal("00D208A1", V.Info_AP(0).MacAddress)
         Assert.Equal("HD208", V.Info_AP(0).InstrModel)
         Assert.Equal("HD208_LAB", V.dataTable_Info(0).Rows(0)("UserCode"))
-        Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='ap_00d208a1' AND table_name='ed_00d208a1'")))
+        Assert.Equal(1L, Convert.ToInt64(HD35APSDeviceTests.Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='ap_00d208a1' AND table_name='ed_00d208a1'")))
         f.Strip_Connet.PerformClick()
         Assert.Equal(0, V.statoConnessione)
     End Sub
@@ -236,8 +223,8 @@ Public Class HD35APSHD208Tests
         Assert.EndsWith(": 1 / 1", esito)
         Dim primo As DateTime = DateTime.ParseExact(righe(0).Split(";"c)(1), "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim ultimo As DateTime = DateTime.ParseExact(righe.Last.Split(";"c)(1), "yyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
-        Assert.Equal(20L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_00d208a1.ed_00d208a1 WHERE DATE_TIME BETWEEN '" & primo.ToString("yyyy-MM-dd HH:mm:ss") & "' AND '" & ultimo.ToString("yyyy-MM-dd HH:mm:ss") & "'")))
-        Dim valore As Object = Sql("SELECT MEAS_1 FROM ap_00d208a1.ed_00d208a1 WHERE DATE_TIME = '" & primo.ToString("yyyy-MM-dd HH:mm:ss") & "'")
+        Assert.Equal(20L, Convert.ToInt64(HD35APSDeviceTests.Sql("SELECT COUNT(*) FROM ap_00d208a1.ed_00d208a1 WHERE DATE_TIME BETWEEN '" & primo.ToString("yyyy-MM-dd HH:mm:ss") & "' AND '" & ultimo.ToString("yyyy-MM-dd HH:mm:ss") & "'")))
+        Dim valore As Object = HD35APSDeviceTests.Sql("SELECT MEAS_1 FROM ap_00d208a1.ed_00d208a1 WHERE DATE_TIME = '" & primo.ToString("yyyy-MM-dd HH:mm:ss") & "'")
         Assert.Equal(hd208.Ap.Misura(hd208.Ap.Nodi(0), 0, primo), CDbl(valore), 1)
     End Sub
 
