@@ -153,17 +153,21 @@ Public Class HD35APSDataTests
         Dim ed As TreeNode = ap_nodo.Nodes(0)
         Assert.StartsWith("ED_E001", ed.Text)
         Assert.Equal({"MEAS_1", "MEAS_2"}, ed.Nodes.Cast(Of TreeNode).Select(Function(m) m.Name).ToArray())
-        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        Periodo(f, inizio.AddHours(-1), inizio.AddHours(1))
         Dim ds = Leggi(f, ed)
         Assert.Equal(5, ds.Tables(0).Rows.Count)
-        Assert.Equal(2, Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane.CurveList.Count)
+        Dim grafico As ZedGraph.GraphPane = Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane
+        Assert.Equal(2, grafico.CurveList.Count)
+        ' The first reading shows the period read.
+        Assert.Equal(inizio.AddHours(-1).ToOADate, grafico.XAxis.Scale.Min, 6)
+        Assert.Equal(inizio.AddHours(1).ToOADate, grafico.XAxis.Scale.Max, 6)
     End Sub
 
-    ''' <summary>Answers the PDF dialog (DocumentPdf_Setup) with cover, data and statistics, and OK.</summary>
+    ''' <summary>Answers the PDF dialog (DocumentPdf_Setup) with cover, charts, data and statistics, and OK.</summary>
     Private Shared Sub ConfermaPdf(s As Object, e As EventArgs)
         For Each d As DocumentPdf_Setup In Application.OpenForms.OfType(Of DocumentPdf_Setup)().Where(Function(x) x.Visible).ToList()
             d.CheckBox_stampa_copertina.Checked = True : d.CheckBox_titolo.Checked = True : d.TextBox_titolo.Text = "Magazzino"
-            d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = True : d.CheckBox_stampa_grafici.Checked = False
+            d.CheckBox_stampa_dati.Checked = True : d.CheckBox_stampa_statistica.Checked = True : d.CheckBox_stampa_grafici.Checked = True
             d.Button_OK.PerformClick()
         Next
     End Sub
@@ -172,8 +176,9 @@ Public Class HD35APSDataTests
     Public Sub Visualizza_EsportaCsvEPdf_LeRigheLette()
         Dati(4)
         Dim f = Apri()
-        f.DateTimePicker1.Value = inizio.AddHours(-1) : f.DateTimePicker2.Value = f.DateTimePicker1.Value
+        Periodo(f, inizio.AddMinutes(-10), inizio.AddMinutes(40))
         Leggi(f, Dispositivo(f, 1))
+        Dim colore As Integer = Campo(Of ZedGraph.ZedGraphControl)(f, "_zg1").GraphPane.CurveList(0).Color.ToArgb
         Dim csv As String = cartella & "export.csv"
         GetType(FormViewSQL).GetField("filenameExcel", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, csv)
         f.ExportcsvToolStripMenuItem.PerformClick()
@@ -182,9 +187,10 @@ Public Class HD35APSDataTests
         Assert.Equal(String.Join(V.SeparatoreElenco, "DATE_TIME", "DATE_DOUBLE", "MEAS_1", "UM_1", "TYPE_1", "MEAS_2", "UM_2", "TYPE_2"), righe(0))
         Assert.EndsWith(String.Join(V.SeparatoreElenco, "25", "0", "0", "53", "0", "1"), righe(4))
 
+        ' With the charts the export reads the node again: wait for it.
         Using t As New Timer With {.Interval = 100, .Enabled = True}
             AddHandler t.Tick, AddressOf ConfermaPdf
-            f.btnExportPDF.PerformClick()
+            Attendi(f, f.btnExportPDF)
         End Using
         Dim pdf As String = Directory.GetFiles(cartella, "Doc_*.pdf").Single()
         Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3698), dialoghi.Testi.First)
@@ -194,6 +200,10 @@ Public Class HD35APSDataTests
         For k As Integer = 0 To 3
             Assert.Contains("(" & (50 + k) & ")", testo)
         Next
+        ' The graph page shows the period read: the first curve crosses the middle of its chart.
+        Using grafico As New Drawing.Bitmap(cartella & "resources/img/file_00.png")
+            Assert.Contains(colore, Enumerable.Range(grafico.Height \ 3, grafico.Height * 2 \ 3).Select(Function(y) grafico.GetPixel(grafico.Width \ 2, y).ToArgb))
+        End Using
     End Sub
 
     <Fact>
@@ -285,7 +295,8 @@ Public Class HD35APSDataTests
         Dim lettore As New iTextSharp.text.pdf.PdfReader(cartella & "results/temp_page_x_of_y.pdf")
         Dim testo As String = String.Join("", Enumerable.Range(1, lettore.NumberOfPages).Select(Function(p) Text.Encoding.ASCII.GetString(lettore.GetPageContent(p))))
         Assert.Equal(2, lettore.NumberOfPages)
-        For Each atteso As String In {"(MEAS_2)", "(51)", "(52)", "(53)", "(max)", "(stddev)"}
+        ' 24.04: the mean kinetic temperature of 23, 24 and 25 degrees, ten minutes apart.
+        For Each atteso As String In {"(MEAS_2)", "(51)", "(52)", "(53)", "(max)", "(stddev)", "(" & CStr(24.04) & ")"}
             Assert.Contains(atteso, testo)
         Next
         Assert.DoesNotContain("(50)", testo)

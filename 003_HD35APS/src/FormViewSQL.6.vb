@@ -406,7 +406,7 @@ Partial Public Class FormViewSQL
         ' The first sample has no previous timestamp, so it gets a placeholder interval here. This
         ' keeps list_DeltaT aligned one-to-one with list_Kelvin_T.
         Dim list_DeltaT As New List(Of Integer) From {0}
-        For i As Integer = 1 To N_max
+        For i As Integer = 0 To N_max
             ' Column 0 is date_time and column 1 is the reading, as selected by the second query
             ' in Visualizza_statistica_1.
             list_dT.Add(dt_val.Rows.Item(i).Item(0))

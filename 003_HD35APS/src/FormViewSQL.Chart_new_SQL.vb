@@ -7,8 +7,9 @@ Partial Public Class FormViewSQL
     ''' of dataGridView_SelectColor that is ticked (cell 4) and whose measure column (cell 2) the
     ''' data holds. Each curve has its own Y axis, titled with the measure text (cell 3), scaled
     ''' from cell 5 to cell 6 and drawn in the row's colour; axis and curve share the row index as
-    ''' Tag, which the PDF export uses to find the curves of each axis. The printed chart
-    ''' (fg_stampa) is drawn the same way.
+    ''' Tag, which the PDF export uses to find the curves of each axis. After a reading
+    ''' (fg_newNodeSelect) the window shows the period read; a redraw keeps the window shown. The
+    ''' printed chart (fg_stampa) is drawn the same way.
     ''' </summary>
     Private Sub Chart_new_SQL(ByVal ds As DataSet, ByVal nodeselect As TreeNode, ByVal fg_stampa As Boolean)
         Dim pane As GraphPane = zg1.GraphPane
@@ -17,6 +18,7 @@ Partial Public Class FormViewSQL
         pane.Title.Text = nodeselect.Text
         pane.XAxis.Type = AxisType.Date
         pane.XAxis.Title.Text = "date_time"
+        If fg_newNodeSelect Then pane.XAxis.Scale.Min = From_DateMySQL_double : pane.XAxis.Scale.Max = To_DateMySQL_double
         Dim dati As DataTable = ds.Tables(0)
         Dim curve As New List(Of LineItem)
         For i As Integer = 0 To dataGridView_SelectColor.Rows.Count - 1
