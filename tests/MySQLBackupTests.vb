@@ -74,7 +74,7 @@ Public Class MySQLBackupTests
         f.bt_connect.PerformClick()
     End Sub
 
-    ''' <summary>Connects, ticks the databases and backs them up with the kind chosen; returns the files written.</summary>
+    ''' <summary>Connects, ticks the databases (all of them with Ch_2B_1 when none is named) and backs them up with the kind chosen; returns the files written.</summary>
     Private Function Backup(tipo As RadioButton, ParamArray db() As String) As String()
         Connetti()
         For Each voce As ListViewItem In f.ListView2B_1.Items
@@ -82,6 +82,7 @@ Public Class MySQLBackupTests
         Next
         tipo.Checked = True
         Clicca(f.Label2A)
+        If db.Length = 0 Then f.SelectAllCheckBox.Checked = True
         f.bt_backup.PerformClick()
         Attendi(Function() f.bt_backup.Enabled AndAlso dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2840)))
         Return Directory.GetFiles(cartellaDati, "*.sql")
@@ -97,15 +98,23 @@ Public Class MySQLBackupTests
     End Sub
 
     <Fact>
-    Public Sub FullBackup_WritesTheDumpRenamedAndRecordsIt()
+    Public Sub FullBackup_OfAllTicked_WritesEachDumpRenamedAndRecordsIt()
         Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10), (2, 20);")
-        Dim files() As String = Backup(f.RadioButton1, "hd35t_full")
-        Dim nome As String = Path.GetFileName(files.Single())
-        Assert.Matches("^hd35t_full_000000000000_\d{12}\.sql$", nome)
-        Assert.Equal(nome, f.ListView2B_2.Items(0).Text)
-        Dim dump As String = File.ReadAllText(files(0))
-        Assert.Contains("INSERT INTO `misure` VALUES (2,20);", dump)
-        Assert.Equal("absolute", Sql("SELECT backup_type FROM hd35t_full.backup"))
+        ' The backup tables that this backup adds to the server's other databases are dropped again at the end.
+        Dim ripulisci As String = CStr(Sql("SELECT GROUP_CONCAT('DROP TABLE IF EXISTS `', SCHEMA_NAME, '`.backup' SEPARATOR ';') FROM information_schema.SCHEMATA WHERE SCHEMA_NAME NOT IN (SELECT TABLE_SCHEMA FROM information_schema.TABLES WHERE TABLE_NAME = 'backup') AND SCHEMA_NAME NOT IN ('information_schema', 'performance_schema', 'hd35t_full')"))
+        Try
+            Dim files() As String = Backup(f.RadioButton1)
+            Assert.Equal(f.ListView2B_1.Items.Count, files.Length)
+            Assert.Empty(Directory.GetFiles(cartellaDati, "*.tmp"))
+            Dim copia As String = files.Single(Function(n) Path.GetFileName(n).StartsWith("hd35t_full_"))
+            Dim nome As String = Path.GetFileName(copia)
+            Assert.Matches("^hd35t_full_000000000000_\d{12}\.sql$", nome)
+            Assert.Contains(nome, f.ListView2B_2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Contains("INSERT INTO `misure` VALUES (2,20);", IO.File.ReadAllText(copia))
+            Assert.Equal("absolute", Sql("SELECT backup_type FROM hd35t_full.backup"))
+        Finally
+            If ripulisci IsNot Nothing Then Sql(ripulisci)
+        End Try
     End Sub
 
     <Fact>

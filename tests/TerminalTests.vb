@@ -367,21 +367,22 @@ Public Class TerminalTests
     End Sub
 
     <Fact>
-    Public Sub Xmodem_UploadsAFileWhole()
+    Public Sub Xmodem_UploadsABinaryFileByteForByte()
         OnUi(Sub()
                  Using dev As New Instrument
                      Dim f = StartTerminal("0", 1470)
                      f.m_check_connect.PerformClick()
-                     fileName = Path.Combine(Path.GetTempPath(), "h005_up.hex")
-                     Dim text As String = String.Concat(Enumerable.Range(0, 30).Select(Function(i) ":10" & (i * 16).ToString("X4") & "00ABCDEF" & vbLf))
-                     File.WriteAllText(fileName, text)
+                     fileName = Path.Combine(Path.GetTempPath(), "h005_up.bin")
+                     ' 308 bytes (a short last block of 52): 26 two-byte UTF-8 characters, then every byte value.
+                     Dim data As Byte() = Encoding.UTF8.GetBytes(New String(ChrW(&HE9), 26)).Concat(Enumerable.Range(0, 256).Select(Function(i) CByte(i))).ToArray()
+                     File.WriteAllBytes(fileName, data)
                      Dim received As Byte() = Nothing
                      Dim receiver As New Thread(Sub() received = dev.XmodemReceive())
                      receiver.Start()
                      f.m_sendXmodem.PerformClick()
                      receiver.Join(10000)
-                     Assert.Equal(text, Encoding.ASCII.GetString(received, 0, text.Length))
-                     Assert.Equal(CByte(&H1A), received(text.Length))
+                     Assert.Equal(data, received.Take(data.Length).ToArray())
+                     Assert.Equal(Enumerable.Repeat(CByte(&H1A), 384 - data.Length).ToArray(), received.Skip(data.Length).ToArray())
                      Assert.Contains(messages, Function(m) m.StartsWith("TX ") AndAlso m.EndsWith("Normal end"))
                      f.Close()
                  End Using

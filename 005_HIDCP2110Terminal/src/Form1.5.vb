@@ -638,10 +638,8 @@ Partial Public Class Form1
 
         'Load file to be send
         Variabili.fileReader = My.Computer.FileSystem.ReadAllText(Variabili.strFileName)
-        ' This counts characters of the decoded text, not bytes. A file with a UTF-8 byte order
-        ' mark or multi-byte characters gives a smaller count than fileByteReader.Length. Example:
-        ' ten ASCII characters after a three-byte mark give 10 here and 13 bytes.
-        Variabili.lunghezza_fileReader = Variabili.fileReader.Length
+        ' The length sent is the file's length in bytes, as fileByteReader holds it.
+        Variabili.lunghezza_fileReader = FileLen(Variabili.strFileName)
         ReDim Variabili.fileByteReader(Variabili.lunghezza_fileReader)
         Variabili.fileByteReader = My.Computer.FileSystem.ReadAllBytes(Variabili.strFileName)
 

@@ -316,7 +316,7 @@ xmit: 'send a block
                 c = bufsz
             End If
             If (c >= 0) Then
-                ' If the file length is an exact multiple of 128, one extra block starting with 1A
+                ' If the file length is an exact multiple of 128, one extra block of 1A
                 ' is sent before EOT. Example: 256 bytes gives 3 blocks.
                 If (c = 0) Then
                     xbuff(3) = &H1A
@@ -324,12 +324,12 @@ xmit: 'send a block
                     For i As Integer = 0 To c - 1
                         xbuff(i + 3) = fileByteReader(i + sentbytes)
                     Next
-                    ' A short last block has 1A right after the data. Example: 300 bytes gives
-                    ' blocks of 128, 128 and 44 data bytes.
-                    If (c < bufsz) Then
-                        xbuff(3 + c) = &H1A
-                    End If
                 End If
+                ' A short last block is padded with 1A after the data. Example: 300 bytes gives
+                ' blocks of 128, 128 and 44 data bytes.
+                For i As Integer = c To bufsz - 1
+                    xbuff(3 + i) = &H1A
+                Next
 
                 checksum = 0
                 ' CRC START

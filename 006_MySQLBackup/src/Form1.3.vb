@@ -33,7 +33,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Opens MySQL_Connection with the server, port, user and password of the 1B panel, then lists the
     ''' server's databases in ListView2B_1 and in listDB as "name;date of the last backup" (empty when
-    ''' the database has no backup table yet).
+    ''' the database has no backup table yet), all but the server's own read-only schemas, where no
+    ''' program may write the backup table.
     ''' </summary>
     Private Sub Bt_connect_Click(sender As Object, e As EventArgs) Handles bt_connect.Click
         ReinizializzaTimeoutScreenSaver()
@@ -55,6 +56,7 @@ Partial Public Class Form1
         adapter.Fill(data_set)
         For Each riga As DataRow In data_set.Tables(0).Rows
             Dim nome As String = riga(0).ToString()
+            If nome = "information_schema" OrElse nome = "performance_schema" Then Continue For
             Dim ultimoBackup As String = ""
             Try
                 Dim cmd As New MySqlCommand("SELECT MAX(DATE_TIME) FROM " & QuoteIdentifier(nome) & ".backup;", MySQL_Connection)
