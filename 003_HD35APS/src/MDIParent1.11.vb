@@ -889,7 +889,7 @@ Partial Public Class MDIParent1
             If (temp > Packetlen) Then temp = Packetlen
             If temp < 0 Then GoTo FINISH
             ' When the length is an exact multiple of 128, temp reaches 0 once, so one more block
-            ' is sent whose first data byte is the XMODEM SUB (&H1A) filler. Only after that does
+            ' is sent filled with the XMODEM SUB (&H1A) byte. Only after that does
             ' temp go negative. A 256-byte file therefore sends three blocks and returns 384.
             If (temp = 0) Then
                 Variabili.xbuff(3) = &H1A
@@ -899,12 +899,11 @@ Partial Public Class MDIParent1
                     Variabili.xbuff(K + 3) = Variabili.fileByteReader(K + packetno)
 
                 Next
-                ' A short last block gets a single SUB byte right after the data to mark where the
-                ' file ends.
-                If (temp < Packetlen) Then Variabili.xbuff(3 + temp) = &H1A
 
 
             End If
+            ' A short last block is padded with SUB bytes after the data.
+            For K = temp To Packetlen - 1 : Variabili.xbuff(K + 3) = &H1A : Next
 
             ' The checksum is the sum of the 128 data slots, xbuff(3) to xbuff(130), kept to 8
             ' bits at each step. Example: data bytes &H80 and &H90 with the rest zero give &H110,

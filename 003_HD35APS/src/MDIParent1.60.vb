@@ -242,7 +242,7 @@ Partial Public Class MDIParent1
             InizioTrasmettoFile = True
 
             fileReader = My.Computer.FileSystem.ReadAllText(strFileName)
-            lunghezza_fileReader = fileReader.Length
+            lunghezza_fileReader = FileLen(strFileName)
 
             ReDim fileByteReader(lunghezza_fileReader)
             fileByteReader = My.Computer.FileSystem.ReadAllBytes(strFileName)
