@@ -142,8 +142,42 @@ Partial Public Class HD35APSDeviceTests
         Assert.Equal(2, V.dataTable_Info(0).Rows.Count)
         Assert.Equal("00AA0002", V.dataTable_Info(0).Rows(1)("MacAddress"))
         Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='ap_a1b2c3d4' AND table_name='ed_00aa0001'")))
+        ' The gauges show the first device's channels.
+        Assert.Equal("00AA0001", f.ComboBox1.Text)
+        Assert.Equal("20000001", f.Label_InstrSN.Text)
+        Assert.True(f.Panel_M2.Enabled)
+        ' The filled grid resizes: the toolbar off and on again.
+        Dim fine As Date = Now.AddSeconds(2)
+        f.ToolBarToolStripMenuItem.PerformClick()
+        Gira(Function() Now > fine, 5)
+        f.ToolBarToolStripMenuItem.PerformClick()
+        Assert.Empty(dialoghi.Testi)
         f.Strip_Connet.PerformClick()
         Assert.Equal(0, V.statoConnessione)
+    End Sub
+
+    <Fact>
+    Public Sub GridLayout_ApplyFiltersTheRowsOfTheNetwork()
+        Avvia()
+        Connetti()
+        Gira(Function() f.SetupDataGridToolStripMenuItem1.Enabled)
+        ' Setup > grid layout: the user unticks the first end device and applies.
+        dialoghi.Altro = Sub(finestra)
+                             Dim g = TryCast(finestra, FormGruppi)
+                             If g Is Nothing Then Return
+                             g.CheckedListBox_dispositivi.SetItemChecked(g.CheckedListBox_dispositivi.Items.IndexOf("ED_00AA0001"), False)
+                             g.Button_Apply.PerformClick()
+                         End Sub
+        Try
+            f.SetupDataGridToolStripMenuItem1.PerformClick()
+            Assert.False(f.dataGridView_Principale.Rows(0).Visible)
+            Assert.True(f.dataGridView_Principale.Rows(1).Visible)
+            Assert.Equal("00AA0002", f.ComboBox1.Text)
+            Assert.Empty(dialoghi.Testi)
+        Finally
+            dialoghi.Altro = Nothing
+            File.Delete(cartella & "DevicesListA1B2C3D4.txt") ' every device again from the next connect
+        End Try
     End Sub
 
     <Fact>

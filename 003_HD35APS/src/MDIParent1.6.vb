@@ -177,6 +177,11 @@ Partial Public Class MDIParent1
             ' memberModbus is the last INFONET column. Its grid column is placed at display index
             ' 63, just before channels 12 to 35.
             dataTable_Info(i1).Columns.Add("memberModbus", Type.GetType("System.String"))         'flag 7
+            ' The image columns hold the blank image (white.png, read above) until a row gets its own:
+            ' the grid's image cells can't size or paint an empty value.
+            For Each colonna As DataColumn In dataTable_Info(i1).Columns
+                If colonna.DataType Is GetType(Byte()) Then colonna.DefaultValue = Image_StreamWhite
+            Next
 
             dataTable_Data(i1) = New DataTable("DATANET")
             dataTable_Data(i1).Columns.Add("DATE_DOUBLE", Type.GetType("System.Double"))

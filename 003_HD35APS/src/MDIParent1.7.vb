@@ -216,9 +216,19 @@ Partial Public Class MDIParent1
             Next
         End If
 
-        ' Rows are hidden first, so with no groups listed every row stays hidden.
+        ' The grid refuses to hide the row of its data position: the position moves first to the
+        ' first row that the lists show (with no row shown, the row of the position stays).
+        Dim posizione As BindingManagerBase = BindingContext(dataGridView_Principale.DataSource)
+        For j As Integer = dataGridView_Principale.RowCount - 1 To 0 Step -1
+            If Cerca(dataGridView_Principale.Rows(j).Cells("GroupName").Value.ToString, lista_gruppi_array) AndAlso Cerca(dataGridView_Principale.Rows(j).HeaderCell.Value.ToString, lista_dispositivi_array) Then
+                dataGridView_Principale.Rows(j).Visible = True
+                posizione.Position = j
+            End If
+        Next
+
+        ' Rows are hidden first, so with no groups listed every other row stays hidden.
         For j As Integer = 0 To dataGridView_Principale.RowCount - 1
-            dataGridView_Principale.Rows(j).Visible = False
+            If j <> posizione.Position Then dataGridView_Principale.Rows(j).Visible = False
         Next
 
         If lista_gruppi_array.Count > 0 Then
@@ -229,10 +239,10 @@ Partial Public Class MDIParent1
                     If Cerca(dataGridView_Principale.Rows(ii).HeaderCell.Value.ToString, lista_dispositivi_array) Then
                         dataGridView_Principale.Rows(ii).Visible = True
                         ComboBox1.Items.Add(dataGridView_Principale.Rows(ii).Cells("MacAddress").Value.ToString)
-                    Else
+                    ElseIf ii <> posizione.Position Then
                         dataGridView_Principale.Rows(ii).Visible = False
                     End If
-                Else
+                ElseIf ii <> posizione.Position Then
                     dataGridView_Principale.Rows(ii).Visible = False
                 End If
             Next

@@ -289,11 +289,7 @@ Partial Public Class MDIParent1
         For Each a As Integer In ListaDevice(matrView)
             AggiornaDataGRidView(a)
         Next
-        ' Mono refuses to hide the grid's current row: the rows then stay shown.
-        Try
-            VisibleDataGridView()
-        Catch ex As InvalidOperationException
-        End Try
+        VisibleDataGridView()
         fg_create_DB = False
         CreoDataBase_InfoAP_MySQL()
         creoDataBase_InfoNet_MySQL()
