@@ -67,11 +67,22 @@ Partial Public Class HD35APSDeviceTests
         Gira(Function() f.ScaricodatiAPToolStripMenuItem.Enabled)
         V.SetAP_state = -1 : V.fg_dump_fromAP = -1
         Dim inizio As Date = If(ap.Inizio > Today, ap.Inizio, Today)
+        Dim piuVecchio As Date = Nothing, limite As Date = Now.AddSeconds(60)
         Dim avviato As Boolean = False
         dialoghi.Altro = Sub(finestra)
                              Dim d = TryCast(finestra, FormScaricoDati_AP)
                              If d Is Nothing Then Return
-                             If Not avviato Then
+                             ' "oldest" first: the access point's oldest record fills the range.
+                             If piuVecchio = Nothing AndAlso d.Button8B_2.Enabled Then
+                                 piuVecchio = Date.MaxValue
+                                 d.Button8B_2.PerformClick()
+                             ElseIf piuVecchio = Date.MaxValue Then
+                                 If d.Button8B_2.Enabled Then
+                                     piuVecchio = d.DateTimePicker8B_1.Value
+                                 ElseIf Now > limite Then
+                                     d.Close()
+                                 End If
+                             ElseIf Not avviato Then
                                  avviato = True
                                  d.DateTimePicker8B_1.Value = inizio : d.DateTimePicker8B_2.Value = inizio
                                  d.Button8B_1.PerformClick()
@@ -81,9 +92,45 @@ Partial Public Class HD35APSDeviceTests
                          End Sub
         f.ScaricodatiAPToolStripMenuItem.PerformClick()
         dialoghi.Altro = Nothing
+        Assert.Equal(ap.Inizio, piuVecchio)
         Dim memoria As String = ap.Rispondi("<000>UT;" & V.dataInizioDumpAP & ";" & V.dataFineDumpAP)
         Assert.Contains("<002>M;", memoria)
         Assert.Contains(memoria, File.ReadAllText(cartella & "Download_A1B2C3D4.txt"))
+    End Sub
+
+    ''' <summary>
+    ''' FTP with the access point's admin level: FTP setup (behind its password, 9876), a logger file
+    ''' of the access point put on the FTP server, then FTP start: the main loop fetches the file
+    ''' and imports its record into the access point's database.
+    ''' </summary>
+    <Fact>
+    Public Sub FtpInBackground_FetchesAndImportsTheLoggerFile()
+        Avvia()
+        Connetti()
+        dialoghi.Altro = Sub(finestra)
+                             Dim p = TryCast(finestra, Form_Req_Password)
+                             If p Is Nothing Then Return
+                             p.TextBox1.Text = "9876"
+                             p.Button_Apply.PerformClick()
+                         End Sub
+        f.FtpsetupToolStripMenuItem.PerformClick()
+        dialoghi.Altro = Nothing
+        Dim s As FormFTP_setup = HD35AP_S.My.MyProject.Forms.FormFTP_setup
+        s.TextBox_Server.Text = "127.0.0.1" : s.TextBox_Port.Text = "2121"
+        s.TextBox_User.Text = "hd35" : s.TextBox_Password.Text = "hd35" : s.TextBox_Directory.Text = "/"
+        s.Button_Save.PerformClick()
+        Dim invio = CType(Net.WebRequest.Create("ftp://127.0.0.1:2121/HD35APW_A1B2C3D4_" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".log"), Net.FtpWebRequest)
+        invio.Method = Net.WebRequestMethods.Ftp.UploadFile
+        invio.Credentials = New Net.NetworkCredential("hd35", "hd35")
+        Dim dati() As Byte = Text.Encoding.ASCII.GetBytes("<002>M;190101120000;1;1;0;0;215;0;1" & vbCr)
+        Using flusso = invio.GetRequestStream() : flusso.Write(dati, 0, dati.Length) : End Using
+        invio.GetResponse().Close()
+        f.FtpstartstopToolStripMenuItem.PerformClick()
+        Try
+            Gira(Function() Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_a1b2c3d4.ed_00aa0002 WHERE DATE_TIME = '2019-01-01 12:00:00' AND MEAS_1 = 21.5")) = 1, 60)
+        Finally
+            f.FtpstartstopToolStripMenuItem.PerformClick()
+        End Try
     End Sub
 
     ''' <summary>

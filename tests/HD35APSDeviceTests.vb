@@ -159,12 +159,17 @@ Partial Public Class HD35APSDeviceTests
     <Fact>
     Public Sub BackgroundDownload_StoresTheRecordsInTheApDatabase()
         Avvia()
+        ' A 120 s device beside a 60 s one: a batch of 20 records can end inside a second.
+        ap.Nodi(0).LogSecondi = 120
         File.WriteAllText(cartella & "startSetup.txt", "startRNFrom=3" & vbCrLf)
         Connetti()
         f.StartStop_DumpMemory(False)
         Gira(Function() Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_a1b2c3d4.ed_00aa0002")) >= 120, 120)
         Dim prima As Object = Sql("SELECT MEAS_1 FROM ap_a1b2c3d4.ed_00aa0002 ORDER BY DATE_TIME LIMIT 1")
         Assert.Equal(ap.Misura(ap.Nodi(1), 0, ap.Inizio), CDbl(prima), 1)
+        ' Every stored record of the first 110 minutes: 56 of the first device, 111 of the second.
+        Dim fino As String = ap.Inizio.AddMinutes(110).ToString("yyyy-MM-dd HH:mm:ss")
+        Assert.Equal({56L, 111L}, {"ed_00aa0001", "ed_00aa0002"}.Select(Function(t) Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_a1b2c3d4." & t & " WHERE DATE_TIME <= '" & fino & "'"))))
     End Sub
 
     <Fact>

@@ -402,6 +402,7 @@ Partial Public Class MDIParent1
 
     Private Sub DowloadFTP()
         If fg_start_background_ftp = True Then
+            If Server_FTP_Text Is Nothing Then FormFTP_setup.CaricaImpostazioniFTP()   ' the session FTP setup saved
             Server = Server_FTP_Text
             UserName = Username_FTP_Text
             Password = Password_FTP_Text
@@ -410,6 +411,7 @@ Partial Public Class MDIParent1
 
             FtpLogin()
             If Logged = True Then
+                Directory.CreateDirectory(DirectoryDati & "FTP\")
                 Dim lista As String() = GetListFiles()
 
                 Dim lista_path_file_ftp As New List(Of String)
@@ -526,10 +528,8 @@ Partial Public Class MDIParent1
                                     End If
                                     Dim info_file As New FileInfo(lista_path_file_DirectoryDati_ftp(i))
                                     ' The serial number is the second underscore-separated piece
-                                    ' of the local path. For example, a path ending in
-                                    ' FTP\HD35APW_12345678_001.log, with no underscore earlier in
-                                    ' the path, gives "AP_12345678".
-                                    Dim split() As String = lista_path_file_DirectoryDati_ftp(i).Trim.Split("_")
+                                    ' of the file name: HD35APW_12345678_001.log gives "AP_12345678".
+                                    Dim split() As String = lista_file_ftp(i).Trim.Split("_")
                                     Dim matricola = "AP_" + split(1).Trim
                                     Dim contenuto As String = File.ReadAllText(info_file.FullName)
                                     ' The file is moved to the server's backup folder only when

@@ -65,7 +65,8 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Every 500 ms from Shown: the status bar and buttons follow the connection state when it
-    ''' changes, and a clock request sends the PC's time to the access point.
+    ''' changes, a clock request sends the PC's time to the access point, and the background FTP
+    ''' download runs while it is on.
     ''' </summary>
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         If statoConnessione <> statoMostrato Then
@@ -76,6 +77,8 @@ Partial Public Class MDIParent1
             fg_req_clock = False
             Scrivi_orologio()
         End If
+        ' FTP in background (FTP > start): while it is on, one pass of DowloadFTP after another.
+        If fg_start_background_ftp AndAlso Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
     End Sub
 
 End Class

@@ -190,10 +190,11 @@ Partial Public Class ApDevice
                     Else
                         righe.Add("RT;?")
                     End If
-                Case "RN"   ' up to 20 records from the read pointer on; RN;0 sends the last ones again
+                Case "RN"   ' 20 records from the read pointer on, and every other one of the last one's second; RN;0 sends the last ones again
                     If arg = "0" Then Puntatore = inizioLotto
                     inizioLotto = Puntatore
                     Dim lista = Registrati(Puntatore, 20)
+                    If lista.Count > 0 Then lista = lista.Where(Function(r) r.Key < lista.Last.Key).Concat(Registrati(lista.Last.Key, Nodi.Count).Where(Function(r) r.Key = lista.Last.Key)).ToList
                     For Each r In lista
                         righe.Add(String.Format("<{0:000}>M;", r.Value.Indirizzo) & Record(r.Value, r.Key))
                     Next
