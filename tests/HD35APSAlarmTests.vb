@@ -7,9 +7,9 @@ Imports Xunit
 Imports V = HD35RAP_S_EMAIL.Variabili
 
 ''' <summary>
-''' 003's alarm and e-mail jobs: the access point stand-in's alarm list (RA) read through MDIParent1's
-''' own receive path into hd35ap_s.alarm_list, the bell, the list, verify and archive (FormEditAlarm),
-''' the templates, the e-mail lists and the SMTP form against the server .ci/smtp starts on
+''' 003's alarm and e-mail jobs beside the alarm list's own (HD35APSDeviceTests): the alarm rows read
+''' through MDIParent1's own receive path into hd35ap_s.alarm_list, the bell, the templates, the
+''' e-mail lists and the SMTP form against the server .ci/smtp starts on
 ''' 127.0.0.1:2525 (its Maildir /tmp/hd35ap_smtp). Message boxes are answered by Dialoghi.
 ''' </summary>
 Public Class HD35APSAlarmTests
@@ -75,49 +75,6 @@ Public Class HD35APSAlarmTests
         Return HD35APDevice.ApDevice.Carica("ap=A1B2C3D4;HD35AP;12345678;2.10;2020/01/15;AP_LAB;LAB;0;" & vbLf &
             "ed=1;ED;HD35EDW1NTV;20000001;00AA0001;1.50;2019/06/01;LAB;FRIDGE;60;0/0/1/4.5/1.5/5.5" & vbLf & "history=2")
     End Function
-
-    <Fact>
-    Public Sub Allarme_DelDispositivo_InLista_VerificatoEArchiviato()
-        ' The network monitor polls the alarm list; after a correct reply the next poll acknowledges it.
-        Dim ap = Stand_in()
-        V.addr_AP = "<000>" : V.ra_ack = False : V.fg_leggiInfoED = False : V.Set_START_RN = -1
-        V.ListaMonitor_YM = New List(Of String) From {"<000>RA;0", "<000>RA;0"} : V.MonitorState_NET = 0 : V.fg_MonitorState_NET = 0
-        mdi.ListBox_SerCmd.Items.Clear()
-        Passo("Req_monitor_net")
-        Ricevi(ap.Rispondi(mdi.ListBox_SerCmd.Items(0).ToString))
-        Assert.True(CInt(Sql("select count(*) from hd35ap_s.alarm_list where al_status='-1' and macaddress='00AA0001' and al_type='am'")) > 0)
-        Passo("Req_monitor_net")
-        Passo("Req_monitor_net")
-        Assert.Equal({"<000>RA;0", "<000>RA;1"}, mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray())
-        Dim ultimo As Date = CDate(Sql("select max(date_time) from hd35ap_s.alarm_list"))
-        Assert.DoesNotContain(ultimo.ToString("yyyy-MM-dd HH:mm:ss"), ap.Rispondi("<000>RA;1"))
-        mdi.Strip_Alarm.PerformClick()
-        Dim lista As FormVisualizza_Alarm_List = HD35AP_S.My.MyProject.Forms.FormVisualizza_Alarm_List
-        Application.DoEvents()
-        Dim righe As Integer = lista.DataGridView1.Rows.Count
-        Assert.True(righe > 0)
-        Dim quando As Date = CDate(lista.DataGridView1.Rows(0).Cells("date_time").Value)
-
-        For Each fase In {New With {.Bottone = "Bt_VERIFICA", .Stato = "0"}, New With {.Bottone = "Bt_ARCHIVIA", .Stato = "1"}}
-            Dim b As String = fase.Bottone
-            NelDialogo(Of FormEditAlarm)(Sub(f)
-                           f.TextBox_VerificatoDa.Text = "tecnico"
-                           f.TextBox_Commenti.Text = "porta aperta"
-                           CType(f.Controls.Find(b, True)(0), Button).PerformClick()
-                       End Sub)
-            lista.Button_Verifica.PerformClick()
-            Using c As New MySqlCommand("select al_status, username, usercomment from hd35ap_s.alarm_list where date_time=@t and macaddress='00AA0001'", V.MySQL_Connection)
-                c.Parameters.AddWithValue("@t", quando)
-                Using r = c.ExecuteReader()
-                    Assert.True(r.Read())
-                    Assert.Equal(fase.Stato, r.GetString(0))
-                    Assert.Equal("tecnico", r.GetString(1))
-                    Assert.EndsWith("porta aperta", r.GetString(2))
-                End Using
-            End Using
-        Next
-        Assert.Equal(righe, lista.DataGridView1.Rows.Count)
-    End Sub
 
     <Fact>
     Public Sub Email_ArrivaAlServerSMTP_ConDestinatariETesto()

@@ -14,10 +14,13 @@ Partial Public Class HD35APSDeviceTests
             Assert.Equal(1D, c.NumericUpDown6B_2.Value)   ' the hops the access point holds
             c.NumericUpDown6B_1.Value = 4321
             c.NumericUpDown6B_2.Value = 3
+            Dim inviati As Integer = f.ListBoxTx.Items.Count
             Premi(c.Button_Apply)
             Gira(Function() V.SetNET_state = -1 AndAlso c.Button_Reload.Enabled)
             Assert.Equal("<000>JZ;4321;1", ap.Rispondi("<000>JZ").Trim)
             Assert.Equal("<000>JH;3", ap.Rispondi("<000>JH").Trim)
+            ' Only the changed settings are sent: not the latency, left as it was.
+            Assert.DoesNotContain(f.ListBoxTx.Items.Cast(Of Object).Skip(inviati), Function(i) CStr(i).StartsWith("<000>Sl;"))
             c.NumericUpDown6B_1.Value = 0 : c.NumericUpDown6B_2.Value = 1
             ap.TokenModificabile = "0"   ' the access point locks its join token
             Premi(c.Button_Reload)
@@ -43,11 +46,13 @@ Partial Public Class HD35APSDeviceTests
             Dim combo() As ComboBox = c.Panel1.Controls.OfType(Of ComboBox).ToArray()   ' per device: RF, measure, status, mode
             Assert.Equal(6, combo(0).SelectedIndex)   ' the stand-in logs every 60 s
             combo(0).SelectedIndex = 4
+            combo(5).SelectedIndex = 2
             combo(6).SelectedIndex = 1 - combo(6).SelectedIndex
             Premi(c.Button_Apply)
             Gira(Function() V.SetAllED_state = -1 AndAlso c.Button_Apply.Enabled)
             Assert.Equal(15, ap.Nodi(0).LogSecondi)
             Assert.Equal(60, ap.Nodi(1).LogSecondi)
+            Assert.Equal("<002>LT;002", ap.Rispondi("<002>LT").Trim)
             Assert.Equal("<002>LS;" & combo(6).SelectedIndex, ap.Rispondi("<002>LS").Trim)
         Finally
             c.Dispose()

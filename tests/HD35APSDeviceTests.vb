@@ -167,12 +167,41 @@ Partial Public Class HD35APSDeviceTests
         Assert.Equal(ap.Misura(ap.Nodi(1), 0, ap.Inizio), CDbl(prima), 1)
     End Sub
 
+    ''' <summary>
+    ''' The monitor polls the alarm list (RA): the alarms land unverified in hd35ap_s.alarm_list and,
+    ''' after that good reply, the next poll acknowledges them (RA;1). The bell opens the list, where
+    ''' the first alarm is verified and then archived through FormEditAlarm.
+    ''' </summary>
     <Fact>
-    Public Sub Alarms_OfTheAccessPoint_LandInTheAlarmList()
+    Public Sub Alarms_OfTheAccessPoint_LandInTheAlarmList_Acknowledged_VerifiedAndArchived()
         Avvia()
         Connetti()
+        Const primo As String = "FROM hd35ap_s.alarm_list WHERE macaddress='00AA0001' AND apmacaddress='A1B2C3D4' AND al_type='am' ORDER BY date_time LIMIT 1"
         Gira(Function() Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='hd35ap_s' AND table_name='alarm_list'")) = 1 AndAlso
-                 Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35ap_s.alarm_list WHERE macaddress='00AA0001' AND apmacaddress='A1B2C3D4' AND al_type='am'")) > 0, 120)
+                 "-1".Equals(Sql("SELECT al_status " & primo)), 120)
+        Gira(Function() ap.AllarmiFinoA >= ap.Inizio)
+        Gira(Function() f.Strip_Alarm.Enabled)
+        f.Strip_Alarm.PerformClick()
+        Dim lista As FormVisualizza_Alarm_List = HD35AP_S.My.MyProject.Forms.FormVisualizza_Alarm_List
+        Try
+            Dim quando As Date = CDate(Sql("SELECT date_time " & primo))
+            For Each fase In {New With {.Bottone = "Bt_VERIFICA", .Stato = "0"}, New With {.Bottone = "Bt_ARCHIVIA", .Stato = "1"}}
+                Dim b As String = fase.Bottone
+                lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CDate(r.Cells("date_time").Value) = quando AndAlso CStr(r.Cells("al_type").Value) = "am" AndAlso CStr(r.Cells("macaddress").Value) = "00AA0001").Cells(0)
+                dialoghi.Altro = Sub(w)
+                                     Dim e = TryCast(w, FormEditAlarm)
+                                     If e Is Nothing Then Return
+                                     e.TextBox_VerificatoDa.Text = "tecnico" : e.TextBox_Commenti.Text = "porta aperta"
+                                     CType(e.Controls.Find(b, True)(0), Button).PerformClick()
+                                 End Sub
+                lista.Button_Verifica.PerformClick()
+                Assert.Equal(fase.Stato & "|tecnico", Sql("SELECT CONCAT(al_status, '|', username) " & primo))
+            Next
+            Assert.EndsWith("porta aperta", CStr(Sql("SELECT usercomment " & primo)))
+        Finally
+            dialoghi.Altro = Nothing
+            lista.Dispose()
+        End Try
     End Sub
 
     <Fact>

@@ -71,30 +71,17 @@ Public Class HD35APSEventsTests
     End Function
 
     <Fact>
-    Public Sub ImpostaAP_CambioMarcato_ApplySpedisceIlCodiceUtente()
-        Dim f = ApriAP(2)
-        Assert.False(f.Button_Apply.Enabled)
-        f.TextBox2B_1.Text = "SALA1"
-        Assert.True(f.PictureBox2B_1.Visible)
-        Assert.Equal(0, V.fg_req_AP_user_code)
-        Assert.True(f.Button_Apply.Enabled)
-        f.Button_Apply.PerformClick()
-        Assert.Equal(0, V.SetAP_state)
-        Assert.False(f.Button_Apply.Enabled)
-        Passo("ImpostazioniAP")
-        Assert.Equal("<000>D3;SALA1", Comandi()(0))
-    End Sub
-
-    <Fact>
     Public Sub ImpostaAP_ValoriScrittiDalProgramma_NonSonoModifiche()
         Dim f = ApriAP(7)
         V.fg_load_setupAP = False
         f.ComboBox7B_4.SelectedIndex = 1
         Assert.Equal(-1, V.fg_req_AP_cambio_ModTempoAttesa)
+        Assert.False(f.Button_Apply.Enabled)
         V.fg_load_setupAP = True
         f.ComboBox7B_4.SelectedIndex = 0
         Assert.Equal(0, V.fg_req_AP_cambio_ModTempoAttesa)
         Assert.True(f.PictureBox7B_5.Visible)
+        Assert.True(f.Button_Apply.Enabled)
         ' The unit's check box sends the change to every device.
         Clicca(f.Label3A)
         f.CheckBox3B_1.Checked = True

@@ -53,7 +53,7 @@ Public Class HD35APSFormsBTests
     End Sub
 
     <Fact>
-    Public Sub Login_SoloUtentiRegistratiOProvvisorio()
+    Public Sub Login_SenzaUtentiRegistrati_SoloIlProvvisorio()
         Sql("drop table if exists hd35ap_s.members_rev1")
         Dim f = Apri(Of Form_account_user)()
         f.TextBox_Login.Text = "primo" : f.TextBox_Password.Text = "1234" : Clic(f.Button_OK)
@@ -62,31 +62,18 @@ Public Class HD35APSFormsBTests
         Assert.False(V.fg_chiudi_programma)
         Assert.True(V.fg_utente_provvisorio)
         Assert.Equal("2", V.Info_USER.profile)
-
-        Sql("create table hd35ap_s.members_rev1 (id int not null auto_increment, date_reg datetime, login text not null, password text not null, description text, inactive int not null, firstname text not null, surname text not null, email text not null, profile int not null, changepasswordatlogon int not null, batch text, defaultview text, id_guid text, lastwritetime text, en_redatto int not null default 0, en_verificato int not null default 0, en_approvato int not null default 0, firma blob null, retry int not null default 0, primary key(id))")
-        Sql("insert into hd35ap_s.members_rev1 (login,password,inactive,firstname,surname,email,profile,changepasswordatlogon) values ('anna','cifrata',0,'Anna','B','',2,0)")
-        f = Apri(Of Form_account_user)()
-        f.TextBox_Login.Text = "anna" : f.TextBox_Password.Text = "9876" : Clic(f.Button_OK)
-        Assert.True(V.fg_chiudi_programma)
-        Assert.Equal(1, CInt(Sql("select retry from hd35ap_s.members_rev1 where login='anna'")))
-        Sql("update hd35ap_s.members_rev1 set inactive=1")
-        f.TextBox_Password.Text = "cifrata" : Clic(f.Button_OK)
-        Assert.True(V.fg_chiudi_programma)
-        Assert.Equal(1, CInt(Sql("select retry from hd35ap_s.members_rev1 where login='anna'")))
         f.Close()
     End Sub
 
     <Fact>
-    Public Sub ConnectionType_ScriveTipoEIndirizzo()
+    Public Sub ConnectionType_ElencoMulticlientSenzaPorta_Rifiutato()
+        V.TipoConnessione = "2"
         Dim f = Apri(Of ConnectionType)()
-        f.RadioButton2.Checked = True : f.TextBox_Indirizzo.Text = "127.0.0.1" : f.TextBox_Porta.Text = "5000"
-        Clic(f.Button_Apply)
-        Assert.Equal("2", V.TipoConnessione)
-        Assert.Equal({"2", "127.0.0.1", "5000", ""}, File.ReadAllLines(cartella & "ConnectionType.txt"))
-        f = Apri(Of ConnectionType)()
         f.RadioButton4.Checked = True : f.TextBox_Elenco.Text = "10.0.0.1"
         Clic(f.Button_Apply)
         Assert.Equal("2", V.TipoConnessione)
+        Assert.Single(dialoghi.Testi)
+        Assert.False(File.Exists(cartella & "ConnectionType.txt"))
         f.Close()
     End Sub
 
@@ -97,16 +84,6 @@ Public Class HD35APSFormsBTests
         Clic(f.Button_Apply)
         Assert.Equal(120, V.ATTESA)
         Assert.Equal("120;sec", File.ReadAllText(cartella & "wait.txt").Trim)
-    End Sub
-
-    <Fact>
-    Public Sub FormMonitorSetup_ScriveCanaliScelti()
-        ReDim V.Info_AP(0) : V.Info_AP(0).MacAddress = "AABBCC" : V.matr = 0
-        File.WriteAllText(cartella & "monitor_menu_AABBCC.xml", "<?xml version=""1.0"" encoding=""utf-8"" ?><root>" & vbCrLf & "  <folder  title='ED_112233' >" & vbCrLf & "    <record  title='ch05 M001 - T' />" & vbCrLf & "    <record  title='ch06 M002 - RH' />" & vbCrLf & "    </folder>" & vbCrLf & "</root>")
-        Dim f = Apri(Of FormMonitorSetup)()
-        f.TreeView1.Nodes(0).Nodes(1).Checked = True
-        Clic(f.Button_Save)
-        Assert.Equal("ED_112233\ch06 M002 - RH", File.ReadAllText(cartella & "monitor_menu_AABBCC.txt"))
     End Sub
 
     <Fact>

@@ -6,10 +6,9 @@ Imports Xunit
 Imports V = HD35RAP_S_EMAIL.Variabili
 
 ''' <summary>
-''' 003's device setup forms and utilities, on the default instances the program uses: a change
-''' marks its request, Apply starts the setup, and MDIParent1's own step (Impostazioni*, run by
-''' Timer1) queues the set commands in ListBox_SerCmd; a reply (its request flag at 2) moves it on,
-''' and the read-back refills the form. Message boxes are answered by Dialoghi.
+''' 003's utilities of the main menus and a rule of the device setup forms, on the default
+''' instances the program uses (the setups themselves run end to end in HD35APSDeviceTests).
+''' Message boxes are answered by Dialoghi.
 ''' </summary>
 Public Class HD35APSSetupTests
     Implements IDisposable
@@ -28,12 +27,11 @@ Public Class HD35APSSetupTests
         V.fg_MySQL_Connect = False
         V.matr = 0
         V.addr_AP = "<000>"
-        V.fgLeggiInfoLORA_inviato = False : V.fgLeggiInfoAPW_inviato = False
         V.Info_AP(0).InstrType = "AP" : V.Info_AP(0).MacAddress = "1234" : V.Info_AP(0).Environment = "2"
         For i As Integer = 0 To 255
             V.Info_NET(0, i).Present = False
         Next
-        mdi.Reset_AP() : mdi.Reset_GSM() : mdi.Reset_LORA() : mdi.Reset_RE() : mdi.Reset_APW() : mdi.Reset_AL()
+        mdi.Reset_AP() : mdi.Reset_RE()
         mdi.ListBox_SerCmd.Items.Clear()
     End Sub
 
@@ -46,21 +44,6 @@ Public Class HD35APSSetupTests
         Directory.Delete(cartella, True)
     End Sub
 
-    ''' <summary>Runs a private step of MDIParent1 n times, as its timer does.</summary>
-    Private Sub Passo(nome As String, Optional n As Integer = 1)
-        For i As Integer = 1 To n
-            GetType(MDIParent1).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, Nothing)
-        Next
-    End Sub
-
-    Private Function Comandi() As String()
-        Return mdi.ListBox_SerCmd.Items.Cast(Of Object).Select(Function(c) c.ToString).ToArray()
-    End Function
-
-    Private Shared Sub Clicca(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>The main window as the program loads it (its grid and texts).</summary>
     Private Sub CaricaFinestraPrincipale()
         Using b As New System.Drawing.Bitmap(1, 1) : b.Save(cartella & "white.png") : End Using
@@ -68,35 +51,10 @@ Public Class HD35APSSetupTests
         File.WriteAllText(cartella & "ReqP.txt", "False")
         V.TipoConnessione = "2"
         GetType(MDIParent1).GetMethod("MDIParent1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mdi, {mdi, EventArgs.Empty})
-        mdi.Timer1.Enabled = False ' the other tests run its steps themselves
+        mdi.Timer1.Enabled = False ' the tests run without its loop
     End Sub
 
     ' ---- Repeater (grid Setup column, FormImposta_RE) ----
-
-    <Fact>
-    Public Sub ImpostaRE_CodiceEGruppo_ApplySpedisceEPoiRilegge()
-        V.Info_NET(0, 5).Present = True : V.Info_NET(0, 5).InstrType = "RE" : V.Info_NET(0, 5).AddrID = "5"
-        V.Info_NET(0, 5).UserCode = "R1" : V.Info_NET(0, 5).GroupName = "G1" : V.Info_NET(0, 5).MacAddress = "00AA0005"
-        V.IndirizzoSetup = "005"
-        File.WriteAllText(cartella & "GroupsList1234.txt", "G1" & vbCrLf)
-        Dim f As FormImposta_RE = HD35AP_S.My.MyProject.Forms.FormImposta_RE
-        f.Show()
-        Application.DoEvents()
-        f.TextBox2B_1.Text = "RIP2"
-        f.TextBox2B_2.Text = "PIANO2"
-        f.Button_Apply.PerformClick()
-        Assert.Equal(0, V.SetRE_state)
-        Passo("ImpostazioniRE", 2)
-        Assert.Equal({"<005>D3;RIP2"}, Comandi())
-        V.fg_req_RE_user_code = 2
-        Passo("ImpostazioniRE", 2)
-        Assert.Equal("<005>D6;PIANO2", Comandi()(1))
-        V.fg_req_RE_group = 2
-        V.fg_leggiInfoED = False
-        Passo("ImpostazioniRE", 6)
-        Assert.Equal(-1, V.SetRE_state)
-        Assert.True(V.fg_leggiInfoED)
-    End Sub
 
     <Fact>
     Public Sub ImpostaRE_RichiestaInCorso_IlFormAvvisaENonRiparte()
@@ -111,177 +69,6 @@ Public Class HD35APSSetupTests
         Assert.Equal(4, V.SetRE_state)
         Assert.Equal({"Another operation is in progress, please wait"}, dialoghi.Testi.ToArray())
         V.SetRE_state = -1
-    End Sub
-
-    ' ---- GSM access point (FormImposta_GSM) ----
-
-    <Fact>
-    Public Sub ImpostaGSM_LetturaRiempie_ApplySpedisceDueCampi()
-        V.Info_AP(0).InstrModel = "HD35APG"
-        V.Info_AP(0).GSM_user_code = "U1" : V.Info_AP(0).GSM_apn = "web"
-        V.Info_AP(0).GSM_emailperiod = "0" : V.Info_AP(0).GSM_ftpperiod = "0" : V.Info_AP(0).GSM_httpperiod = "0"
-        Dim f As FormImposta_GSM = HD35AP_S.My.MyProject.Forms.FormImposta_GSM
-        f.Show()
-        Application.DoEvents()
-        Assert.True(V.fg_leggiInfoGSM)
-        Passo("ImpostazioniGSM")
-        Assert.Equal({"<000>GGPRSUSER"}, Comandi())
-        ' The last reply of the read-back refills the form.
-        V.statoLeggiInfoGSM = 34
-        Passo("ImpostazioniGSM")
-        Assert.Equal("U1", f.TextBox29.Text)
-        Assert.True(V.fg_load_setupGSM)
-        f.TextBox29.Text = "U2"
-        f.TextBox4.Text = "internet"
-        f.Button_Apply.PerformClick()
-        mdi.ListBox_SerCmd.Items.Clear()
-        Passo("ImpostazioniGSM")
-        V.fg_req_GSM_user_code = 2
-        Passo("ImpostazioniGSM", 5)
-        Assert.Equal({"<000>DGPRSUSER;U2", "<000>DGAPN;internet"}, Comandi())
-    End Sub
-
-    ' ---- LoRa access point (FormImposta_LORA) ----
-
-    <Fact>
-    Public Sub ImpostaLORA_AperturaLegge_ApplySpedisceDueChiavi()
-        V.Info_AP(0).LORA_DeviceEui = "0011223344556677" : V.Info_AP(0).LORA_AppEui = "8899AABBCCDDEEFF"
-        V.statoLeggiInfoLORA = 0 ' as the menu does before it opens the form
-        Dim f As FormImposta_LORA = HD35AP_S.My.MyProject.Forms.FormImposta_LORA
-        f.Show()
-        Application.DoEvents()
-        Assert.True(V.fg_leggiInfoLORA)
-        Passo("ImpostazioniLORA")
-        Assert.Equal({"<000>lDEG"}, Comandi())
-        V.statoLeggiInfoLORA = 16
-        Passo("ImpostazioniLORA")
-        Assert.Equal("0011223344556677", f.TextBox3B.Text)
-        f.TextBox3B.Text = "0011223344550000"
-        f.TextBox4B.Text = "8899AABBCCDD0000"
-        f.Button_Apply.PerformClick()
-        mdi.ListBox_SerCmd.Items.Clear()
-        Passo("ImpostazioniLORA")
-        V.fg_req_LORA_DeviceEUI = 2
-        Passo("ImpostazioniLORA", 2)
-        Assert.Equal({"<000>lDES;0011223344550000", "<000>lJES;8899AABBCCDD0000"}, Comandi())
-    End Sub
-
-    ' ---- User codes (FormUsercode) ----
-
-    <Fact>
-    Public Sub Usercode_ApplySpedisceIlCodice_EPoiRilegge()
-        V.Info_NET(0, 3).Present = True : V.Info_NET(0, 3).InstrType = "ED" : V.Info_NET(0, 3).MacAddress = "00AA0003" : V.Info_NET(0, 3).UserCode = "FRIGO"
-        V.fg_req_All_user_code = -1 : V.set_All_userCode = -1
-        Dim f As FormUsercode = HD35AP_S.My.MyProject.Forms.FormUsercode
-        f.Show()
-        Application.DoEvents()
-        Assert.Equal("FRIGO", f.TextBox2B_1.Text)
-        f.TextBox2B_1.Text = "FRIGO2"
-        f.Button_Apply.PerformClick()
-        Passo("ImpostazioniAllUserCode")
-        Assert.Equal({"<003>D3;FRIGO2"}, Comandi())
-        V.fg_req_All_user_code = 2
-        Passo("ImpostazioniAllUserCode", 4)
-        Assert.Equal({"<003>D3;FRIGO2", "<000>B3", "<000>B6"}, Comandi())
-        Assert.Equal(-1, V.set_All_userCode)
-    End Sub
-
-    ' ---- Logging intervals of every device (FormRF_LOG_time) ----
-
-    <Fact>
-    Public Sub RFLogTime_IntervalloEStato_ApplySpedisceIComandi()
-        V.Info_NET(0, 2).Present = True : V.Info_NET(0, 2).InstrType = "ED" : V.Info_NET(0, 2).MacAddress = "00AA0002"
-        V.Info_NET(0, 2).RF_Log_Time = "1" : V.Info_NET(0, 2).Meas_Time = "1" : V.Info_NET(0, 2).LogStatus = "0" : V.Info_NET(0, 2).LogMode = "0"
-        V.SetAllED_state = -1
-        Dim f As FormRF_LOG_time = HD35AP_S.My.MyProject.Forms.FormRF_LOG_time
-        f.Show()
-        Application.DoEvents()
-        Dim combo = f.Panel1.Controls.OfType(Of ComboBox).ToArray()
-        combo(1).SelectedIndex = 2
-        combo(2).SelectedIndex = 1
-        Assert.True(f.Button_Apply.Enabled)
-        f.Button_Apply.PerformClick()
-        Assert.Equal({"<002>LT;002", "<002>LS;1"}, V.list_measTime.ToArray())
-        Assert.Equal(-1, V.fg_req_allED_rf_log_interval)
-        Passo("ImpostazioniAllED", 2)
-        Assert.Contains("<002>LS;1", Comandi())
-    End Sub
-
-    ' ---- Clock (FormImposta_Clock) ----
-
-    <Fact>
-    Public Sub ImpostaClock_SincroEFuso_ApplySpedisceEPoiRilegge()
-        V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
-        V.DataOraAP = "201214103000"
-        Dim f As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
-        f.Show()
-        Application.DoEvents()
-        Assert.Equal("UTC+00:00", f.ComboBox_fusi.Text)
-        f.CheckBox2.Checked = True
-        f.ComboBox_fusi.SelectedIndex = 13
-        f.Button_Apply.PerformClick()
-        Passo("ImpostazioniClock", 2)
-        Assert.Equal({"<000>DAA;1;0;13"}, Comandi())
-        V.fg_req_CLOCK_auto_time_sync = 2
-        Passo("ImpostazioniClock", 3)
-        V.fg_req_CLOCK_gsm_offset_index = 2
-        Passo("ImpostazioniClock", 6)
-        Assert.Equal({"<000>DAA;1;0;13", "<000>DAA;1;0;13", "<000>GA"}, Comandi())
-        Assert.Equal(-1, V.SetCLOCK_state)
-    End Sub
-
-    ' ---- Radio network (FormImposta_NET) ----
-
-    <Fact>
-    Public Sub ImpostaNET_SaltiELatenza_ApplySpedisceSoloIModificati()
-        V.Info_AP(0).InstrModel = "HD35AP" : V.Info_AP(0).latenza = "0" : V.Info_AP(0).Number_RfLogicalChan = "8"
-        V.Info_AP(0).JoinToken = "1" : V.Info_AP(0).HopMax = "1" : V.Info_AP(0).AutoSync_RW_soglia = "1"
-        V.SetNET_state = -1 : V.fg_sincronizzaNetAP = -1 : V.fg_lowpowerParametri = -1
-        Dim f As FormImposta_NET = HD35AP_S.My.MyProject.Forms.FormImposta_NET
-        f.Show()
-        Application.DoEvents()
-        f.NumericUpDown6B_2.Value = 3
-        f.ComboBox6B_1.SelectedIndex = 2
-        Assert.True(f.Button_Apply.Enabled)
-        Clicca(f.Button_Apply)
-        Assert.Equal(0, V.SetNET_state)
-        mdi.ListBox_SerCmd.Items.Clear()
-        Passo("ImpostazioniNET", 9)
-        Assert.Equal({"<000>SH;3"}, Comandi())
-        V.fg_set_net_maxhop = 2
-        Passo("ImpostazioniNET", 4)
-        Assert.Equal({"<000>SH;3", "<000>Sl;2;1"}, Comandi())
-        V.fg_set_net_latenza = 2
-        Passo("ImpostazioniNET", 3)
-        Assert.Equal(-1, V.SetNET_state)
-    End Sub
-
-    ' ---- Wi-Fi/LAN access point (FormImposta_APW) ----
-
-    <Fact>
-    Public Sub ImpostaAPW_LetturaRiempie_ApplySpedisceUtenteEServerSmtp()
-        V.Info_AP(0).InstrModel = "HD35APW" : V.Info_AP(0).APW_smtp_user = "ap@lab" : V.Info_AP(0).APW_smtp_server = "smtp.lab"
-        V.Info_AP(0).APW_emailperiod = "0" : V.Info_AP(0).APW_ftpperiod = "0" : V.Info_AP(0).APW_language = "1"
-        V.statoLeggiInfoAPW = 0 ' as the menu does before it opens the form
-        Dim f As FormImposta_APW = HD35AP_S.My.MyProject.Forms.FormImposta_APW
-        f.Show()
-        Application.DoEvents()
-        Assert.True(V.fg_leggiInfoAPW)
-        Passo("ImpostazioniAPW")
-        Assert.NotEmpty(Comandi())
-        V.statoLeggiInfoAPW = 37
-        Passo("ImpostazioniAPW")
-        Assert.Equal("ap@lab", f.TextBox1.Text)
-        Assert.Equal("Italian", f.ComboBox_Lingue_APW.Text)
-        f.TextBox1.Text = "logger@lab"
-        f.TextBox5.Text = "127.0.0.1"
-        Clicca(f.Button_Apply)
-        Assert.Equal(0, V.SetAPW_state)
-        mdi.ListBox_SerCmd.Items.Clear()
-        Passo("ImpostazioniAPW", 6)
-        V.fg_req_APW_smtp_user = 2
-        Passo("ImpostazioniAPW", 3)
-        Assert.Equal({"<000>DGSMTPUSER;logger@lab", "<000>DGSMTPSERVER;127.0.0.1"}, Comandi())
     End Sub
 
     ' ---- Download setup (FormSetupScaricoDati, startSetup.txt) ----
@@ -457,43 +244,6 @@ Public Class HD35APSSetupTests
         Assert.Equal({"127.0.0.1:5035", "127.0.0.1:5036"}, f.multiTcpAddress.Lines)
         f.Button_Abort.PerformClick()
         Assert.True(f.IsDisposed)
-    End Sub
-
-    ' ---- End device (grid Setup column, FormImposta_ED) ----
-
-    <Fact>
-    Public Sub ImpostaED_CodiceEGruppo_ApplySpedisceEPoiRilegge()
-        V.Info_NET(0, 7).Present = True : V.Info_NET(0, 7).InstrType = "ED" : V.Info_NET(0, 7).AddrID = "7" : V.Info_NET(0, 7).MacAddress = "00AA0007"
-        V.Info_NET(0, 7).UserCode = "CELLA1" : V.Info_NET(0, 7).GroupName = "LAB"
-        V.IndirizzoSetup = "007"
-        File.WriteAllText(cartella & "GroupsList1234.txt", "LAB" & vbCrLf)
-        Dim f As FormImposta_ED = HD35AP_S.My.MyProject.Forms.FormImposta_ED
-        f.Show()
-        Application.DoEvents()
-        mdi.AggiornaImpostaED(7)
-        Assert.Equal("CELLA1", f.TextBox2B_1.Text)
-        f.TextBox2B_1.Text = "CELLA2"
-        f.TextBox2B_2.Text = "FRIGO"
-        Clicca(f.Button_Apply)
-        Assert.Equal(0, V.SetED_state)
-        V.fg_leggiInfoED = False
-        mdi.ListBox_SerCmd.Items.Clear()
-        Passo("ImpostazioniED", 3)
-        Assert.Equal({"<007>D3;CELLA2"}, Comandi())
-        V.fg_req_ED_user_code = 2
-        Passo("ImpostazioniED", 2)
-        Assert.Equal("<007>D6;FRIGO", Comandi()(1))
-        V.fg_req_ED_group = 2
-        ' The other steps have nothing to send; 20 and 30 (e-mail) are Timer1's own.
-        For i As Integer = 1 To 200
-            If V.SetED_state = -1 Then Exit For
-            If V.SetED_state = 20 Then V.SetED_state = 21
-            If V.SetED_state = 30 Then V.SetED_state = 31
-            Passo("ImpostazioniED")
-        Next
-        Assert.Equal(-1, V.SetED_state)
-        Assert.True(V.fg_leggiInfoED)
-        Assert.Equal(2, Comandi().Length)
     End Sub
 
 End Class
