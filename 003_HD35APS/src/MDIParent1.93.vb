@@ -621,10 +621,12 @@ Partial Public Class MDIParent1
 
         SendCommand("RETR " + FtpPath)
         ' 150 and 125 are the replies that announce the start of the transfer on the data
-        ' connection.
+        ' connection. A small file's 150 and 226 can arrive in one read, whose last line (226) is
+        ' kept: the data still wait on the data connection and the completion reply is already in.
+        Dim completo As Boolean = (StatusCode = 226)
         If StatusCode <> 150 Then
             If StatusCode <> 125 Then
-                Return 0
+                If Not completo Then Return 0
             End If
         End If
 
@@ -651,7 +653,7 @@ Partial Public Class MDIParent1
 
         ' The completion reply (226 or 250) arrives on the control connection only after the data
         ' connection is read to the end and closed, so this read must stay after the loop.
-        ReadResponse()
+        If Not completo Then ReadResponse()
         If StatusCode <> 226 Then
             If StatusCode <> 250 Then
                 Return 0
