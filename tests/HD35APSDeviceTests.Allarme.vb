@@ -43,4 +43,51 @@ Partial Public Class HD35APSDeviceTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Setup > alarms (FormSetup_Alarm) from its menu: opening reads the alarm outputs the access point
+    ''' holds, a relay of an end device added to the second alarm is applied, and Reload shows both.
+    ''' </summary>
+    <Fact>
+    Public Sub Setup_AlarmOutputs_FromItsMenu_AppliedAndReadBackOnReload()
+        Avvia()
+        ap.Rispondi("<000>DAO;0;2;1")   ' the access point's first alarm drives relay 2 of the device at address 1
+        Connetti()
+        V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
+        Dim uscite = Function(t As TreeView) t.Nodes.Cast(Of TreeNode).SelectMany(Function(r) r.Nodes.Cast(Of TreeNode)).SelectMany(Function(d) d.Nodes.Cast(Of TreeNode).Select(Function(u) d.Name & "/" & u.Name)).ToArray
+        Dim passo As Integer = 0
+        Dim letti, tenuti, riletti As String() : letti = Nothing : tenuti = Nothing : riletti = Nothing
+        Dim limite As Date = Now.AddSeconds(120)
+        dialoghi.Altro = Sub(finestra)
+                             Dim w = TryCast(finestra, FormSetup_Alarm)
+                             If w Is Nothing Then Return
+                             If Now > limite Then w.Close()
+                             Select Case passo
+                                 Case 0 : If Not w.Button_Exit.Enabled Then Return   ' opening reads the access point
+                                     letti = uscite(w.TreeViewAL_OUT_1)
+                                     w.TabControl1.SelectedTab = w.Output
+                                     w.TabControl_OUT_Alarm.SelectedIndex = 1
+                                     w.TreeView_OUT_Net.SelectedNode = w.TreeView_OUT_Net.Nodes(0).Nodes("ed_00aa0002").Nodes("rl_1")
+                                     Premi(w.Button1)
+                                     Premi(w.Button_Apply)
+                                 Case 1 : If V.SetAL_In_Out_state <> -1 OrElse V.fg_leggiInfo_SetupAlarm <> -1 Then Return
+                                     tenuti = ap.Rispondi("<000>BO").Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+                                     Premi(w.Button_Reload)
+                                 Case 2 : If Not w.Button_Exit.Enabled Then Return
+                                     riletti = uscite(w.TreeViewAL_OUT_1).Concat(uscite(w.TreeViewAL_OUT_2)).ToArray
+                                     Premi(w.Button_Exit)
+                             End Select
+                             passo += 1
+                         End Sub
+        Try
+            Gira(Function() f.SetupAlarmToolStripMenuItem.Enabled)
+            f.SetupAlarmToolStripMenuItem.PerformClick()
+        Finally
+            dialoghi.Altro = Nothing
+            HD35AP_S.My.MyProject.Forms.FormSetup_Alarm.Dispose()
+        End Try
+        Assert.Equal({"ed_00aa0001/rl_2"}, letti)
+        Assert.Equal("<000>BO;1;1;2", tenuti(1))
+        Assert.Equal({"ed_00aa0001/rl_2", "ed_00aa0002/rl_1"}, riletti)
+    End Sub
+
 End Class

@@ -224,8 +224,7 @@ Partial Public Class FormSetup_Alarm
         For jj = 0 To CHILDLIST.Count - 1
             mystring = CHILDLIST(jj).Name.Trim
             ' Each prefix test lowercases the whole name and Replace removes every occurrence, not
-            ' only a leading one. A name with no prefix keeps its case for the MAC comparison
-            ' below.
+            ' only a leading one. The MAC comparison below ignores case.
             If (mystring.ToLowerInvariant.Contains("ed_")) Then mystring = mystring.ToLowerInvariant.Replace("ed_", "").Trim
             If (mystring.ToLowerInvariant.Contains("al_")) Then mystring = mystring.ToLowerInvariant.Replace("al_", "").Trim
             If (mystring.ToLowerInvariant.Contains("re_")) Then mystring = mystring.ToLowerInvariant.Replace("re_", "").Trim
@@ -233,7 +232,7 @@ Partial Public Class FormSetup_Alarm
             ' Every slot is scanned, so the last match wins. With no match the index stays 0 and
             ' the line is sent against slot 0.
             For cont = 0 To 255
-                If Info_NET(matr, cont).MacAddress = mystring Then
+                If String.Equals(Info_NET(matr, cont).MacAddress, mystring, StringComparison.OrdinalIgnoreCase) Then
                     indice_input = cont
 
                 End If
@@ -395,7 +394,7 @@ Partial Public Class FormSetup_Alarm
             If mystring.StartsWith("al_") = True Then
                 mystring = mystring.Replace("al_", "").Trim
                 For cont = 0 To 255
-                    If Info_NET(matr, cont).MacAddress = mystring Then
+                    If String.Equals(Info_NET(matr, cont).MacAddress, mystring, StringComparison.OrdinalIgnoreCase) Then
                         indice_input = cont
 
                     End If
@@ -421,7 +420,7 @@ Partial Public Class FormSetup_Alarm
             If mystring.StartsWith("ed_") = True Then
                 mystring = mystring.Replace("ed_", "").Trim
                 For cont = 0 To 255
-                    If Info_NET(matr, cont).MacAddress = mystring Then
+                    If String.Equals(Info_NET(matr, cont).MacAddress, mystring, StringComparison.OrdinalIgnoreCase) Then
                         indice_input = cont
 
                     End If

@@ -343,7 +343,7 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Reads the alarm setup in three requests: BO, then BI;255, then BH;255. The odd states 1, 3
-    ''' and 5 do nothing and wait to be moved on.
+    ''' and 5 do nothing and wait for the reply (RispostaAllarmi) to move them on.
     ''' </summary>
     Private Sub Leggi_AL_In_Out()
         Dim i As Integer
@@ -390,6 +390,43 @@ Partial Public Class MDIParent1
 
         End Select
 
+    End Sub
+
+    ''' <summary>
+    ''' The replies of the alarm setup (ParseRiga hands them on). Each read answers one line an alarm,
+    ''' 0 to 7, with the fields of the set command that writes it, and the line of alarm 7 (or a
+    ''' refusal) ends the read's step: BO;alarm;outputs as DAO sends them (relay;device, or a notice
+    ''' 3 to 6 and an empty field) fills the alarm's output tree, BI;alarm;(device;measure;mask)...
+    ''' the input flags, BH;alarm;(device;radio;battery)... only ends its step. The reply to DAB,
+    ''' DAF, DAC or DAO ends the step of ImpostazioniAL_In_Out that sent it (2 done, 3 refused).
+    ''' </summary>
+    Private Sub RispostaAllarmi(ByVal cmd As String, ByVal f() As String, ByVal esito As Integer)
+        If cmd.StartsWith("DA") Then
+            If SetAL_In_Out_state = 1 Then SetAL_In_Out_state = esito
+            Exit Sub
+        End If
+        Dim passo As Integer = If(cmd = "BO", 1, If(cmd = "BI", 3, 5))
+        If esito = 2 Then
+            Dim al As Integer = CInt(f(1))
+            If cmd = "BO" Then
+                Dim i As Integer = 2
+                While i < f.Length
+                    If i + 1 < f.Length AndAlso f(i) <> "" AndAlso f(i + 1) <> "" Then
+                        Inserisci_OutputAllarme_NET(al, CInt(f(i + 1)), CInt(f(i)))
+                        i += 1
+                    ElseIf f(i) <> "" AndAlso f(i) <> "0" Then   ' "0;" is an alarm with no output
+                        Inserisci_OutputAllarme_NET(al, 0, CInt(f(i)))
+                    End If
+                    i += 1
+                End While
+            ElseIf cmd = "BI" Then
+                For i As Integer = 2 To f.Length - 3 Step 3
+                    Inserisci_InputAllarme_NET(CInt(f(i)), CInt(f(i + 1)), al, CInt(f(i + 2)))
+                Next
+            End If
+            If al < 7 Then Exit Sub
+        End If
+        If fg_leggiInfo_SetupAlarm = passo Then fg_leggiInfo_SetupAlarm = passo + 1
     End Sub
 
     ''' <summary>

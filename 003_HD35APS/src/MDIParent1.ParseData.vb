@@ -146,6 +146,9 @@ Partial Public Class MDIParent1
                 Exit Sub
             Case "MT", "PW", "PDF" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
             Case "Dm" : EsitoNomeCanale(esito)   ' an end device's channel name (MDIParent1.Canali.vb)
+            Case "BO", "BI", "BH", "DAB", "DAF", "DAC", "DAO"   ' the alarm setup's reads and sets (MDIParent1.59.vb)
+                RispostaAllarmi(cmd, f, esito)
+                Exit Sub
             Case "GI"   ' GI;session;session...: the HD208's log sessions, listed by FormScaricoDati_HD208
                 listaSessioniLog = String.Join(";", f.Skip(1))
                 varGI = f.Length - 1

@@ -43,6 +43,7 @@ Partial Public Class MDIParent1
         If SetAP_state >= 0 OrElse fg_leggiInfoAP Then ImpostazioniAP()
         If SetAL_state >= 0 Then ImpostazioniAL()
         If SetAL_In_Out_state >= 0 Then ImpostazioniAL_In_Out()
+        If fg_leggiInfo_SetupAlarm >= 0 Then Leggi_AL_In_Out()   ' the read FormSetup_Alarm asks for
         If fg_req_ViewStatistics >= 0 Then ImpostazioniAPViewStat()
         If SetNET_state >= 0 Then ImpostazioniNET()
         If fg_leggiInfoNET Then LetturaNETFinita()

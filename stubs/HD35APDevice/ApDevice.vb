@@ -202,6 +202,7 @@ Partial Public Class ApDevice
                 Case "MT" : righe.Add(IntervalloLog(args))   ' a device's log interval: ApDevice.IntervalloLog.vb
                 Case "SN" : righe.Add(NuovoIndirizzo(args))   ' a device's new address: ApDevice.Indirizzo.vb
                 Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
+                Case "DAB", "DAF", "DAC", "DAO", "BO", "BI", "BH" : righe.AddRange(SetupAllarmi(cmd, args))   ' the alarm setup: ApDevice.Uscite.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
