@@ -17,6 +17,20 @@ Partial Public Class HD35APSDeviceTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' Typed on the keyboard: each character goes to the control that holds the program's keyboard
+    ''' focus, as Mono's X11 driver hands on a key of the X server (WM_CHAR to its focus window), and
+    ''' arrives with the next messages.
+    ''' </summary>
+    Friend Shared Sub Digita(testo As String)
+        Dim x As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim tipo As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim fuoco As Object = x.GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)
+        For Each c As Char In testo
+            x.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), tipo, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {fuoco, [Enum].ToObject(tipo, &H102), New IntPtr(AscW(c)), IntPtr.Zero})
+        Next
+    End Sub
+
     Private Sub SetupDallaGriglia(indirizzo As Integer)
         SetupDallaGriglia(f, indirizzo)
     End Sub
@@ -53,29 +67,68 @@ Partial Public Class HD35APSDeviceTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A LoRa end device (model "LR...") in the network enables Setup > LoRa. Its keys' page and its
+    ''' system page each ask for the calibration password, typed on the keyboard; two keys the user
+    ''' may change (AppEUI, application key) are applied and read back on Reload.
+    ''' </summary>
     <Fact>
-    Public Sub Setup_Lora_TwoKeysOnTheAccessPoint_ReadBackOnReload()
+    Public Sub Setup_Lora_FromItsMenu_TwoKeysOnTheAccessPoint_ReadBackOnReload()
         Avvia()
+        ap.Nodi(0).Modello = "LR35EDW1NTV"
         Connetti()
-        V.statoLeggiInfoLORA = 0 : V.fgLeggiInfoLORA_inviato = False   ' as the menu leaves them
-        Dim c As FormImposta_LORA = HD35AP_S.My.MyProject.Forms.FormImposta_LORA
+        V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
+        Dim passo As Integer = 0
+        Dim applicaAbilitato As New List(Of Boolean)
+        Dim tenuti, riletti As String() : tenuti = Nothing : riletti = Nothing
+        Dim sistema, digitato As Boolean
+        Dim limite As Date = Now.AddSeconds(120)
+        dialoghi.Altro = Sub(finestra)
+                             Dim p = TryCast(finestra, Form_Request_Password)
+                             If p IsNot Nothing AndAlso p.Label2.Text = "" AndAlso Not digitato Then
+                                 Digita("9876")   ' the keys reach the box with the next messages
+                                 digitato = True
+                             ElseIf p IsNot Nothing AndAlso p.Label2.Text = "" Then
+                                 digitato = False
+                                 applicaAbilitato.Add(p.Button_Apply.Enabled)
+                                 p.Button_Apply.Focus() : p.Button_Apply.PerformClick()   ' the mouse's click takes the focus
+                                 p.Button_Exit.PerformClick()
+                             End If
+                             Dim c = TryCast(finestra, FormImposta_LORA)
+                             If c Is Nothing OrElse Application.OpenForms.OfType(Of Form_Request_Password).Any(Function(x) x.Visible) Then Return
+                             If Now > limite Then c.Close()
+                             Select Case passo
+                                 Case 0 : If V.fg_leggiInfoLORA Then Return   ' opening reads the access point
+                                     c.BeginInvoke(Sub() Premi(c.Panel2))
+                                 Case 1 : If Not c.Panel3.Visible Then Return
+                                     c.TextBox4B.Text = "8899AABBCCDDEEFF"
+                                     c.TextBox8B.Text = "00112233445566778899AABBCCDDEEFF"
+                                     Premi(c.Button_Apply)
+                                 Case 2 : If V.SetLORA_state <> -1 OrElse V.fg_leggiInfoLORA Then Return
+                                     tenuti = {ap.Rispondi("<000>lJEG").Trim, ap.Rispondi("<000>lAKG").Trim}
+                                     c.TextBox4B.Text = "" : c.TextBox8B.Text = ""
+                                     Premi(c.Button_Reload)
+                                 Case 3 : If V.fg_leggiInfoLORA Then Return
+                                     riletti = {c.TextBox4B.Text, c.TextBox8B.Text}
+                                     c.BeginInvoke(Sub() Premi(c.Panel7))
+                                 Case 4 : If Not c.Panel8.Visible AndAlso applicaAbilitato.Count < 2 Then Return
+                                     sistema = c.Panel8.Visible   ' the system page, after the password
+                                     c.Close()
+                             End Select
+                             passo += 1
+                         End Sub
         Try
-            c.Show()
-            Gira(Function() Not V.fg_leggiInfoLORA)
-            c.TextBox3B.Text = "0011223344556677"
-            c.TextBox4B.Text = "8899AABBCCDDEEFF"
-            Premi(c.Button_Apply)
-            Gira(Function() V.SetLORA_state = -1 AndAlso Not V.fg_leggiInfoLORA)
-            Assert.Equal("<000>lDEG;0011223344556677", ap.Rispondi("<000>lDEG").Trim)
-            Assert.Equal("<000>lJEG;8899AABBCCDDEEFF", ap.Rispondi("<000>lJEG").Trim)
-            c.TextBox3B.Text = "" : c.TextBox4B.Text = ""
-            Premi(c.Button_Reload)
-            Gira(Function() Not V.fg_leggiInfoLORA)
-            Assert.Equal("0011223344556677", c.TextBox3B.Text)
-            Assert.Equal("8899AABBCCDDEEFF", c.TextBox4B.Text)
+            Gira(Function() f.SetupLORAToolStripMenuItem.Enabled)   ' once the connection's state shows
+            f.SetupLORAToolStripMenuItem.PerformClick()
         Finally
-            c.Dispose()
+            dialoghi.Altro = Nothing
+            ap.Nodi(0).Modello = "HD35EDW1NTV"
+            HD35AP_S.My.MyProject.Forms.FormImposta_LORA.Dispose()
         End Try
+        Assert.Equal({"<000>lJEG;8899AABBCCDDEEFF", "<000>lAKG;00112233445566778899AABBCCDDEEFF"}, tenuti)
+        Assert.Equal({"8899AABBCCDDEEFF", "00112233445566778899AABBCCDDEEFF"}, riletti)
+        Assert.Equal({True, True}, applicaAbilitato)
+        Assert.True(sistema)
     End Sub
 
     <Fact>

@@ -23,6 +23,8 @@ Public Class Form_Request_Password
         Button_Apply.Text = StringaTesto(73)
         Button_Exit.Text = StringaTesto(1007)
         Button_Apply.Enabled = False ' all'inizio il tasto APPLY è disattivo
+        ' The code is typed at once, also when the dialog opens again after Apply took the focus.
+        ActiveControl = TextBox1
         ' Closing with Cancel before any accepted code leaves the result at -1.
         fg_verify_Password = -1
         fg_load = False

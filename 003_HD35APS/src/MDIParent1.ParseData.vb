@@ -308,6 +308,7 @@ Partial Public Class MDIParent1
         fg_create_DB = True
         CreoListaMonitor()
         CreoListaReteXML()
+        Verifica_Presenza_LORA_Devices()   ' a LoRa ("LR") device enables Setup > LoRa (AbilitaTasti_Ambiente)
         MonitorState_NET = 0
     End Sub
 End Class
