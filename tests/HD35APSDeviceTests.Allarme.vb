@@ -15,6 +15,7 @@ Partial Public Class HD35APSDeviceTests
             Gira(Function() Application.OpenForms.OfType(Of FormImposta_AL).Any AndAlso V.fg_load_setupAL)
             Dim c As FormImposta_AL = Application.OpenForms.OfType(Of FormImposta_AL).First
             Try
+                PagineNellaFinestra(c)
                 Assert.Equal("ROOM", c.TextBox2B_1.Text)
                 Assert.True(c.RadioButton4B_2.Checked)   ' the unit's buzzer is off
                 c.TextBox2B_1.Text = "SIRENA"

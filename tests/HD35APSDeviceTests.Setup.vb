@@ -28,6 +28,16 @@ Partial Public Class HD35APSDeviceTests
         GetType(MDIParent1).GetMethod("dataGridView1_CellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {g, New DataGridViewCellEventArgs(g.Columns("Setup").Index, riga)})
     End Sub
 
+    ''' <summary>
+    ''' A setup window opens on the screen, its pages (PanelnB) in one place within its client area,
+    ''' where Seleziona shows one at a time.
+    ''' </summary>
+    Friend Shared Sub PagineNellaFinestra(c As Form)
+        Assert.True(Screen.FromControl(c).WorkingArea.Contains(c.Bounds), c.Bounds.ToString)
+        Dim posti = c.Controls.OfType(Of Panel).Where(Function(p) p.Name Like "Panel#*B").Select(Function(p) p.Location).Distinct
+        Assert.True(c.ClientRectangle.Contains(Assert.Single(posti)))
+    End Sub
+
     <Fact>
     Public Sub Setup_AccessPoint_UserCodeAndTemperatureUnitOnTheAccessPoint_ReadBackOnReload()
         Avvia()
@@ -89,15 +99,19 @@ Partial Public Class HD35APSDeviceTests
             Gira(Function() Not V.fg_leggiInfoAPW)
             c.TextBox1.Text = "logger@lab"
             c.TextBox5.Text = "127.0.0.1"
+            c.RadioButton2.Checked = True : c.IP_addr_3.Value = 77   ' a fixed address
             Premi(c.Button_Apply)
             Gira(Function() V.SetAPW_state = -1 AndAlso Not V.fg_leggiInfoAPW, 180)
             Assert.Equal("<000>GGSMTPUSER;logger@lab", ap.Rispondi("<000>GGSMTPUSER").Trim)
             Assert.Equal("<000>GGSMTPSERVER;127.0.0.1", ap.Rispondi("<000>GGSMTPSERVER").Trim)
-            c.TextBox1.Text = "" : c.TextBox5.Text = ""
+            Assert.StartsWith("<000>GWIP;0;192.168.1.77;", ap.Rispondi("<000>GWIP").Trim)
+            c.TextBox1.Text = "" : c.TextBox5.Text = "" : c.RadioButton1.Checked = True : c.IP_addr_3.Value = 0
             Premi(c.Button_Reload)
             Gira(Function() Not V.fg_leggiInfoAPW)
             Assert.Equal("logger@lab", c.TextBox1.Text)
             Assert.Equal("127.0.0.1", c.TextBox5.Text)
+            Assert.True(c.RadioButton2.Checked)
+            Assert.Equal(77D, c.IP_addr_3.Value)
         Finally
             c.Dispose()
         End Try
@@ -166,13 +180,17 @@ Partial Public Class HD35APSDeviceTests
         Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
         Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
         Try
+            PagineNellaFinestra(c)
             Assert.Equal("FRIDGE", c.TextBox2B_1.Text)
             c.TextBox2B_1.Text = "CELLA2"
             c.ComboBox3B_1.SelectedIndex = 7   ' 2 min
+            Dim inviati As Integer = f.ListBoxTx.Items.Count
             Premi(c.Button_Apply)
             Gira(Function() V.SetED_state = -1 AndAlso V.fg_load_setupED AndAlso f.ListBox_SerCmd.Items.Count = 0)
             Assert.Equal("CELLA2", ap.Nodi(0).UserCode)
             Assert.Equal(120, ap.Nodi(0).LogSecondi)
+            ' Only what the user changed is sent: no RF/battery e-mail flags (DAf).
+            Assert.DoesNotContain(f.ListBoxTx.Items.Cast(Of Object).Skip(inviati), Function(t) CStr(t).StartsWith("<000>DAf"))
             c.TextBox2B_1.Text = "" : c.ComboBox3B_1.SelectedIndex = 0
             Premi(c.Button_Reload)
             Gira(Function() c.TextBox2B_1.Text <> "")

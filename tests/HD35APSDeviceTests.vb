@@ -180,15 +180,23 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
-        V.ClockImpostato = "300102030405"
-        V.fg_req_new_Clock = 0
-        V.SetCLOCK_state = 0
-        Gira(Function()
-                 Return V.fg_req_new_Clock = -1
-             End Function)
+        V.SetCLOCK_state = -1
+        Dim c As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
+        Try
+            c.Show()
+            Application.DoEvents()
+            c.DateTimePicker1.Value = New Date(2030, 1, 2) : c.DateTimePicker2.Value = New Date(2030, 1, 2, 3, 4, 5)
+            Premi(c.Button1)
+            ' The access point's reply ends the step as done: the window confirms it.
+            Gira(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(926)))
+        Finally
+            c.Dispose()
+        End Try
         Assert.Equal(New Date(2030, 1, 2, 3, 4, 5), ap.Orologio(), TimeSpan.FromSeconds(30))
-        ' The audit trail holds the request (the new time) and its outcome.
-        Assert.StartsWith("300102030405,", CStr(Sql("SELECT GROUP_CONCAT(new_data ORDER BY DATE_TIME_DOUBLE) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'")))
+        ' The audit trail holds the request (the new time) and its outcome, a success.
+        Dim audit As String = " FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'"
+        Assert.StartsWith("300102030405,", CStr(Sql("SELECT GROUP_CONCAT(new_data ORDER BY DATE_TIME_DOUBLE)" & audit)))
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3103), CStr(Sql("SELECT remark" & audit & " ORDER BY DATE_TIME_DOUBLE DESC LIMIT 1")))
     End Sub
 
     <Fact>
@@ -230,7 +238,7 @@ Partial Public Class HD35APSDeviceTests
         Assert.Equal(3, V.fg_CMD_PW)
         Assert.Equal(2, V.fg_CMD_B_u)
         Assert.Equal(-1, V.fg_CMD_BU)
-        Assert.Equal(3, V.fg_req_new_Clock)
+        Assert.Equal(2, V.fg_req_new_Clock)   ' the clock set's step reads 2 as failed (Set_new_Clock)
     End Sub
 
     <Fact>

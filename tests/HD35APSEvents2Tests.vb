@@ -73,6 +73,7 @@ Public Class HD35APSEvents2Tests
     <Fact>
     Public Sub ImpostaAL_Rele1Modificato_ApplySpedisceIlComandoDelRele()
         Dim f = ApriAL()
+        Clicca(f.Label8A)   ' the relays' page, from the menu
         Assert.False(f.Button_Apply.Enabled)
         f.CheckBox8B_1.Checked = True
         f.NumericUpDown8B_2.Value = 30
@@ -91,6 +92,7 @@ Public Class HD35APSEvents2Tests
     <Fact>
     Public Sub ImpostaAL_SempreAttivo_BloccaITempi_EValoriDelProgrammaNonSonoModifiche()
         Dim f = ApriAL()
+        Clicca(f.Label8A)
         V.fg_load_setupAL = False
         f.CheckBox2.Checked = True
         Assert.False(f.TableLayoutPanel8B_3.Enabled)
@@ -101,6 +103,7 @@ Public Class HD35APSEvents2Tests
         Assert.True(f.TableLayoutPanel8B_3.Enabled)
         Assert.Equal(0, V.fg_req_AL_rele2)
         Assert.True(f.PictureBox2.Visible)
+        Clicca(f.Label2A)
         f.RadioButton4B_2.Checked = True
         Assert.Equal(0, V.fg_req_AL_buzzer_meas)
         Assert.True(f.PictureBox4B_13.Visible)
@@ -109,6 +112,7 @@ Public Class HD35APSEvents2Tests
     <Fact>
     Public Sub ImpostaAL_TestBuzzer_SoloSenzaRichiesteInCorso()
         Dim f = ApriAL()
+        Clicca(f.Label2A)   ' the setup page, where the buzzer test is
         V.SetAL_state = 7
         f.Button2B_1.PerformClick()
         Assert.Equal(7, V.SetAL_state)

@@ -27,8 +27,20 @@ Partial Public Class FormImposta_AL
         form_help_view.Show()
     End Sub
 
-    ''' <summary>The RF log interval list, indexed as the unit's RF_Log_Time (table_RFTime).</summary>
+    ''' <summary>
+    ''' The setup forms' fixed size with the pages (PanelnB) in one place and the first page shown,
+    ''' as FormImposta_RE's Load has them; the RF log interval list, indexed as the unit's
+    ''' RF_Log_Time (table_RFTime).
+    ''' </summary>
     Private Sub FormImposta_AL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New System.Drawing.Size(704, 533)
+        Me.MaximumSize = New System.Drawing.Size(704, 533)
+        Me.MinimumSize = New System.Drawing.Size(704, 533)
+        Panel1B.Location = New System.Drawing.Point(182, 9)
+        Panel2B.Location = New System.Drawing.Point(182, 9)
+        Panel7B.Location = New System.Drawing.Point(182, 9)
+        Panel8B.Location = New System.Drawing.Point(182, 9)
+        Panel1A_Click(Panel1A, EventArgs.Empty)
         If ComboBox3B_1.Items.Count = 0 Then ComboBox3B_1.Items.AddRange(table_RFTime)
     End Sub
 

@@ -3,10 +3,17 @@ Partial Public Class FormImposta_ED
     ''' <summary>
     ''' The channel count numMeas is that of the channel rows present on every page (Pict4B,
     ''' PictureBox9B_Sx, Label8B_x, CheckBoxM_x), which Reset_BackColor and Apply go through; then the
-    ''' interval lists, the e-mail lists, the rights of the 21 CFR mode and the first page.
+    ''' interval lists, the e-mail lists, the rights of the 21 CFR mode and the first page. The window
+    ''' takes the setup forms' fixed size and its pages (PanelnB) one place, as FormImposta_AP's do.
     ''' </summary>
     Private Sub FormImposta_ED_Load(sender As Object, e As EventArgs) Handles Me.Load
         ReinizializzaTimeoutScreenSaver()
+        Me.ClientSize = New System.Drawing.Size(704, 533)
+        Me.MaximumSize = New System.Drawing.Size(704, 533)
+        Me.MinimumSize = New System.Drawing.Size(704, 533)
+        For Each pagina As Control In {Panel1B, Panel2B, Panel3B, Panel4B, Panel5B, Panel6B, Panel7B, Panel8B, Panel9B, Panel10B, Panel20B}
+            pagina.Location = New System.Drawing.Point(182, 9)
+        Next
         numMeas = {CheckBoxM_x.Length, Pict4B.Length, PictureBox9B_Sx.Length, Label8B_x.Length}.Min - 1
         ' The RF log and measurement interval lists, indexed as the device's RF_Log_Time and Meas_Time (table_RFTime).
         For Each cb As ComboBox In {ComboBox3B_1, ComboBox3B_2}

@@ -62,6 +62,7 @@ Partial Public Class MDIParent1
                 Info_Activity.new_data = Info_Activity.old_data
                 AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_Activity.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
                 fg_req_new_Clock = -1
+                fg_clockSet = True   ' FormImposta_Clock confirms it and reads the clock again
         End Select
         ' Clears only the local reference; the default form instance itself stays open.
         FormTmp = Nothing

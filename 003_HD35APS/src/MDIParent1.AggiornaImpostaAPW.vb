@@ -4,7 +4,7 @@ Partial Public Class MDIParent1
     ''' <summary>
     ''' Fills the Wi-Fi/LAN access point window from Info_AP(matr) once its settings were read
     ''' (end of LeggiInfoAPW), as AggiornaImpostaGSM does for the cellular one: the e-mail, FTP and
-    ''' HTTP fields that the setAPW_* steps send, the send periods and the language. Changes made
+    ''' HTTP fields that the setAPW_* steps send, the send periods, the language and the IP page. Changes made
     ''' by the user count from here on (fg_load_setupAPW).
     ''' </summary>
     Sub AggiornaImpostaAPW()
@@ -36,6 +36,25 @@ Partial Public Class MDIParent1
             .CheckBox_ftp_periodico.Checked = Info_AP(matr).APW_ftpstatus = "1"
             If IsNumeric(Info_AP(matr).APW_ftpperiod) Then .ComboBox_Periodo_ftp.SelectedIndex = CInt(Info_AP(matr).APW_ftpperiod) + 1
             .ComboBox_Lingue_APW.SelectedIndex = If(Info_AP(matr).APW_language = "1", 1, 0)
+            ' The IP page (GWIP, the fields of DWIP): DHCP or the fixed address, subnet and gateway;
+            ' automatic DNS or DNS1 and DNS2. An address the device leaves empty keeps its boxes.
+            .RadioButton1.Checked = Info_AP(matr).APW_dhcp_on_IP = "1"
+            .RadioButton2.Checked = Not .RadioButton1.Checked
+            .GroupBox5.Enabled = .RadioButton2.Checked
+            .RadioButton3.Checked = Info_AP(matr).APW_dns_on_IP = "1"
+            .RadioButton4.Checked = Not .RadioButton3.Checked
+            .GroupBox6.Enabled = .RadioButton4.Checked
+            Dim indirizzi() As String = {Info_AP(matr).APW_address_IP, Info_AP(matr).APW_subnet_IP, Info_AP(matr).APW_gateway_IP, Info_AP(matr).APW_dns1_IP, Info_AP(matr).APW_dns2_IP}
+            Dim caselle()() As NumericUpDown = {New NumericUpDown() {.IP_addr_0, .IP_addr_1, .IP_addr_2, .IP_addr_3},
+                New NumericUpDown() {.IP_sub_0, .IP_sub_1, .IP_sub_2, .IP_sub_3}, New NumericUpDown() {.IP_gat_0, .IP_gat_1, .IP_gat_2, .IP_gat_3},
+                New NumericUpDown() {.IP_dns1_0, .IP_dns1_1, .IP_dns1_2, .IP_dns1_3}, New NumericUpDown() {.IP_dns2_0, .IP_dns2_1, .IP_dns2_2, .IP_dns2_3}}
+            For i As Integer = 0 To indirizzi.Length - 1
+                If indirizzi(i) = "" OrElse Not indirizzi(i).Contains(".") Then Continue For
+                Dim parti() As String = indirizzi(i).Split("."c)
+                For k As Integer = 0 To 3
+                    caselle(i)(k).Value = CDec(parti(k))
+                Next
+            Next
 
             .Reset_BackColor()
             fg_modifyvalue_APW = False

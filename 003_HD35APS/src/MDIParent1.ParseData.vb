@@ -91,7 +91,8 @@ Partial Public Class MDIParent1
         {"GGSMTPSERVER", "*smtp_server"}, {"GGSMTPPORT", "*smtp_port"}, {"GGSMTPCFG", "*smtp_cfg"},
         {"GGFTPSERVER", "*ftp_server"}, {"GGFTPUSER", "*ftp_user"}, {"GGFTPPSW", "*ftp_psw"},
         {"GGFTPFILEDEST", "*ftp_file_dest"}, {"GGFTPPORT", "*ftp_port"}, {"GGLA", "*language"},
-        {"GGSMSENCODE", "*sms_encode"}, {"GGEMAIL", "*email_"}, {"GGNUM", "*num_"}}
+        {"GGSMSENCODE", "*sms_encode"}, {"GGEMAIL", "*email_"}, {"GGNUM", "*num_"},
+        {"GWIP", "*dhcp_on_IP *address_IP *subnet_IP *gateway_IP *dns_on_IP *dns1_IP *dns2_IP"}}
 
     ' A reply to the step a read sequence waits on: its fields go to Info_AP, the step moves on.
     Private Sub LetturaImpostazione(ByVal cmd As String, ByVal f() As String, ByVal esito As Integer)
@@ -173,8 +174,8 @@ Partial Public Class MDIParent1
                     fg_activation = CInt(f(1))
                 Case "GA"   ' GA;yyMMddHHmmss, the clock of the access point
                     DataOraAP = f(1)
-                Case "DA"
-                    If fg_req_new_Clock = 1 Then fg_req_new_Clock = 2
+                Case "DA"   ' the clock set: Set_new_Clock reads 3 as done, 2 as failed
+                    If fg_req_new_Clock = 1 Then fg_req_new_Clock = 3
                 Case "DAA"  ' DAA;automatic clock sync;automatic time zone;time zone index
                     Info_AP(matr).net_auto_time_sync = CInt(f(1))
                     Info_AP(matr).net_auto_time_zone = CInt(f(2))
@@ -251,7 +252,7 @@ Partial Public Class MDIParent1
         ElseIf cmd = "RP" Or cmd = "RT" Then
             If fg_START_RN = 1 Or fg_START_RN = 8 Then fg_START_RN = 3
         ElseIf cmd = "DA" And fg_req_new_Clock = 1 Then
-            fg_req_new_Clock = 3
+            fg_req_new_Clock = 2
         End If
         Dim flags As New List(Of Reflection.FieldInfo) From {FlagComando(cmd)}
         If FlagImpostazioni.ContainsKey(cmd) Then flags.AddRange(FlagImpostazioni(cmd).Split(" "c).Select(Function(n) GetType(Variabili).GetField(n)))
