@@ -201,6 +201,7 @@ Partial Public Class HD35APSDeviceTests
         Connetti()
         V.Info_AP(0).net_auto_time_sync = 0 : V.Info_AP(0).net_auto_time_zone = 0 : V.Info_AP(0).net_offset_id = 12
         V.SetCLOCK_state = -1
+        Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
         Dim c As FormImposta_Clock = HD35AP_S.My.MyProject.Forms.FormImposta_Clock
         Try
             c.Show()
@@ -210,6 +211,10 @@ Partial Public Class HD35APSDeviceTests
             Premi(c.Button_Apply)
             Gira(Function() V.SetCLOCK_state = -1)
             Assert.Equal("<000>DAA;1;0;13", ap.Rispondi("<000>DAA").Trim)
+            ' The access point's DAA reply is recorded as a success (3106), not as a timeout (3107).
+            Dim esiti As String = CStr(Sql("SELECT GROUP_CONCAT(remark) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'"))
+            Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3106), esiti)
+            Assert.DoesNotContain(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3107), esiti)
             V.DataOraAP = ""
             Premi(c.Button_Reload)
             Gira(Function() V.SetCLOCK_state = -1 AndAlso V.DataOraAP <> "")

@@ -267,8 +267,9 @@ Partial Public Class MDIParent1
         If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso Not propri AndAlso ListBoxTx.Items.Cast(Of Object).Skip(ListBoxTx.Items.Count - 3).Any(Function(t) CStr(t) = f(0) OrElse CStr(t).StartsWith(f(0) & ";")) Then
             flags.AddRange(GetType(Variabili).GetFields.Where(Function(c) c.Name.StartsWith("fg_req_") AndAlso c.FieldType Is GetType(Integer)))
         End If
+        ' The clock's steps (MDIParent1.18.vb) read 3 as done and 2 as failed, the other way round.
         For Each flag As Reflection.FieldInfo In flags
-            If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then flag.SetValue(Nothing, esito)
+            If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then flag.SetValue(Nothing, If(flag.Name.StartsWith("fg_req_CLOCK_"), 5 - esito, esito))
         Next
         ' The monitor step waiting for this command moves on.
         If fg_MonitorState_NET = 1 AndAlso ListaMonitor_YM IsNot Nothing AndAlso MonitorState_NET < ListaMonitor_YM.Count Then
