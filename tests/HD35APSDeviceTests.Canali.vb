@@ -16,6 +16,7 @@ Partial Public Class HD35APSDeviceTests
             c.CheckBoxM_x(1).Checked = False : c.CheckBoxM_13.Checked = True
             c.ChkBox_A(0).Checked = True : c.ChkBox_B(1).Checked = True   ' e-mail alarms: channel 1 low, channel 2 high
             c.TextBox8B_x(0).Text = "DOOR"   ' channel 1's name
+            c.CheckBox4B_4.Checked = Not c.CheckBox4B_4.Checked   ' the battery e-mail alarm
             c.NumericUpDown_9B_Sx(0).Value = 3D : c.ComboBox_9B_Ix(0).SelectedIndex = 2   ' alarm threshold and delay
             Premi(c.Button_Apply)
             Gira(Function() V.SetED_state = -1 AndAlso V.fg_load_setupED AndAlso f.ListBox_SerCmd.Items.Count = 0)
@@ -23,6 +24,7 @@ Partial Public Class HD35APSDeviceTests
             Assert.Equal("<001>DL;1;1", ap.Rispondi("<001>DL").Trim)
             Assert.Equal("<000>DAb;7;1;0;1;1;2", ap.Rispondi("<000>DAb").Trim)
             Assert.Equal("<001>Dm;0;DOOR", ap.Rispondi("<001>Dm").Trim)
+            Assert.Equal("<000>DAf;7;1;" & If(c.CheckBox4B_2.Checked, 1, 0) & ";" & If(c.CheckBox4B_4.Checked, 1, 0), ap.Rispondi("<000>DAf").Trim)
             Assert.Equal("<001>TH;0;3;1;0", ap.Rispondi("<001>TH").Trim)
             Assert.Equal("<001>Td;0;2;1;0", ap.Rispondi("<001>Td").Trim)
             c.NumUpDw_B(0).Value = 6D : c.CheckBoxM_x(1).Checked = True : c.CheckBoxM_13.Checked = False : c.NumericUpDown_9B_Sx(0).Value = 0D : c.ComboBox_9B_Ix(0).SelectedIndex = 0

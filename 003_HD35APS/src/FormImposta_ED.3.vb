@@ -345,7 +345,7 @@ Partial Public Class FormImposta_ED
         PictureBox30.Visible = False
 
         fg_SetAlarm_measuresEmail = -1
-        ' The RF/battery e-mail flags (DAf) too: only a change of CheckBox4B_2 asks for them.
+        ' The RF/battery e-mail flags (DAf) too: only a change of CheckBox4B_2 (RF) or CheckBox4B_4 (battery) asks for them.
         fg_req_ED_rf_alarm = -1
     End Sub
 

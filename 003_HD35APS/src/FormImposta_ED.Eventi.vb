@@ -191,7 +191,7 @@ Partial Public Class FormImposta_ED
             N_an_3_x1.ValueChanged, N_an_3_x2.ValueChanged, N_an_3_y1.ValueChanged, N_an_3_y2.ValueChanged, TextBox3x.TextChanged,
             N_an_4_x1.ValueChanged, N_an_4_x2.ValueChanged, N_an_4_y1.ValueChanged, N_an_4_y2.ValueChanged, TextBox4x.TextChanged, Cb_anx_4_type.SelectedIndexChanged, Cb_anx_4_res.SelectedIndexChanged, Cb_anx_4_um.SelectedIndexChanged,
             NumericUpDown5.ValueChanged, RadioButton23.CheckedChanged, RadioButton24.CheckedChanged,
-            CheckBox2B_1.CheckedChanged, ComboBox3B_1.SelectedIndexChanged, ComboBox3B_2.SelectedIndexChanged, CheckBox4B_2.CheckedChanged, ComboBox4B_1.SelectedIndexChanged, CheckBoxM_13.CheckedChanged, CheckBoxM_14.CheckedChanged,
+            CheckBox2B_1.CheckedChanged, ComboBox3B_1.SelectedIndexChanged, ComboBox3B_2.SelectedIndexChanged, CheckBox4B_2.CheckedChanged, CheckBox4B_4.CheckedChanged, ComboBox4B_1.SelectedIndexChanged, CheckBoxM_13.CheckedChanged, CheckBoxM_14.CheckedChanged,
             CheckBox20B_1.CheckedChanged, CheckBox20B_2.CheckedChanged, CheckBox20B_3.CheckedChanged, NumericUpDown20B_1.ValueChanged, NumericUpDown20B_2.ValueChanged, NumericUpDown20B_3.ValueChanged,
             NumericUpDown20B_1.KeyPress, NumericUpDown20B_2.KeyPress, NumericUpDown20B_3.KeyPress,
             CheckBox20B_4.CheckedChanged, CheckBox20B_5.CheckedChanged, CheckBox20B_6.CheckedChanged, NumericUpDown20B_4.ValueChanged, NumericUpDown20B_5.ValueChanged, NumericUpDown20B_6.ValueChanged,
@@ -220,6 +220,7 @@ Partial Public Class FormImposta_ED
             Case "ComboBox3B_1" : new_RF_Log_time = ComboBox3B_1.SelectedIndex : fg_req_ED_rf_log_interval = 0 : segno = PictureBox3B_1
             Case "ComboBox3B_2" : fg_req_ED_meas_interval = 0 : segno = PictureBox3B_2
             Case "CheckBox4B_2" : fg_req_ED_rf_alarm = 0 : segno = PictureBox4B_RF
+            Case "CheckBox4B_4" : fg_req_ED_rf_alarm = 0 : segno = PictureBox4B_BAT
             Case "ComboBox4B_1" : fg_req_ED_Set_email_device_list = 0 : segno = PictureBox4B_EMAIL
             Case "CheckBoxM_13" : fg_req_ED_ch_check = 0 : Label8B_13.BackColor = Color.LightGreen
             Case "CheckBoxM_14" : fg_req_ED_ch_check = 0 : Label8B_14.BackColor = Color.LightGreen
