@@ -5,7 +5,7 @@ Imports System.Net
 ''' FTP client (menu ftp_server, behind Form_Req_Password): lists the logger files (.log, .lg)
 ''' in Directory_FTP_Text on the server set in FormFTP_setup; Scarica downloads the selected ones
 ''' into DirectoryDati\FTP\ and imports each into the database of its access point
-''' ("AP_" + the serial, the second "_" field of the file name), as the background FTP download
+''' ("AP_" + the access point's MAC, the second "_" field of the file name), as the background FTP download
 ''' does through Parsing_DumpMemory.
 ''' </summary>
 Public Class FormFTP_Server

@@ -527,8 +527,8 @@ Partial Public Class MDIParent1
                                         End If
                                     End If
                                     Dim info_file As New FileInfo(lista_path_file_DirectoryDati_ftp(i))
-                                    ' The serial number is the second underscore-separated piece
-                                    ' of the file name: HD35APW_12345678_001.log gives "AP_12345678".
+                                    ' The access point's MAC is the second underscore-separated piece
+                                    ' of the file name: HD35APW_A1B2C3D4_001.log gives its database "AP_A1B2C3D4".
                                     Dim split() As String = lista_file_ftp(i).Trim.Split("_")
                                     Dim matricola = "AP_" + split(1).Trim
                                     Dim contenuto As String = File.ReadAllText(info_file.FullName)
