@@ -239,6 +239,10 @@ Partial Public Class HD35APSDeviceTests
         Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
         Try
             PagineNellaFinestra(c)
+            ' Info page: the device's model, serial and firmware (not the designer names).
+            Assert.Equal("HD35EDW1NTV", c.Label1B_3B.Text)
+            Assert.Equal("20000001", c.Label1B_4B.Text)
+            Assert.StartsWith("1.50", c.Label1B_7B.Text)
             Assert.Equal("FRIDGE", c.TextBox2B_1.Text)
             c.TextBox2B_1.Text = "CELLA2"
             c.ComboBox3B_1.SelectedIndex = 7   ' 2 min

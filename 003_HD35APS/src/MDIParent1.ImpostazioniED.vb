@@ -81,13 +81,30 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Fills FormImposta_ED from Info_NET(matr, addrED) once the device's info was read (BA), as
-    ''' AggiornaImpostaRE does for a repeater: the address list, the user code, the group, the RF log
+    ''' AggiornaImpostaRE does for a repeater: the Info page's values (as AggiornaImpostaAL), the address list, the user code, the group, the RF log
     ''' interval and the channel rows (CaricaCanaliED), with no request pending. Changes made by the user count from here on (fg_load_setupED).
     ''' </summary>
     Public Sub AggiornaImpostaED(ByVal addrED As Integer)
         Dim panelconfED = FormImposta_ED
         Variabili.fg_load_setupED = False
         panelconfED.Text = "[" & Info_NET(matr, addrED).InstrType & "_" & Info_NET(matr, addrED).MacAddress & "]"
+        panelconfED.Label1B_17B.Text = Info_NET(matr, addrED).InstrType & "_" & Info_NET(matr, addrED).MacAddress
+        panelconfED.Label1B_1B.Text = Info_NET(matr, addrED).AddrID
+        panelconfED.Label1B_3B.Text = Info_NET(matr, addrED).InstrModel
+        panelconfED.Label1B_4B.Text = Info_NET(matr, addrED).InstrSN
+        panelconfED.Label1B_5B.Text = Info_NET(matr, addrED).UserCode
+        panelconfED.Label1B_6B.Text = Info_NET(matr, addrED).GroupName
+        panelconfED.Label1B_7B.Text = Info_NET(matr, addrED).InstrFirmVer & "  " & Info_NET(matr, addrED).InstrFirmDate
+        panelconfED.Label1B_8B.Text = table_RFTime(Info_NET(matr, addrED).RF_Log_Time).Trim()
+        panelconfED.Label1B_11B.Text = Info_NET(matr, addrED).ConnStatus
+        panelconfED.Label1B_13B.Text = "Ch.: " & Info_NET(matr, addrED).LogicalChannel & "  -  Freq.: "
+        panelconfED.Label1B_13B.Text &= Info_NET(matr, addrED).Frequency & " " & StringaTesto(2450)
+        panelconfED.Label1B_14B.Text = StringaTesto(2165) & ": " & Info_NET(matr, addrED).Battery_Lev & "  " & StringaTesto(2166) & ": " & Info_NET(matr, addrED).BatteryLife
+        If (Info_NET(matr, addrED).ErrStatus = "0") Then
+            panelconfED.Label1B_18B.Text = StringaTesto(2099)
+        Else
+            panelconfED.Label1B_18B.Text = StringaTesto(2098)
+        End If
         panelconfED.LoadAdressID()
         panelconfED.TextBox2B_1.Text = Info_NET(matr, addrED).UserCode
         panelconfED.TextBox2B_2.Text = Info_NET(matr, addrED).GroupName
