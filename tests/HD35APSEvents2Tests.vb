@@ -201,12 +201,20 @@ Public Class HD35APSEvents2Tests
     <Fact>
     Public Sub ImpostaED_Calibrazione_PercorsoScelto_EFrecce()
         Dim f = ApriED()
+        dialoghi.Altro = Sub(d)
+                             Dim p = TryCast(d, Form_Request_Password)
+                             If p Is Nothing Then Return
+                             p.TextBox1.Text = "9876" : p.Button_Apply.PerformClick() : p.Button_Exit.PerformClick()
+                         End Sub
+        Clicca(f.Label5A)   ' the calibration page, behind its password: it opens on its first step
+        Assert.True(f.Panel5B.Visible AndAlso f.Panel5B_1A.Visible AndAlso Not f.Panel5B_1B.Visible)
         f.RadioButton4.Checked = True
         Assert.Equal({1, 3, 4}, V.step_cal.ToArray())
         Assert.Equal(0, V.start_cal)
         Assert.False(f.Button_Prev.Enabled)
         Clicca(f.Button_Next)
         Assert.Equal(1, V.start_cal)
+        Assert.True(f.Panel5B_1C.Visible)
         Assert.True(f.Button_Prev.Enabled)
         Clicca(f.Button_Next)
         Clicca(f.Button_Next)

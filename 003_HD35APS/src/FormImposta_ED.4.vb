@@ -649,9 +649,11 @@ Partial Public Class FormImposta_ED
 
     ''' <summary>
     ''' Shows the page of calibration step step_cal(indice) (1: Panel5B_1A, 2: Panel5B_1B, 3: Panel5B_1C,
-    ''' 4: Panel5B_1D) above the Prev and Next buttons and hides the other pages.
+    ''' 4: Panel5B_1D) above the Prev and Next buttons and hides the other pages. At the first step the
+    ''' path is the one the radio button checked chooses (RadioButton3: 1, 2, 4; else 1, 3, 4).
     ''' </summary>
     Public Sub Select_Cal(ByVal indice As Integer)
+        If indice = 0 Then step_cal = If(RadioButton3.Checked, New List(Of Integer) From {1, 2, 4}, New List(Of Integer) From {1, 3, 4})
         Dim pagine() As Panel = {Panel5B_1A, Panel5B_1B, Panel5B_1C, Panel5B_1D, Panel5B_1E, Panel5B_1F}
         For n As Integer = 0 To pagine.Length - 1
             Dim mostra As Boolean = (n + 1 = step_cal(indice))

@@ -141,12 +141,10 @@ Partial Public Class FormImposta_ED
         ReinizializzaTimeoutScreenSaver()
         If TypeOf sender Is RadioButton Then
             If Not CType(sender, RadioButton).Checked Then Exit Sub
-            step_cal = If(RadioButton3.Checked, New List(Of Integer) From {1, 2, 4}, New List(Of Integer) From {1, 3, 4})
             start_cal = 0
         ElseIf step_cal IsNot Nothing Then
             start_cal = Math.Max(0, Math.Min(step_cal.Count - 1, start_cal + If(sender Is Button_Next, 1, -1)))
         End If
-        If step_cal Is Nothing Then Exit Sub
         Select_Cal(start_cal)
         Button_Prev.Enabled = start_cal > 0
         Button_Next.Enabled = start_cal < step_cal.Count - 1
