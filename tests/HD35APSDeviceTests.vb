@@ -146,6 +146,15 @@ Partial Public Class HD35APSDeviceTests
         Assert.Equal("00AA0001", f.ComboBox1.Text)
         Assert.Equal("20000001", f.Label_InstrSN.Text)
         Assert.True(f.Panel_M2.Enabled)
+        ' A click on the second device's row (beside its text), once it has measured, shows that device.
+        Gira(Function() V.Info_NET(0, 2).ch_vect(0).Meas <> 0)
+        Dim g As DataGridView = f.dataGridView_Principale
+        Dim cella As Rectangle = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible AndAlso c.DisplayIndex = 0).Index, 1, True)
+        For Each evento As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, cella.Right - 2, cella.Bottom - 2, 0)})
+        Next
+        Assert.Equal("00AA0002", f.ComboBox1.Text)
+        Assert.Equal(V.Info_NET(0, 2).ch_vect(0).Meas, f.GaugeContainer_M1.NumericIndicators("Indicator6").Value)
         ' The filled grid resizes: the toolbar off and on again.
         Dim fine As Date = Now.AddSeconds(2)
         f.ToolBarToolStripMenuItem.PerformClick()

@@ -294,6 +294,8 @@ Partial Public Class MDIParent1
         Next
 
         dataGridView_Principale.ResumeLayout()
+        ' The grid is filled: from now on a row the user selects shows its device.
+        fg_load_datagrid = False
 
     End Sub
 
