@@ -200,6 +200,8 @@ Public Class HD35APSEvents2Tests
 
     <Fact>
     Public Sub ImpostaED_Calibrazione_PercorsoScelto_EFrecce()
+        V.Info_NET(0, 5).InstrModel = "HD35EDW1NTV"   ' temperature and relative humidity: the probe's steps
+        V.Info_NET(0, 5).ch_vect = {New V.Soglia With {.fgChPresent = True, .fgTipoMeas = "0"}, New V.Soglia With {.fgChPresent = True, .fgTipoMeas = "1"}}
         Dim f = ApriED()
         dialoghi.Altro = Sub(d)
                              Dim p = TryCast(d, Form_Request_Password)
@@ -208,6 +210,12 @@ Public Class HD35APSEvents2Tests
                          End Sub
         Clicca(f.Label5A)   ' the calibration page, behind its password: it opens on its first step
         Assert.True(f.Panel5B.Visible AndAlso f.Panel5B_1A.Visible AndAlso Not f.Panel5B_1B.Visible)
+        ' Only that sub-panel shows, its step page and arrows inside the page.
+        Assert.Equal({"Panel5B_1"}, f.Panel5B.Controls.OfType(Of Panel).Where(Function(p) p.Visible AndAlso p IsNot f.Panel8).Select(Function(p) p.Name))
+        Dim pagina = f.Panel5B.RectangleToScreen(f.Panel5B.ClientRectangle)
+        For Each c As Control In {f.Panel5B_1A, f.Button_Prev, f.Button_Next}
+            Assert.True(pagina.Contains(c.RectangleToScreen(c.ClientRectangle)), c.Name)
+        Next
         f.RadioButton4.Checked = True
         Assert.Equal({1, 3, 4}, V.step_cal.ToArray())
         Assert.Equal(0, V.start_cal)
