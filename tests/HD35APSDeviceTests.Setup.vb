@@ -254,6 +254,22 @@ Partial Public Class HD35APSDeviceTests
             Gira(Function() c.TextBox2B_1.Text <> "")
             Assert.Equal("CELLA2", c.TextBox2B_1.Text)
             Assert.Equal(7, c.ComboBox3B_1.SelectedIndex)
+            ' The log pages' steps end on the device's reply with their done text (the audit trail keeps
+            ' the status label's): the oldest record, then measurement interval, log start and cyclic log.
+            Premi(c.Button6B_2)
+            Gira(Function() V.SetED_state = -1 AndAlso c.Button_Reload.Enabled)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2234), c.Label5.Text)
+            Assert.Equal(ap.Inizio, c.DateTimePicker6B_1.Value)
+            Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
+            c.ComboBox3B_2.SelectedIndex = 4   ' 15 s
+            Premi(c.RadioButton3B_1) : Premi(c.RadioButton3B_3)
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetED_state = -1 AndAlso c.Button_Reload.Enabled AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("<001>LT;004|<001>LS;1|<001>LM;1", String.Join("|", {"LT", "LS", "LM"}.Select(Function(k) ap.Rispondi("<001>" & k).Trim)))
+            Dim esiti As String = CStr(Sql("SELECT GROUP_CONCAT(remark) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'"))
+            For Each testo As Integer In {2216, 2219, 2223}
+                Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(testo), esiti)
+            Next
         Finally
             c.Dispose()
         End Try

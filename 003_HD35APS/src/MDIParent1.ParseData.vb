@@ -36,8 +36,8 @@ Partial Public Class MDIParent1
         {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group fg_req_AL_group"},
         {"SN", "fg_req_RE_cambio_Addr fg_req_ED_cambio_Addr fg_req_ED_Appartiene_Modbus fg_req_ED_recovery_data fg_req_AL_cambio_Addr fg_req_AL_Appartiene_Modbus"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test fg_req_AL_buzzer_test"},
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
-        {"RP", "fg_req_AP_log_oldest"}, {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
-        {"LT", "fg_req_allED_meas_log"}, {"LS", "fg_req_allED_meas_log"}, {"LM", "fg_req_allED_meas_log"},
+        {"RP", "fg_req_AP_log_oldest fg_req_ED_log_oldest"}, {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
+        {"LT", "fg_req_allED_meas_log fg_req_ED_meas_interval"}, {"LS", "fg_req_allED_meas_log fg_req_ED_log_activ"}, {"LM", "fg_req_allED_meas_log fg_req_ED_log_cicl"},
         {"Mt", "fg_req_allED_rf_log_interval"}, {"DAb", "fg_SetAlarm_measuresEmail"}, {"SRW", "fg_lowpowerParametri"}, {"Wd", "fg_sincronizzaNetAP"},
         {"DGPRSUSER", "fg_req_GSM_user_code"}, {"DGPRSPSW", "fg_req_GSM_psw"}, {"DGPIN", "fg_req_GSM_pin"},
         {"DGAPN", "fg_req_GSM_apn"}, {"DGSMSENCODE", "fg_req_GSM_sms_encode"},
@@ -241,6 +241,7 @@ Partial Public Class MDIParent1
                     End With
                 Case "RP", "RT"     ' read pointer set for the download; RP alone answers the oldest record
                     If cmd = "RP" AndAlso fg_req_AP_log_oldest = 1 Then datoOld.dateTime = f(1)   ' MDIParent1.38.vb
+                    If cmd = "RP" AndAlso fg_req_ED_log_oldest = 1 Then datoOld_ED.dateTime = f(1)   ' MDIParent1.42.vb
                     If fg_START_RN = 1 Then fg_START_RN = 2
                     If fg_START_RN = 8 Then fg_START_RN = 9
                 Case "P0"   ' the last command of the connect sequence

@@ -136,6 +136,8 @@ Partial Public Class ApDevice
                 If cmd = "D3" Then nodo.UserCode = arg Else nodo.Gruppo = arg
                 Return pre & cmd & ";" & arg & vbCrLf
             End If
+            ' An end device's RP answers its oldest stored record; a repeater stores none.
+            If nodo IsNot Nothing AndAlso cmd = "RP" Then Return pre & "RP;" & If(nodo.Canali.Count > 0, Inizio.ToString("yyMMddHHmmss"), "?") & vbCrLf
             Dim lettura As String = LetturaAP(pre, cmd, args) : If lettura IsNot Nothing Then Return lettura   ' ApDevice.AP.vb
             If RispostaCanali(nodo, cmd, args, righe) Then Return pre & righe(0) & vbCrLf   ' per-channel settings: ApDevice.Canali.vb
             Select Case If(pre = "<000>", cmd, "")
