@@ -72,6 +72,15 @@ Partial Public Class HD35APSDeviceTests
             Gira(Function() c.Label1B_5B.Text <> "")
             Assert.Equal("AP_NUOVO", c.TextBox2B_1.Text)
             Assert.Equal(1, c.ComboBox3B_1.SelectedIndex)
+            ' The user password step ends on the access point's own reply to PW, with the text the audit
+            ' trail keeps: a password the access point refuses is an error.
+            Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
+            c.TextBox6B_1.Text = "4321"
+            Premi(c.Button6B_1)
+            Gira(Function() V.SetAP_state = -1 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Dim esiti As String = CStr(Sql("SELECT GROUP_CONCAT(category) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'"))
+            Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2339), esiti)
+            Assert.DoesNotContain(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2338), esiti)
         Finally
             c.Dispose()
         End Try
@@ -297,6 +306,10 @@ Partial Public Class HD35APSDeviceTests
             Gira(Function() c.TextBox2B_1.Text <> "")
             Assert.Equal("RIP2", c.TextBox2B_1.Text)
             Assert.Equal("PIANO2", c.TextBox2B_2.Text)
+            ' The refresh (JW) ends on the device's reply with its done text.
+            Premi(c.Button2B_2)
+            Gira(Function() V.SetRE_state = -1 AndAlso c.Button2B_2.Enabled)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2757), c.Label5.Text)
         Finally
             c.Dispose()
         End Try

@@ -38,6 +38,8 @@ Partial Public Class MDIParent1
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
         {"RP", "fg_req_AP_log_oldest fg_req_ED_log_oldest"}, {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
         {"LT", "fg_req_allED_meas_log fg_req_ED_meas_interval"}, {"LS", "fg_req_allED_meas_log fg_req_ED_log_activ"}, {"LM", "fg_req_allED_meas_log fg_req_ED_log_cicl"},
+        {"JW", "fg_refresh_ED fg_refresh_RE"}, {"D8", "fg_modify_channel_meas"}, {"ci", "fg_CAL_delta_time_percent fg_req_ED_ch3_meas"},
+        {"APDB", "fg_attiva_cfr_21 fg_disattiva_cfr_21"}, {"PW", "fg_req_AP_UserPassw"},
         {"Mt", "fg_req_allED_rf_log_interval"}, {"DAb", "fg_SetAlarm_measuresEmail"}, {"SRW", "fg_lowpowerParametri"}, {"Wd", "fg_sincronizzaNetAP"},
         {"DGPRSUSER", "fg_req_GSM_user_code"}, {"DGPRSPSW", "fg_req_GSM_psw"}, {"DGPIN", "fg_req_GSM_pin"},
         {"DGAPN", "fg_req_GSM_apn"}, {"DGSMSENCODE", "fg_req_GSM_sms_encode"},
