@@ -252,6 +252,7 @@ Partial Public Class HD35APSDeviceTests
             Assert.Equal("HD35EDW1NTV", c.Label1B_3B.Text)
             Assert.Equal("20000001", c.Label1B_4B.Text)
             Assert.StartsWith("1.50", c.Label1B_7B.Text)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2099), c.Label1B_18B.Text)   ' no error reported
             Assert.Equal("FRIDGE", c.TextBox2B_1.Text)
             c.TextBox2B_1.Text = "CELLA2"
             c.ComboBox3B_1.SelectedIndex = 7   ' 2 min
@@ -268,21 +269,29 @@ Partial Public Class HD35APSDeviceTests
             Assert.Equal("CELLA2", c.TextBox2B_1.Text)
             Assert.Equal(7, c.ComboBox3B_1.SelectedIndex)
             ' The log pages' steps end on the device's reply with their done text (the audit trail keeps
-            ' the status label's): the oldest record, then measurement interval, log start and cyclic log.
+            ' the status label's): the oldest record, then measurement interval, log stop and cyclic log;
+            ' the window opened again shows what the device holds.
             Premi(c.Button6B_2)
             Gira(Function() V.SetED_state = -1 AndAlso c.Button_Reload.Enabled)
             Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2234), c.Label5.Text)
             Assert.Equal(ap.Inizio, c.DateTimePicker6B_1.Value)
             Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
             c.ComboBox3B_2.SelectedIndex = 4   ' 15 s
-            Premi(c.RadioButton3B_1) : Premi(c.RadioButton3B_3)
+            Premi(c.RadioButton3B_2) : Premi(c.RadioButton3B_3)
             Premi(c.Button_Apply)
             Gira(Function() V.SetED_state = -1 AndAlso c.Button_Reload.Enabled AndAlso f.ListBox_SerCmd.Items.Count = 0)
-            Assert.Equal("<001>LT;004|<001>LS;1|<001>LM;1", String.Join("|", {"LT", "LS", "LM"}.Select(Function(k) ap.Rispondi("<001>" & k).Trim)))
+            Assert.Equal("<001>LT;004|<001>LS;0|<001>LM;1", String.Join("|", {"LT", "LS", "LM"}.Select(Function(k) ap.Rispondi("<001>" & k).Trim)))
             Dim esiti As String = CStr(Sql("SELECT GROUP_CONCAT(remark) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "'"))
-            For Each testo As Integer In {2216, 2219, 2223}
+            For Each testo As Integer In {2216, 2220, 2223}
                 Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(testo), esiti)
             Next
+            c.Close()
+            SetupDallaGriglia(1)
+            Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
+            c = Application.OpenForms.OfType(Of FormImposta_ED).First
+            Assert.Equal(4, c.ComboBox3B_2.SelectedIndex)
+            Assert.True(c.RadioButton3B_2.Checked AndAlso c.RadioButton3B_3.Checked)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1735) & "  -  " & HD35RAP_S_EMAIL.Dizionario.StringaTesto(1737), c.Label1B_10B.Text)
         Finally
             c.Dispose()
         End Try

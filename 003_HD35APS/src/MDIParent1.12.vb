@@ -103,7 +103,7 @@ Partial Public Class MDIParent1
                                     .RichTextBox6B_1.Text = DATA
                                     .Refresh()
                                     ' ";E1;" anywhere in the chunk replaces the shown text with
-                                    ' the localized error message and marks the dump as failed.
+                                    ' the localized end-of-download text (2129) and ends the dump.
                                     If DATA.Contains(";E1;") Then
                                         .RichTextBox6B_1.Text = Dizionario.StringaTesto(2129)
                                         Variabili.fg_dump_fromED = StatoDumpStrumento.EseguitoConErrore

@@ -82,7 +82,7 @@ Partial Public Class MDIParent1
     ''' <summary>
     ''' Fills FormImposta_ED from Info_NET(matr, addrED) once the device's info was read (BA), as
     ''' AggiornaImpostaRE does for a repeater: the Info page's values (as AggiornaImpostaAL), the address list, the user code, the group, the RF log
-    ''' interval and the channel rows (CaricaCanaliED), with no request pending. Changes made by the user count from here on (fg_load_setupED).
+    ''' interval, the log page (measurement interval, log on/off, cyclic or not) and the channel rows (CaricaCanaliED), with no request pending. Changes made by the user count from here on (fg_load_setupED).
     ''' </summary>
     Public Sub AggiornaImpostaED(ByVal addrED As Integer)
         Dim panelconfED = FormImposta_ED
@@ -96,6 +96,8 @@ Partial Public Class MDIParent1
         panelconfED.Label1B_6B.Text = Info_NET(matr, addrED).GroupName
         panelconfED.Label1B_7B.Text = Info_NET(matr, addrED).InstrFirmVer & "  " & Info_NET(matr, addrED).InstrFirmDate
         panelconfED.Label1B_8B.Text = table_RFTime(Info_NET(matr, addrED).RF_Log_Time).Trim()
+        ' Log mode and status, as AggiornaImpostaED_HD208 shows them: only "1" is cyclic, only "0" is off.
+        panelconfED.Label1B_10B.Text = If(Info_NET(matr, addrED).LogMode = "1", StringaTesto(1735), StringaTesto(1736)) & "  -  " & If(Info_NET(matr, addrED).LogStatus = "0", StringaTesto(1737), StringaTesto(1738))
         panelconfED.Label1B_11B.Text = Info_NET(matr, addrED).ConnStatus
         panelconfED.Label1B_13B.Text = "Ch.: " & Info_NET(matr, addrED).LogicalChannel & "  -  Freq.: "
         panelconfED.Label1B_13B.Text &= Info_NET(matr, addrED).Frequency & " " & StringaTesto(2450)
@@ -109,6 +111,9 @@ Partial Public Class MDIParent1
         panelconfED.TextBox2B_1.Text = Info_NET(matr, addrED).UserCode
         panelconfED.TextBox2B_2.Text = Info_NET(matr, addrED).GroupName
         panelconfED.ComboBox3B_1.Text = table_RFTime(Info_NET(matr, addrED).RF_Log_Time)
+        panelconfED.ComboBox3B_2.Text = table_RFTime(Info_NET(matr, addrED).Meas_Time)
+        If Info_NET(matr, addrED).LogStatus = "0" Then panelconfED.RadioButton3B_2.Checked = True Else panelconfED.RadioButton3B_1.Checked = True
+        If Info_NET(matr, addrED).LogMode = "1" Then panelconfED.RadioButton3B_3.Checked = True Else panelconfED.RadioButton3B_4.Checked = True
         CaricaCanaliED(addrED)
         Reset_ED()
         panelconfED.Reset_BackColor()

@@ -161,7 +161,7 @@ Partial Public Class ApDevice
                     End If
                 Case "B0", "BA"     ' BA;addr: the one device a setup form reads again; the log interval goes as its index in Intervalli
                     For Each n As Nodo In Nodi.Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
-                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)) & CampiAllarme(n))
+                        righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)) & CampiStato(n) & CampiAllarme(n))
                     Next
                 Case "B3"
                     For Each n As Nodo In Nodi
