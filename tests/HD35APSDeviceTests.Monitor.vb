@@ -140,13 +140,7 @@ Partial Public Class HD35APSDeviceTests
     <Fact>
     Public Sub ConnectionType1_TheAccessPointCallsIn()
         Avvia()
-        ap.Ferma()
-        Dim porta As Integer = PortaLibera()
-        V.TipoConnessione = "1" : V.TcpPort = porta.ToString
-        ap = HD35APDevice.ApDevice.Carica("connect=127.0.0.1:" & porta & vbLf & IMPOSTAZIONI.Replace("{modello}", "HD35AP").Replace("{livello}", "0").Replace("{password}", ""))
-        f.Strip_Connet.PerformClick()
-        ap.Avvia()
-        Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+        ConnettiTipo1()   ' HD35APSDeviceTests.MemoriaED.vb
         Assert.Equal("12345678", V.Info_AP(0).InstrSN)
         Assert.Equal("00AA0002", V.Info_NET(0, 2).MacAddress)
     End Sub

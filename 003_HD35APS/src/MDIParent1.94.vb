@@ -109,6 +109,7 @@ Partial Public Class MDIParent1
             ' Markers are searched in this chunk alone, so one split across two reads is not
             ' matched.
             If fg_dump_fromED = 3 Then
+                dato_ricevuto_tcpserver = dato   ' shown on the download page (ReceiveData)
                 If dato.Contains(";E1;") Then fg_dump_fromED = 4 : fg_new_command = True
             ElseIf fg_req_AP_dump_ModRegistri = 1 Then
                 ' If one chunk holds both "GRM;?" and ";;MRL;", the later check wins and the state

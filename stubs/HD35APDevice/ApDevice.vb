@@ -138,6 +138,7 @@ Partial Public Class ApDevice
             End If
             ' An end device's RP answers its oldest stored record; a repeater stores none.
             If nodo IsNot Nothing AndAlso cmd = "RP" Then Return pre & "RP;" & If(nodo.Canali.Count > 0, Inizio.ToString("yyMMddHHmmss"), "?") & vbCrLf
+            If nodo IsNot Nothing AndAlso cmd = "UT" Then Return MemoriaED(nodo, pre, args)   ' its own memory: ApDevice.Memory.vb
             Dim lettura As String = LetturaAP(pre, cmd, args) : If lettura IsNot Nothing Then Return lettura   ' ApDevice.AP.vb
             If RispostaCanali(nodo, cmd, args, righe) Then Return pre & righe(0) & vbCrLf   ' per-channel settings: ApDevice.Canali.vb
             Select Case If(pre = "<000>", cmd, "")
@@ -289,6 +290,7 @@ Partial Public Class ApDevice
                                                 Dim b() As Byte = Encoding.GetEncoding(28591).GetBytes(risposta)
                                                 s.Write(b, 0, b.Length)
                                             End If
+                                            InviaSeguito(s)
                                             risposta = ProssimaRisposta(ricevuto)
                                         End While
                                     End While
