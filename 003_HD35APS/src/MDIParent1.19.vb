@@ -493,6 +493,19 @@ Partial Public Class MDIParent1
     End Sub
 
     ''' <summary>
+    ''' The reply to SF: a radio channel's line (channel, packets, RSSI, devices) goes to the list,
+    ''' the last one names the best channel, shown in the status bar.
+    ''' </summary>
+    Private Sub CanaleOttimale(ByVal f() As String)
+        If f.Length > 2 Then
+            My.Forms.FormImposta_NET.ListView4B_1.Items.Add(New ListViewItem(f.Skip(1).ToArray))
+        Else
+            received_optimal_channel = f(1)
+            My.Forms.FormImposta_NET.ToolStripStatusLabel1.Text = received_optimal_channel
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Changes the radio channel. The flag goes 0 send, 1 waiting, 2 success, 3 failure.
     ''' </summary>
     Private Sub SetNET_NewRFChannel()

@@ -56,11 +56,16 @@ Partial Public Class MDIParent1
     ''' (FormImposta_ED, FormImposta_AL and FormImposta_ED_HD208 send it), 5 done or 3 refused; PW,
     ''' the calibration password the probe change sends first (setED_new_probe_sn and
     ''' SetHD208_new_probe_sn), 4 accepted; PDF, the HD208's report switch (SetHD208_genera_pdf), 3
-    ''' done and 2 refused.
+    ''' done and 2 refused; SE, a device removed from the network (SetNET_DeleteDevices), 4 done or 3
+    ''' refused.
     ''' </summary>
     Private Sub EsitoPasso(ByVal cmd As String, ByVal esito As Integer)
         If cmd = "PW" Then
             If Variabili.fg_req_ED_new_probe_sn = 1 AndAlso esito = 2 Then Variabili.fg_req_ED_new_probe_sn = 4
+            Exit Sub
+        End If
+        If cmd = "SE" Then
+            If Variabili.fg_req_NET_DeleteDevices = 1 Then Variabili.fg_req_NET_DeleteDevices = If(esito = 2, 4, 3)
             Exit Sub
         End If
         If cmd = "PDF" Then

@@ -34,7 +34,7 @@ Partial Public Class MDIParent1
     Private Shared ReadOnly FlagImpostazioni As New Dictionary(Of String, String) From {
         {"D3", "fg_req_AP_user_code fg_req_RE_user_code fg_req_ED_user_code fg_req_All_user_code fg_req_AL_user_code"},
         {"D6", "fg_req_AP_group fg_req_RE_group fg_req_ED_group fg_req_AL_group"},
-        {"SN", "fg_req_RE_cambio_Addr fg_req_ED_cambio_Addr fg_req_ED_Appartiene_Modbus fg_req_ED_recovery_data fg_req_AL_cambio_Addr fg_req_AL_Appartiene_Modbus"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test fg_req_AL_buzzer_test"},
+        {"SN", "fg_req_NET_AddDevices fg_req_RE_cambio_Addr fg_req_ED_cambio_Addr fg_req_ED_Appartiene_Modbus fg_req_ED_recovery_data fg_req_AL_cambio_Addr fg_req_AL_Appartiene_Modbus"}, {"PB", "fg_req_RE_buzzer_test fg_req_ED_buzzer_test fg_req_AL_buzzer_test"},
         {"DAA", "fg_req_CLOCK_auto_time_sync fg_req_CLOCK_auto_time_zone fg_req_CLOCK_gsm_offset_index"},
         {"RP", "fg_req_AP_log_oldest fg_req_ED_log_oldest"}, {"SH", "fg_set_net_maxhop"}, {"Sl", "fg_set_net_latenza"}, {"SZ", "fg_set_net_jointoken"},
         {"LT", "fg_req_allED_meas_log fg_req_ED_meas_interval"}, {"LS", "fg_req_allED_meas_log fg_req_ED_log_activ"}, {"LM", "fg_req_allED_meas_log fg_req_ED_log_cicl"},
@@ -147,7 +147,10 @@ Partial Public Class MDIParent1
             Case "0"    ' "<000>0;P0": the HD208 answers P0 so (Connecting_HID_208 waits for it)
                 If f.Length > 1 AndAlso f(1) = "P0" Then ParseRiga(f(0).Substring(0, 5) & "P0;0")
                 Exit Sub
-            Case "MT", "PW", "PDF" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
+            Case "MT", "PW", "PDF", "SE" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
+            Case "SF"   ' SF;channel;packets;RSSI;devices a radio channel, then SF;best channel (MDIParent1.19.vb)
+                If esito = 2 AndAlso fg_req_NET_SearchOptimalChannel = 1 Then CanaleOttimale(f)
+                If f.Length > 2 Then Exit Sub
             Case "Dm" : EsitoNomeCanale(esito)   ' an end device's channel name (MDIParent1.Canali.vb)
             Case "BO", "BI", "BH", "DAB", "DAF", "DAC", "DAO"   ' the alarm setup's reads and sets (MDIParent1.59.vb)
                 RispostaAllarmi(cmd, f, esito)
@@ -174,6 +177,9 @@ Partial Public Class MDIParent1
                 Case "P1"   ' P1;level (0 standard, 1 plus)
                     Info_AP(matr).Level = f(1)
                 Case "JZ", "JH", "Jl", "JRW", "Mt", "BT", "BL", "PW" : RispostaRete(cmd, f)   ' MDIParent1.LetturaNET.vb
+                Case "SC"   ' SC;channel: the network's new radio channel, shown in the network window's status bar
+                    If fg_req_NET_changechRF = 1 Then My.Forms.FormImposta_NET.ToolStripStatusLabel1.Text = f(1)
+                Case "SJ" : listDevices.AddRange(f.Skip(1))   ' SJ;addr;addr...: the devices the search found (SetNET_SerchDevices)
                 Case "SN" : RispostaIndirizzo(f)   ' an address change or Modbus membership taken: MDIParent1.Indirizzo.vb
                 Case "PC"   ' PC;0 wrong password, 1 registered, 2 database format
                     fg_activation = CInt(f(1))
@@ -206,7 +212,9 @@ Partial Public Class MDIParent1
                     If f(2) = "AL" Then LetturaAL(a, f)
                     ' BA is the device the grid's Setup column or a setup form's Reload asked for
                     ' (LeggiInfoED; with an HD208, getCMD_BA): its setup form opens, or shows it again.
-                    If cmd = "BA" AndAlso TipoConnessione = "3" Then
+                    If cmd = "BA" AndAlso fg_lettura_BA_nuovi_dispositivi Then
+                        fg_lettura_BA_nuovi_dispositivi = False   ' a device the search found: the next one is read (SetNET_SerchDevices)
+                    ElseIf cmd = "BA" AndAlso TipoConnessione = "3" Then
                         FormImposta_ED_HD208.Show()
                         AggiornaImpostaED_HD208(a)
                     ElseIf cmd = "BA" Then

@@ -54,7 +54,7 @@ Partial Public Class ApDevice
                 Case "ap"
                     d.Mac = v(0) : d.Modello = v(1) : d.Seriale = v(2) : d.Firmware = v(3) : d.DataFirmware = v(4)
                     d.UserCode = v(5) : d.Gruppo = v(6) : d.Livello = v(7) : d.Password = If(v.Length > 8, v(8), "")
-                Case "ed"
+                Case "ed", "near"   ' near: a device in range outside the network (ApDevice.Rete.vb)
                     Dim n As New Nodo With {.Indirizzo = CInt(v(0)), .Tipo = v(1), .Modello = v(2), .Seriale = v(3), .Mac = v(4),
                         .Firmware = v(5), .DataFirmware = v(6), .Gruppo = v(7), .UserCode = v(8), .LogSecondi = CInt(v(9))}
                     For Each c As String In v(10).Split({","c}, StringSplitOptions.RemoveEmptyEntries)
@@ -62,7 +62,7 @@ Partial Public Class ApDevice
                         n.Canali.Add(New Canale With {.Tipo = CInt(p(0)), .Unita = CInt(p(1)), .Risoluzione = CInt(p(2)),
                             .Base = Val(p(3)), .Ampiezza = Val(p(4)), .Soglia = If(p.Length > 5, Val(p(5)), Double.MaxValue)})
                     Next
-                    d.Nodi.Add(n)
+                    If chiave = "ed" Then d.Nodi.Add(n) Else d.Vicini.Add(n)
             End Select
         Next
         Dim adesso As DateTime = Now
@@ -159,8 +159,8 @@ Partial Public Class ApDevice
                     Else
                         righe.Add("DA;?")
                     End If
-                Case "B0", "BA"     ' BA;addr: the one device a setup form reads again; the log interval goes as its index in Intervalli
-                    For Each n As Nodo In Nodi.Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
+                Case "B0", "BA"     ' BA;addr: the one device a setup form reads again, or one in range; the log interval goes as its index in Intervalli
+                    For Each n As Nodo In If(cmd = "B0", Nodi, Nodi.Concat(Vicini)).Where(Function(d) cmd = "B0" OrElse d.Indirizzo = Val(arg))
                         righe.Add(String.Join(";", cmd, n.Indirizzo, n.Tipo, n.Modello, n.Seriale, n.Mac, n.Firmware, n.DataFirmware, n.Gruppo, n.UserCode, Array.IndexOf(Intervalli, n.LogSecondi)) & CampiStato(n) & CampiAllarme(n))
                     Next
                 Case "B3"
@@ -203,7 +203,8 @@ Partial Public Class ApDevice
                     If lista.Count > 0 Then Puntatore = lista.Last.Key.AddSeconds(1)
                     righe.Add("RN;" & lista.Count)
                 Case "MT" : righe.Add(IntervalloLog(args))   ' a device's log interval: ApDevice.IntervalloLog.vb
-                Case "SN" : righe.Add(NuovoIndirizzo(args))   ' a device's new address: ApDevice.Indirizzo.vb
+                Case "SN" : righe.Add(If(args.Length = 1, Unisci(arg), NuovoIndirizzo(args)))   ' a device's new address: ApDevice.Indirizzo.vb; one joining: ApDevice.Rete.vb
+                Case "SJ", "SE", "SF" : righe.AddRange(StrutturaRete(cmd, args))   ' devices found, leaving, the best channel: ApDevice.Rete.vb
                 Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
                 Case "DAB", "DAF", "DAC", "DAO", "BO", "BI", "BH" : righe.AddRange(SetupAllarmi(cmd, args))   ' the alarm setup: ApDevice.Uscite.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
