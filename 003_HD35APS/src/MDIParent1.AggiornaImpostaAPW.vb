@@ -56,6 +56,7 @@ Partial Public Class MDIParent1
                 Next
             Next
 
+            AggiornaRetiWifi(FormImposta_APW)
             .Reset_BackColor()
             fg_modifyvalue_APW = False
             fg_load_setupAPW = True
@@ -65,5 +66,63 @@ Partial Public Class MDIParent1
             .Cursor = Cursors.Default
         End With
     End Sub
+
+    ''' <summary>
+    ''' The Wi-Fi networks page (Panel34): one row a network that GWR-RP20 listed, first those the module keeps
+    ''' (present 1: its line of DataGridView_wifi, whose channel Connect and Delete send), then those it only finds
+    ''' (wifi_discovery_*, which Form_wifi_pw shows). A row is a panel, two pictures, the SSID, a status (a kept
+    ''' network: text 2873 when GW-!RP10 named it connected; a found one: its security type) and the buttons that
+    ''' the form's row handlers show when the row is clicked; those handlers walk the form's row arrays.
+    ''' </summary>
+    Private Sub AggiornaRetiWifi(ByVal form As FormImposta_APW)
+        With form
+            For Each riga As Panel In .panel_1.Concat(.panel_2)
+                riga.Dispose()
+            Next
+            .DataGridView_wifi.Rows.Clear()
+            wifi_discovery_ssid = New List(Of String) : wifi_discovery_securitytype = New List(Of String) : wifi_discovery_apadhoc = New List(Of String)
+            Dim gestori1() As EventHandler = {AddressOf .Panel_1_Click, AddressOf .Picturebox_1_Click, AddressOf .Picturebox_3_Click, AddressOf .Lab_1_Click, AddressOf .Lab_status_1_Click, AddressOf .Butt_connetti_Click, AddressOf .Butt_elimina_Click}
+            Dim gestori2() As EventHandler = {AddressOf .Panel_2_Click, AddressOf .Picturebox_2_Click, AddressOf .Picturebox_4_Click, AddressOf .Lab_2_Click, AddressOf .Lab_status_2_Click, AddressOf .Butt_2_Click}
+            Dim tenute As New List(Of Control()), trovate As New List(Of Control())
+            For Each tenuta As Boolean In {True, False}
+                For i As Integer = 0 To Info_AP(matr).APW_info_discovery.Count - 1
+                    ' channel;present;rssi;discovery;security type;AP or Ad-hoc, and the SSID
+                    Dim v() As String = Info_AP(matr).APW_info_discovery(i).Split(";"c)
+                    Dim ssid As String = Info_AP(matr).APW_info_discovery_ssid(i)
+                    If (v(1) = "1") <> tenuta Then Continue For
+                    Dim stato As String = v(4)
+                    If tenuta Then
+                        .DataGridView_wifi.Rows.Add(v(0), v(1), v(2), v(3), v(4), v(5), ssid)
+                        stato = If(ssid = Info_AP(matr).APW_wifi_ssid AndAlso Info_AP(matr).APW_wifi_connection_status = "1", StringaTesto(2873), "")
+                    Else
+                        wifi_discovery_ssid.Add(ssid) : wifi_discovery_securitytype.Add(v(4)) : wifi_discovery_apadhoc.Add(v(5))
+                    End If
+                    Dim c() As Control = {New Panel With {.Location = New Point(0, 32 * (tenute.Count + trovate.Count)), .Size = New Size(350, 30)},
+                        New PictureBox With {.Location = New Point(2, 5), .Size = New Size(20, 20)}, New PictureBox With {.Location = New Point(24, 5), .Size = New Size(20, 20)},
+                        New Label With {.Text = ssid, .Location = New Point(46, 0), .Size = New Size(120, 30), .TextAlign = ContentAlignment.MiddleLeft},
+                        New Label With {.Text = stato, .Location = New Point(166, 0), .Size = New Size(70, 30), .TextAlign = ContentAlignment.MiddleLeft},
+                        New Button With {.Text = StringaTesto(2477), .Location = New Point(236, 3), .Size = New Size(55, 24), .Visible = False},
+                        New Button With {.Text = StringaTesto(2475), .Location = New Point(293, 3), .Size = New Size(55, 24), .Visible = False}}
+                    If Not tenuta Then ReDim Preserve c(5)
+                    c(0).Controls.AddRange(c.Skip(1).ToArray)
+                    .Panel34.Controls.Add(c(0))
+                    For k As Integer = 0 To c.Length - 1
+                        AddHandler c(k).Click, If(tenuta, gestori1, gestori2)(k)
+                    Next
+                    If tenuta Then tenute.Add(c) Else trovate.Add(c)
+                Next
+            Next
+            .panel_1 = Colonna(Of Panel)(tenute, 0) : .picturebox_1 = Colonna(Of PictureBox)(tenute, 1) : .picturebox_3 = Colonna(Of PictureBox)(tenute, 2)
+            .lab_1 = Colonna(Of Label)(tenute, 3) : .lab_status_1 = Colonna(Of Label)(tenute, 4)
+            .butt_connetti = Colonna(Of Button)(tenute, 5) : .butt_elimina = Colonna(Of Button)(tenute, 6)
+            .panel_2 = Colonna(Of Panel)(trovate, 0) : .picturebox_2 = Colonna(Of PictureBox)(trovate, 1) : .picturebox_4 = Colonna(Of PictureBox)(trovate, 2)
+            .lab_2 = Colonna(Of Label)(trovate, 3) : .lab_status_2 = Colonna(Of Label)(trovate, 4) : .butt_discovery_connetti = Colonna(Of Button)(trovate, 5)
+        End With
+    End Sub
+
+    ''' <summary>The k-th control of each row.</summary>
+    Private Function Colonna(Of T As Control)(ByVal righe As List(Of Control()), ByVal k As Integer) As T()
+        Return righe.Select(Function(c) DirectCast(c(k), T)).ToArray
+    End Function
 
 End Class

@@ -34,4 +34,17 @@ Partial Public Class MDIParent1
         End If
         If cmd = "GPWM" AndAlso Application.OpenForms.OfType(Of FormImposta_AP).Any Then AggiornaImpostaAP()
     End Sub
+
+    ' The Wi-Fi networks of the Wi-Fi/LAN access point (LeggiInfoAPW): GWR-RP20 lists, in one line, each network the
+    ' module keeps or finds as the columns of FormImposta_APW's DataGridView_wifi, channel;present;rssi;discovery;
+    ' security type;AP or Ad-hoc;SSID (GW-!RP10, the one it is connected to, is in CampiLettura). DWN's reply ends
+    ' the connect step (setAPW_wifi_connetti) that waits at 4: 6 connected, 7 not.
+    Private Sub LetturaWifi(ByVal cmd As String, ByVal f() As String, ByVal esito As Integer)
+        If cmd = "DWN" AndAlso fg_req_APW_wifi_connetti = 4 Then fg_req_APW_wifi_connetti = esito + 4
+        If cmd <> "GWR-RP20" Then Exit Sub
+        For i As Integer = 1 To f.Length - 7 Step 7
+            Info_AP(matr).APW_info_discovery.Add(String.Join(";", f, i, 6))
+            Info_AP(matr).APW_info_discovery_ssid.Add(f(i + 6))
+        Next
+    End Sub
 End Class

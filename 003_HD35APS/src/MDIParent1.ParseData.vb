@@ -94,7 +94,8 @@ Partial Public Class MDIParent1
         {"GGFTPSERVER", "*ftp_server"}, {"GGFTPUSER", "*ftp_user"}, {"GGFTPPSW", "*ftp_psw"},
         {"GGFTPFILEDEST", "*ftp_file_dest"}, {"GGFTPPORT", "*ftp_port"}, {"GGLA", "*language"},
         {"GGSMSENCODE", "*sms_encode"}, {"GGEMAIL", "*email_"}, {"GGNUM", "*num_"},
-        {"GWIP", "*dhcp_on_IP *address_IP *subnet_IP *gateway_IP *dns_on_IP *dns1_IP *dns2_IP"}}
+        {"GWIP", "*dhcp_on_IP *address_IP *subnet_IP *gateway_IP *dns_on_IP *dns1_IP *dns2_IP"},
+        {"GW-!RP10", "*wifi_ssid *wifi_security_type *wifi_connection_status *wifi_rssi"}}
 
     ' A reply to the step a read sequence waits on: its fields go to Info_AP, the step moves on.
     Private Sub LetturaImpostazione(ByVal cmd As String, ByVal f() As String, ByVal esito As Integer)
@@ -122,7 +123,7 @@ Partial Public Class MDIParent1
         End If
         Dim ap As ValueType = Info_AP(matr)
         For Each c As String() In nomi.Split(" "c).Zip(valori, Function(n, v) {n, v})
-            GetType(Struct_info_AP).GetField(c(0)).SetValue(ap, c(1))
+            GetType(Struct_info_AP).GetField(c(0)).SetValue(ap, Convert.ChangeType(c(1), GetType(Struct_info_AP).GetField(c(0)).FieldType))
         Next
         Info_AP(matr) = CType(ap, Struct_info_AP)
     End Sub
@@ -160,6 +161,7 @@ Partial Public Class MDIParent1
         End Select
         LetturaImpostazione(cmd, f, esito)
         LetturaAP(cmd, f, esito)
+        LetturaWifi(cmd, f, esito)   ' MDIParent1.LetturaAP.vb
         If esito = 2 Then
             Select Case cmd
                 Case "ND"   ' ND;mac;model;type;serial;firmware version;firmware date;user code;group

@@ -50,6 +50,7 @@ Partial Public Class ApDevice
             Select Case chiave
                 Case "listen" : d.Ascolta.Add(Indirizzo(v(0)))
                 Case "connect" : d.Chiama = Indirizzo(v(0))
+                Case "wifi" : d.AggiungiWifi(v)   ' the Wi-Fi networks: ApDevice.Wifi.vb
                 Case "history" : ore = Val(v(0))
                 Case "ap"
                     d.Mac = v(0) : d.Modello = v(1) : d.Seriale = v(2) : d.Firmware = v(3) : d.DataFirmware = v(4)
@@ -206,6 +207,7 @@ Partial Public Class ApDevice
                 Case "SN" : righe.Add(NuovoIndirizzo(args))   ' a device's new address: ApDevice.Indirizzo.vb
                 Case "DAP" : righe.Add(Rele(args))   ' an alarm unit's relay: ApDevice.Allarme.vb
                 Case "DAB", "DAF", "DAC", "DAO", "BO", "BI", "BH" : righe.AddRange(SetupAllarmi(cmd, args))   ' the alarm setup: ApDevice.Uscite.vb
+                Case "GWR-RP20", "GW-!RP10", "DWs", "DWN", "DWC", "DWE" : righe.Add(Wifi(cmd, args))   ' the Wi-Fi networks: ApDevice.Wifi.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
