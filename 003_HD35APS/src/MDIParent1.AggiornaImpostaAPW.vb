@@ -36,6 +36,12 @@ Partial Public Class MDIParent1
             .CheckBox_ftp_periodico.Checked = Info_AP(matr).APW_ftpstatus = "1"
             If IsNumeric(Info_AP(matr).APW_ftpperiod) Then .ComboBox_Periodo_ftp.SelectedIndex = CInt(Info_AP(matr).APW_ftpperiod) + 1
             .ComboBox_Lingue_APW.SelectedIndex = If(Info_AP(matr).APW_language = "1", 1, 0)
+            ' Read registers (Button7B_1) asks for the address chosen here: the access point's own Modbus
+            ' address, then each device of its network, as AggiornaImpostaAP lists them.
+            .comboBox7B_6.Items.Clear()
+            .comboBox7B_6.Items.Add(String.Format("{0:000}", Info_AP(matr).Modbus_Addr))
+            .comboBox7B_6.Items.AddRange(Enumerable.Range(1, 255).Where(Function(a) Info_NET(matr, a).Present).Select(Function(a) CObj(String.Format("{0:000}", CInt(Info_NET(matr, a).AddrID)))).ToArray)
+            .comboBox7B_6.SelectedIndex = 0
             ' The IP page (GWIP, the fields of DWIP): DHCP or the fixed address, subnet and gateway;
             ' automatic DNS or DNS1 and DNS2. An address the device leaves empty keeps its boxes.
             .RadioButton1.Checked = Info_AP(matr).APW_dhcp_on_IP = "1"
