@@ -211,6 +211,7 @@ Partial Public Class ApDevice
                 Case "DAB", "DAF", "DAC", "DAO", "BO", "BI", "BH" : righe.AddRange(SetupAllarmi(cmd, args))   ' the alarm setup: ApDevice.Uscite.vb
                 Case "GWR-RP20", "GW-!RP10", "DWs", "DWN", "DWC", "DWE" : righe.Add(Wifi(cmd, args))   ' the Wi-Fi networks: ApDevice.Wifi.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
+                Case "GRM" : Return RegistriModbus(pre, args)   ' a Modbus register list: ApDevice.Modbus.vb
                 Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
                     If arg = "1" Then AllarmiFinoA = ultimoAllarmeInviato
