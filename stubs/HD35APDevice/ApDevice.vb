@@ -212,6 +212,7 @@ Partial Public Class ApDevice
                 Case "GWR-RP20", "GW-!RP10", "DWs", "DWN", "DWC", "DWE" : righe.Add(Wifi(cmd, args))   ' the Wi-Fi networks: ApDevice.Wifi.vb
                 Case "UT" : righe.AddRange(Memoria(args))   ' memory dump: ApDevice.Memory.vb
                 Case "GRM" : Return RegistriModbus(pre, args)   ' a Modbus register list: ApDevice.Modbus.vb
+                Case "GNT", "DNT" : righe.Add("0;" & cmd & ";&") : fileReteChiesto = cmd   ' the network file: ApDevice.FileRete.vb
                 Case "SZ", "JZ", "SH", "JH", "Sl", "Jl", "SRW", "JRW" : righe.Add(Rete(cmd, args))   ' the radio network: ApDevice.Net.vb
                 Case "RA"   ' RA;1 acknowledges the alarms sent last time
                     If arg = "1" Then AllarmiFinoA = ultimoAllarmeInviato
@@ -246,6 +247,7 @@ Partial Public Class ApDevice
                         righe.Add(cmd & ";0")
                     End If
             End Select
+            If righe.Count = 0 AndAlso {"<000>B0", "<000>B3", "<000>B4"}.Contains(pre & cmd) Then righe.Add(cmd & ";?")   ' no device in its network
         End SyncLock
         Return String.Concat(righe.Select(Function(r) If(r.StartsWith("<"), r, pre & r) & vbCrLf))
     End Function
@@ -295,6 +297,7 @@ Partial Public Class ApDevice
                                                 s.Write(b, 0, b.Length)
                                             End If
                                             InviaSeguito(s)
+                                            If fileReteChiesto IsNot Nothing Then ricevuto = "" : risposta = TrasferisciFileRete(c.Client) : Continue While
                                             risposta = ProssimaRisposta(ricevuto)
                                         End While
                                     End While
