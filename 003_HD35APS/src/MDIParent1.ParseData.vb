@@ -148,9 +148,10 @@ Partial Public Class MDIParent1
             Case "0"    ' "<000>0;P0": the HD208 answers P0 so (Connecting_HID_208 waits for it)
                 If f.Length > 1 AndAlso f(1) = "P0" Then ParseRiga(f(0).Substring(0, 5) & "P0;0")
                 ' "<000>0;GNT;&" / "<000>0;DNT;&" (as the 005 terminal reads them): the network file's
-                ' transfer may start (LeggiNetFileAP, ScriviNetFileAP); DNT's again once the access point took the file.
+                ' transfer may start (LeggiNetFileAP, ScriviNetFileAP); DNT's again once the access point took the file ("$": refused).
                 If f.Length > 1 AndAlso f(1) = "GNT" AndAlso fg_leggiNetFileAP = 1 Then fg_leggiNetFileAP = 2
-                If f.Length > 1 AndAlso f(1) = "DNT" AndAlso (fg_scriviNetFileAP = 1 OrElse fg_scriviNetFileAP = 5) Then fg_scriviNetFileAP += 1
+                If f.Length > 1 AndAlso f(1) = "DNT" AndAlso fg_scriviNetFileAP = 1 Then fg_scriviNetFileAP = 2
+                If f.Length > 2 AndAlso f(1) = "DNT" AndAlso fg_scriviNetFileAP = 5 Then fg_scriviNetFileAP = If(f(2) = "$", 3, 6)
                 Exit Sub
             Case "MT", "PW", "PDF", "SE" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
             Case "SF"   ' SF;channel;packets;RSSI;devices a radio channel, then SF;best channel (MDIParent1.19.vb)
