@@ -143,7 +143,7 @@ Partial Public Class ApDevice
             Dim lettura As String = LetturaAP(pre, cmd, args) : If lettura IsNot Nothing Then Return lettura   ' ApDevice.AP.vb
             If RispostaCanali(nodo, cmd, args, righe) Then Return pre & righe(0) & vbCrLf   ' per-channel settings: ApDevice.Canali.vb
             Select Case If(pre = "<000>", cmd, "")
-                Case "ND" : righe.Add(String.Join(";", "ND", Mac, Modello, "AP", Seriale, Firmware, DataFirmware, UserCode, Gruppo))
+                Case "ND" : righe.Add(String.Join(";", "ND", Mac, Modello, If(Modello.StartsWith("HD35AP"), Modello.Substring(4), "AP"), Seriale, Firmware, DataFirmware, UserCode, Gruppo))   ' its type: an HD35AP model's name without "HD35" (HD35APS: APS)
                 Case "P1" : righe.Add("P1;" & Livello)
                 Case "VI" : righe.Add("VI;" & Firmware)
                 Case "PC"   ' 1: no CFR password kept; 2: the right one; 0: a wrong one
