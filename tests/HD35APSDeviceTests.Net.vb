@@ -60,7 +60,14 @@ Partial Public Class HD35APSDeviceTests
         c = HD35AP_S.My.MyProject.Forms.FormRF_LOG_time
         Try
             c.Show()
-            Assert.Equal("15 s", c.Panel1.Controls.OfType(Of ComboBox).First().Text)
+            Dim combo() As ComboBox = c.Panel1.Controls.OfType(Of ComboBox).ToArray()
+            Assert.Equal("15 s", combo(0).Text)
+            ' The measurement interval set shows; set back to what it was, Apply sends it.
+            Assert.Equal(2, combo(5).SelectedIndex)
+            combo(5).SelectedIndex = 6
+            Premi(c.Button_Apply)
+            Gira(Function() V.SetAllED_state = -1 AndAlso c.Button_Apply.Enabled)
+            Assert.Equal("<002>LT;006", ap.Rispondi("<002>LT").Trim)
         Finally
             c.Dispose()
         End Try

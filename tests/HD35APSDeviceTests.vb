@@ -307,7 +307,7 @@ Partial Public Class HD35APSDeviceTests
     Public Sub ParseData_AReplyEndsTheWaitOfItsCommand_RefusedWith3()
         Avvia()
         V.fg_CMD_B0 = 1 : V.fg_CMD_PW = 1 : V.fg_CMD_B_u = 1 : V.fg_CMD_BU = -1 : V.fg_req_new_Clock = 1
-        Analizza("rumore" & vbCrLf & "<000>B0;7;ED;HD35EDW1NB;20000007;00AA0007;1.50;2019/06/01;SALA;PORTA;120;8;0;1;0;1;100;8760.0;0;868" & vbCrLf & "<000>PW;?" & vbCrLf & "<000>Bu;0" & vbCrLf & "<000>DA;?" & vbCrLf)
+        Analizza("rumore" & vbCrLf & "<000>B0;7;ED;HD35EDW1NB;20000007;00AA0007;1.50;2019/06/01;SALA;PORTA;120;8;0;1;0;1;100;8760.0;0;868;0" & vbCrLf & "<000>PW;?" & vbCrLf & "<000>Bu;0" & vbCrLf & "<000>DA;?" & vbCrLf)
         Assert.Equal(2, V.fg_CMD_B0)
         Assert.True(V.Info_NET(0, 7).Present)
         Assert.Equal("00AA0007", V.Info_NET(0, 7).MacAddress)

@@ -615,6 +615,12 @@ Partial Public Class MDIParent1
                                 Exit For
                             End If
                         Next
+                        ' The device took the value sent: it is the one the form compares with now.
+                        Select Case cmd
+                            Case "LT" : Variabili.Info_NET(matr, CInt(indirizzo)).Meas_Time = CStr(CInt(v0(1)))
+                            Case "LS" : Variabili.Info_NET(matr, CInt(indirizzo)).LogStatus = v0(1)
+                            Case "LM" : Variabili.Info_NET(matr, CInt(indirizzo)).LogMode = v0(1)
+                        End Select
                         ' The entry is removed only after an OK reply. Returning to state 0 then
                         ' sends the next last entry, until the list is empty.
                         list_measTime.RemoveAt(list_measTime.Count - 1)

@@ -199,7 +199,7 @@ Partial Public Class MDIParent1
                     Info_AP(matr).net_auto_time_zone = CInt(f(2))
                     Info_AP(matr).net_offset_id = CInt(f(3))
                 Case "B0", "BA"   ' B0;addr;type;model;serial;mac;firmware version;firmware date;group;user code;RF log interval;measurement
-                    ' interval (both indexes of table_RFTime);log mode;log status;error status;battery presence;percentage;life;power;frequency
+                    ' interval (both indexes of table_RFTime);log mode;log status;error status;battery presence;percentage;life;power;frequency;logical channel
                     Dim a As Integer = CInt(f(1))
                     With Info_NET(matr, a)
                         .Present = True
@@ -214,7 +214,7 @@ Partial Public Class MDIParent1
                         .UserCode = f(9)
                         .RF_Log_Time = f(10)
                         .Meas_Time = f(11) : .LogMode = f(12) : .LogStatus = f(13) : .ErrStatus = f(14)
-                        .BatteryPresence = f(15) : .BatteryPercentage = f(16) : .BatteryLife = f(17) : .Power = f(18) : .Frequency = f(19)
+                        .BatteryPresence = f(15) : .BatteryPercentage = f(16) : .BatteryLife = f(17) : .Power = f(18) : .Frequency = f(19) : .LogicalChannel = f(20)
                     End With
                     If f(2) = "AL" Then LetturaAL(a, f)
                     ' BA is the device the grid's Setup column or a setup form's Reload asked for

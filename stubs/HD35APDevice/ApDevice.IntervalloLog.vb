@@ -3,7 +3,8 @@
 ' back as that index) and is echoed; "MT;?" for an unknown device or index. After it B0/BA give
 ' the device's state: its measurement interval, log mode and log status as LT/LM/LS set them
 ' (stored as any other setting; before, the log interval, not cyclic, logging), then what no command
-' sets: no error, a battery present at 100 % for 8760.0 hours, power source 0 and 868 MHz.
+' sets: no error, a battery present at 100 % for 8760.0 hours, power source 0 and 868 MHz; last the
+' network's radio channel, as <000>SC set it (0 before).
 
 Partial Public Class ApDevice
 
@@ -17,6 +18,6 @@ Partial Public Class ApDevice
 
     Private Function CampiStato(ByVal n As Nodo) As String
         Dim pre As String = String.Format("<{0:000}>", n.Indirizzo)
-        Return ";" & String.Join(";", CInt(Val(Valore(pre & "LT", Array.IndexOf(Intervalli, n.LogSecondi).ToString))), Valore(pre & "LM", "0"), Valore(pre & "LS", "1"), "0", "1", "100", "8760.0", "0", "868")
+        Return ";" & String.Join(";", CInt(Val(Valore(pre & "LT", Array.IndexOf(Intervalli, n.LogSecondi).ToString))), Valore(pre & "LM", "0"), Valore(pre & "LS", "1"), "0", "1", "100", "8760.0", "0", "868", Valore("<000>SC", "0"))
     End Function
 End Class
