@@ -6,9 +6,7 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         V.SetED_state = -1 : V.Sub_SetED_state = 0 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
-        SetupDallaGriglia(1)
-        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
-        Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
+        Dim c As FormImposta_ED = SetupED(1)
         Try
             Assert.Equal(5.5D, c.NumUpDw_B(0).Value)   ' channel 1's upper threshold on the stand-in
             Assert.True(c.CheckBoxM_x(1).Checked)

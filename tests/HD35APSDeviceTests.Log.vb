@@ -23,9 +23,7 @@ Partial Public Class HD35APSDeviceTests
             c.Dispose()
         End Try
         V.SetED_state = -1
-        SetupDallaGriglia(1)
-        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
-        Dim e As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
+        Dim e As FormImposta_ED = SetupED(1)
         Try
             Assert.StartsWith("Ch.: 5 ", e.Label1B_13B.Text)
         Finally

@@ -17,9 +17,7 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         ConnettiTipo1()
         V.SetED_state = -1 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
-        SetupDallaGriglia(1)
-        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
-        Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
+        Dim c As FormImposta_ED = SetupED(1)
         Try
             Dim fine As Date = ap.Inizio.AddMinutes(30)
             c.DateTimePicker6B_1.Value = ap.Inizio : c.DateTimePicker6B_2.Value = ap.Inizio

@@ -6,9 +6,7 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         V.SetED_state = -1 : V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
-        SetupDallaGriglia(2)
-        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
-        Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
+        Dim c As FormImposta_ED = SetupED(2)
         Dim file As String = cartella & "registri_002.txt"
         dialoghi.NomeFile = file
         Try

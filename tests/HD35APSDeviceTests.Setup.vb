@@ -35,6 +35,13 @@ Partial Public Class HD35APSDeviceTests
         SetupDallaGriglia(f, indirizzo)
     End Sub
 
+    ''' <summary>The end device's setup window, opened from the grid's Setup column, once it is filled.</summary>
+    Private Function SetupED(indirizzo As Integer) As FormImposta_ED
+        SetupDallaGriglia(indirizzo)
+        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
+        Return Application.OpenForms.OfType(Of FormImposta_ED).First
+    End Function
+
     ''' <summary>The grid's Setup column of a device, as the user clicks it.</summary>
     Friend Shared Sub SetupDallaGriglia(f As MDIParent1, indirizzo As Integer)
         Dim g As DataGridView = f.dataGridView_Principale
@@ -243,9 +250,7 @@ Partial Public Class HD35APSDeviceTests
         Avvia()
         Connetti()
         V.SetED_state = -1
-        SetupDallaGriglia(1)
-        Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
-        Dim c As FormImposta_ED = Application.OpenForms.OfType(Of FormImposta_ED).First
+        Dim c As FormImposta_ED = SetupED(1)
         Try
             PagineNellaFinestra(c)
             ' Info page: the device's model, serial and firmware (not the designer names).
@@ -286,9 +291,7 @@ Partial Public Class HD35APSDeviceTests
                 Assert.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(testo), esiti)
             Next
             c.Close()
-            SetupDallaGriglia(1)
-            Gira(Function() Application.OpenForms.OfType(Of FormImposta_ED).Any AndAlso V.fg_load_setupED)
-            c = Application.OpenForms.OfType(Of FormImposta_ED).First
+            c = SetupED(1)
             Assert.Equal(4, c.ComboBox3B_2.SelectedIndex)
             Assert.True(c.RadioButton3B_2.Checked AndAlso c.RadioButton3B_3.Checked)
             Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(1735) & "  -  " & HD35RAP_S_EMAIL.Dizionario.StringaTesto(1737), c.Label1B_10B.Text)

@@ -9,8 +9,7 @@ Partial Public Class ApDevice
 
     Private Function RegistriModbus(ByVal pre As String, ByVal args() As String) As String
         Dim indirizzo As Integer = CInt(Val(If(args.Length > 0, args(0), "")))
-        Dim proprio As String = Nothing
-        If Not impostazioni.TryGetValue("<000>DMA", proprio) Then proprio = "1"
+        Dim proprio As String = Valore("<000>DMA", "1")
         Dim nodiLista As List(Of Nodo) = Nodi.Where(Function(n) n.Indirizzo = indirizzo OrElse indirizzo = Val(proprio)).OrderBy(Function(n) n.Indirizzo).ToList
         If nodiLista.Count = 0 AndAlso indirizzo <> Val(proprio) Then Return pre & "GRM;?" & vbCrLf
         Dim sb As New StringBuilder

@@ -35,8 +35,7 @@ Partial Public Class ApDevice
                 If args(1) <> "3" Then Vicini.Add(n)
                 righe.Add("SE;" & args(0) & ";" & args(1))
             Case "SF"
-                Dim canale As String = Nothing
-                If Not impostazioni.TryGetValue("<000>SC", canale) Then canale = LettureAP("NC")(1)
+                Dim canale As String = Valore("<000>SC", LettureAP("NC")(1))
                 Dim pacchetti As New List(Of Integer)
                 For c As Integer = 0 To CInt(Val(LettureAP("NC")(2))) - 1
                     Dim sentiti As List(Of Nodo) = If(c = Val(canale), Nodi, New List(Of Nodo))
