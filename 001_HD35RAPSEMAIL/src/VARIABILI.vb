@@ -567,12 +567,12 @@ Module Variabili
     Public Const MODEL_HD501NB2ITCV As String = "HD501NB2ITCV"
     Public Const MODEL_HD50L1NB2ITCV As String = "HD50L1NB2ITCV"
     Public Const MODEL_HD50G1NB2ITCV As String = "HD50G1NB2ITCV"
-    Public Const MODEL_HD5014bNBI2TCV As String = "HD501NBI2TCV"
-    Public Const MODEL_HD50L14bNBI2TCV As String = "HD50L1NBI2TCV"
-    Public Const MODEL_HD50G14bNBI2TCV As String = "HD50G1NBI2TCV"
-    Public Const MODEL_HD5014bNBITCV As String = "HD501NBITCV"
-    Public Const MODEL_HD50L14bNBITCV As String = "HD50L1NBITCV"
-    Public Const MODEL_HD50G14bNBITCV As String = "HD50G1NBITCV"
+    Public Const MODEL_HD5014bNBI2TCV As String = "HD5014bNBI2TCV"
+    Public Const MODEL_HD50L14bNBI2TCV As String = "HD50L14bNBI2TCV"
+    Public Const MODEL_HD50G14bNBI2TCV As String = "HD50G14bNBI2TCV"
+    Public Const MODEL_HD5014bNBITCV As String = "HD5014bNBITCV"
+    Public Const MODEL_HD50L14bNBITCV As String = "HD50L14bNBITCV"
+    Public Const MODEL_HD50G14bNBITCV As String = "HD50G14bNBITCV"
     Public Const MODEL_HD5014bNB2I2TCV As String = "HD5014bNB2I2TCV"
     Public Const MODEL_HD50L14bNB2I2TCV As String = "HD50L14bNB2I2TCV"
     Public Const MODEL_HD50G14bNB2I2TCV As String = "HD50G14bNB2I2TCV"
@@ -4133,6 +4133,7 @@ Module Variabili
         If Directory.Exists(cartella) = False Then
             Directory.CreateDirectory(cartella)
         End If
+        Return True
     End Function
 
 
