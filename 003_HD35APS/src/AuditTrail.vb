@@ -53,14 +53,14 @@ Module AuditTrail
             Cmd_str &= "DATE_TIME_DOUBLE double," & vbCrLf
             Cmd_str &= "computer VARCHAR(255)," & vbCrLf
             Cmd_str &= "user VARCHAR(255)," & vbCrLf
-            Cmd_str &= "access_point VARCHAR(10)," & vbCrLf
+            Cmd_str &= "access_point VARCHAR(255)," & vbCrLf
             Cmd_str &= "category VARCHAR(255)," & vbCrLf
             Cmd_str &= "remark VARCHAR(255)," & vbCrLf
             Cmd_str &= "old_data VARCHAR(255)," & vbCrLf
             Cmd_str &= "new_data VARCHAR(255)," & vbCrLf
-            ' The key is the OADate value alone. A second entry with the same timestamp is
-            ' rejected as a duplicate key, and the catch drops it.
-            Cmd_str &= "PRIMARY KEY (DATE_TIME_DOUBLE)) " & vbCrLf
+            ' The OADate value is indexed but not unique, so entries with the same timestamp
+            ' are all kept.
+            Cmd_str &= "KEY (DATE_TIME_DOUBLE)) " & vbCrLf
             Cmd_str &= "ENGINE = InnoDB;"
 
             Dim MySQL_cmd = New MySql.Data.MySqlClient.MySqlCommand(Cmd_str, MySQL_Connection)
@@ -195,12 +195,12 @@ Module AuditTrail
             Cmd_str &= "DATE_TIME_DOUBLE double," & vbCrLf
             Cmd_str &= "computer VARCHAR(255)," & vbCrLf
             Cmd_str &= "user VARCHAR(255)," & vbCrLf
-            Cmd_str &= "access_point VARCHAR(10)," & vbCrLf
+            Cmd_str &= "access_point VARCHAR(255)," & vbCrLf
             Cmd_str &= "category VARCHAR(255)," & vbCrLf
             Cmd_str &= "remark VARCHAR(255)," & vbCrLf
             Cmd_str &= "old_data VARCHAR(255)," & vbCrLf
             Cmd_str &= "new_data VARCHAR(255)," & vbCrLf
-            Cmd_str &= "PRIMARY KEY (DATE_TIME_DOUBLE)) " & vbCrLf
+            Cmd_str &= "KEY (DATE_TIME_DOUBLE)) " & vbCrLf
             Cmd_str &= "ENGINE = InnoDB;"
 
             Dim MySQL_cmd = New MySql.Data.MySqlClient.MySqlCommand(Cmd_str, MySQL_Connection)
@@ -271,7 +271,7 @@ Module AuditTrail
             ' Any stored row with an equal remark blocks the insert, whatever its date, user or
             ' data. @remark is bound once and used in both places. LIMIT 1 caps the insert at one
             ' row.
-            Cmd_str &= " As tmp where not exists ( select remark from hd35ap_s.audit_trail_rev2 where remark=@remark) limit 1;"
+            Cmd_str &= " As tmp where not exists ( select remark from " & str_database_name & ".audit_trail_rev2 where remark=@remark) limit 1;"
 
             Dim MySQL_cmd = New MySql.Data.MySqlClient.MySqlCommand(Cmd_str, MySQL_Connection)
             MySQL_cmd.Parameters.AddWithValue("@date_time", DATE_TIME_str)
