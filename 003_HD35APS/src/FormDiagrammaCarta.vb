@@ -55,7 +55,7 @@ Public Class FormDiagrammaCarta
 
         Dim g As Graphics = zg1.CreateGraphics()
         ' Layout runs before AxisChange so the axis ranges are computed on the final pane sizes.
-        master.SetLayout(g, PaneLayout.ExplicitRow32)
+        master.SetLayout(g, PaneLayout.SquareColPreferred)
         master.AxisChange(g)
         g.Dispose()
 
