@@ -195,6 +195,7 @@ Public Class FormEditAlarm
 
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message, NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -311,6 +312,7 @@ Public Class FormEditAlarm
                 AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message, NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
