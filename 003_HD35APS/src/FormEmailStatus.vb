@@ -79,7 +79,8 @@ Public Class FormEmailStatus
             sqlCommand.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' A failure to create or select the database returns False silently.
+            ' A failure to create or select the database shows the error and returns False.
+            MessageBox.Show(ex.Message)
             Return False
         End Try
 
