@@ -372,7 +372,7 @@ Partial Public Class FormImposta_APW
         ' still pending.
         If SetAPW_state <> -1 Then
 
-            Dim result As DialogResult = MessageBox.Show(StringaTesto(2713) & Chr(13) & Chr(10) & StringaTesto(2761), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+            Dim result As DialogResult = MessageBox.Show(StringaTesto(2713) & Chr(13) & Chr(10) & StringaTesto(2761), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
             If result = Windows.Forms.DialogResult.No Then
 
                 e.Cancel = True
