@@ -110,6 +110,7 @@ Partial Public Class FormImposta_APW
                 Case 0
                 Case Else
                     MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Button7B_1.Enabled = True
                     Exit Sub
             End Select
         End If
@@ -123,6 +124,7 @@ Partial Public Class FormImposta_APW
                 Case 0
                 Case Else
                     MessageBox.Show(StringaTesto(2742), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Button7B_1.Enabled = True
                     Exit Sub
 
             End Select
@@ -593,10 +595,10 @@ Partial Public Class FormImposta_APW
             MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button3)
             Exit Sub
         End If
-        ' This clears the same result box, label and image as the HTTP test before starting the
-        ' server test.
+        ' This clears the server result box, and the same label and image as the HTTP test, before
+        ' starting the server test.
         Me.Cursor = Cursors.WaitCursor
-        TextBoxHTTPTEST.Text = ""    'elimino il precedente risultato
+        TextBoxSERVERTEST.Text = ""    'elimino il precedente risultato
         Label77.Text = ""
         PictureBox60.Image = My.Resources.check1
         PictureBox60.Visible = False
