@@ -47,7 +47,7 @@ Partial Public Class FormImposta_ED
     Public Function LoadFrom_EmailDeviceList(_mac As String) As String
 
         If Variabili.fg_MySQL_Connect = False Then
-            Return False
+            Return ""
         End If
         Dim ris As String = ""
         Try
