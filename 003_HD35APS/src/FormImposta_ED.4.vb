@@ -289,6 +289,11 @@ Partial Public Class FormImposta_ED
             End If
         Else
 
+            If SetED_state <> -1 Then
+                MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+                Exit Sub
+            End If
+
             RichTextBox6B_1.Text = StringaTesto(2127)
             Button6B_1.Enabled = False
             Button6B_1.Image = My.Resources.delete21
@@ -317,9 +322,8 @@ Partial Public Class FormImposta_ED
 
     Sub Set_email_device_list()
 
-        ' The request is marked done before the table steps. If either table cannot be built, the
-        ' next Apply will not retry this.
-        fg_req_ED_Set_email_device_list = 1
+        ' The request is marked done only after both tables are built. If either table cannot be
+        ' built, the next Apply retries this.
 
         'costruisce tabella che accoglie elenco id e descrizione delle macchine associate ad una email
         If CreaTabella_EmailDeviceList() = False Then
@@ -330,6 +334,8 @@ Partial Public Class FormImposta_ED
         If Frm_emailsender.CreaTabella_EmailList() = False Then
             Exit Sub
         End If
+
+        fg_req_ED_Set_email_device_list = 1
 
         'aggiunge la macchin all'email in tabella email_device_list
         AddTo_EmailDeviceList(Info_NET(matr, CInt(IndirizzoSetup)).MacAddress, ComboBox4B_1.Text)
