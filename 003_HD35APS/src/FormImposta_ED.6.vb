@@ -123,10 +123,10 @@ Partial Public Class FormImposta_ED
                 If stringa <> "" Then
                     For j = 0 To ListBox3.Items.Count - 1
                         Dim stringa0 As String = ListBox3.Items(j).ToString
-                        If stringa0 = stringa Then
+                        If stringa0 = stringa OrElse (stringa0.Contains("[") AndAlso stringa.Contains("[") AndAlso stringa0.Split("["c)(1).Trim = stringa.Split("["c)(1).Trim) Then
                             ' An entry containing "[255]" never counts as already present, so that
-                            ' channel may be added more than once. Any other exact text match
-                            ' skips the item.
+                            ' channel may be added more than once. Any other match of the text
+                            ' from the first "[" on skips the item, whatever its position prefix.
                             If (ListBox3.Items(j).ToString.Contains("[255]")) Then
                             Else
                                 Trovata = True
