@@ -983,6 +983,12 @@ Public Class FormImposta_LORA
         Dim t As DialogResult = MessageBox.Show(StringaTesto(4255), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
         If t = Windows.Forms.DialogResult.Yes Then
 
+            If Not PasswordCFR21Accettata() Then Exit Sub
+            If SetLORA_state <> -1 Then
+                MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button3)
+                Exit Sub
+            End If
+
             ' Marks the reset as requested and starts it at once with state 17.
             fg_req_LORA_SetToDefault = 0
             Button_Apply.Enabled = True
