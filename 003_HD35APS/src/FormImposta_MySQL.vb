@@ -20,6 +20,12 @@ Public Class FormImposta_MySQL
                 e.Cancel = True
                 Exit Sub
             ElseIf risposta = Windows.Forms.DialogResult.Yes Then
+                ' Saving asks for the password as the Save button does; a refused password keeps the form open.
+                Button_Save_Click(Button_Save, EventArgs.Empty)
+                If fg_modifyvalue_MySQL_Manager Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
                 Button_Connect.Enabled = False
                 Save_MySQL_CurrentSession()
             End If
@@ -193,6 +199,7 @@ Public Class FormImposta_MySQL
         ' table.
         new_dataCurr_MySQL.WriteXml(DirectoryIni & "MySQL_CurrentSession.xml", XmlWriteMode.WriteSchema)
         fg_change = False
+        fg_modifyvalue_MySQL_Manager = False
 
     End Sub
 
@@ -219,6 +226,7 @@ Public Class FormImposta_MySQL
         Password_MySQL_Text = plainText
         Port_MySQL_Text = dataCurr_MySQL.Rows(0)(5).ToString
         fg_change = False
+        fg_modifyvalue_MySQL_Manager = False
     End Sub
 
     Private Sub Start_MySQL_Connection()
@@ -228,7 +236,15 @@ Public Class FormImposta_MySQL
         Try
             ' Allow User Variables lets SQL text use @variables. Convert zero datetime returns
             ' DateTime.MinValue for zero dates instead of throwing.
-            Dim connStr As String = String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text)
+            Dim csb As New MySql.Data.MySqlClient.MySqlConnectionStringBuilder()
+            csb("server") = Server_MySQL_Text
+            csb("port") = Port_MySQL_Text
+            csb("user id") = UserId_MySQL_Text
+            csb("password") = Password_MySQL_Text
+            csb("Allow User Variables") = True
+            csb("convert zero datetime") = True
+            Dim connStr As String = csb.ConnectionString
+            If MySQL_Connection IsNot Nothing Then MySQL_Connection.Dispose()
             MySQL_Connection = New MySql.Data.MySqlClient.MySqlConnection(connStr)
             MySQL_Connection.Open()
             With MDIParent1
@@ -407,6 +423,7 @@ Public Class FormImposta_MySQL
         ' Any user edit disables Connect until Save is pressed, so Connect never runs with unsaved
         ' field values.
         If fg_load Then Exit Sub
+        fg_modifyvalue_MySQL_Manager = True
         Button_Connect.Enabled = False
         Button_Save.Enabled = True
     End Sub
