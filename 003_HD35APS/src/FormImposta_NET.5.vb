@@ -465,7 +465,7 @@ Partial Public Class FormImposta_NET
 
             Return fi.FullName
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
         Return ""
     End Function
