@@ -30,6 +30,11 @@ Public Class FormImposta_RE
                 e.Cancel = True                             ' Annullamento chiusura Form
                 Exit Sub
             ElseIf data = Windows.Forms.DialogResult.Yes Then
+                If SetRE_state <> -1 Then
+                    MessageBox.Show(StringaTesto(2713), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+                    e.Cancel = True                         ' Annullamento chiusura Form
+                    Exit Sub
+                End If
                 Button_Apply.Enabled = False                                        ' salva nuove impostazioni
                 SetRE_state = 0
 
