@@ -75,6 +75,7 @@ Public Class FormInstrumentsManagement
         Try
             Dt_Source_Instrument = Read_DataBase_Instrument_cfr21_MySQL()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End Try
 
@@ -182,6 +183,7 @@ Public Class FormInstrumentsManagement
             Dim sqlBuilder As New MySql.Data.MySqlClient.MySqlCommandBuilder(MySQL_dataAdapter)
             MySQL_dataAdapter.Fill(Read_DataBase_Instrument_cfr21_MySQL)
         Catch ex As MySql.Data.MySqlClient.MySqlException
+            Throw
         End Try
 
         Return Read_DataBase_Instrument_cfr21_MySQL
@@ -324,9 +326,11 @@ Public Class FormInstrumentsManagement
 
                         End With
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
             End Select
         Catch ex As Exception
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
     Private Function Disattiva_cfr21_dispositivo() As Boolean
