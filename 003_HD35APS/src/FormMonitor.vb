@@ -120,6 +120,7 @@ Public Class FormMonitor
             myPane.XAxis.Title.Text = ""
             myPane.XAxis.Title.IsVisible = False
             Dim g As Graphics = CreateGraphics()
+            g.Dispose()
             myPane.XAxis.Type = AxisType.Date
             myPane.XAxis.Scale.Format = "yyyy" & SeparatoreData & "MM" & SeparatoreData & "dd" & vbCrLf & "HH" & SeparatoreOre & "mm" & SeparatoreOre & "ss"
             myPane.XAxis.Scale.MajorUnit = DateUnit.Minute
