@@ -458,14 +458,14 @@ Public Class FormQueryMySQL
                                             ' The key is the slot name at position m, so it
                                             ' follows the slot and not the label. Skipped slots
                                             ' leave gaps, but later slots keep their own keys.
-                                            tn = treeViewMySQL.Nodes(listDB(k)).Nodes(j).Nodes.Add(stringaMisureMySQL(m), Misure(m), 6, 7)
+                                            tn = treeViewMySQL.Nodes(listDB(k)).Nodes(k_name).Nodes.Add(stringaMisureMySQL(m), Misure(m), 6, 7)
                                         End If
                                     Next
                                 Else
                                     ' With no slot information at all, every slot name is added as
                                     ' both key and text.
                                     For m = 0 To stringaMisureMySQL.Count - 1
-                                        tn = treeViewMySQL.Nodes(listDB(k)).Nodes(j).Nodes.Add(stringaMisureMySQL(m), stringaMisureMySQL(m), 6, 7)
+                                        tn = treeViewMySQL.Nodes(listDB(k)).Nodes(k_name).Nodes.Add(stringaMisureMySQL(m), stringaMisureMySQL(m), 6, 7)
                                     Next
                                 End If
                             End If
@@ -620,7 +620,7 @@ Public Class FormQueryMySQL
                     Label1B_8B0.Text = " - "
                 End Try
 
-                ap_info_name = e_node.Text
+                ap_info_name = e_node.Text.Split("[")(0).Trim
                 ap_info_name = ap_info_name.ToLowerInvariant.Replace("ed_", "info_")
                 Try
                     dam = New MySqlDataAdapter("SELECT * FROM " & ap_name & "." & ap_info_name & " ORDER BY DATE_TIME DESC LIMIT 1", MySQL_Connection)
@@ -723,7 +723,7 @@ Public Class FormQueryMySQL
                     Label1B_8B0.Text = " - "
                 End Try
 
-                ap_info_name = e_node.Parent.Text
+                ap_info_name = e_node.Parent.Text.Split("[")(0).Trim
                 ap_info_name = ap_info_name.ToLowerInvariant.Replace("ed_", "info_")
                 Try
                     dam = New MySqlDataAdapter("SELECT * FROM " & ap_name & "." & ap_info_name & " ORDER BY DATE_TIME DESC LIMIT 1", MySQL_Connection)
@@ -1254,6 +1254,9 @@ Public Class FormQueryMySQL
 
         TS_PlayQuery.Enabled = False
 
+        For Each tp As Control In TabPage
+            tp.Dispose()
+        Next
         TabControl2.TabPages.Clear()
         Dim query As String = TextBox_Query.Text
         BackgroundWorker1.RunWorkerAsync(query)
@@ -1426,8 +1429,7 @@ Public Class FormQueryMySQL
         saveFileDialog1.InitialDirectory = DirectoryDati
         saveFileDialog1.Filter = "SQL Files|*.sql|All Files|*.*"
 
-        saveFileDialog1.ShowDialog()
-        If saveFileDialog1.FileName <> "" Then
+        If saveFileDialog1.ShowDialog() = DialogResult.OK AndAlso saveFileDialog1.FileName <> "" Then
             File.WriteAllText(saveFileDialog1.FileName, Me.TextBox_Query.Text)
         End If
     End Sub
