@@ -37,6 +37,7 @@ Partial Class FormReport_AlarmList
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 450)
+        Me.Controls.Add(Me.ReportViewer1)
         Me.Name = "FormReport_AlarmList"
         Me.Text = "FormReport_AlarmList"
         Me.ResumeLayout(False)
