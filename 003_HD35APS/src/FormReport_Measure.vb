@@ -228,6 +228,8 @@ Public Class FormReport_Measure
                 ' so the report must read them from the first row.
                 tmp_dataTable.Rows(0)("path1") = path1
                 tmp_dataTable.Rows(0)("image1") = br.ReadBytes(br.BaseStream.Length)
+                br.Close()
+                fs.Close()
 
                 tmp_dataTable.Rows(0)("title_1") = header_row_0_header
                 tmp_dataTable.Rows(0)("title_2") = StringaTesto(3490) & " " & Info_USER.firstname & " " & Info_USER.surname & " [ " & Info_USER.login & " ]"
