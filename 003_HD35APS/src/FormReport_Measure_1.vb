@@ -162,7 +162,7 @@ Public Class FormReport_Measure_1
             .Columns.Add("footer_1")
 
             .Columns.Add("path1")
-            .Columns.Add("image1")
+            .Columns.Add("image1", GetType(Byte()))
 
 
             .Columns.Add("image_chart_01")
@@ -395,6 +395,7 @@ Public Class FormReport_Measure_1
                 ' The whole logo file is read into row 0. CInt throws OverflowException for a file
                 ' longer than Integer.MaxValue bytes.
                 dt.Rows(0)("image1") = br.ReadBytes(CInt(br.BaseStream.Length))
+                br.Close()
 
 
                 dt.Rows(0)("title_1") = "row 0"
