@@ -20,7 +20,8 @@ Public Class FormSetupScaricoDati
                 e.Cancel = True
                 Exit Sub
             ElseIf risp = Windows.Forms.DialogResult.Yes Then
-                SalvaConfigurazione()
+                Button_1_Click(button_1, EventArgs.Empty)
+                If fg_change Then e.Cancel = True
             ElseIf risp = Windows.Forms.DialogResult.No Then
             End If
         End If
@@ -77,7 +78,7 @@ Public Class FormSetupScaricoDati
         ' the time from DateTimePicker2.
         startRN_FromDate = String.Format("{0:0000}", dataRif.Year).Substring(2) & String.Format("{0:00}", dataRif.Month) & String.Format("{0:00}", dataRif.Day) & String.Format("{0:00}", oraRif.Hour) & String.Format("{0:00}", oraRif.Minute) _
             & String.Format("{0:00}", oraRif.Second)
-        SaveKeyRegister(startMinimized, startWithProg, speedRN, startRNFrom, startRN_FromDate, MDIParent1.m_comboDeviceList.Text)
+        If Not SaveKeyRegister(startMinimized, startWithProg, speedRN, startRNFrom, startRN_FromDate, MDIParent1.m_comboDeviceList.Text) Then Exit Sub
         ' Any edit disables Start. It is re-enabled after saving only when statoConnessione is 2.
         If statoConnessione = 2 Then
             ScaricodatiToolStripMenuItem.Enabled = True
@@ -154,6 +155,7 @@ Public Class FormSetupScaricoDati
             x = txt.Split(vbCr)
             For i As Integer = 0 To x.Length - 1
                 x(i) = x(i).Trim
+                If x(i).Length = 0 Then Continue For
                 Dim parolachiave() As String
                 ' Only the text between the first and second "=" is kept as the value.
                 parolachiave = x(i).Split("=")
