@@ -381,7 +381,7 @@ Partial Public Class FormSetup_Alarm
                     If CHILDLIST1(jj1).Name.ToLowerInvariant.StartsWith("email") = True Then
                         app_NODE += ";4;"
                     End If
-                    If CHILDLIST1(jj1).Name.ToLowerInvariant.StartsWith("software") = True Then
+                    If CHILDLIST1(jj1).Name.ToLowerInvariant.StartsWith("software") = True AndAlso CHILDLIST1(jj1).Name.ToLowerInvariant.StartsWith("software_email") = False Then
                         app_NODE += ";5;"
                     End If
                     If CHILDLIST1(jj1).Name.ToLowerInvariant.StartsWith("software_email") = True Then
