@@ -134,10 +134,10 @@ Public Class FormSetup_User
             Dim reader As MySqlDataReader = mysql_cmd.ExecuteReader()
 
             Do While reader.Read()
-                ' Names are lowercased before the prefix test, so "AP_x" is kept and stored as
-                ' "ap_x".
-                Dim sd As String = reader.Item(0).ToString().ToLowerInvariant()
-                If (sd.Trim().StartsWith("ap_")) Then
+                ' Names are lowercased only for the prefix test, so "AP_x" is kept and stored as
+                ' "AP_x".
+                Dim sd As String = reader.Item(0).ToString()
+                If (sd.Trim().ToLowerInvariant().StartsWith("ap_")) Then
                     listDB.Add(sd)
                 End If
             Loop
@@ -157,6 +157,7 @@ Public Class FormSetup_User
         Try
             If listDB.Count > 0 Then
                 For i As Integer = 0 To listDB.Count - 1
+                    Try
 
                     listTABLES.Clear()
 
@@ -208,7 +209,9 @@ Public Class FormSetup_User
                             End If
                         Next
                     End If
+                    Catch dbEx As Exception
 
+                    End Try
                 Next i
             End If
 
@@ -266,10 +269,11 @@ Public Class FormSetup_User
                         ' Read again.
                         Exit Do
                     Catch myException As System.Exception
-
+                        Exit Do
                     End Try
                 End If
             Loop
+            If Not reader.IsClosed Then reader.Close()
 
             ' ReDim takes the upper bound, so 3 rows give 4 slots, indices 0 to 3. If no members
             ' table was found, the DataSet has no table, Tables(0) throws, and the outer Catch
