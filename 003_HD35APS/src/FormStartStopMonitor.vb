@@ -269,13 +269,13 @@ Partial Public Class FormStartStopMonitor
             End If
 
             i = 0
-            ' Row i comes from formMonitor(i); M is only closed. MdiChildren returns an array, so
+            ' Row i comes from the live child M, which is then closed. MdiChildren returns an array, so
             ' closing M does not disturb the loop.
             For Each M As FormMonitor In Me.MdiChildren
 
-                boundsChildForm(i) = formMonitor(i).Bounds
-                stringSplit(i) = formMonitor(i).Name
-                splitDist(i) = formMonitor(i).SplitContainer1.SplitterDistance.ToString
+                boundsChildForm(i) = M.Bounds
+                stringSplit(i) = M.Name
+                splitDist(i) = M.SplitContainer1.SplitterDistance.ToString
 
                 i += 1
                 M.Close()
