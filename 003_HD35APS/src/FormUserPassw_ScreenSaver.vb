@@ -259,6 +259,9 @@ Public Class FormUserPassw_ScreenSaver
 
         Catch ex As MySqlException
 
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Nothing
+
         End Try
 
         Return dt
@@ -279,6 +282,10 @@ Public Class FormUserPassw_ScreenSaver
                 Return str
 
             End If
+        End If
+
+        If dt Is Nothing Then
+            Return str
         End If
 
         Dim pasw As String = Cripta_password(_pasw)
