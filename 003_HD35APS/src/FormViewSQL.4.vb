@@ -323,9 +323,9 @@ Partial Public Class FormViewSQL
             dataReader.Close()
 
             treeViewMySQL.Nodes.Clear()
-            ' The matching EndUpdate is at the end of PopulateBaseNodes.
-            treeViewMySQL.BeginUpdate()
             If listDB.Count > 0 Then
+                ' The matching EndUpdate is at the end of PopulateBaseNodes.
+                treeViewMySQL.BeginUpdate()
 
                 Dim MyNode As TreeNode
                 Dim tn_ptr As TreeNode()
