@@ -174,10 +174,10 @@ Partial Public Class FormViewSQL
         ' already has.
         With zg1.GraphPane.XAxis.Scale
             Select Case scale
-                ' Scale 0 uses the same 5-minute major step as scale 1.
+                ' Scale 0 uses a 2-minute major step.
                 Case 0 ' 2 minuti
                     .MajorUnit = DateUnit.Minute
-                    .MajorStep = 5 'Minute
+                    .MajorStep = 2 'Minute
                     .MinorStep = 1 ' Second  
                 Case 1 ' 5 minuti
                     .MajorUnit = DateUnit.Minute
