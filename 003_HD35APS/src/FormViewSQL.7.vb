@@ -139,7 +139,7 @@ Partial Public Class FormViewSQL
                                                 ' gives "x".
                                                 Dim mac_tmp() = childNodes_second_level(t2).Name.Split("_")
                                                 Dim mac = childNodes_second_level(t2).Name.Replace(mac_tmp(0) & "_", "")
-                                                Variabili.sql_query = Variabili.sql_query + "select * from lnode_AP(i).Name where MacAddress=" + mac + vbCrLf
+                                                Variabili.sql_query = Variabili.sql_query + "select * from " + childNodes_first_level(t1).Name + ".infonet where MacAddress='" + mac + "'" + vbCrLf
                                             End If
                                             If fg_cercaDati = True Then
                                                 ' With fg_cercaDati set, the date range is dropped
@@ -482,7 +482,7 @@ Partial Public Class FormViewSQL
                             cb = New MySqlCommandBuilder(da)
 
                             Try
-                                Dim nome_oggetto_datagrid As String = e.Parent.Parent.Name & "-" & e.Parent.Name
+                                Dim nome_oggetto_datagrid As String = e.Parent.Name & "-" & elenco_tabelle(tab).Replace(".", "-")
 
                                 mySqlDataAdapter_alarm.Fill(dsLocal, nome_oggetto_datagrid)
 
@@ -569,7 +569,7 @@ Partial Public Class FormViewSQL
                             ' text record only and is not run here.
                             Dim mac_tmp() = e.Text.Split("[")
                             Dim mac = mac_tmp(0).Trim.ToLowerInvariant.Replace("ed_", "")
-                            Variabili.sql_query = Variabili.sql_query + "select * from " + e.Parent.Text + ".infonet where MacAddress=" + mac + vbCrLf
+                            Variabili.sql_query = Variabili.sql_query + "select * from " + e.Parent.Text + ".infonet where MacAddress='" + mac + "'" + vbCrLf
                         End If
 
                         'aggiungo " and type = 'm' or type = 'b'" per evitare di velocizzare il marker
@@ -1229,7 +1229,7 @@ Partial Public Class FormViewSQL
             End Select
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
