@@ -109,7 +109,7 @@ Partial Public Class FormViewSQL
                                                 ' only the leading one, so "AB_12AB_3" gives "123".
                                                 Dim macAddressString = Array_net(z).Name.Replace(sSplit1(0) & "_", "")
 
-                                                sql_query &= "select * from lnode_AP(i).Name where MacAddress=" & macAddressString & vbCrLf
+                                                sql_query &= "select * from " & Array_nodo(P).Name & ".infonet where MacAddress='" & macAddressString & "'" & vbCrLf
                                             End If
                                             ' fg_cercaDati swaps the range query for the newest
                                             ' single row with a fixed column list, MEAS_1 to
@@ -135,7 +135,7 @@ Partial Public Class FormViewSQL
                                                 ' [x]-measure".
                                                 Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                 TabName1 &= "-" & "measure"
-                                                daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                daMeas.Fill(ds_stat, TabName1)
                                             Catch ex As Exception
 
                                             End Try
@@ -178,7 +178,7 @@ Partial Public Class FormViewSQL
                                                             Try
                                                                 Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                                 TabName1 &= "-" & Array_K(K1).Name.Trim & "-low_alarm"
-                                                                daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                                daMeas.Fill(ds_stat, TabName1)
                                                             Catch ex As Exception
 
                                                             End Try
@@ -213,7 +213,7 @@ Partial Public Class FormViewSQL
 
                                                                 Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                                 TabName1 &= "-" & Array_K(K1).Name.Trim & "-high_alarm"
-                                                                daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                                daMeas.Fill(ds_stat, TabName1)
                                                             Catch ex As Exception
 
                                                             End Try
@@ -242,7 +242,7 @@ Partial Public Class FormViewSQL
                                                         Try
                                                             Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                             TabName1 &= "-" & Array_K(K1).Name.Trim & "-underflow_table"
-                                                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                            daMeas.Fill(ds_stat, TabName1)
                                                         Catch ex As Exception
 
                                                         End Try
@@ -272,7 +272,7 @@ Partial Public Class FormViewSQL
                                                         Try
                                                             Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                             TabName1 &= "-" & Array_K(K1).Name.Trim & "-notdef_table"
-                                                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                            daMeas.Fill(ds_stat, TabName1)
                                                         Catch ex As Exception
 
                                                         End Try
@@ -302,7 +302,7 @@ Partial Public Class FormViewSQL
                                                         Try
                                                             Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                             TabName1 &= "-" & Array_K(K1).Name.Trim & "-overflow_table"
-                                                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                            daMeas.Fill(ds_stat, TabName1)
                                                         Catch ex As Exception
 
                                                         End Try
@@ -331,7 +331,7 @@ Partial Public Class FormViewSQL
                                                         Try
                                                             Dim TabName1 = e.Name & "-" & T.Replace(".", "-")
                                                             TabName1 &= "-" & Array_K(K1).Name.Trim & "-error_table"
-                                                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                                                            daMeas.Fill(ds_stat, TabName1)
                                                         Catch ex As Exception
 
                                                         End Try
@@ -390,8 +390,8 @@ Partial Public Class FormViewSQL
                             da = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                             cb = New MySqlCommandBuilder(da)
                             Try
-                                Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name
-                                daMeas.Fill(New DataSet(e.Text), TabName1)
+                                Dim TabName1 = e.Parent.Name & "-" & TabInfoName(i).Replace(".", "-")
+                                daMeas.Fill(ds_stat, TabName1)
                             Catch ex As Exception
 
                             End Try
@@ -467,13 +467,13 @@ Partial Public Class FormViewSQL
 
                             ' The MAC lookup reads table infonet in the schema given by the parent
                             ' node's text.
-                            sql_query &= "select * from " & e.Parent.Text & ".infonet where MacAddress=" & macAddress & vbCrLf
+                            sql_query &= "select * from " & e.Parent.Text & ".infonet where MacAddress='" & macAddress & "'" & vbCrLf
                         End If
 
                         ' This replacement comes after the range query was added to
                         ' ElencoDelleQuery and sql_query. With Ck_Alarm_ASYNC unchecked, the
                         ' recorded text is therefore not the query actually run.
-                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                         If fg_cercaDati = True Then
                             r = "DATE_TIME,DATE_DOUBLE,MEAS_1,MEAS_2,MEAS_3,MEAS_4,MEAS_5,MEAS_6,MEAS_7,MEAS_8,MEAS_9,MEAS_10,MEAS_11,MEAS_12"
@@ -491,7 +491,7 @@ Partial Public Class FormViewSQL
                             ' "<root>-<schema>-ed_abc-measure".
                             Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                             TabName1 &= "-" & "measure"
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
                         Catch ex As Exception
 
                         End Try
@@ -499,7 +499,7 @@ Partial Public Class FormViewSQL
                         ' and no alarm, underflow, notdef, overflow or error tables are queried.
                         ' Level 0 has no such early return and still runs them over the date
                         ' range.
-                        If fg_cercaDati = True Then Return New DataSet(e.Text)
+                        If fg_cercaDati = True Then Return ds_stat
                         'END TABLE MEASURE
 
                         If fg_alarm_LOW_marker Then
@@ -522,7 +522,7 @@ Partial Public Class FormViewSQL
                                         ' With Ck_Alarm_ASYNC unchecked, this type-filtered form
                                         ' replaces the plain flag query for each channel. The same
                                         ' swap is repeated for every flag type at this level.
-                                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
                                         daMeas = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                                         cbMeas = New MySqlCommandBuilder(daMeas)
                                         da = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
@@ -531,7 +531,7 @@ Partial Public Class FormViewSQL
                                         Try
                                             Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                                             TabName1 &= "-" & Array_nodo(K1).Name.Trim & "-low_alarm"
-                                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                                            daMeas.Fill(ds_stat, TabName1)
                                         Catch ex As Exception
 
                                         End Try
@@ -555,7 +555,7 @@ Partial Public Class FormViewSQL
                                         Dim id_nodo = CInt(s)
                                         Dim ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_2"
                                         Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                                         daMeas = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                                         cbMeas = New MySqlCommandBuilder(daMeas)
@@ -566,7 +566,7 @@ Partial Public Class FormViewSQL
                                         Try
                                             Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                                             TabName1 &= "-" & Array_nodo(K1).Name.Trim & "-high_alarm"
-                                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                                            daMeas.Fill(ds_stat, TabName1)
                                         Catch ex As Exception
 
                                         End Try
@@ -589,7 +589,7 @@ Partial Public Class FormViewSQL
                                     Dim id_nodo = CInt(s)
                                     Dim ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_3"
                                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                                     daMeas = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                                     cbMeas = New MySqlCommandBuilder(daMeas)
@@ -600,7 +600,7 @@ Partial Public Class FormViewSQL
                                         Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                                         TabName1 &= "-" & Array_nodo(K1).Name.Trim & "-underflow_table"
 
-                                        daMeas.Fill(New DataSet(e.Text), TabName1)
+                                        daMeas.Fill(ds_stat, TabName1)
 
                                     Catch ex As Exception
 
@@ -623,7 +623,7 @@ Partial Public Class FormViewSQL
                                     Dim id_nodo = CInt(s)
                                     Dim ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_4"
                                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                                     daMeas = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                                     cbMeas = New MySqlCommandBuilder(daMeas)
@@ -634,7 +634,7 @@ Partial Public Class FormViewSQL
                                         Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                                         TabName1 &= "-" & Array_nodo(K1).Name.Trim & "-notdef_table"
 
-                                        daMeas.Fill(New DataSet(e.Text), TabName1)
+                                        daMeas.Fill(ds_stat, TabName1)
 
                                     Catch ex As Exception
 
@@ -658,7 +658,7 @@ Partial Public Class FormViewSQL
                                     Dim id_nodo = CInt(s)
                                     Dim ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_5"
                                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                                     daMeas = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                                     cbMeas = New MySqlCommandBuilder(daMeas)
@@ -668,7 +668,7 @@ Partial Public Class FormViewSQL
                                     Try
                                         Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                                         TabName1 &= "-" & Array_nodo(K1).Name.Trim & "-overflow_table"
-                                        daMeas.Fill(New DataSet(e.Text), TabName1)
+                                        daMeas.Fill(ds_stat, TabName1)
                                     Catch ex As Exception
 
                                     End Try
@@ -691,7 +691,7 @@ Partial Public Class FormViewSQL
                                     Dim id_nodo = CInt(s)
                                     Dim ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_6"
                                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 and (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                                     daMeas = New MySqlDataAdapter(Tab_Query, MySQL_View_Connection)
                                     cbMeas = New MySqlCommandBuilder(daMeas)
@@ -701,7 +701,7 @@ Partial Public Class FormViewSQL
                                     Try
                                         Dim TabName1 = e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                                         TabName1 &= "-" & Array_nodo(K1).Name.Trim & "-error_table"
-                                        daMeas.Fill(New DataSet(e.Text), TabName1)
+                                        daMeas.Fill(ds_stat, TabName1)
                                     Catch ex As Exception
 
                                     End Try
@@ -734,7 +734,7 @@ Partial Public Class FormViewSQL
                     End If
                     ' As at level 2, the query is replaced after it was recorded, so the recorded
                     ' and executed texts differ when Ck_Alarm_ASYNC is unchecked.
-                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                     If fg_cercaDati = True Then
                         s = e.Name.Replace("MEAS_", "")
@@ -752,7 +752,7 @@ Partial Public Class FormViewSQL
                     Try
                         Dim TabName1 = e.Parent.Parent.Parent.Name & "-" & e.Parent.Parent.Name & "-" & e.Parent.Name
                         TabName1 &= "-" & "measure"
-                        daMeas.Fill(New DataSet(e.Text), TabName1)
+                        daMeas.Fill(ds_stat, TabName1)
                     Catch ex As Exception
 
                     End Try
@@ -763,7 +763,7 @@ Partial Public Class FormViewSQL
                         Dim id_nodo_low = CInt(s)
                         Dim ALARM_LOW_STRING = "E" & String.Format("{0:00}", id_nodo_low) & "_1"
                         Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_LOW_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_LOW_STRING & " = 1 AND type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_LOW_STRING & " = 1 AND (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                         ' In fg_cercaDati mode each block at this level is overwritten with the
                         ' same latest-row query. Every low, high, underflow, notdef, overflow and
@@ -784,7 +784,7 @@ Partial Public Class FormViewSQL
                             ' example "<root>-<schema>-<net>-MEAS_6-low_alarm".
                             Dim TabName1 = e.Parent.Parent.Parent.Name & "-" & e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                             TabName1 &= "-" & "low_alarm"
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
                         Catch ex As Exception
 
                         End Try
@@ -796,7 +796,7 @@ Partial Public Class FormViewSQL
                         Dim id_nodo_high = CInt(s)
                         Dim ALARM_HIGH_STRING = "E" & String.Format("{0:00}", id_nodo_high) & "_2"
                         Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_HIGH_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_HIGH_STRING & " = 1 AND type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                        If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_HIGH_STRING & " = 1 AND (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                         If fg_cercaDati = True Then
                             s = e.Name.Replace("MEAS_", "")
@@ -811,7 +811,7 @@ Partial Public Class FormViewSQL
                         Try
                             Dim TabName1 = e.Parent.Parent.Parent.Name & "-" & e.Parent.Parent.Name & "-" & e.Parent.Name & "-" & e.Name
                             TabName1 &= "-" & "high_alarm"
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
                         Catch ex As Exception
 
                         End Try
@@ -826,7 +826,7 @@ Partial Public Class FormViewSQL
                     Dim ALARM_BAR_N_STRING As String = "E" & String.Format("{0:00}", id_nodo) & "_3"
 
                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                     If fg_cercaDati = True Then
                         s = e.Name.Replace("MEAS_", "")
@@ -850,7 +850,7 @@ Partial Public Class FormViewSQL
                         daMeas.Fill(DS_SUPPORT, TabName1)
 
                         If DS_SUPPORT.Tables(TabName1).Rows.Count > 0 Then
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
                         End If
                     Catch ex As Exception
 
@@ -863,7 +863,7 @@ Partial Public Class FormViewSQL
                     ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_4"
 
                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                     If fg_cercaDati = True Then
                         s = e.Name.Replace("MEAS_", "")
@@ -881,7 +881,7 @@ Partial Public Class FormViewSQL
                         DS_SUPPORT.Tables.Clear()
                         daMeas.Fill(DS_SUPPORT, TabName1)
                         If DS_SUPPORT.Tables(TabName1).Rows.Count > 0 Then
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
 
                         End If
 
@@ -896,7 +896,7 @@ Partial Public Class FormViewSQL
                     ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_5"
 
                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                     If fg_cercaDati = True Then
                         s = e.Name.Replace("MEAS_", "")
@@ -915,7 +915,7 @@ Partial Public Class FormViewSQL
                         DS_SUPPORT.Tables.Clear()
                         daMeas.Fill(DS_SUPPORT, TabName1)
                         If DS_SUPPORT.Tables(TabName1).Rows.Count > 0 Then
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
 
                         End If
 
@@ -929,7 +929,7 @@ Partial Public Class FormViewSQL
                     ALARM_BAR_N_STRING = "E" & String.Format("{0:00}", id_nodo) & "_6"
 
                     Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
-                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND type = 'm' or type = 'b' and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
+                    If Ck_Alarm_ASYNC.Checked = False Then Tab_Query = "SELECT " & r & " FROM " & Table_Measure & " WHERE " & ALARM_BAR_N_STRING & " = 1 AND (type = 'm' or type = 'b') and DATE_TIME BETWEEN " & From_DateMySQL & " AND " & To_DateMySQL & " ORDER BY DATE_TIME;"
 
                     If fg_cercaDati = True Then
                         s = e.Name.Replace("MEAS_", "")
@@ -947,7 +947,7 @@ Partial Public Class FormViewSQL
                         DS_SUPPORT.Tables.Clear()
                         daMeas.Fill(DS_SUPPORT, TabName1)
                         If DS_SUPPORT.Tables(TabName1).Rows.Count > 0 Then
-                            daMeas.Fill(New DataSet(e.Text), TabName1)
+                            daMeas.Fill(ds_stat, TabName1)
                         End If
 
                     Catch ex As Exception
@@ -960,7 +960,7 @@ Partial Public Class FormViewSQL
 
         End Try
 
-        Return New DataSet(e.Text)
+        Return ds_stat
 
     End Function
 
