@@ -281,7 +281,7 @@ Partial Public Class FormViewSQL
 
                         ' The pane's visibility, title and scales were changed for the images.
                         ' nodeSelect is handed back to BackgroundWorker4. RunWorkerAsync throws if
-                        ' that worker is busy, and the Catch below swallows it.
+                        ' that worker is busy, and the Catch below reports it.
                         zg1.Refresh()
                         fg_newNodeSelect = True
                         ToolStripRefresh.Image = My.Resources.Resources.recycle1
@@ -289,7 +289,13 @@ Partial Public Class FormViewSQL
 
                     End If
                 Catch ex As Exception
-
+                    If Not BackgroundWorker4.IsBusy Then
+                        zg1.Refresh()
+                        fg_newNodeSelect = True
+                        ToolStripRefresh.Image = My.Resources.Resources.recycle1
+                        BackgroundWorker4.RunWorkerAsync(nodeSelect)
+                    End If
+                    MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
             Catch ex As Exception
 
@@ -388,7 +394,7 @@ Partial Public Class FormViewSQL
 
                     For Each row As DataGridViewRow In pippo(i).Rows
                         For Each cell As DataGridViewCell In row.Cells
-                            Dim cellPdf As New PdfPCell(New Phrase(cell.Value.ToString(), fontfont))
+                            Dim cellPdf As New PdfPCell(New Phrase(Convert.ToString(cell.Value), fontfont))
                             table(i).AddCell(cellPdf)
                         Next
                     Next
@@ -513,7 +519,8 @@ Partial Public Class FormViewSQL
                             cellImage.PaddingBottom = 10
                             table2.AddCell(cellImage)
                         Catch ex As Exception
-
+                            table2.AddCell("")
+                            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         End Try
                     Else
                         Dim img_empty = iTextSharp.text.Image.GetInstance(Variabili.Image_StreamWhite)
@@ -868,6 +875,10 @@ Partial Public Class FormViewSQL
             End Using
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If report_name <> "" AndAlso File.Exists(Variabili.DirectoryIni & report_name) Then
+                File.Delete(Variabili.DirectoryIni & report_name)
+            End If
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
 
