@@ -89,6 +89,7 @@ Public Class Form_Alarm_Template
             sqlCreate.Parameters.AddWithValue("@template", str)
             sqlCreate.ExecuteNonQuery()
         Catch ex As MySqlException
+            Throw
         End Try
     End Sub
 
@@ -112,6 +113,7 @@ Public Class Form_Alarm_Template
             sqlCreate.Parameters.AddWithValue("@id", Lb_ID.Items(indx))
             sqlCreate.ExecuteNonQuery()
         Catch ex As MySqlException
+            Throw
         End Try
     End Sub
 
@@ -152,7 +154,13 @@ Public Class Form_Alarm_Template
         Dim new_template As String = ControlloCaratteriSpeciali(Me.Tb_NewTemplate.Text)
         If VerificaNomeEmail(new_template) Then
             Me.Lb_AllTemplate.Items.Add(new_template)
-            SaveAlarm_Template_FromDatabase(new_template)
+            Try
+                SaveAlarm_Template_FromDatabase(new_template)
+            Catch ex As MySqlException
+                MessageBox.Show(ex.Message, NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                LoadAlarm_Template_FromDatabase()
+                Exit Sub
+            End Try
             ' The reload rebuilds both lists from the table, so Lb_ID gets the auto_increment id
             ' of the new row and stays aligned with Lb_AllTemplate.
             LoadAlarm_Template_FromDatabase()
@@ -191,7 +199,12 @@ Public Class Form_Alarm_Template
 
                     ' Must run before the RemoveAt calls, since it reads the row id from Lb_ID at
                     ' the same index.
-                    DeleteAlarm_Template_FromDatabase(str_delete, i)
+                    Try
+                        DeleteAlarm_Template_FromDatabase(str_delete, i)
+                    Catch ex As MySqlException
+                        MessageBox.Show(ex.Message, NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        Exit Sub
+                    End Try
 
                     Me.Lb_AllTemplate.Items.RemoveAt(i)
                     Me.Lb_ID.Items.RemoveAt(i)
