@@ -174,10 +174,12 @@ Public Class Form_DragDrop
             End If
 
 
-            ' Slot 0 of both arrays always holds the grid window, even when no MDI child exists,
+            ' Slot 0 of both arrays is reserved for the grid window, even when no MDI child exists,
             ' so the file starts with the record CaricoTavola reads first.
-            rectarray(0) = NewMDIChildDatagridView.Bounds
-            formarray(0) = NewMDIChildDatagridView.Name
+            If NewMDIChildDatagridView IsNot Nothing Then
+                rectarray(0) = NewMDIChildDatagridView.Bounds
+                formarray(0) = NewMDIChildDatagridView.Name
+            End If
             If cnt > 0 Then
                 ' Plan windows are read from NewMDIChild by slot, not from MdiChildren, so the
                 ' file order follows slot order.
@@ -269,6 +271,10 @@ Public Class Form_DragDrop
         Dim n As Integer = 0
         For Each lb As Label In lbl1
             If CType(sender, Label).Equals(lb) Then
+                If (e.Button = Windows.Forms.MouseButtons.None) Then
+                    MovingLblOldX = e.X
+                    MovingLblOldY = e.Y
+                End If
                 If IsDragging Then
 
                     If (e.Button = Windows.Forms.MouseButtons.None) Then
@@ -341,6 +347,10 @@ Public Class Form_DragDrop
         ' dataGridView1 row for the same tile.
         For Each pnl As Panel In pnl1
             If CType(sender, Panel).Equals(pnl) Then
+                If (e.Button = Windows.Forms.MouseButtons.None) Then
+                    MovingPnlOldX = e.X
+                    MovingPnlOldY = e.Y
+                End If
                 If IsDragging Then
 
                     ' While no button is held, the pointer offset inside the tile is recorded;
@@ -396,14 +406,16 @@ Public Class Form_DragDrop
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView1.CellDoubleClick
         If e.RowIndex >= 0 Then
             lbl1(e.RowIndex).BackColor = Color.Yellow
-            ' Controls.Add reparents the tile and removes it from whatever window held it, so a
-            ' tile lives in one plan window at a time. BringToFront keeps it above the background
-            ' PictureBox.
-            NewMDIChild(currentFormFocused).Controls.Add(pnl1(e.RowIndex))
-            pnl1(e.RowIndex).BringToFront()
-            ' Cells 1 and 2 record which window now holds the tile.
-            dataGridView1.Rows(e.RowIndex).Cells(1).Value = NewMDIChild(currentFormFocused).Name
-            dataGridView1.Rows(e.RowIndex).Cells(2).Value = NewMDIChild(currentFormFocused).Text
+            If NewMDIChild(currentFormFocused) IsNot Nothing Then
+                ' Controls.Add reparents the tile and removes it from whatever window held it, so a
+                ' tile lives in one plan window at a time. BringToFront keeps it above the background
+                ' PictureBox.
+                NewMDIChild(currentFormFocused).Controls.Add(pnl1(e.RowIndex))
+                pnl1(e.RowIndex).BringToFront()
+                ' Cells 1 and 2 record which window now holds the tile.
+                dataGridView1.Rows(e.RowIndex).Cells(1).Value = NewMDIChild(currentFormFocused).Name
+                dataGridView1.Rows(e.RowIndex).Cells(2).Value = NewMDIChild(currentFormFocused).Text
+            End If
 
         End If
     End Sub
@@ -548,6 +560,7 @@ Public Class Form_DragDrop
 
     Private Sub LoadimageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadimageToolStripMenuItem.Click
         Call ReinizializzaTimeoutScreenSaver()
+        If pict1(currentFormFocused) Is Nothing Then Exit Sub
         With OpenFileDialog1
             .FileName = "*.*"
             .InitialDirectory = DirectoryDati
@@ -565,9 +578,13 @@ Public Class Form_DragDrop
                 ' The image goes into the PictureBox of the last focused plan window. Sizing the
                 ' box to the image lets the window's AutoScroll reach every part of a plan larger
                 ' than the window.
+                Dim oldImage As Image = pict1(currentFormFocused).Image
                 pict1(currentFormFocused).Image = Image.FromFile(imagePath)
-                pict1(currentFormFocused).Width = Image.FromFile(imagePath).Width
-                pict1(currentFormFocused).Height = Image.FromFile(imagePath).Height
+                pict1(currentFormFocused).Width = pict1(currentFormFocused).Image.Width
+                pict1(currentFormFocused).Height = pict1(currentFormFocused).Image.Height
+                If oldImage IsNot Nothing Then
+                    oldImage.Dispose()
+                End If
 
             Catch x As Exception
                 Throw x
@@ -636,7 +653,7 @@ Public Class Form_DragDrop
             End Try
         Next
 
-        ToolStripStatusLabel3.Text = " Focus: " & NewMDIChild(currentFormFocused).Text
+        If NewMDIChild(currentFormFocused) IsNot Nothing Then ToolStripStatusLabel3.Text = " Focus: " & NewMDIChild(currentFormFocused).Text
 
     End Sub
     '''''''''''''''WINDOW MENU!!!''''''''''''''''''''
