@@ -48,7 +48,7 @@ Public Class Form_Req_Connection_Password
             End If
         End If
         Dim result As String = ""
-        If str_app.StartsWith(Environment.MachineName) Then
+        If str_app IsNot Nothing AndAlso str_app.StartsWith(Environment.MachineName) Then
             CheckBox1.Checked = True
             result = str_app.Replace(Environment.MachineName, "")
             TextBox1.Text = Convert.ToString(result.Trim())
@@ -130,20 +130,19 @@ Public Class Form_Req_Connection_Password
 
     Private Function DecryptText(Data As Byte(), Key As Byte(), IV As Byte()) As String
         Try
-            ' Create a memory stream.
-            Dim ms As New MemoryStream(Data)
-
-            ' Create a CryptoStream using the memory stream and the 
+            ' Create a memory stream, and a CryptoStream using the memory stream and the
             ' TripleDES algorithm.
-            Dim tdesStream As New CryptoStream(ms, TripleDES.Create().CreateDecryptor(Key, IV), CryptoStreamMode.Read)
+            Using ms As New MemoryStream(Data), tdes As TripleDES = TripleDES.Create(),
+                  decryptor As ICryptoTransform = tdes.CreateDecryptor(Key, IV),
+                  tdesStream As New CryptoStream(ms, decryptor, CryptoStreamMode.Read)
+                ' Create a buffer to hold the output plaintext.
+                Dim plaintext As Byte() = New Byte(Data.Length) {}
 
-            ' Create a buffer to hold the output plaintext.
-            Dim plaintext As Byte() = New Byte(Data.Length) {}
-
-            ' Read the stream into the plaintext buffer.
-            tdesStream.Read(plaintext, 0, plaintext.Length)
-            ' Convert the plaintext stream back into a string.
-            Return New ASCIIEncoding().GetString(plaintext)
+                ' Read the stream into the plaintext buffer.
+                tdesStream.Read(plaintext, 0, plaintext.Length)
+                ' Convert the plaintext stream back into a string.
+                Return New ASCIIEncoding().GetString(plaintext)
+            End Using
         Catch e As CryptographicException
             MsgBox(String.Format("A Cryptographic error occurred: {0}", e.Message))
             Return Nothing
@@ -189,7 +188,7 @@ Public Class Form_Req_Connection_Password
 
     Private Sub TextBox1_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         If e.KeyChar = Chr(13) Then
-            VerificaPsw(TextBox1.Text)
+            Prosegui()
         End If
     End Sub
 
