@@ -121,20 +121,21 @@ Public Class Form_SoftwareEmail
             Dim sqlBuilder As New MySqlCommandBuilder(dataAdapter)
             dataAdapter.Fill(dataTable)
 
-            ' Only the first row is used. With no rows, or on a MySqlException, both globals
-            ' become empty, so a failed read looks the same as no assignment.
+            ' Only the first row is used. With no rows both globals become empty. On a
+            ' MySqlException they keep the values they already had.
             If dataTable.Rows.Count > 0 Then
                 pcdefault = CStr(dataTable.Rows(0).Item(0))
                 EmailEnable = CStr(dataTable.Rows(0).Item(1))
             End If
         Catch ex As MySqlException
-
+            Exit Sub
         End Try
 
         pcSoftwareEmail = pcdefault
         pcSoftwareEmail_Enable = EmailEnable
 
     End Sub
+    Dim err_truncate As String = ""
     Public Sub EliminoDataBase_Master_EmailSender()
         If fg_CFR21_IxteNix = False And fg_Email_send = False Then Exit Sub
         If fg_MySQL_Connect = False Then Exit Sub
@@ -142,11 +143,12 @@ Public Class Form_SoftwareEmail
 
 
         Try
+            err_truncate = ""
             Dim stringa_sql As String = "TRUNCATE hd35ap_s.emailmaster;"
             Dim commandDatabase As New MySqlCommand(stringa_sql, MySQL_Connection)
             commandDatabase.ExecuteNonQuery()
         Catch ex As Exception
-
+            err_truncate = ex.Message
         End Try
 
 
@@ -185,6 +187,10 @@ Public Class Form_SoftwareEmail
         ' Truncate then insert keeps the table at one row at most. The two steps are not one unit,
         ' so if the insert fails the table stays empty and the next read shows no assigned PC.
         EliminoDataBase_Master_EmailSender()
+        If err_truncate <> "" Then
+            MessageBox.Show(err_truncate, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         '-------------------------------------------
         'aggiungo la configurazione nel database
@@ -219,7 +225,7 @@ Public Class Form_SoftwareEmail
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
 
