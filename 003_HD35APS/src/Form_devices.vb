@@ -67,9 +67,10 @@ Public Class Form_devices
         fg_devices = 1
 
 
-        Dim f As New FormAddDevices
+        Using f As New FormAddDevices
 
-        f.ShowDialog()
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ToolStripComboBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.Click
