@@ -646,7 +646,7 @@ Partial Public Class MDIParent1
         '27...32
         StringaMisura_ED_analogico_chx4(27) = StringaMisura(150)
         StringaMisura_ED_analogico_chx4(28) = StringaMisura(151)
-        StringaMisura_ED_analogico_chx4(29) = StringaMisura(51)
+        StringaMisura_ED_analogico_chx4(29) = StringaMisura(152)
         StringaMisura_ED_analogico_chx4(30) = StringaMisura(153)
         StringaMisura_ED_analogico_chx4(31) = StringaMisura(154)
         StringaMisura_ED_analogico_chx4(32) = StringaMisura(155)
