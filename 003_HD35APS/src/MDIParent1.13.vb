@@ -229,7 +229,6 @@ Partial Public Class MDIParent1
     Private Sub StrumentoInConnessione()
         ' timeOut Generale
         If Variabili.SerialTimeOut > 0 Then Variabili.SerialTimeOut -= 1
-        Variabili.SerialTimeOut = 2
         If Variabili.SerialTimeOut = 1 Then
             MessageBox.Show(Dizionario.StringaTesto(1439), Variabili.NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             DisconnettiStrumento()
@@ -246,7 +245,6 @@ Partial Public Class MDIParent1
         ' COLLEGAMENTO AD UN AP
         ' aggiorna timeout connessione
         If Variabili.SerialTimeOut > 0 Then Variabili.SerialTimeOut -= 1
-        Variabili.SerialTimeOut = 2
         If Variabili.SerialTimeOut = 1 Then
             ' se il timer va in timeout
             ' stacca la seriale !!!!!!!!
