@@ -111,7 +111,7 @@ Partial Public Class MDIParent1
                 Case -1
                 Case 0
                     MonitorTime_out = Now
-                    cntTimeOut = 300
+                    If Set_START_RN <> 1 Then cntTimeOut = 300
                     ' A pending LeggiInfoED request takes the place of one poll step and runs
                     ' once.
                     If fg_leggiInfoED = True Then
@@ -182,10 +182,10 @@ Partial Public Class MDIParent1
                     ' TimeSpan.Minutes is the minutes component, not the total, so this fires from
                     ' 2 minutes elapsed (2:00 gives 2 > 1). MonitorTime_out is restamped on every
                     ' resend from state 0, so this fires only when a single wait outlasts the call
-                    ' counter. It moves to state 2, the same path as a correct reply: the entry is
-                    ' skipped and, for an RA entry, ra_ack becomes True.
+                    ' counter. It moves to state 3, the same path as an incorrect reply: the entry is
+                    ' skipped and, for an RA entry, ra_ack becomes False.
                     If ((Now - MonitorTime_out).Minutes > 1) Then
-                        fg_MonitorState_NET = 2
+                        fg_MonitorState_NET = 3
                         If _Debug Then
                             If FlagTerminatoAggiornamento = -1 Then
                                 System.IO.File.AppendAllText(DirectoryIni + "Serial_debug.txt", "/* " + (Now).ToString + " */" + vbCrLf + "Time out ERROR" + vbCrLf)
