@@ -630,7 +630,7 @@ Partial Public Class MDIParent1
                     End If
                 Case 3
                     Variabili.fg_req_AL_Appartiene_Modbus = -1
-                    Variabili.SetED_state = 2                'sstato 1 dopo
+                    Variabili.SetAL_state = 2                'sstato 1 dopo
                     Variabili.cntTimeOut = 300
                     .Label5.Text = StringaTesto(2501)                         'parametri update associati sul PC
                     .PictureBox2B_5W.Visible = True
