@@ -171,7 +171,7 @@ Partial Public Class MDIParent1
                     ' There is one group list file per access point, named after its MAC address.
                     ' It is rewritten only after the unit has answered, and a missing file makes
                     ' ReadAllText throw at this point.
-                    data = File.ReadAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", Encoding.ASCII)
+                    data = File.ReadAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", Encoding.UTF8)
                     ' An empty or blank file leaves one empty entry, which is written back as a
                     ' single line break.
                     data = data.Trim
