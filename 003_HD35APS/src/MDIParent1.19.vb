@@ -716,7 +716,7 @@ Partial Public Class MDIParent1
                 Info_Activity.dateActivity = Now
                 Info_Activity.category = FormImposta_APW.Text & "/" & FormImposta_APW.Label2.Text & "/" & StringaTesto(2253)
                 Info_Activity.remark = FormImposta_APW.Label5.Text
-                Info_Activity.old_data = Info_Activity.new_data
+                Info_Activity.new_data = Info_Activity.old_data
 
                 AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
 
