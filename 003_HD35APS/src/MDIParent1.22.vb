@@ -122,8 +122,9 @@ Partial Public Class MDIParent1
                     Info_Activity.category = .Text & "/" & .Label5AX.Text & "/" & .Label24.Text
                     Info_Activity.remark = .Label5.Text
                     ' Stored modes "1", "2" and "3" map to texts 3213 to 3215, the same numbering
-                    ' as the value sent above. Any other stored value leaves old_data as it was
-                    ' before this call, since it is not cleared first.
+                    ' as the value sent above. Any other stored value logs an empty old value,
+                    ' since old_data is cleared first.
+                    Info_Activity.old_data = ""
                     If Info_AP(matr).APW_email_modo_trasmissione = "1" Then
                         Info_Activity.old_data = StringaTesto(3213)
                     End If
