@@ -399,7 +399,7 @@ Partial Public Class MDIParent1
                         End If
                     End If
 
-                    If Info_AP(matr).APW_gateway_IP <> Nothing Then
+                    If Info_AP(matr).APW_dns_on_IP <> Nothing Then
                         If Info_AP(matr).APW_dns_on_IP = "1" Then
                             Info_Activity.old_data += .RadioButton3.Text
                         Else
