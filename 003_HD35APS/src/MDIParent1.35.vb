@@ -663,7 +663,7 @@ Partial Public Class MDIParent1
                     Info_Activity.dateActivity = Now
                     Info_Activity.category = .Text & "/" & .Label7B.Text & "/" & StringaTesto(2253)  'Connettività MODBUS
                     Info_Activity.remark = .Label5.Text
-                    Info_Activity.old_data = Info_Activity.new_data
+                    Info_Activity.new_data = Info_Activity.old_data
 
                     '------------------------------------------------------------------------------------------
                     'scrittura del file Info_Activity per AuditTrail e su MySQL
