@@ -640,7 +640,7 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Deletes every row whose serial matches dev_sn. No match is not an error. Any failure is
-    ''' swallowed, so the caller cannot tell whether the row was removed.
+    ''' shown to the user, so the row left in the database is not missed.
     ''' </summary>
     Private Sub delete_device_cfr21(dev_sn As String)
 
@@ -653,7 +653,7 @@ Partial Public Class MDIParent1
             sqlString = "delete from hd35ap_s.ap_cfr21 where serial=@serial;"
 
             ' This uses Variabili.MySQL_Connection directly with no connection check, unlike
-            ' Carica_password_database. A closed connection ends up in the empty Catch.
+            ' Carica_password_database. A closed connection ends up in the Catch.
             Dim cmd As New MySqlCommand(sqlString, Variabili.MySQL_Connection)
             ' The serial is passed as a parameter, not concatenated into the SQL text.
             cmd.Parameters.AddWithValue("@serial", dev_sn)
@@ -661,7 +661,7 @@ Partial Public Class MDIParent1
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
