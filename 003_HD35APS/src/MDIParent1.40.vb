@@ -264,8 +264,8 @@ Partial Public Class MDIParent1
     ''' </summary>
     Private Sub setED_Address()
         With FormImposta_ED
-            ' There is no Case 1 here, so after the send nothing counts down or resends. The
-            ' method does nothing until the flag becomes 2 or 3.
+            ' After the send, Case 1 counts down and resends, as in the other methods, until the
+            ' flag becomes 2 or 3.
             Select Case fg_req_ED_cambio_Addr
                 Case -1
                     Variabili.SetED_state = 1
@@ -329,6 +329,10 @@ Partial Public Class MDIParent1
                     End If
 
                     AuditTrail.AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
+
+                Case 1
+                    If cntTimeOut > 0 Then cntTimeOut -= 1
+                    If cntTimeOut = 1 Then fg_req_ED_cambio_Addr = 0
 
                 ' Unlike Case Else below, new_data keeps the requested value in this audit row.
                 Case 3
