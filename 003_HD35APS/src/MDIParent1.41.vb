@@ -93,8 +93,8 @@ Partial Public Class MDIParent1
                             ln_user(id) = ln_user(id).Trim()
                             stringa_newGroupsFile.Append(ln_user(id) & Chr(13) + Chr(10))
                         Next id
-                        ' The new name is appended whether or not the file already lists it.
-                        stringa_newGroupsFile.Append(newgroup & Chr(13) + Chr(10))
+                        ' The new name is appended only if the file does not already list it.
+                        If Array.IndexOf(ln_user, newgroup.Trim) < 0 Then stringa_newGroupsFile.Append(newgroup & Chr(13) + Chr(10))
                     Else ' lo sostituisco nel file dei gruppi
                         For id As Integer = 0 To ln_user.Length - 1
                             ln_user(id) = ln_user(id).Trim()
@@ -309,8 +309,10 @@ Partial Public Class MDIParent1
                         AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
 
                     Else
-                        ' Taking this branch writes no audit entry here. Case 5 logs whatever
-                        ' old_data and new_data already hold.
+                        ' Taking this branch writes no audit entry here. Case 5 logs the
+                        ' unchanged value as both old and new.
+                        Info_Activity.old_data = table_RFTime(Info_NET(matr, IndirizzoSetup).RF_Log_Time).Trim
+                        Info_Activity.new_data = Info_Activity.old_data
                         fg_req_ED_rf_log_interval = 5
 
                     End If
