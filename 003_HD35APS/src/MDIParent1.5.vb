@@ -93,7 +93,7 @@ Partial Public Class MDIParent1
         End If
         Dim g_month As Integer
         rc = Integer.TryParse(month, g_month)
-        If (g_month < 0) Or (g_month > 12) Or (Not rc) Then
+        If (g_month < 1) Or (g_month > 12) Or (Not rc) Then
             MessageBox.Show(Dizionario.StringaTesto(2282), NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Is_Error = True
         End If
