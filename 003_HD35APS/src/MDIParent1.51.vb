@@ -60,7 +60,7 @@ Partial Public Class MDIParent1
 
 
                     If cntTimeOut = 1 Then
-                        fg_req_ED_reset_pluviogiornaliero = 0 ' reset della richiesta
+                        fg_req_ED_reset_allpluvio = 0 ' reset della richiesta
                     End If
 
                 End If
@@ -68,7 +68,7 @@ Partial Public Class MDIParent1
 
             Case 2
                 'messaggio ricevuto, verificare l'esito                
-                fg_req_ED_reset_pluviogiornaliero = -1 ' reset della richiesta
+                fg_req_ED_reset_allpluvio = -1 ' reset della richiesta
 
                 'pagina successiva 
                 SetED_state = 99
@@ -87,7 +87,7 @@ Partial Public Class MDIParent1
             Case 3
 
                 'messaggio errore
-                fg_req_ED_reset_pluviogiornaliero = -1 ' reset della richiesta
+                fg_req_ED_reset_allpluvio = -1 ' reset della richiesta
 
                 'pagina successiva 
                 SetED_state = 99
@@ -530,7 +530,7 @@ Partial Public Class MDIParent1
 
 
                     If cntTimeOut = 1 Then
-                        fg_req_ED_act_energy = 0 ' reset della richiesta
+                        fg_CAL_delta_time_percent = 0 ' reset della richiesta
                     End If
 
                 End If
