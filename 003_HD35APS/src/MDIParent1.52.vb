@@ -415,7 +415,7 @@ Partial Public Class MDIParent1
             ListBox_SerCmd.Items.Add("<000>" + "DAP;2;" + String.Format("{0:000}", CInt(IndirizzoSetup)) + ";" + appo_en_act + ";" + appo_en_rf + ";" + appo_always_act + ";" + appo_t_rf + ";" + appo_t_always_act + ";" + appo_t_n_cicli)
 
             Info_Activity.dateActivity = DateAndTime.Now
-            Info_Activity.category = FormImposta_ED47.Text & "/" & FormImposta_ED47.Label8B.Text & "/" & FormImposta_ED47.GroupBox20B_2.Text
+            Info_Activity.category = FormImposta_ED47.Text & "/" & FormImposta_ED47.Label20B.Text & "/" & FormImposta_ED47.GroupBox20B_2.Text
             Info_Activity.remark = FormImposta_ED47.Label5.Text
             AuditTrail.AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
 
