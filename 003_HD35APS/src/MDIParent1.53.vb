@@ -841,7 +841,7 @@ Partial Public Class MDIParent1
                 Case 3
                     'comando riuscito
                     fg_req_ED_cambio_umT = -1
-                    SetAP_state = 9
+                    SetHD208_state = 9
                     .Label5.Text = StringaTesto(2342) '"Cambio unità di misura temperatura: successo"
                     cntTimeOut = 300
                     ' traccia le modifiche
