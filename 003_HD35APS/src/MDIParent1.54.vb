@@ -63,7 +63,9 @@ Partial Public Class MDIParent1
                         k = k + 32
                     End If
 
-                    ' The address is zero-padded to three digits, so address 7 gives "<007>SLP;".
+                    sCmd = Convert.ToString(k)
+
+                    ' The address is zero-padded to three digits, so address 7 gives the prefix "<007>SLP;".
                     ListBox_SerCmd.Items.Add("<" & String.Format("{0:000}", CInt(IndirizzoSetup)) & ">SLP;" & sCmd)
 
                     'AUDIT TRAIL
