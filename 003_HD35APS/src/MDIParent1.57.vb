@@ -663,7 +663,7 @@ Partial Public Class MDIParent1
         End If
 
         ' Si aspetta una stringa come "0 h   1 m  16 s"
-        Dim parts As String() = Input.Split(" "c)
+        Dim parts As String() = Input.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
         ' Deve esserci almeno: [0,h,1,m,16,s]
         If parts(1).Contains("h") Then
@@ -671,9 +671,8 @@ Partial Public Class MDIParent1
         Else
             Return "0"
         End If
-        ' parts comes from Split on a single space, which keeps empty entries, so tokens must be
-        ' separated by exactly one space. A doubled space shifts the positions and one of these
-        ' checks returns "0". The checks index parts directly, so input with too few entries
+        ' parts comes from Split on a single space with empty entries removed, so tokens may be
+        ' separated by one or more spaces. The checks index parts directly, so input with too few entries
         ' throws IndexOutOfRangeException instead of returning "0"; "hms" already fails at
         ' parts(1).
         If parts(3).Contains("m") Then
