@@ -270,11 +270,12 @@ Partial Public Class MDIParent1
                 ' rooted second argument unchanged. The file is written where the user chose, not
                 ' in My Documents.
                 Dim filePercorso = System.IO.Path.Combine(percorso, nome)
-                ' The success box appears only after a completed write. Any exception falls into
-                ' the empty Catch, so a failed save shows no message.
+                ' The success box appears only after a completed write. Any exception is shown
+                ' to the user by the Catch as an error message.
                 File.WriteAllText(filePercorso, testo.Trim)
                 MessageBox.Show(StringaTesto(2179), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Information)  ' informazione salvataggio corretto
             Catch ex As Exception
+                MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
         End If
@@ -313,7 +314,7 @@ Partial Public Class MDIParent1
                     .StartInfo.Arguments = Arg
                     .StartInfo.FileName = pathexe
                     ' With UseShellExecute True, "runas" requests elevation. If the user declines,
-                    ' Start throws and the empty Catch hides it.
+                    ' Start throws and the Catch shows the error.
                     .StartInfo.Verb = "runas"
                     .Start()
                 End With
@@ -321,7 +322,7 @@ Partial Public Class MDIParent1
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
