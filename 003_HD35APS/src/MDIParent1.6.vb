@@ -27,8 +27,8 @@ Partial Public Class MDIParent1
         Dim ms1 As New IO.MemoryStream
         ' white.png must exist in DirectoryIni. FileMode.Open throws FileNotFoundException if it
         ' is missing, and nothing here catches it, so Load stops at this point.
-        Dim fs As New System.IO.FileStream(DirectoryIni & "white.png", IO.FileMode.Open, IO.FileAccess.Read)
-        Dim im As Image = Image.FromStream(fs)
+        Using fs As New System.IO.FileStream(DirectoryIni & "white.png", IO.FileMode.Open, IO.FileAccess.Read)
+        Using im As Image = Image.FromStream(fs)
 
         im.Save(ms1, System.Drawing.Imaging.ImageFormat.Png)
         ' GetBuffer hands out the stream's internal array, whose length is the stream's capacity
@@ -36,10 +36,12 @@ Partial Public Class MDIParent1
         ' data it holds.
         Image_StreamWhite = ms1.GetBuffer()
         ms1.Close()
+        End Using
         ' The file stream is closed only after the image has been re-saved. GDI+ needs the source
         ' stream of Image.FromStream to stay open for the image's lifetime, so closing it before
         ' Save would break the copy.
         fs.Close()
+        End Using
 
         Init_FlagED()
         TS_TimeOut_ScreenSaver.Text = ""
@@ -884,7 +886,7 @@ Partial Public Class MDIParent1
             If elencoTcpMultiAddress <> "" Then
                 If elencoTcpMultiAddress.Trim.Contains("#") Then
                     If elencoTcpMultiAddress.Trim.EndsWith("#") Then
-                        elencoTcpMultiAddress = elencoTcpMultiAddress.Trim.Substring(0, elencoTcpMultiAddress.Length - 2)
+                        elencoTcpMultiAddress = elencoTcpMultiAddress.Trim.Substring(0, elencoTcpMultiAddress.Trim.Length - 1)
                     End If
                     Dim app_multiaddr() As String = elencoTcpMultiAddress.Trim.Split("#")
                     ReDim multiPort(app_multiaddr.Length - 1)
@@ -898,9 +900,9 @@ Partial Public Class MDIParent1
                         ' four arrays were sized from the full split count.
                         If app_multiaddr(Ih).Trim.Contains(":") Then
                             Dim app_addr_num() As String = app_multiaddr(Ih).Split(":")
-                            DataGridView2.Rows.Add()
-                            DataGridView2.Rows(Ih).Cells(1).Value = app_addr_num(0)
-                            DataGridView2.Rows(Ih).Cells(2).Value = app_addr_num(1)
+                            Dim idxRow As Integer = DataGridView2.Rows.Add()
+                            DataGridView2.Rows(idxRow).Cells(1).Value = app_addr_num(0)
+                            DataGridView2.Rows(idxRow).Cells(2).Value = app_addr_num(1)
                             TcpMultiAddress(Ih) = app_addr_num(0)
                             TcpMultiPort(Ih) = app_addr_num(1)
                             ' IPAddress.Parse accepts only a literal address and throws
