@@ -289,6 +289,7 @@ Partial Public Class MDIParent1
 
                 End Select
             Catch ex As Exception
+                fg_scriviNetFileAP = 3
 
             End Try
 
@@ -514,7 +515,7 @@ Partial Public Class MDIParent1
                         Flushinput()
                         xbuff(0) = 6 'ACK
                         Outbyte(xbuff, 0, 1)
-                        ' The file is closed only on this normal end.
+                        ' The file is closed here on this normal end.
                         fileWrite.Close()
 
                         Return byteswrites
@@ -526,6 +527,7 @@ Partial Public Class MDIParent1
                             Flushinput()
                             xbuff(0) = 6 'ACK
                             Outbyte(xbuff, 0, 1)
+                            fileWrite.Close()
                             Return -1L
                         End If
                 End Select
@@ -545,6 +547,7 @@ Partial Public Class MDIParent1
                     xbuff(2) = 24 ' CAN=24
                     Outbyte(xbuff, 0, 3)
 
+                    fileWrite.Close()
                     Return -2L
                 End If
             Else
@@ -633,6 +636,7 @@ Partial Public Class MDIParent1
                         xbuff(2) = 24 ' CAN=24
                         Outbyte(xbuff, 0, 3)
 
+                        fileWrite.Close()
                         Return -3L
                     Else
 
