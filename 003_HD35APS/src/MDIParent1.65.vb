@@ -594,7 +594,7 @@ Partial Public Class MDIParent1
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
         m_check_connect.Enabled = True
         Return False
