@@ -75,6 +75,10 @@ Partial Public Class MDIParent1
 
                             ' An address that cannot be parsed or resolved ends the whole loop and
                             ' resets the form to disconnected. Later rows are not tried.
+                            For k As Integer = 0 To row_tcp_client - 1
+                                Variabili.senderSock(k).Close()
+                            Next
+                            Me.m_check_connect.Enabled = True
                             SetStatusText(Dizionario.StringaTesto(1771), -1)
                             EnableSettingsCtrls(True)
                             UpdateDeviceInformation()
@@ -104,14 +108,13 @@ Partial Public Class MDIParent1
                     Variabili.senderSock(row_tcp_client).NoDelay = False
                     Try
                         Variabili.tcp_connection_status(row_tcp_client) = 0
-                        ' These are set before each attempt and not undone in the Catch. After the
-                        ' loop the form is in the connected state however many rows reached status
-                        ' 1.
-                        Variabili.fg_connect = False
-                        Variabili.statoConnessione = 1
 
                         Variabili.senderSock(row_tcp_client).Connect(Variabili.ipEndPoint(row_tcp_client))
                         Variabili.tcp_connection_status(row_tcp_client) = 1
+                        ' These are set after each successful connect. After the loop the form is
+                        ' in the connected state when at least one row reached status 1.
+                        Variabili.fg_connect = False
+                        Variabili.statoConnessione = 1
                     Catch ex As Exception
                         ' A failed connect only marks its row. The loop goes on with the remaining
                         ' hosts.
@@ -123,7 +126,9 @@ Partial Public Class MDIParent1
                 Next
 
 
-                Set_fg_lettura_network(0)
+                If Variabili.fg_connect = False Then
+                    Set_fg_lettura_network(0)
+                End If
 
             End If
         Else
@@ -207,6 +212,7 @@ Partial Public Class MDIParent1
 
                             Case Else
                                 MessageBox.Show(Dizionario.StringaTesto(1600), Variabili.NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                Me.m_check_connect.Enabled = True
                                 Exit Sub
                         End Select
                     End If
@@ -249,6 +255,7 @@ Partial Public Class MDIParent1
                     Try
                         Variabili.senderSock(0).Connect(Variabili.ipEndPoint(0))
                     Catch ex As Exception
+                        Variabili.senderSock(0).Close()
                         ' This is preset to True before the dialog, so the loop retries unless the
                         ' dialog clears it.
                         Variabili.fg_ritenta_connessione_TCP = True
@@ -257,6 +264,7 @@ Partial Public Class MDIParent1
                         If Variabili.fg_ritenta_connessione_TCP Then
                             Continue While
                         Else
+                            Me.m_check_connect.Enabled = True
                             SetStatusText(Dizionario.StringaTesto(1771), -1)
                             EnableSettingsCtrls(True)
                             UpdateDeviceInformation()
@@ -280,7 +288,7 @@ Partial Public Class MDIParent1
                 End While
 
 
-                ' This is set only after a successful connect, unlike the multi-client variant.
+                ' This is set only after a successful connect.
                 Variabili.fg_connect = False
                 Variabili.statoConnessione = 1
 
@@ -527,7 +535,9 @@ Partial Public Class MDIParent1
                             ' This runs on the calling thread with a 1000 ms sleep per attempt.
                             ' This loop blocks for up to 10 s while the stream still opens, and
                             ' the next loop blocks for up to 200 s while it does not.
+                            Variabili.currentDeviceStreamHID_HD208.Close()
                             While Variabili.SelectedDeviceHID_HD208.TryOpen(Variabili.currentDeviceStreamHID_HD208)
+                                Variabili.currentDeviceStreamHID_HD208.Close()
                                 timerCount = timerCount + 1
                                 System.Threading.Thread.Sleep(1000)
                                 If timerCount = 10 Then Exit While
@@ -540,17 +550,19 @@ Partial Public Class MDIParent1
                             End While
 
 
-                            Set_fg_lettura_network(0)
-                            Variabili.fg_connect = False
-                            Variabili.fg_tcp_serial_connect = 0
-                            Variabili.statoConnessione = 1
+                            If timerCount < 200 Then
+                                Set_fg_lettura_network(0)
+                                Variabili.fg_connect = False
+                                Variabili.fg_tcp_serial_connect = 0
+                                Variabili.statoConnessione = 1
+                            End If
 
                         End If
 
                     End If
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, Variabili.NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
 
             End If
@@ -632,6 +644,7 @@ Partial Public Class MDIParent1
                 If hidStatus <> 0 Then
                     Dim errorStr As String = GetHidUartStatusStr(hidStatus)
                     Dim msg As String = Dizionario.StringaTesto(1772) + " " + errorStr
+                    MessageBox.Show(msg, Variabili.NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                 End If
                 SetStatusText(Dizionario.StringaTesto(1771), -1)
@@ -692,7 +705,9 @@ Partial Public Class MDIParent1
                 UpdateDeviceInformation()
                 CheckDlgButton(Variabili.IDC_CHECK_CONNECT, False)
                 SetDlgItemText(Variabili.IDC_CHECK_CONNECT, Dizionario.StringaTesto(9))
-                Variabili.senderSock(0).Disconnect(True)
+                For Each sock As Socket In Variabili.senderSock
+                    If sock IsNot Nothing AndAlso sock.Connected Then sock.Disconnect(True)
+                Next
                 Return hidTCP
 
             Case Else
