@@ -117,7 +117,8 @@ Partial Public Class MDIParent1
                         Dim i As Integer
                         For i = 0 To TransferBuffer.Length - 1
                             ' Convert.ToByte throws for any character above U+00FF, so only 8-bit
-                            ' characters can be sent; on this path the exception is not caught.
+                            ' characters can be sent; any other command is not sent and False is returned.
+                            If AscW(TransferBuffer(i)) > 255 Then Return False
                             WriteBuffer(i + 2) = Convert.ToByte(TransferBuffer(i))
                         Next
                         WriteBuffer(0) = &H3F ' Report Type
@@ -126,11 +127,11 @@ Partial Public Class MDIParent1
                         WriteBuffer(1) = stringLength ' Data Length
                         Dim writeTimeout As Integer = 50
                         Dim readTimeout As Integer = 2000
-                        ' Write errors are swallowed, so this branch returns True even when
-                        ' nothing reached the device.
+                        ' A write error returns False, since nothing reached the device.
                         Try
                             currentDeviceStreamHID_HD208.Write(WriteBuffer)
                         Catch ex As Exception
+                            Return False
                         End Try
                         Dim _status As Integer
                         _status = 0
@@ -146,9 +147,8 @@ Partial Public Class MDIParent1
                                 Dim strArray2() As String
                                 strArray2 = strArray1(0).Trim.Split(">")
                                 ' The log parser expects a '>' in the first ';'-separated field,
-                                ' as in <000>PW; without one, strArray2(1) throws
-                                ' IndexOutOfRangeException after the command was already sent.
-                                If strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC" Then
+                                ' as in <000>PW; without one, the command is logged verbatim.
+                                If strArray2.Length > 1 AndAlso (strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC") Then
 
                                     ' PW, APDB and PC are logged with address 000 and their
                                     ' arguments replaced by ****, so those arguments never reach
@@ -621,10 +621,10 @@ Partial Public Class MDIParent1
                         End If
 
                     Next
-                    ' TryOpen runs twice; the stream from the second call is the one left in
-                    ' currentDeviceStreamHID_HD208, and that call decides the result.
-                    SelectedDeviceHID_HD208.TryOpen(currentDeviceStreamHID_HD208)
-                    If SelectedDeviceHID_HD208.TryOpen(currentDeviceStreamHID_HD208) = False Then
+                    ' TryOpen runs once; its stream is left in currentDeviceStreamHID_HD208,
+                    ' and its result decides the outcome.
+                    Dim opened As Boolean = SelectedDeviceHID_HD208.TryOpen(currentDeviceStreamHID_HD208)
+                    If opened = False Then
                         Return False
                     End If
 
