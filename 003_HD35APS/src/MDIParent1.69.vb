@@ -417,7 +417,7 @@ Partial Public Class MDIParent1
             str_command = ""
             str_command += "ALTER TABLE hd35ap_s.members_rev1"
             str_command += Chr(13) + Chr(10)
-            str_command += vbTab + "ADD COLUMN firma BLOB NULL DEFAULT '0' AFTER en_approvato;"
+            str_command += vbTab + "ADD COLUMN firma BLOB NULL DEFAULT NULL AFTER en_approvato;"
 
             Dim sql As New MySqlCommand
 
@@ -574,7 +574,7 @@ Partial Public Class MDIParent1
             sql.ExecuteNonQuery()
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
