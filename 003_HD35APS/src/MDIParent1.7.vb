@@ -349,12 +349,12 @@ Partial Public Class MDIParent1
     Private Function GetDriveLetterFromMask(ByRef Unit As Integer)
         Dim i As Integer
         For i = 0 To 25
-            If (Unit And i) <> 0 Then
+            If (Unit And 1) <> 0 Then
                 Exit For
             End If
             Unit = Unit >> 1
         Next
-        Return Chr(i + 1 + 65)
+        Return Chr(i + 65)
     End Function
 
     Friend Sub OnDeviceChange(ByVal m As Message)
@@ -676,6 +676,7 @@ Partial Public Class MDIParent1
             End If
 
         Catch ex As Exception
+            System.Diagnostics.Trace.WriteLine(ex.ToString())
         End Try
 
         Return UpdateDeviceList
@@ -700,6 +701,8 @@ Partial Public Class MDIParent1
         System.Runtime.InteropServices.Marshal.StructureToPtr(DevBroadcastDeviceInterface, myBroadcast, True)
         ' A flags value of 0 sends the notifications to this window's message loop.
         stat = Win32.RegisterDeviceNotification(Handle, myBroadcast, 0)
+        m_hNotifyDevNode = stat
+        System.Runtime.InteropServices.Marshal.FreeHGlobal(myBroadcast)
     End Sub
 
     Private Sub UnregisterDeviceChange()
