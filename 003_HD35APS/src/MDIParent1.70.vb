@@ -166,6 +166,7 @@ Partial Public Class MDIParent1
             }
             sqlcmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, storedProcedureName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
