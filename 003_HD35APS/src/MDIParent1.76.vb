@@ -225,6 +225,7 @@ Partial Public Class MDIParent1
             loadMonitor()
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString(), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
