@@ -38,11 +38,13 @@ Partial Public Class MDIParent1
         ' Any InstrType other than these three, including an empty one, takes the Else branch and
         ' is treated as a device with readable channels.
         If ((Info_NET(matr, addr).InstrType = "RE") Or (Info_NET(matr, addr).InstrType = "RW") Or Info_NET(matr, addr).InstrType = "AL") Then
+            ' Only the device selected in ComboBox1 is drawn, as in the Else branch.
+            If ComboBox1.Text <> Info_NET(matr, addr).MacAddress Then Exit Sub
             ' These types show no reading time, so the label is blanked rather than left showing
             ' the previous device's time.
             Label_TimeStamp.Text = ""
-            ' Unlike the Else branch, the header labels here are written without comparing
-            ' ComboBox1.Text to the device's MacAddress.
+            ' The header labels here are written once the device has been matched against
+            ' ComboBox1.Text above.
             Label_InstrModel.Text = Info_NET(matr, addr).InstrModel
             Label_InstrSN.Text = Info_NET(matr, addr).InstrSN
             Label_UserCode.Text = Info_NET(matr, addr).UserCode
