@@ -261,11 +261,11 @@ Partial Public Class MDIParent1
 
                     Dim words As String() = Info_NET(matr, addrED).BatteryLife.Split(New Char() {"."c})
                     Dim parte1 As String = words(0).Trim
-                    Dim parte2 As String = words(1).Trim
+                    Dim parte2 As String = If(words.Length > 1, words(1).Trim, "0")
                     ' BatteryLife is split at the '.' into hours and tenths of an hour, and the
                     ' tenths are turned into minutes. For example, "12.5" gives 5 / 10 * 60 = 30,
                     ' shown as "12 h 30 min". Only one digit after the point gives whole tenths. A
-                    ' value with no '.' makes words(1) throw.
+                    ' value with no '.' is shown as whole hours with 0 min.
                     parte2 = CInt(CDbl(parte2) / 10 * 60).ToString
                     panelconfRE.Label1B_11B.Text = parte1 & " h " & parte2 & " min"
                 End If
