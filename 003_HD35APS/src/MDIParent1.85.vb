@@ -50,9 +50,9 @@ Partial Public Class MDIParent1
                 Else
                     .Label4B_A(ch).Text = Info_NET(matr, addrED).ch_vect(ch).UserCode
                 End If
-            End If
 
-            .Label4B_A(ch).Text += " (" + unitMeas(fgUnitMeas) + ")"
+                .Label4B_A(ch).Text += " (" + unitMeas(fgUnitMeas) + ")"
+            End If
 
             ' Maximum and Minimum are set before Value because NumericUpDown throws
             ' ArgumentOutOfRangeException when Value falls outside the range in force at that
@@ -454,7 +454,8 @@ Partial Public Class MDIParent1
         End Try
 
         ' Each table is created in its own Try block, so a failure on alarm_list does not stop
-        ' alarm_template from being created. Errors are swallowed silently.
+        ' alarm_template from being created. A failure on alarm_list is traced; one on
+        ' alarm_template is swallowed silently.
         Try
             Dim cmd_vare As String
             cmd_vare = ""
@@ -502,7 +503,7 @@ Partial Public Class MDIParent1
             Dim cmd = New MySqlCommand(cmd_vare, MySQL_Connection)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            System.Diagnostics.Trace.WriteLine("create table alarm_list: " + ex.Message)
         End Try
 
 
