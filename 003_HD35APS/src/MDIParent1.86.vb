@@ -131,7 +131,7 @@ Partial Public Class MDIParent1
                     ' with field_16 = "2" gives 23.45. "ar" records always use one decimal.
                     widemeas = Convert.ToDecimal(campi.field_14) * (Math.Pow(10, -campi.field_16))
 
-                    If Variabili.SeparatoreData <> "." Then
+                    If Variabili.SeparatoreDecimale <> "." Then
                         ' ToString follows the current culture, so the culture's decimal separator
                         ' is swapped for a dot.
                         meas_val_str = widemeas.ToString().Replace(Variabili.SeparatoreDecimale, ".")
