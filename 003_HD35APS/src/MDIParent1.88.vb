@@ -71,6 +71,7 @@ Partial Public Class MDIParent1
 
         If fg_chiudi_programma Then
             Me.Close()
+            Exit Sub
         End If
 
         '----------------
@@ -317,7 +318,7 @@ Partial Public Class MDIParent1
                                 Dim showIndexQuery As String = $"SHOW INDEX FROM {QuoteIdentifier(tableName)};"
 
                                 ' Esegui la query per ottenere informazioni sull'indice
-                                Dim indexInfoList As New List(Of Tuple(Of String, String))()
+                                Dim indexInfoList As New List(Of Tuple(Of String, String, Boolean, String, String))()
 
                                 Using commandIndex As New MySql.Data.MySqlClient.MySqlCommand(showIndexQuery, mySqlConnection)
                                     Using readerIndex As MySql.Data.MySqlClient.MySqlDataReader = commandIndex.ExecuteReader()
@@ -325,21 +326,59 @@ Partial Public Class MDIParent1
                                             ' Ottieni il nome dell'indice e la colonna
                                             Dim indexName As String = readerIndex.GetString("Key_name")
                                             Dim columnName As String = readerIndex.GetString("Column_name")
+                                            Dim nonUnique As Boolean = Convert.ToInt32(readerIndex("Non_unique")) <> 0
+                                            Dim subPart As String = If(IsDBNull(readerIndex("Sub_part")), "", readerIndex("Sub_part").ToString())
+                                            Dim indexType As String = readerIndex.GetString("Index_type")
 
-                                            indexInfoList.Add(Tuple.Create(indexName, columnName))
+                                            indexInfoList.Add(Tuple.Create(indexName, columnName, nonUnique, subPart, indexType))
                                         End While
                                     End Using
                                 End Using
 
+                                ' Colonne di testo piu' lunghe di 191 caratteri
+                                Dim longTextColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+                                Using commandColumns As New MySql.Data.MySqlClient.MySqlCommand("SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tableName AND CHARACTER_SET_NAME IS NOT NULL AND CHARACTER_MAXIMUM_LENGTH > 191;", mySqlConnection)
+                                    commandColumns.Parameters.AddWithValue("@tableName", tableName)
+                                    Using readerColumns As MySql.Data.MySqlClient.MySqlDataReader = commandColumns.ExecuteReader()
+                                        While readerColumns.Read()
+                                            longTextColumns.Add(readerColumns.GetString(0))
+                                        End While
+                                    End Using
+                                End Using
+
+                                Dim indexNames As New List(Of String)()
+                                For Each indexInfo As Tuple(Of String, String, Boolean, String, String) In indexInfoList
+                                    If Not indexNames.Contains(indexInfo.Item1) Then indexNames.Add(indexInfo.Item1)
+                                Next
+
                                 ' Per ciascun indice, modifica la lunghezza
-                                For Each indexInfo As Tuple(Of String, String) In indexInfoList
-                                    Dim indexName As String = indexInfo.Item1
-                                    Dim columnName As String = indexInfo.Item2
+                                For Each indexName As String In indexNames
+                                    Dim parts As New List(Of String)()
+                                    Dim needsPrefix As Boolean = False
+                                    Dim isUnique As Boolean = False
+                                    Dim indexType As String = ""
+
+                                    For Each indexInfo As Tuple(Of String, String, Boolean, String, String) In indexInfoList
+                                        If indexInfo.Item1 <> indexName Then Continue For
+                                        isUnique = Not indexInfo.Item3
+                                        indexType = indexInfo.Item5
+                                        Dim subPart As String = indexInfo.Item4
+                                        If longTextColumns.Contains(indexInfo.Item2) AndAlso (subPart = "" OrElse CInt(subPart) > 191) Then
+                                            subPart = "191"
+                                            needsPrefix = True
+                                        End If
+                                        parts.Add(QuoteIdentifier(indexInfo.Item2) & If(subPart = "", "", $"({subPart})"))
+                                    Next
+
+                                    If Not needsPrefix OrElse indexType = "FULLTEXT" OrElse indexType = "SPATIAL" Then Continue For
+
+                                    Dim dropClause As String = If(indexName = "PRIMARY", "DROP PRIMARY KEY", $"DROP INDEX {QuoteIdentifier(indexName)}")
+                                    Dim addClause As String = If(indexName = "PRIMARY", "ADD PRIMARY KEY", If(isUnique, $"ADD UNIQUE INDEX {QuoteIdentifier(indexName)}", $"ADD INDEX {QuoteIdentifier(indexName)}"))
 
                                     ' A 191-character prefix keeps a utf8 key at 191 × 3 = 573
                                     ' bytes, under the 767-byte index key limit of older InnoDB
                                     ' row formats.
-                                    Dim alterIndexQuery As String = $"ALTER TABLE {QuoteIdentifier(tableName)} DROP INDEX {QuoteIdentifier(indexName)}, ADD INDEX {QuoteIdentifier(indexName)} ({QuoteIdentifier(columnName)}(191));"
+                                    Dim alterIndexQuery As String = $"ALTER TABLE {QuoteIdentifier(tableName)} {dropClause}, {addClause} ({String.Join(", ", parts)});"
 
                                     Using commandAlterIndex As New MySql.Data.MySqlClient.MySqlCommand(alterIndexQuery, mySqlConnection)
                                         commandAlterIndex.ExecuteNonQuery()
