@@ -21,7 +21,7 @@ Partial Public Class MDIParent1
     Inherits System.Windows.Forms.Form
 
 ''' <summary>
-''' Refreshes the monitor for the MAC address in ComboBox1. Any exception ends the refresh silently,
+''' Refreshes the monitor for the MAC address in ComboBox1. Any exception ends the refresh and is reported,
 ''' so the views can be left partly updated.
 ''' </summary>
 Public Sub Reload_valori()
@@ -133,7 +133,7 @@ Public Sub Reload_valori()
                 ' ComboBox1.Text from SelectedRows(0).
                 For Counter As Integer = 0 To dataGridView_Principale.RowCount - 1
 
-                    Dim MAC As String = dataGridView_Principale.Rows(Counter).Cells("MacAddress").Value.ToString
+                    Dim MAC As String = Convert.ToString(dataGridView_Principale.Rows(Counter).Cells("MacAddress").Value)
                     If (MAC.Trim = ComboBox1.Text.Trim) Then
                         dataGridView_Principale.Rows(Counter).Selected = True
                     End If
@@ -152,6 +152,7 @@ Public Sub Reload_valori()
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
 End Sub
