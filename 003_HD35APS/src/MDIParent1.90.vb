@@ -45,6 +45,7 @@ Partial Public Class MDIParent1
                     b.XAxis.Title.IsVisible = False
 
                     Dim g As Graphics = Me.CreateGraphics()
+                    g.Dispose()
 
                     b.XAxis.Type = AxisType.Date
                     ' Chr(13) & Chr(10) splits each tick label into a date line and a time line.
@@ -161,6 +162,7 @@ Partial Public Class MDIParent1
                     b.XAxis.Title.IsVisible = False
 
                     Dim g As Graphics = Me.CreateGraphics()
+                    g.Dispose()
 
                     b.XAxis.Type = AxisType.Date
                     b.XAxis.Scale.Format = "yyyy" & Variabili.SeparatoreData & "MM" & Variabili.SeparatoreData & "dd" & Chr(13) & Chr(10) & "HH" & Variabili.SeparatoreOre & "mm" & Variabili.SeparatoreOre & "ss"
@@ -245,6 +247,7 @@ Partial Public Class MDIParent1
                     b.XAxis.Title.IsVisible = False
 
                     Dim g As Graphics = Me.CreateGraphics()
+                    g.Dispose()
 
                     b.XAxis.Type = AxisType.Date
                     b.XAxis.Scale.Format = "yyyy" & Variabili.SeparatoreData & "MM" & Variabili.SeparatoreData & "dd" & Chr(13) & Chr(10) & "HH" & Variabili.SeparatoreOre & "mm" & Variabili.SeparatoreOre & "ss"
