@@ -264,6 +264,7 @@ Partial Public Class MDIParent1
                     myPane.XAxis.Title.Text = ""
                     myPane.XAxis.Title.IsVisible = False
                     g = Me.CreateGraphics
+                    g.Dispose()
 
                     myPane.XAxis.Type = AxisType.Date
                     ' Labels show the date on the first line and the time on the second, using the
@@ -399,6 +400,7 @@ Partial Public Class MDIParent1
                     myPane.XAxis.Title.Text = ""
                     myPane.XAxis.Title.IsVisible = False
                     g = Me.CreateGraphics
+                    g.Dispose()
 
                     myPane.XAxis.Type = AxisType.Date
                     myPane.XAxis.Scale.Format = "yyyy" & SeparatoreData & "MM" & SeparatoreData & "dd" & vbCrLf & "HH" & SeparatoreOre & "mm" & SeparatoreOre & "ss"
@@ -516,6 +518,7 @@ Partial Public Class MDIParent1
                     myPane.XAxis.Title.Text = ""
                     myPane.XAxis.Title.IsVisible = False
                     g = Me.CreateGraphics
+                    g.Dispose()
 
                     myPane.XAxis.Type = AxisType.Date
                     myPane.XAxis.Scale.Format = "yyyy" & SeparatoreData & "MM" & SeparatoreData & "dd" & vbCrLf & "HH" & SeparatoreOre & "mm" & SeparatoreOre & "ss"
