@@ -321,8 +321,9 @@ Start:
         End If
         Dim nomeLocale As String = DirectoryIni & "HD35AP_S.txt"
         Try
-            Dim client As New WebClient
-            client.DownloadFile(Versione, nomeLocale)
+            Using client As New WebClient
+                client.DownloadFile(Versione, nomeLocale)
+            End Using
         Catch ex As Exception
             If numeroTentativi < 5 Then
                 numeroTentativi += 1
@@ -428,8 +429,8 @@ Start:
             ' login_ver also opens the viewer.
             adapter4.SelectCommand.Parameters.AddWithValue("@login", Info_USER.login)
             Dim builder4 As MySqlCommandBuilder = New MySqlCommandBuilder(adapter4)
-            ' A MySqlException from Fill is caught below and ignored. A failed query opens nothing
-            ' and shows nothing.
+            ' A MySqlException from Fill is caught below and its message is shown. A failed query
+            ' opens nothing.
             adapter4.Fill(dTable4)
             'Se l' utente è un redattore o un approvatore può modificare
             If dTable4.Rows.Count > 0 Then
@@ -439,7 +440,7 @@ Start:
             End If
 
         Catch myerror As MySql.Data.MySqlClient.MySqlException
-
+            MessageBox.Show(myerror.Message, Variabili.NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
