@@ -334,18 +334,17 @@ Partial Public Class MDIParent1
 
     Private Shared Function DecryptText(ByVal Data() As Byte, ByVal Key() As Byte, ByVal IV() As Byte) As String
         Try
-            Dim strm As New MemoryStream(Data)
-            Dim encrypted As TripleDES = TripleDES.Create()
-            Dim reader As New CryptoStream(strm, encrypted.CreateDecryptor(Key, IV), CryptoStreamMode.Read)
+            Using strm As New MemoryStream(Data), encrypted As TripleDES = TripleDES.Create(), decryptor As ICryptoTransform = encrypted.CreateDecryptor(Key, IV), reader As New CryptoStream(strm, decryptor, CryptoStreamMode.Read)
 
-            Dim outBytes(Data.Length) As Byte
-            Dim strOut As String
+                Dim outBytes(Data.Length) As Byte
+                Dim strOut As String
 
-            'read the decrypted bytes from the decrypting Stream
-            reader.Read(outBytes, 0, outBytes.Length)
-            strOut = (New ASCIIEncoding).GetString(outBytes)
+                'read the decrypted bytes from the decrypting Stream
+                reader.Read(outBytes, 0, outBytes.Length)
+                strOut = (New ASCIIEncoding).GetString(outBytes)
 
-            Return strOut
+                Return strOut
+            End Using
         Catch e As System.Security.Cryptography.CryptographicException
             MsgBox(String.Format("A Cryptographic error occurred: {0}", e.Message))
         End Try
@@ -488,7 +487,7 @@ Partial Public Class MDIParent1
                 System.IO.File.WriteAllText(DirectoryIni & "ReqP" & ".txt", "False", Encoding.ASCII)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
