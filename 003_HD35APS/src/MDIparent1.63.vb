@@ -382,8 +382,8 @@ Partial Public Class MDIParent1
             End If
             If (cntTimeOut = 1) Then fg_CMD_BA = 3 '<<<-------------------------------------------- nuovo collaudo 
         ElseIf (fg_CMD_BA = 2) Then 'ricevuto dato
-            ' Only this reply branch resets the cursor of FormImposta_ED_HD208. The timeout branch
-            ' does not.
+            ' This reply branch resets the cursor of FormImposta_ED_HD208. The timeout branch
+            ' does too.
             If (GetRep_NET <> -99) Then GetRep_NET = varS
             fg_CMD_BA = -1
             cntTimeOut = 300 '3 secondi
@@ -393,6 +393,7 @@ Partial Public Class MDIParent1
             If (GetRep_NET <> -99) Then GetRep_NET = varS
             fg_CMD_BA = -1
             cntTimeOut = 300 '3 secondi
+            FormImposta_ED_HD208.Cursor = Cursors.Default
         End If
     End Sub
 
