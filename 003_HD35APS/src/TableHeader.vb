@@ -92,6 +92,7 @@ Public Class TableHeader
         End If
         Dim file As String = DirectoryIni + "/resources/data/stat.txt"
         Dim reader As System.IO.StreamReader = System.IO.File.OpenText(file)
+        Try
         ' The first line is the header row. On an empty file ReadLine returns Nothing and the
         ' Split throws.
         Dim _line As String = reader.ReadLine
@@ -111,8 +112,10 @@ Public Class TableHeader
         End While
 
 
-        reader.Close()
         document.Add(table)
+        Finally
+            reader.Close()
+        End Try
         ' The page break comes only when the data table follows, so it starts on a fresh page.
         If DocumentPdf.CheckBox_stampa_dati.Checked = True Then
             document.Add(New AreaBreak())
@@ -128,7 +131,7 @@ Public Class TableHeader
 
             If isHeader = True Then
                 ' Header cells repeat at the top of every page the table spans.
-                table.AddHeaderCell(New Cell().Add(New Paragraph(tokenizer.NextToken()))).AddStyle(style).SetFontSize(6).SetRotationAngle(90)
+                table.AddHeaderCell(New Cell().Add(New Paragraph(tokenizer.NextToken())).AddStyle(style).SetFontSize(6).SetRotationAngle(90))
             Else
                 table.AddCell(New Cell().Add(New Paragraph(tokenizer.NextToken()).SetFontSize(6)))
             End If
@@ -141,6 +144,7 @@ Public Class TableHeader
         End If
         Dim file As String = DirectoryIni + "/resources/data/data.csv"
         Dim reader As System.IO.StreamReader = System.IO.File.OpenText(file)
+        Try
         Dim _line As String = reader.ReadLine
         Dim columns As String() = _line.Split(";")
 
@@ -157,8 +161,10 @@ Public Class TableHeader
         While InlineAssignHelper(_line, reader.ReadLine) IsNot Nothing
             Process_C01E04(table, _line, False)
         End While
-        reader.Close()
         document.Add(table)
+        Finally
+            reader.Close()
+        End Try
         'Close document
         document.Close()
 
@@ -171,7 +177,7 @@ Public Class TableHeader
         While tokenizer.HasMoreTokens
 
             If isHeader = True Then
-                table.AddHeaderCell(New Cell().Add(New Paragraph(tokenizer.NextToken()))).AddStyle(style).SetFontSize(6).SetRotationAngle(90)
+                table.AddHeaderCell(New Cell().Add(New Paragraph(tokenizer.NextToken())).AddStyle(style).SetFontSize(6).SetRotationAngle(90))
             Else
                 table.AddCell(New Cell().Add(New Paragraph(tokenizer.NextToken()).SetFontSize(6)))
             End If
@@ -186,7 +192,8 @@ Public Class TableHeader
         ' GDI+ reports an unreadable or unsupported image format as OutOfMemoryException. Other
         ' errors, such as a missing file, still propagate.
         Try
-            Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(filename)
+            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(filename)
+            End Using
         Catch ex As OutOfMemoryException
             Return False
         End Try
@@ -369,7 +376,7 @@ Public Class TableHeader
                 fg_stampa_dati = .CheckBox_stampa_dati.Checked
                 fg_stampa_datetime = .CheckBox_datetime.Checked
             End With
-            table.AddCell(New Cell(1, 3).Add(rowheader1)).SetFontSize(14).SetBold()
+            table.AddCell(New Cell(1, 3).Add(rowheader1).SetFontSize(14).SetBold())
 
             rowdatetime = ""
             datetime = Now()

@@ -226,7 +226,10 @@ namespace iText.Layout
         {
             Inherited props = c.Over(parent);
             var cell = new SharpPdf.PdfPCell { Rowspan = c.Rowspan, Colspan = c.Colspan, HorizontalAlignment = props.SharpAlignment() };
-            if (c.RotationAngle.HasValue) cell.Rotation = (int)Math.Round(c.RotationAngle.Value / 90) * 90;
+            // The served library loses the whole table when a turned cell holds only blank text; turned
+            // or not, blank text shows the same, so such a cell is left as it is.
+            bool blank = c.Content.All(e => e is Paragraph p && p.Parts.All(x => string.IsNullOrWhiteSpace(x is Text t ? t.Content : (string)x)));
+            if (c.RotationAngle.HasValue && !blank) cell.Rotation = (int)Math.Round(c.RotationAngle.Value / 90) * 90;
             foreach (IElement e in c.Content) cell.AddElement(ToSharp(e, props, width - 4));
             return cell;
         }
