@@ -215,7 +215,7 @@ Public Class FormUserPassw_ScreenSaver
             Dim _builder As MySqlCommandBuilder = New MySqlCommandBuilder(_adapter)
             _adapter.Fill(_dt)
         Catch ex As MySqlException
-
+            MessageBox.Show(ex.Message, NOME_EVTAVIA, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Read_DataBase_InfoUSER_MySQL = _dt
@@ -232,7 +232,7 @@ Public Class FormUserPassw_ScreenSaver
 
             For i As Integer = 0 To _dt.Rows.Count - 1
 
-                If _usr = _dt.Rows(i).Item(2) Then
+                If _usr = _dt.Rows(i).Item(2) AndAlso CInt(_dt.Rows(i).Item(5)) = 0 Then
                     If _pass = _dt.Rows(i).Item(3) Then
                         _grp = CStr(_dt.Rows(i).Item(9))      'profile
                         Return _grp
