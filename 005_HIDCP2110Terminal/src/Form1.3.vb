@@ -19,8 +19,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Toggles the link for the connection type in Variabili.TipoConnessione. Variabili.fg_connect
     ''' True means nothing is connected, so the same call connects or disconnects. Types "0" and "3"
-    ''' both go through Connect/Disconnect. Any exception is swallowed and leaves the flags as they
-    ''' were at that point.
+    ''' both go through Connect/Disconnect. An exception leaves the flags as they were at that point;
+    ''' type "3" shows it, the others swallow it.
     ''' </summary>
     Public Sub Connecting(ByVal type As Boolean)
         Select Case Variabili.TipoConnessione
@@ -90,6 +90,7 @@ Partial Public Class Form1
                         Catch ex As Exception
 
                             System.Windows.Forms.MessageBox.Show(ex.Message.ToString, "HID_CP2110_Terminal", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
+                            senderSock.Close()
                             Variabili.fg_connect = True
                             Variabili.fg_tcp_connect = -1
                             CheckDlgButton(Variabili.IDC_CHECK_CONNECT, True)
@@ -108,6 +109,7 @@ Partial Public Class Form1
                     Else
                         Variabili.fg_connect = True
                         senderSock.Disconnect(True)
+                        senderSock.Close()
                         Variabili.fg_tcp_connect = -1
                         CheckDlgButton(Variabili.IDC_CHECK_CONNECT, True)
                         SetDlgItemText(Variabili.IDC_CHECK_CONNECT, "Connect")
@@ -128,6 +130,7 @@ Partial Public Class Form1
                     End If
                     m_check_connect.Enabled = True
                 Catch ex As Exception
+                    System.Windows.Forms.MessageBox.Show(ex.Message.ToString, "HID_CP2110_Terminal", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
                 End Try
 
         End Select
@@ -167,7 +170,7 @@ Partial Public Class Form1
     ''' "DISCONNECT" themselves.
     ''' </summary>
     Private Sub messageReceived(ByVal sender As ConnectedClient, ByVal datoRicevuto As String)
-        If datoRicevuto.Contains("CONNECT") = True Then
+        If datoRicevuto.Contains("CONNECT") = True AndAlso datoRicevuto.Contains("DISCONNECT") = False Then
             Variabili.fg_tcp_connect = 1
         End If
         Select Case datoRicevuto
@@ -441,7 +444,6 @@ Partial Public Class Form1
                     End If
                 Next
 
-                SelectedDeviceHID_HD208.TryOpen(currentDeviceStreamHID_HD208)
                 If SelectedDeviceHID_HD208.TryOpen(currentDeviceStreamHID_HD208) = False Then
                     Return False
                 Else
@@ -507,8 +509,11 @@ Partial Public Class Form1
         ' having a valid control.
         Dim status As Integer
         StopReadTimer()
-        ' HD208 has no CP2110 handle, so only the timer stops and the result counts as success.
+        ' HD208 has no CP2110 handle, so only the timer stops, its stream closes and the result counts as success.
         If Variabili.TipoConnessione = "3" Then
+            If currentDeviceStreamHID_HD208 IsNot Nothing Then
+                currentDeviceStreamHID_HD208.Dispose()
+            End If
             status = C8051F3xx.HID_UART_SUCCESS
         Else
             status = SLAB_CP2110.HidUart_CancelIo(Variabili.m_hidUart)

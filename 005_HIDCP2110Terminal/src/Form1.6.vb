@@ -837,9 +837,9 @@ xmit: 'send a block
     Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs) Handles Timer3.Tick
 
         ' Receive runs on the UI thread and blocks for up to 100 ms each tick. The timeout
-        ' exception is swallowed by the Catch below.
-        senderSock.ReceiveTimeout = 100
+        ' exception, like that of a socket closed on disconnect, is swallowed by the Catch below.
         Try
+            senderSock.ReceiveTimeout = 100
             Dim recvBuffer() As Byte = New Byte(1023) {}
             'per regolare il timeout serve l'opzione intrinseca del socket può essere settato  a 0.01 millisecondi
             Dim bytesReceived As Integer = senderSock.Receive(recvBuffer)
