@@ -208,6 +208,7 @@ Partial Public Class Form1
                     End If
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             Case "3"
                 ' The HD208 stream is written only while fg_connect is False.
@@ -412,8 +413,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Each tick either sends or polls, never both. fg_inviaDato is cleared only when InviaDato
-    ''' returns without throwing.
+    ''' Each tick either sends or polls, never both. fg_inviaDato is cleared after each send; when
+    ''' InviaDato throws, the error is shown and the tick goes on to poll.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Try
@@ -424,6 +425,8 @@ Partial Public Class Form1
                 Return
             End If
         Catch ex As Exception
+            fg_inviaDato = False
+            MessageBox.Show(ex.Message)
         End Try
 
         ' Every other connection type, including "1" and "2", is polled through the CP2110 handle
