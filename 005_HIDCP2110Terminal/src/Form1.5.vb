@@ -119,7 +119,7 @@ Partial Public Class Form1
 
                             If strDEV.Length > 3 Then
 
-                                Select Case strDEV(2)
+                                Select Case strDEV(3)
 
                                     Case "0"
                                         Variabili.fg_new_command = True
@@ -609,6 +609,8 @@ Partial Public Class Form1
                     If FlagNak = 0 Then
                         TrasmettoFile()
                     End If
+                    m_sendXmodem.Enabled = True
+                    m_receiveXmodem.Enabled = True
                 Else
                     m_sendXmodem.Enabled = True
                     m_receiveXmodem.Enabled = True
@@ -655,12 +657,9 @@ Partial Public Class Form1
         temp(0) = 0
 
         Try
-            Do
-                ' Only status 0 or 18 ends the wait; every other status repeats the read with no
-                ' limit. When no byte was read, temp(0) is still 0, the same value as a received
-                ' zero byte.
-                status = SLAB_CP2110.HidUart_Read(Variabili.m_hidUart, temp, 1, lenread)
-            Loop While ((status <> 0) And (status <> 18))
+            ' One read; an error status is returned like a timeout. When no byte was read, temp(0)
+            ' is still 0, the same value as a received zero byte.
+            status = SLAB_CP2110.HidUart_Read(Variabili.m_hidUart, temp, 1, lenread)
 
             Return (temp(0))
         Catch
