@@ -291,7 +291,7 @@ Public Class FormAuditTrail
         Try
 
             dt = New DataTable
-            By_Sql = "select computer from hd35ap_s.audit_trail_rev2 group by computer order by date_time;"
+            By_Sql = "select computer from HD35AP_S.audit_trail_rev2 group by computer order by date_time;"
             MySQL_DataAdapter = New MySqlDataAdapter(By_Sql, MySQL_Connection)
             MySQL_CommandBuilder = New MySqlCommandBuilder(MySQL_DataAdapter)
             MySQL_DataAdapter.Fill(dt)
@@ -306,7 +306,7 @@ Public Class FormAuditTrail
             End If
 
             dt = New DataTable
-            By_Sql = "select user from hd35ap_s.audit_trail_rev2 group by user order by date_time;"
+            By_Sql = "select user from HD35AP_S.audit_trail_rev2 group by user order by date_time;"
             MySQL_DataAdapter = New MySqlDataAdapter(By_Sql, MySQL_Connection)
             MySQL_CommandBuilder = New MySqlCommandBuilder(MySQL_DataAdapter)
             MySQL_DataAdapter.Fill(dt)
@@ -320,7 +320,7 @@ Public Class FormAuditTrail
             End If
 
             dt = New DataTable
-            By_Sql = "select access_point from hd35ap_s.audit_trail_rev2 group by access_point order by date_time;"
+            By_Sql = "select access_point from HD35AP_S.audit_trail_rev2 group by access_point order by date_time;"
             MySQL_DataAdapter = New MySqlDataAdapter(By_Sql, MySQL_Connection)
             MySQL_CommandBuilder = New MySqlCommandBuilder(MySQL_DataAdapter)
             MySQL_DataAdapter.Fill(dt)
@@ -334,7 +334,7 @@ Public Class FormAuditTrail
             End If
 
             dt = New DataTable
-            By_Sql = "select category from hd35ap_s.audit_trail_rev2 group by category order by date_time;"
+            By_Sql = "select category from HD35AP_S.audit_trail_rev2 group by category order by date_time;"
             MySQL_DataAdapter = New MySqlDataAdapter(By_Sql, MySQL_Connection)
             MySQL_CommandBuilder = New MySqlCommandBuilder(MySQL_DataAdapter)
             MySQL_DataAdapter.Fill(dt)
@@ -373,7 +373,7 @@ Public Class FormAuditTrail
             Dim firsttime As Boolean
             Dim c As Boolean
 
-            By_Sql = "select * from hd35ap_s.audit_trail_rev2 "
+            By_Sql = "select * from HD35AP_S.audit_trail_rev2 "
 
             firsttime = False
             c = False
