@@ -10,7 +10,7 @@ Partial Public Class FormImposta_NET
         If SetNET_state <> -1 Then
             ' When SetNET_state is anything but -1, the user must confirm. No cancels the close
             ' and returns, so the unsaved-changes prompt below is never reached.
-            result = MessageBox.Show(et(2713) & vbCrLf & et(2761), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button3)
+            result = MessageBox.Show(et(2713) & vbCrLf & et(2761), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If result = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
                 Exit Sub
