@@ -158,7 +158,7 @@ Public Class HD35APSUsersTests
         AuditTrail.AddTo_AuditTrail_MySQL(Today.AddHours(1), "PC1", "anna", "Setup", "prima", "a", "b")
         AuditTrail.AddTo_AuditTrail_MySQL(Today.AddHours(2), "PC2", "bruno", "Login", "seconda", "-", "-")
         AuditTrail.AddTo_AuditTrail_MySQL(Today.AddDays(-3), "PC2", "bruno", "Login", "vecchia", "-", "-")
-        Dim righe As Integer = -1, filtrate As Integer = -1, stampate As Integer = -1
+        Dim righe As Integer = -1, filtrate As Integer = -1, stampate As Integer = -1, vecchiaIn24Ore As Boolean = True
         Rispondi(Of FormAuditTrail)(Sub(f)
                                         righe = f.ListViewAuditTrail.Items.Count
                                         Dim utenti As CheckedListBox = f.TableLayoutPanel_Filter.Controls.Find("CheckedListBox01", True).OfType(Of CheckedListBox).First
@@ -170,12 +170,19 @@ Public Class HD35APSUsersTests
                                                                                r.Close()
                                                                            End Sub)
                                         f.Button3.PerformClick()
+                                        f.ComboBox1.SelectedIndex = 0 ' the last 24 hours
+                                        f.Button1.PerformClick()
+                                        vecchiaIn24Ore = f.ListViewAuditTrail.Items.Cast(Of ListViewItem).Any(Function(i) i.SubItems(5).Text = "vecchia")
                                         f.Close()
                                     End Sub)
         Clicca(mdi.Strip_Activity)
         Assert.Equal(2, righe)
         Assert.Equal(1, filtrate)
         Assert.Equal(1, stampate)
+        Assert.False(vecchiaIn24Ore)
+        ' A second entry of the same moment is kept too.
+        AuditTrail.AddTo_AuditTrail_MySQL(Today.AddHours(2), "PC3", "carlo", "Login", "stessa ora", "-", "-")
+        Assert.Equal(2, CInt(Sql("select count(*) from HD35AP_S.audit_trail_rev2 where DATE_TIME = '" & Today.AddHours(2).ToString("yyyy-MM-dd HH:mm:ss") & "'")))
     End Sub
 
     <Fact>
