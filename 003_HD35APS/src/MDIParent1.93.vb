@@ -37,6 +37,7 @@ Partial Public Class MDIParent1
             myPane.XAxis.Title.Text = ""
             myPane.XAxis.Title.IsVisible = False
             Dim g As Graphics = Me.CreateGraphics()
+            g.Dispose()
             myPane.XAxis.Type = AxisType.Date
             ' The date goes on the first line and the time below it. With separators "-" and ":",
             ' labels read yyyy-MM-dd over HH:mm:ss.
