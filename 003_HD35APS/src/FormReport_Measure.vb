@@ -65,7 +65,7 @@ Public Class FormReport_Measure
             .Columns.Add("title_3")
             .Columns.Add("footer_1")
             .Columns.Add("path1")
-            .Columns.Add("image1")
+            .Columns.Add("image1", GetType(Byte()))
         End With
 
         ' One flag per source column. Index 0 is DATE_TIME, and 1 to 12 are MEAS_1 to MEAS_12.
