@@ -41,7 +41,14 @@ Public Class Form_account_user
     End Sub
 
     Friend Shared Function NuovaConnessione() As MySqlConnection
-        Dim conn As New MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text))
+        Dim csb As New MySqlConnectionStringBuilder()
+        csb("server") = Server_MySQL_Text
+        csb("port") = Port_MySQL_Text
+        csb("user id") = UserId_MySQL_Text
+        csb("password") = Password_MySQL_Text
+        csb("Allow User Variables") = True
+        csb("convert zero datetime") = True
+        Dim conn As New MySqlConnection(csb.ConnectionString)
         conn.Open()
         Return conn
     End Function
