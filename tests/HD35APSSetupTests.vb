@@ -88,6 +88,12 @@ Public Class HD35APSSetupTests
         Assert.Contains("startWithProg=True", testo)
         Assert.Contains("startMinimized=True", testo)
         Assert.True(V.startWithProg)
+        ' A line end after the last setting, as an editor leaves it, keeps the settings when the window opens again.
+        File.AppendAllText(cartella & "startSetup.txt", vbCrLf)
+        f.Close()
+        f = HD35AP_S.My.MyProject.Forms.FormSetupScaricoDati
+        f.Show()
+        Assert.True(f.CheckBox2.Checked)
     End Sub
 
     ' ---- FTP fetch of logger files (FormFTP_setup, FormFTP_Server; .ci/ftp serves 127.0.0.1:2121) ----
