@@ -241,10 +241,15 @@ Public Class HD35APSDataTests
     Public Sub Collezione_SalvataELettaDalVisore()
         Dati(2)
         Sql("drop table if exists collections.giro_uno")
+        Passo("creoDataBase_InfoNet_MySQL")
+        Sql("insert into ap_" & AP & ".info_e001 (DATE_TIME, AddrID) values (now(), 1)")
         Dim q As New FormQueryMySQL()
         q.Show()
         Application.DoEvents()
         Dim albero As TreeView = q.treeViewMySQL
+        ' A unit shows the information of its own table.
+        albero.SelectedNode = albero.Nodes("ap_" & AP.ToLowerInvariant).Nodes(0)
+        Assert.Equal("1", q.Label1B_1B1.Text)
         albero.SelectedNode = albero.Nodes("ap_" & AP.ToLowerInvariant).Nodes(1)
         q.Bt_add_1_item.PerformClick()
         q.Cb_Collections.Text = "giro uno"
