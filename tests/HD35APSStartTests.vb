@@ -130,6 +130,13 @@ Public Class HD35APSStartTests
         d.Close()
         HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
         Assert.True(V.fg_first_Mysql_connection)
+        ' An edit left unsaved is offered for saving when the window closes; Yes keeps it.
+        d = New FormImposta_MySQL
+        d.Show()
+        d.TextBox1B_3.Text = "root"
+        d.Close()
+        HD35AP_S.My.MyApplication.CaricaImpostazioni(cartella)
+        Assert.False(V.fg_first_Mysql_connection)
     End Sub
 
 End Class
