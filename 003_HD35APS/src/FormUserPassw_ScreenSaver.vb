@@ -295,7 +295,7 @@ Public Class FormUserPassw_ScreenSaver
             Dim hh As Integer = dt.Rows.Count - 1
             For kk As Integer = 0 To hh
 
-                If _usr = dt.Rows(kk)(2) Then
+                If _usr = dt.Rows(kk)(2) AndAlso CInt(dt.Rows(kk)(5)) = 0 Then
                     If pasw = dt.Rows(kk)(3) Then
                         ' Restituisco il tipo di utente
                         str = dt.Rows(kk)(9)
