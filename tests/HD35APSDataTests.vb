@@ -147,6 +147,7 @@ Public Class HD35APSDataTests
     <Fact>
     Public Sub Visualizza_AlberoDeiDispositivi_LetturaEGrafico()
         Dati(5)
+        Passo("CreoDataBase_InfoAP_MySQL") : Passo("creoDataBase_InfoNet_MySQL")
         Dim f = Apri()
         Dim ap_nodo As TreeNode = f.treeViewMySQL.Nodes(0).Nodes("ap_" & AP.ToLowerInvariant)
         Assert.Equal(2, ap_nodo.Nodes.Count)
@@ -161,6 +162,8 @@ Public Class HD35APSDataTests
         ' The first reading shows the period read.
         Assert.Equal(inizio.AddHours(-1).ToOADate, grafico.XAxis.Scale.Min, 6)
         Assert.Equal(inizio.AddHours(1).ToOADate, grafico.XAxis.Scale.Max, 6)
+        ' The access point's node reads each of its info tables into a page of its own.
+        Assert.Equal(2, Leggi(f, ap_nodo).Tables.Count)
     End Sub
 
     ''' <summary>Answers the PDF dialog (DocumentPdf_Setup) with cover, charts, data and statistics, and OK.</summary>

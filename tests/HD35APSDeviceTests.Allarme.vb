@@ -56,7 +56,7 @@ Partial Public Class HD35APSDeviceTests
         V.fg_CFR21_IxteNix = False : V.fg_CFR21_part11 = False
         Dim uscite = Function(t As TreeView) t.Nodes.Cast(Of TreeNode).SelectMany(Function(r) r.Nodes.Cast(Of TreeNode)).SelectMany(Function(d) d.Nodes.Cast(Of TreeNode).Select(Function(u) d.Name & "/" & u.Name)).ToArray
         Dim passo As Integer = 0
-        Dim letti, tenuti, riletti As String() : letti = Nothing : tenuti = Nothing : riletti = Nothing
+        Dim letti, tenuti, riletti, avvisi As String() : letti = Nothing : tenuti = Nothing : riletti = Nothing : avvisi = Nothing
         Dim limite As Date = Now.AddSeconds(120)
         dialoghi.Altro = Sub(finestra)
                              Dim w = TryCast(finestra, FormSetup_Alarm)
@@ -69,12 +69,16 @@ Partial Public Class HD35APSDeviceTests
                                      w.TabControl_OUT_Alarm.SelectedIndex = 1
                                      w.TreeView_OUT_Net.SelectedNode = w.TreeView_OUT_Net.Nodes(0).Nodes("ed_00aa0002").Nodes("rl_1")
                                      Premi(w.Button1)
+                                     w.TabControl_OUT_Alarm.SelectedIndex = 2   ' the third alarm gives the software and e-mail notice only
+                                     w.TreeView_OUT_Net.SelectedNode = w.TreeView_OUT_Net.Nodes(0).Nodes("ap_A1B2C3D4").Nodes("software_email")
+                                     Premi(w.Button1)
                                      Premi(w.Button_Apply)
                                  Case 1 : If V.SetAL_In_Out_state <> -1 OrElse V.fg_leggiInfo_SetupAlarm <> -1 Then Return
                                      tenuti = ap.Rispondi("<000>BO").Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
                                      Premi(w.Button_Reload)
                                  Case 2 : If Not w.Button_Exit.Enabled Then Return
                                      riletti = uscite(w.TreeViewAL_OUT_1).Concat(uscite(w.TreeViewAL_OUT_2)).ToArray
+                                     avvisi = uscite(w.TreeViewAL_OUT_3)
                                      Premi(w.Button_Exit)
                              End Select
                              passo += 1
@@ -89,6 +93,7 @@ Partial Public Class HD35APSDeviceTests
         Assert.Equal({"ed_00aa0001/rl_2"}, letti)
         Assert.Equal("<000>BO;1;1;2", tenuti(1))
         Assert.Equal({"ed_00aa0001/rl_2", "ed_00aa0002/rl_1"}, riletti)
+        Assert.Equal({"ap_A1B2C3D4/software_email"}, avvisi)
     End Sub
 
 End Class

@@ -145,6 +145,9 @@ Public Class HD35APSUsersTests
         Assert.Equal(-1, Verifica("bruno", "bruno-1"))
         Assert.Equal(-1, Verifica("dario", "Bruno-1"))
         Assert.Equal(-1, Verifica("carla", "Carla-1"))
+        ' An inactive user is refused, right password or not.
+        Sql("update hd35ap_s.members_rev1 set inactive=1 where login='bruno'")
+        Assert.Equal(-1, Verifica("bruno", "Bruno-1"))
         ' Where any known user may act (fg_verify_userType), profile 0 passes too.
         V.fg_verify_userType = True
         Assert.Equal(0, Verifica("carla", "Carla-1"))

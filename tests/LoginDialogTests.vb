@@ -110,6 +110,11 @@ Public Class LoginDialogTests
             Login(attempt(0), attempt(1))
             Assert.Equal(-1, fg_verify_Password)
         Next
+        ' An inactive user is refused, right password or not.
+        Sql("UPDATE hd35ap_s.members_rev1 SET inactive = 1 WHERE login = @p0", "t004_admin")
+        fg_verify_Password = -2
+        Login("t004_admin", "Right-Pass1")
+        Assert.Equal(-1, fg_verify_Password)
     End Sub
 
     <Fact>
