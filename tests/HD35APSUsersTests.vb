@@ -219,6 +219,14 @@ Public Class HD35APSUsersTests
         Assert.Equal("9876True", ricordata)
         Assert.Equal(0, risposta("9876", False))
         Assert.False(File.Exists(cartella & "password.txt"))
+        ' Enter in the box stands for Apply, the remember choice included.
+        Rispondi(Of Form_Req_Connection_Password)(Sub(f)
+                                                      f.TextBox1.Text = "9876"
+                                                      f.CheckBox1.Checked = True
+                                                      GetType(TextBox).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TextBox1, {New KeyPressEventArgs(ChrW(13))})
+                                                  End Sub)
+        HD35AP_S.My.MyProject.Forms.Form_Req_Connection_Password.ShowDialog()
+        Assert.True(File.Exists(cartella & "password.txt"))
     End Sub
 
     <Fact>
