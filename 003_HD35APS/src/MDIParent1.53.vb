@@ -116,7 +116,7 @@ Partial Public Class MDIParent1
                     ' A count of 0 or 1 takes the old group to have no other members, so its name
                     ' is replaced in place; every matching line is replaced, including duplicates.
                     ' Otherwise the old group keeps its members and the new name is added at the
-                    ' end. No check is made for a name already listed, so it can appear twice.
+                    ' end, unless the list already holds it.
                     If w_index <= 1 Then
                         'se c'e' un solo elemento, modifica lista gruppi 
                         For i As Integer = 0 To c_grp.Length - 1
@@ -133,7 +133,7 @@ Partial Public Class MDIParent1
                             c_grp(i) = c_grp(i).Trim
                             sb.Append(c_grp(i) & vbCrLf)
                         Next
-                        sb.Append(newgroup & vbCrLf)
+                        If Array.IndexOf(c_grp, newgroup.Trim) < 0 Then sb.Append(newgroup & vbCrLf)
 
                     End If
 
