@@ -342,7 +342,7 @@ Partial Public Class MDIParent1
                     ' b counts present receivers whose stored group still equals oldgroup,
                     ' including the one being changed. At most one means no other receiver uses
                     ' the old name, so it is renamed in place. Otherwise it stays and newgroup is
-                    ' appended, even if the list already holds it. Example: three receivers in
+                    ' appended, unless the list already holds it. Example: three receivers in
                     ' "A", one moved to "B" gives b = 3, so "A" stays and "B" is added.
                     If b <= 1 Then
                         For i As Integer = 0 To gl.Length - 1
@@ -359,7 +359,7 @@ Partial Public Class MDIParent1
                             gl(i) = gl(i).Trim
                             listhString.Append(gl(i) & vbCrLf)
                         Next
-                        listhString.Append(newgroup & vbCrLf)
+                        If Array.IndexOf(gl, newgroup.Trim) < 0 Then listhString.Append(newgroup & vbCrLf)
                     End If
                     System.IO.File.WriteAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", listhString.ToString)
                     Info_Activity.dateActivity = Now()
