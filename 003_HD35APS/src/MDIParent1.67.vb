@@ -192,6 +192,7 @@ Partial Public Class MDIParent1
                             Dim WriteBuffer(stringLength) As Byte
                             Dim i As Integer
                             For i = 0 To TransferBuffer.Length - 1
+                                If AscW(TransferBuffer(i)) > 255 Then Return False
                                 WriteBuffer(i) = Convert.ToByte(TransferBuffer(i))
                             Next
                             status1 = SLAB_CP2110.HidUart_Write(m_hidUart, WriteBuffer, stringLength, bytesWritten)
@@ -203,7 +204,7 @@ Partial Public Class MDIParent1
                                     strArray1 = instr.Split(";")
                                     Dim strArray2() As String
                                     strArray2 = strArray1(0).Trim.Split(">")
-                                    If strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC" Then
+                                    If strArray2.Length > 1 AndAlso (strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC") Then
 
                                         If strArray2(1).Trim = "PW" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>PW;****" & vbCrLf)
                                         If strArray2(1).Trim = "APDB" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>APDB;****" & vbCrLf)
@@ -247,7 +248,7 @@ Partial Public Class MDIParent1
                                 strArray1 = instr.Split(";")
                                 Dim strArray2() As String
                                 strArray2 = strArray1(0).Trim.Split(">")
-                                If strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC" Then
+                                If strArray2.Length > 1 AndAlso (strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC") Then
 
                                     If strArray2(1).Trim = "PW" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>PW;****" & vbCrLf)
                                     If strArray2(1).Trim = "APDB" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>APDB;****" & vbCrLf)
@@ -283,6 +284,7 @@ Partial Public Class MDIParent1
                     Dim WriteBuffer(stringLength) As Byte
                     Dim i As Integer
                     For i = 0 To TransferBuffer.Length - 1
+                        If AscW(TransferBuffer(i)) > 255 Then Return False
                         WriteBuffer(i) = Convert.ToByte(TransferBuffer(i))
                     Next
                     ' On a send failure Connessione() runs twice, the restart flags are set and
@@ -309,7 +311,7 @@ Partial Public Class MDIParent1
                             strArray1 = instr.Split(";")
                             Dim strArray2() As String
                             strArray2 = strArray1(0).Trim.Split(">")
-                            If strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC" Then
+                            If strArray2.Length > 1 AndAlso (strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC") Then
 
                                 If strArray2(1).Trim = "PW" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>PW;****" & vbCrLf)
                                 If strArray2(1).Trim = "APDB" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>APDB;****" & vbCrLf)
@@ -345,6 +347,7 @@ Partial Public Class MDIParent1
                     Dim WriteBuffer(stringLength) As Byte
                     Dim i As Integer
                     For i = 0 To TransferBuffer.Length - 1
+                        If AscW(TransferBuffer(i)) > 255 Then Return False
                         WriteBuffer(i) = Convert.ToByte(TransferBuffer(i))
                     Next
                     Try
@@ -375,7 +378,7 @@ Partial Public Class MDIParent1
                             strArray1 = instr.Split(";")
                             Dim strArray2() As String
                             strArray2 = strArray1(0).Trim.Split(">")
-                            If strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC" Then
+                            If strArray2.Length > 1 AndAlso (strArray2(1).Trim = "PW" Or strArray2(1).Trim = "APDB" Or strArray2(1).Trim = "PC") Then
 
                                 If strArray2(1).Trim = "PW" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>PW;****" & vbCrLf)
                                 If strArray2(1).Trim = "APDB" Then File.AppendAllText(DirectoryIni & "Serial_debug.txt", "/* " & Now & " */" & vbCrLf & "<000>APDB;****" & vbCrLf)
