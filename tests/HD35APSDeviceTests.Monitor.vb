@@ -173,6 +173,21 @@ Partial Public Class HD35APSDeviceTests
         End Try
     End Sub
 
+    ''' <summary>Connection type 4 with no access point of its list answering: the program stays disconnected.</summary>
+    <Fact>
+    Public Sub Start_WithConnectionType4_NoAccessPointAnswers_StaysDisconnected()
+        NuovoAvvio()
+        Try
+            Avvia(connessione:={"4", "", "", "127.0.0.1:" & PortaLibera()})
+            V.TipoConnessione = "4"
+            f.Strip_Connet.PerformClick()
+            Assert.Equal(HD35RAP_S_EMAIL.Stati.StatoConnessione.Disconnesso, V.statoConnessione)
+            Assert.True(V.fg_connect)   ' the next click connects again
+        Finally
+            FineNuovoAvvio()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Connection type 0: the access point behind the CP2110 (stubs/SLABHIDtoUART, its UART on the
     ''' port of CP2110_UART_PORT). The program starts with type 0, finds the device and reads the
