@@ -371,13 +371,12 @@ Partial Public Class MDIParent1
             Else
                 ' se presente la batteria controllo la sua carica.
                 .Label1B_17B.Text = Info_AP(matr).BatteryPercentage & " %"
-                ' BatteryLife must hold hours and a fraction separated by "."; without a "." the
-                ' second element is missing and indexing it throws. Example: "3.5" gives 3 h and 5
-                ' / 10 * 60 = 30 min.
+                ' BatteryLife holds hours and a fraction separated by "."; without a "." it is
+                ' shown as whole hours with 0 min. Example: "3.5" gives 3 h and 5 / 10 * 60 = 30 min.
                 arrsplit = Info_AP(matr).BatteryLife.Split(".")
 
                 hrs = arrsplit(0).Trim
-                min = arrsplit(1).Trim
+                min = If(arrsplit.Length > 1, arrsplit(1).Trim, "0")
                 ' The digits after the point are read as tenths of an hour, so only one digit
                 ' gives minutes below 60: "3.25" yields 150.
                 min = (CInt((CDbl(min) / 10 * 60))).ToString
