@@ -533,7 +533,7 @@ Public Class HD35APSUsersTests
         V.fg_user_on = False
         Dim f As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
         f.Show()
-        MySQLBackupTests.Attendi(Function() V.fg_user_on)
+        MySQLBackupTests.Attendi(Function() V.fg_user_on OrElse f.IsDisposed)
         Return f
     End Function
 
@@ -618,6 +618,13 @@ Public Class HD35APSUsersTests
             Assert.Equal(bloccato, dialoghi.Testi.Last)
             Assert.True(V.fg_chiudi_programma)
             Assert.Equal(0, CInt(Sql("select retry from hd35ap_s.members_rev1 where login='bruno'")))
+            ' At the start, a log-in left with Exit closes the program before it opens the database.
+            Rispondi(Of Form_account_user)(Sub(a) a.Button_Exit.PerformClick())
+            Avvia(Sub() V.fg_CFR21_part11 = True)
+            Assert.False(V.fg_MySQL_Connect)
+            ' Each main window closed with it leaves a quit message: message boxes take them, up to one answered.
+            Dim risposte As Integer = dialoghi.Testi.Count
+            Do : MessageBox.Show("") : Loop Until dialoghi.Testi.Count > risposte
         Finally
             V.Info_CFR21 = New V.InfoCfr21
         End Try
