@@ -471,6 +471,9 @@ Partial Public Class MDIParent1
                     Variabili.Info_Activity.remark = .Label5.Text
                     AuditTrail.AddTo_AuditTrail_MySQL(Variabili.Info_Activity.dateActivity, Variabili.Info_Activity.computer, Variabili.Info_USER.login, Variabili.Info_Activity.category, Variabili.Info_Activity.remark, Variabili.Info_Activity.old_data, Variabili.Info_Activity.new_data)
 
+                Case 1
+                    If Variabili.cntTimeOut > 0 Then Variabili.cntTimeOut -= 1
+                    If Variabili.cntTimeOut = 1 Then Variabili.fg_req_AL_cambio_Addr = 0
                 Case 3
                     Variabili.fg_req_AL_cambio_Addr = -1
                     Variabili.SetAL_state = 1                'sstato 1 dopo
