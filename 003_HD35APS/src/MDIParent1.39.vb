@@ -329,7 +329,7 @@ Partial Public Class MDIParent1
                     Variabili.SetRE_state = n
                     cntTimeOut = 300
                     .Label5.Text = StringaTesto(2207)
-                    Dim path As String = System.IO.File.ReadAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", System.Text.Encoding.ASCII)
+                    Dim path As String = System.IO.File.ReadAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", System.Text.Encoding.UTF8)
                     path = path.Trim
                     Dim gl() As String = path.Split(vbCr)
                     Dim b As Integer = 0
