@@ -586,6 +586,8 @@ Partial Public Class Form1
 
         ' Register the device for HID notifications
         hNotifyDevNode = Win32.RegisterDeviceNotification(Me.Handle, pIntPtrDBI, Win32.DEVICE_NOTIFY_WINDOW_HANDLE)
+        m_hNotifyDevNode = hNotifyDevNode
+        Marshal.FreeHGlobal(pIntPtrDBI)
     End Sub
 
     Private Sub UnregisterDeviceChange()
