@@ -22,6 +22,8 @@ Partial Public Class HD35APSDeviceTests
                 c.NumericUpDown8B_3.Value = 4
                 c.RadioButton4B_1.Checked = True
                 c.ComboBox3B_1.SelectedIndex = 7   ' 2 min
+                c.TextBox2B_2.Text = "PIANO2"   ' the group list, rewritten with the new group, keeps its other names as they are
+                IO.File.WriteAllText(V.DirectoryIni & "GroupsListA1B2C3D4.txt", "CAFFÈ" & vbCrLf)
                 Premi(c.Button_Apply)
                 c.Label1B_5B.Text = ""
                 Gira(Function() V.SetAL_state = -1 AndAlso c.Label1B_5B.Text <> "" AndAlso f.ListBox_SerCmd.Items.Count = 0)   ' the end of the sequence reads the unit again
@@ -29,6 +31,7 @@ Partial Public Class HD35APSDeviceTests
                 Assert.Equal("<000>DAP;1;002;0;0;0;0;0;4", ap.Rispondi("<000>DAP;1;002").Trim)
                 Assert.Equal("<002>TZ;1", ap.Rispondi("<002>TZ").Trim)
                 Assert.Equal(120, ap.Nodi(1).LogSecondi)
+                Assert.Contains("CAFFÈ", IO.File.ReadAllLines(V.DirectoryIni & "GroupsListA1B2C3D4.txt"))
                 c.TextBox2B_1.Text = "" : c.NumericUpDown8B_3.Value = 0 : c.RadioButton4B_2.Checked = True : c.ComboBox3B_1.SelectedIndex = 0
                 Premi(c.Button_Reload)
                 Gira(Function() c.TextBox2B_1.Text <> "")

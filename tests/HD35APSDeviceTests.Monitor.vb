@@ -158,8 +158,9 @@ Partial Public Class HD35APSDeviceTests
         secondo.Avvia()
         NuovoAvvio()
         Try
-            Avvia(connessione:={"4", "", "", "127.0.0.1:{porta}#127.0.0.1:" & porta})
+            Avvia(connessione:={"4", "", "", "127.0.0.1:{porta}#127.0.0.1:" & porta & "#"})
             V.TipoConnessione = "4"
+            Assert.Equal(CStr(porta), CStr(f.DataGridView2.Rows(1).Cells(2).Value))   ' the list's last port whole
             f.Strip_Connet.PerformClick()
             Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0 AndAlso V.Info_NET(1, 2).MacAddress = "00AA0002")
             Assert.Equal("A1B2C3D4", V.Info_AP(0).MacAddress)
