@@ -66,7 +66,7 @@ Partial Public Class MDIParent1
                     AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, Info_Activity.old_data, Info_Activity.new_data)
 
                     '---------------------------------------------------
-                    Dim lines_user As String = File.ReadAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", System.Text.Encoding.ASCII)
+                    Dim lines_user As String = File.ReadAllText(DirectoryIni & "GroupsList" & Info_AP(matr).MacAddress & ".txt", System.Text.Encoding.UTF8)
                     ' Trimming the whole text first removes the final line break, so the split
                     ' does not produce an empty last entry.
                     lines_user = lines_user.Trim()

@@ -92,7 +92,7 @@ Partial Public Class MDIParent1
                     Dim strGroups As String
 
                     ' legge tutto il file rimuovendo gli spazi
-                    strGroups = File.ReadAllText(path_file, Encoding.ASCII)
+                    strGroups = File.ReadAllText(path_file, Encoding.UTF8)
                     strGroups = strGroups.Trim
                     ' Splitting on CR alone leaves the LF of each CRLF at the start of the next
                     ' entry, which is why every entry is trimmed below. An empty file gives one
