@@ -640,12 +640,10 @@ Partial Public Class FormViewSQL
                                     ' their own index into stringaMisureMySQL.
                                     If listMeasureMySQL(ii) = Dizionario.StringaTesto(2444) Then
                                     Else
-                                        ' The logger is reached by position j, which holds only
-                                        ' while each listTABLES entry added exactly one child in
-                                        ' the same order. The key comes from
+                                        ' The logger is reached by its key s. The key comes from
                                         ' Variabili.stringaMisureMySQL at the same index, so that
                                         ' list needs as many entries as were returned.
-                                        MyNode = treeViewMySQL.Nodes(0).Nodes(listDB(i)).Nodes(j).Nodes.Add(Variabili.stringaMisureMySQL(ii), listMeasureMySQL(ii), ImmaginiTreeView.VARIABILE_on, ImmaginiTreeView.VARIABILE_of)
+                                        MyNode = treeViewMySQL.Nodes(0).Nodes(listDB(i)).Nodes(s).Nodes.Add(Variabili.stringaMisureMySQL(ii), listMeasureMySQL(ii), ImmaginiTreeView.VARIABILE_on, ImmaginiTreeView.VARIABILE_of)
 
                                     End If
 
@@ -654,7 +652,7 @@ Partial Public Class FormViewSQL
                             Else
                                 'load default
                                 For ii = 0 To Variabili.stringaMisureMySQL.Count - 1
-                                    MyNode = treeViewMySQL.Nodes(0).Nodes(listDB(i)).Nodes(j).Nodes.Add(Variabili.stringaMisureMySQL(ii), Variabili.stringaMisureMySQL(ii), ImmaginiTreeView.VARIABILE_on, ImmaginiTreeView.VARIABILE_of)
+                                    MyNode = treeViewMySQL.Nodes(0).Nodes(listDB(i)).Nodes(s).Nodes.Add(Variabili.stringaMisureMySQL(ii), Variabili.stringaMisureMySQL(ii), ImmaginiTreeView.VARIABILE_on, ImmaginiTreeView.VARIABILE_of)
                                 Next
                             End If
 
@@ -834,7 +832,7 @@ Partial Public Class FormViewSQL
         If listStatistics_Query Is Nothing Then listStatistics_Measure = New List(Of String) : listStatistics_Query = New List(Of String)
         Try
             If MySQL_View_Connection Is Nothing OrElse MySQL_View_Connection.State <> ConnectionState.Open Then
-                MySQL_View_Connection = New MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text))
+                MySQL_View_Connection = New MySqlConnection((New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(Port_MySQL_Text), .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString)
                 MySQL_View_Connection.Open()
             End If
         Catch ex As Exception

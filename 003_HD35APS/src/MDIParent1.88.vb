@@ -86,7 +86,7 @@ Partial Public Class MDIParent1
             ' Allow User Variables lets statements use @variables without being read as
             ' parameters. Convert zero datetime returns zero dates as DateTime.MinValue instead of
             ' throwing.
-            MySqlString = String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text)
+            MySqlString = (New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(Port_MySQL_Text), .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString
             MySQL_Connection = New MySql.Data.MySqlClient.MySqlConnection(MySqlString)
 
             'Open connection
@@ -207,7 +207,7 @@ Partial Public Class MDIParent1
 
             ' The server is forced to "localhost" whichever loopback form was configured, and the
             ' same configured credentials are used to reach the mysql schema.
-            Dim rootConnectionString As String = $"Server=localhost;Port={Port_MySQL_Text};Database=mysql;User ID={UserId_MySQL_Text};Password={Password_MySQL_Text};"
+            Dim rootConnectionString As String = (New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = "localhost", .Port = CUInt(Port_MySQL_Text), .Database = "mysql", .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text}).ConnectionString
 
             Using rootConnection As New MySql.Data.MySqlClient.MySqlConnection(rootConnectionString)
                 Try
@@ -243,7 +243,7 @@ Partial Public Class MDIParent1
     End Sub
     Private Sub Alter_AllTable()
         Dim connectionString As String
-        connectionString = String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text)
+        connectionString = (New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(Port_MySQL_Text), .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString
         Using mySqlConnection = New MySql.Data.MySqlClient.MySqlConnection(connectionString)
             Try
                 mySqlConnection.Open()

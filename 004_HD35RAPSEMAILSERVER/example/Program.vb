@@ -11,7 +11,7 @@ Module Program
             Port_MySQL_Text = args(2)
             UserId_MySQL_Text = args(3)
             Password_MySQL_Text = args(4)
-            MySQL_Connection = New MySql.Data.MySqlClient.MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text))
+            MySQL_Connection = New MySql.Data.MySqlClient.MySqlConnection((New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(Port_MySQL_Text), .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString)
             MySQL_Connection.Open()
             fg_MySQL_Connect = True
             fg_CFR21_IxteNix = True

@@ -89,7 +89,7 @@ Public Class FormUserPassw_ScreenSaver
             Exit Sub
         End If
 
-        Dim _strConn As String = String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text)
+        Dim _strConn As String = (New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(Port_MySQL_Text), .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString
         Dim _conn As New MySqlConnection(_strConn)
         _conn.Open()
 

@@ -41,7 +41,7 @@ Partial Public Class Form1
         Server_MySQL_Text = TextBox1B_1.Text
         Try
             If MySQL_Connection IsNot Nothing Then MySQL_Connection.Close()
-            MySQL_Connection = New MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Server_MySQL_Text, NumericUpDown1B_1.Value, TextBox1B_2.Text, TextBox1B_3.Text))
+            MySQL_Connection = New MySqlConnection((New MySql.Data.MySqlClient.MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(NumericUpDown1B_1.Value), .UserID = TextBox1B_2.Text, .Password = TextBox1B_3.Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString)
             MySQL_Connection.Open()
         Catch ex As Exception
             MySQL_status.Text = ""
