@@ -15,7 +15,7 @@ Public Class FormImposta_RE
         ' SetRE_state -1 means no request is pending, and any other value means one is still
         ' running. No cancels the close; Yes goes on to the unsaved-changes check.
         If SetRE_state <> -1 Then
-            data = MessageBox.Show(StringaTesto(2713) + vbCrLf + StringaTesto(2761), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+            data = MessageBox.Show(StringaTesto(2713) + vbCrLf + StringaTesto(2761), NOME_DELTALOG, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
 
             If data = Windows.Forms.DialogResult.No Then
                 e.Cancel = True                             ' Annullamento chiusura Form
