@@ -798,8 +798,8 @@ Partial Public Class MDIParent1
 #Region "QS - 35 Background System Requests Pag. 7"
 
     Private Sub getCMD_QS()
-        ' LetturaInizialeNetwork calls QS at step 6. Unlike ND, PW and VI, this getter has no
-        ' TipoConnessione adjustment.
+        ' LetturaInizialeNetwork calls QS at step 5 and goes on to step 6 (point_select) once it is
+        ' answered. Unlike ND, PW and VI, this getter has no TipoConnessione adjustment.
         Dim point_select As Integer = 6
 
         Select Case fg_CMD_QS

@@ -154,11 +154,11 @@ Partial Public Class MDIParent1
                 If f.Length > 2 AndAlso f(1) = "DNT" AndAlso fg_scriviNetFileAP = 5 Then fg_scriviNetFileAP = If(f(2) = "$", 3, 6)
                 Exit Sub
             Case "MT", "PW", "PDF", "SE" : EsitoPasso(cmd, esito)   ' steps that wait for values of their own (MDIParent1.ImpostazioniHD208.vb)
-            Case "SF"   ' SF;channel;packets;RSSI;devices a radio channel, then SF;best channel (MDIParent1.19.vb)
+            Case "SF"   ' SF;channel;packets;RSSI;devices a radio channel, then SF;best channel (MDIParent1.SetNET.vb)
                 If esito = 2 AndAlso fg_req_NET_SearchOptimalChannel = 1 Then CanaleOttimale(f)
                 If f.Length > 2 Then Exit Sub
             Case "Dm" : EsitoNomeCanale(esito)   ' an end device's channel name (MDIParent1.Canali.vb)
-            Case "BO", "BI", "BH", "DAB", "DAF", "DAC", "DAO"   ' the alarm setup's reads and sets (MDIParent1.59.vb)
+            Case "BO", "BI", "BH", "DAB", "DAF", "DAC", "DAO"   ' the alarm setup's reads and sets (MDIParent1.LeggiInfo.vb)
                 RispostaAllarmi(cmd, f, esito)
                 Exit Sub
             Case "GI"   ' GI;session;session...: the HD208's log sessions, listed by FormScaricoDati_HD208
@@ -259,8 +259,8 @@ Partial Public Class MDIParent1
                         .Last_RF_Packet = f(6)
                     End With
                 Case "RP", "RT"     ' read pointer set for the download; RP alone answers the oldest record
-                    If cmd = "RP" AndAlso fg_req_AP_log_oldest = 1 Then datoOld.dateTime = f(1)   ' MDIParent1.38.vb
-                    If cmd = "RP" AndAlso fg_req_ED_log_oldest = 1 Then datoOld_ED.dateTime = f(1)   ' MDIParent1.42.vb
+                    If cmd = "RP" AndAlso fg_req_AP_log_oldest = 1 Then datoOld.dateTime = f(1)   ' MDIParent1.SetAP_Log.vb
+                    If cmd = "RP" AndAlso fg_req_ED_log_oldest = 1 Then datoOld_ED.dateTime = f(1)   ' MDIParent1.SetED_Soglie.vb
                     If fg_START_RN = 1 Then fg_START_RN = 2
                     If fg_START_RN = 8 Then fg_START_RN = 9
                 Case "P0"   ' the last command of the connect sequence
@@ -287,7 +287,7 @@ Partial Public Class MDIParent1
         If flags(0) Is Nothing AndAlso flags.Count = 1 AndAlso Not propri AndAlso ListBoxTx.Items.Cast(Of Object).Skip(ListBoxTx.Items.Count - 3).Any(Function(t) CStr(t) = f(0) OrElse CStr(t).StartsWith(f(0) & ";")) Then
             flags.AddRange(GetType(Variabili).GetFields.Where(Function(c) c.Name.StartsWith("fg_req_") AndAlso c.FieldType Is GetType(Integer)))
         End If
-        ' The clock's steps (MDIParent1.18.vb) read 3 as done and 2 as failed, the other way round.
+        ' The clock's steps (MDIParent1.SetClock.vb) read 3 as done and 2 as failed, the other way round.
         For Each flag As Reflection.FieldInfo In flags
             If flag IsNot Nothing AndAlso CInt(flag.GetValue(Nothing)) = 1 Then flag.SetValue(Nothing, If(flag.Name.StartsWith("fg_req_CLOCK_"), 5 - esito, esito))
         Next
