@@ -226,7 +226,7 @@ Public Class HD35APSDataTests
             Dim righe As DataTable = Nothing
             Dim chiudi As EventHandler = Sub(s, e)
                                              For Each r As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Name.StartsWith("FormReport_Measure")).ToList()
-                                                 righe = CType(CType(Campo(Of Control)(r, "_ReportViewer1").Controls.OfType(Of DataGridView)().Single().DataSource, DataTable), DataTable)
+                                                 righe = CType(Campo(Of Control)(r, "_ReportViewer1").Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
                                                  r.Close()
                                              Next
                                          End Sub

@@ -6,14 +6,14 @@ Imports Xunit
 Imports V = HD35RAP_S_EMAIL.Variabili
 
 ''' <summary>
-''' The jobs of 003's forms of group B, each through the form as the program opens it, against
+''' The jobs of 003's smaller forms and dialogs, each through the form as the program opens it, against
 ''' the MariaDB on 127.0.0.1 (root/root) where a job stores data. Message boxes are answered by
 ''' Dialoghi, as in the other tests.
 ''' </summary>
-Public Class HD35APSFormsBTests
+Public Class HD35APSDialogsTests
     Implements IDisposable
 
-    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35b_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35dialogs_" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly dialoghi As New Dialoghi()
 
     Public Sub New()

@@ -10,10 +10,10 @@ Imports V = HD35RAP_S_EMAIL.Variabili
 ''' program uses: a change marks its request, a click sets the step, and MDIParent1's own step turns
 ''' it into the command queued in ListBox_SerCmd. Message boxes are answered by Dialoghi.
 ''' </summary>
-Public Class HD35APSEvents2Tests
+Public Class HD35APSEventsAlEdViewSqlTests
     Implements IDisposable
 
-    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35e2_" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "hd35eventsaledviewsql_" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly dialoghi As New Dialoghi()
     Private ReadOnly mdi As MDIParent1 = HD35AP_S.My.MyProject.Forms.MDIParent1
 
