@@ -25,6 +25,7 @@ Public Class HD35APSEventsTests
         V.NOME_DELTALOG = "HD35AP-S"
         V.fg_CFR21_part11 = False
         V.fg_CFR21_IxteNix = False
+        V.Info_USER = New V.InfoUser   ' no profile: the rights tables are not read
         V.fg_MySQL_Connect = False
         V.matr = 0
         V.addr_AP = "<000>"
