@@ -512,14 +512,9 @@ Public Class FormAuditTrail
                 Case 0 ' "Ultime 24 Ore"
 
                     Dim d1 As Date = Now
-                    Dim d0 As Date = d1.AddHours(-24)
-                    Dim sporz As String = String.Format("{0:00}", d0.Year) & String.Format("{0:00}", d0.Month) & String.Format("{0:00}", d0.Day) & String.Format("{0:00}", d0.Hour) & String.Format("{0:00}", d0.Minute) & String.Format("{0:00}", d0.Second)
-                    Dim tporz As String = String.Format("{0:00}", d1.Year) & String.Format("{0:00}", d1.Month) & String.Format("{0:00}", d1.Day) & String.Format("{0:00}", d1.Hour) & String.Format("{0:00}", d1.Minute) & String.Format("{0:00}", d1.Second)
-                    If By_Sql.Contains("where") Then
-                        By_Sql = By_Sql & " and date_time between " & sporz & " and " & tporz & " order by date_time;"
-                    Else
-                        By_Sql = By_Sql & " where date_time between " & sporz & " and " & tporz & " order by date_time;"
-                    End If
+                    By_Sql = By_Sql & If(By_Sql.Contains("where"), " and", " where") & " date_time between @p" & params.Count.ToString & " and @p" & (params.Count + 1).ToString & " order by date_time;"
+                    params.Add(d1.AddHours(-24).ToString("yyyyMMddHHmmss"))
+                    params.Add(d1.ToString("yyyyMMddHHmmss"))
 
                 Case 1 ' "Intervallo"
 

@@ -41,14 +41,7 @@ Public Class Form_account_user
     End Sub
 
     Friend Shared Function NuovaConnessione() As MySqlConnection
-        Dim csb As New MySqlConnectionStringBuilder()
-        csb("server") = Server_MySQL_Text
-        csb("port") = Port_MySQL_Text
-        csb("user id") = UserId_MySQL_Text
-        csb("password") = Password_MySQL_Text
-        csb("Allow User Variables") = True
-        csb("convert zero datetime") = True
-        Dim conn As New MySqlConnection(csb.ConnectionString)
+        Dim conn As New MySqlConnection((New MySqlConnectionStringBuilder With {.Server = Server_MySQL_Text, .Port = CUInt(Port_MySQL_Text), .UserID = UserId_MySQL_Text, .Password = Password_MySQL_Text, .AllowUserVariables = True, .ConvertZeroDateTime = True}).ConnectionString)
         conn.Open()
         Return conn
     End Function
