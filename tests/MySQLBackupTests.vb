@@ -133,6 +133,27 @@ Public Class MySQLBackupTests
     End Sub
 
     <Fact>
+    Public Sub Restore_AsAUserKnownOnlyAtTheChosenServer_BringsBackTheTable()
+        Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10), (2, 20);")
+        Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
+        ' The user may log in at 127.0.0.1 alone, not through the local server's default socket.
+        Sql("DROP TABLE hd35t_full.misure; DROP USER IF EXISTS 'hd35t'@'127.0.0.1'; CREATE USER 'hd35t'@'127.0.0.1' IDENTIFIED BY 'hd35t'; GRANT ALL ON hd35t_full.* TO 'hd35t'@'127.0.0.1';")
+        Try
+            f.TextBox1B_2.Text = "hd35t"
+            f.TextBox1B_3.Text = "hd35t"
+            Connetti()
+            Clicca(f.Label3A)
+            f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
+            f.bt_3B_1.PerformClick()
+            f.bt_restore.PerformClick()
+            Attendi(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843)))
+            Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
+        Finally
+            Sql("DROP USER IF EXISTS 'hd35t'@'127.0.0.1'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub IncrementalBackup_OfAnApDatabase_DumpsTheRowsSinceTheLastBackup()
         Sql("CREATE DATABASE ap_hd35t; CREATE TABLE ap_hd35t.misure (DATE_TIME DATETIME PRIMARY KEY, v INT); INSERT INTO ap_hd35t.misure VALUES ('2020-01-01', 1), ('2024-06-01', 2);" &
             "CREATE TABLE ap_hd35t.backup (DATE_TIME DATETIME PRIMARY KEY, backup_type VARCHAR(50)); INSERT INTO ap_hd35t.backup VALUES ('2024-01-01', 'absolute');")

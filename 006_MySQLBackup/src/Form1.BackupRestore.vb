@@ -149,11 +149,15 @@ Partial Public Class Form1
 
 
                     ' -p and -h are glued to their values because mysqldump reads "-p value" with
-                    ' a space as a password prompt followed by a name. --skip-add-drop-table keeps
+                    ' a space as a password prompt followed by a name. -h and -P are the server and
+                    ' port of the connection. --databases reads every name after it as a database,
+                    ' so the database alone is named (the list of its tables is not passed): it is
+                    ' dumped whole, with the CREATE DATABASE and USE lines that the restore, run
+                    ' with no database, needs. --skip-add-drop-table keeps
                     ' existing tables on restore. --skip-extended-insert writes one INSERT per
                     ' row, so a restore run with --force skips only the rows that fail and still
                     ' loads the rest.
-                    Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + tabelle + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                    Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                     Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                     SvFile.SubItems.Add("0")
 
@@ -195,17 +199,17 @@ Partial Public Class Form1
                         Dim arguments As String = ""
                         ' Only databases whose name starts with "ap_", in any case, get the
                         ' DATE_TIME filter; the others are always dumped whole. The filter applies
-                        ' to every listed table, so each must have a DATE_TIME column or mysqldump
-                        ' stops with an error.
+                        ' to every table of the database, so each must have a DATE_TIME column or
+                        ' mysqldump stops with an error.
                         If ListView2B_1.CheckedItems(i).Text.ToLower().StartsWith("ap_") Then
                             ' The 12-digit stamp is left unquoted so MySQL reads it as a
                             ' yyMMddHHmmss number when comparing with DATE_TIME. Because the test
                             ' is >=, rows written in the same second as the last backup are
                             ' included again.
-                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + tabelle + " --where=""DATE_TIME >= " & last_TIME_STAMP & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --where=""DATE_TIME >= " & last_TIME_STAMP & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                             Save_TimeStamp_Backup(ListView2B_1.CheckedItems(i).Text.ToLower(), "incremental")
                         Else
-                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + tabelle + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                         End If
                         Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                         SvFile.SubItems.Add("0")
@@ -229,7 +233,7 @@ Partial Public Class Form1
                             tabelle = tabelle & " " & QuoteArg(listTABLES(lt))
                         Next
 
-                        Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + tabelle + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                        Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                         Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                         SvFile.SubItems.Add("0")
 
@@ -266,9 +270,9 @@ Partial Public Class Form1
                     If ListView2B_1.CheckedItems(i).Text.ToLower().StartsWith("ap_") Then
                         ' Both ends of the range are inclusive. D1 and D2 go into the quoted
                         ' --where value exactly as FromDate and ToDate return them.
-                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + tabelle + " --where=""DATE_TIME >= " & D1 & " AND DATE_TIME <= " & D2 & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --where=""DATE_TIME >= " & D1 & " AND DATE_TIME <= " & D2 & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                     Else
-                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + tabelle + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                     End If
                     Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                     SvFile.SubItems.Add("0")
@@ -360,7 +364,7 @@ Partial Public Class Form1
                 tmpPath = fi.FullName
                 ' --force makes mysql carry on after an SQL error, such as a row that already
                 ' exists, instead of stopping at the first one.
-                myStreamWriter.WriteLine("mysql -u " + QuoteArg(myusername) + " -p" + QuoteArg(mypassword) + " --force < " + QuoteArg(tmpPath))
+                myStreamWriter.WriteLine("mysql -u " + QuoteArg(myusername) + " -h" + QuoteArg(myhost) + " -P" + NumericUpDown1B_1.Value.ToString + " -p" + QuoteArg(mypassword) + " --force < " + QuoteArg(tmpPath))
                 ' Closing standard input ends cmd's input, so cmd exits after this one command and
                 ' HasExited can become true.
                 myStreamWriter.Close()
