@@ -154,6 +154,22 @@ Public Class MySQLBackupTests
     End Sub
 
     <Fact>
+    Public Sub Backup_WithAWrongPassword_IsShownAsFailedAndRecordsNoBackup()
+        Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10);")
+        Connetti()
+        f.TextBox1B_3.Text = "sbagliata"
+        For Each voce As ListViewItem In f.ListView2B_1.Items
+            voce.Checked = voce.Text = "hd35t_full"
+        Next
+        Clicca(f.Label2A)
+        f.bt_backup.PerformClick()
+        Attendi(Function() f.bt_backup.Enabled AndAlso dialoghi.Testi.Count = 2)
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2943) & vbCrLf & vbCrLf & "hd35t_full", dialoghi.Testi(1))
+        Assert.Empty(Directory.GetFiles(cartellaDati, "*.sql"))
+        Assert.Equal(0L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35t_full.backup")))
+    End Sub
+
+    <Fact>
     Public Sub IncrementalBackup_OfAnApDatabase_DumpsTheRowsSinceTheLastBackup()
         Sql("CREATE DATABASE ap_hd35t; CREATE TABLE ap_hd35t.misure (DATE_TIME DATETIME PRIMARY KEY, v INT); INSERT INTO ap_hd35t.misure VALUES ('2020-01-01', 1), ('2024-06-01', 2);" &
             "CREATE TABLE ap_hd35t.backup (DATE_TIME DATETIME PRIMARY KEY, backup_type VARCHAR(50)); INSERT INTO ap_hd35t.backup VALUES ('2024-01-01', 'absolute');")

@@ -111,6 +111,7 @@ Partial Public Class Form1
         '------------------------------------------------------------
         res = MessageBox.Show(Dizionario.StringaTesto(2858) & " " + Server_MySQL_Text + vbCrLf & vbCrLf & Dizionario.StringaTesto(2859), "HD35AP-S", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         If res = DialogResult.No Then Exit Sub
+        inizio_backup = Now
         bt_backup.Enabled = False
         ListView2B_2.Items.Clear()
         temp_dir = TextBox1B_4.Text
@@ -477,6 +478,9 @@ Partial Public Class Form1
         Return temp
     End Function
 
+    ''' <summary>When the backup started: the backup times that it records are not earlier.</summary>
+    Private inizio_backup As Date
+
     Private Sub Timer_polling_backup_Tick(sender As Object, e As EventArgs) Handles Timer_polling_backup.Tick
         Dim res As DialogResult
 
@@ -504,6 +508,7 @@ Partial Public Class Form1
         If terminati Then 'STO ASPETTANDO CHE TUTTI I PROCESSI SIANO TERMINATI ......OK 
             '--------------------------------------------
             Timer_polling_backup.Enabled = False
+            Dim falliti As String = ""
             '-------------------------------------------------------------
             For i = 0 To Me._ownProcesses.Length - 1
                 Dim fi As FileInfo
@@ -511,6 +516,16 @@ Partial Public Class Form1
                 ' New_name queries the server once for each database, and only runs after every
                 ' dump has exited.
                 Dim nuovo_nome_senza_estensione As String = New_name(i)
+                ' A dump that exited with an error (a wrong password, an unknown host) keeps its
+                ' .tmp file and is named in the message below; the backup time recorded for it is
+                ' taken back, so the next incremental backup starts from the last one that worked.
+                If _ownProcesses(i).ExitCode <> 0 Then
+                    Dim cmd As New MySqlCommand("DELETE FROM " & QuoteIdentifier(_saveDialogFiles(i)) & ".backup WHERE DATE_TIME >= @inizio;", MySQL_Connection)
+                    cmd.Parameters.AddWithValue("@inizio", inizio_backup.ToString("yyyy-MM-dd HH:mm:ss"))
+                    cmd.ExecuteNonQuery()
+                    falliti = falliti & vbCrLf & _saveDialogFiles(i)
+                    Continue For
+                End If
                 '-------------------------------------------------------
                 'Rename file sql
                 File.Copy(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea, DirectoryDati + nuovo_nome_senza_estensione + estensione_finale, True)
@@ -521,7 +536,11 @@ Partial Public Class Form1
                 ListView2B_2.Items(i).SubItems(1).Text = fi.Length.ToString
                 '-------------------------------------------------------------------------------
             Next
-            res = MessageBox.Show(Dizionario.StringaTesto(2840), "HD35AP-S", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If falliti = "" Then
+                res = MessageBox.Show(Dizionario.StringaTesto(2840), "HD35AP-S", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                res = MessageBox.Show(Dizionario.StringaTesto(2943) & vbCrLf & falliti, "HD35AP-S", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
             bt_backup.Enabled = True
         End If
     End Sub
