@@ -166,6 +166,18 @@ Public Class HD35APSDataTests
         Assert.Equal(2, Leggi(f, ap_nodo).Tables.Count)
     End Sub
 
+    <Fact>
+    Public Sub Visualizza_DatabaseCancellato_LeScelteSeguentiFunzionano()
+        Dati(1)
+        Dim f = Apri()
+        Dim misura As TreeNode = Dispositivo(f, 0).Nodes(0)
+        Sql("drop database if exists ap_" & AP)
+        f.treeViewMySQL.SelectedNode = f.treeViewMySQL.Nodes(0).Nodes("ap_" & AP.ToLowerInvariant)
+        ' A measure's choice still lists its statistics.
+        f.treeViewMySQL.SelectedNode = misura
+        Assert.Equal(1, f.dataGridView_Statistics.Rows.Count)
+    End Sub
+
     ''' <summary>Answers the PDF dialog (DocumentPdf_Setup) with cover, charts, data and statistics, and OK.</summary>
     Private Shared Sub ConfermaPdf(s As Object, e As EventArgs)
         For Each d As DocumentPdf_Setup In Application.OpenForms.OfType(Of DocumentPdf_Setup)().Where(Function(x) x.Visible).ToList()

@@ -72,10 +72,12 @@ Partial Public Class FormViewSQL
                 Dim dbName As String = e.Node.Text.ToLowerInvariant
                 Dim tableName As String = dbName.Replace("ap_", "info_")
 
-                Dim MySQLcommand As New MySqlCommand("USE " & dbName & ";", MySQL_View_Connection)
-                MySQLcommand.ExecuteNonQuery()
-
+                ' A missing database or a dropped connection ends in the Catch, so fg_load is set
+                ' again at the end.
                 Try
+                    Dim MySQLcommand As New MySqlCommand("USE " & dbName & ";", MySQL_View_Connection)
+                    MySQLcommand.ExecuteNonQuery()
+
                     da = New MySqlDataAdapter("SELECT * FROM " & dbName & ".infonet" & ";", MySQL_View_Connection)
                     cb = New MySqlCommandBuilder(da)
                     da.Fill(dt)
