@@ -283,6 +283,37 @@ Public Class HD35APSDataTests
     End Sub
 
     <Fact>
+    Public Sub Collezione_SceltaDiUnNodoMentreUnaQueryLibera_Attende()
+        Dati(1)
+        Passo("creoDataBase_InfoNet_MySQL")
+        Sql("insert into ap_" & AP & ".info_e001 (DATE_TIME, AddrID) values (now(), 1)")
+        Dim q As New FormQueryMySQL()
+        q.Show()
+        Application.DoEvents()
+        Dim coda As New Coda()
+        Threading.SynchronizationContext.SetSynchronizationContext(coda)
+        q.TabControl1.SelectedIndex = 1
+        q.TextBox_Query.Text = "SELECT SLEEP(2) AS attesa;"
+        q.TS_PlayQuery.PerformClick()
+        Threading.Thread.Sleep(300)
+        ' The unit's information is read while the query runs.
+        q.treeViewMySQL.SelectedNode = q.treeViewMySQL.Nodes("ap_" & AP.ToLowerInvariant).Nodes(0)
+        Assert.Equal("1", q.Label1B_1B1.Text)
+        Dim fine As Date = Now.AddSeconds(30)
+        Do While q.BackgroundWorker1.IsBusy AndAlso Now < fine
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+            Dim lavoro As Action = Nothing
+            While coda.Lavori.TryDequeue(lavoro)
+                lavoro()
+            End While
+        Loop
+        Assert.Equal(1, q.TabControl2.TabPages.Count)
+        Assert.Empty(dialoghi.Testi)
+        q.Close()
+    End Sub
+
+    <Fact>
     Public Sub DocumentoPdf_CopertinaEIntestazione()
         V.FileNameLogo.nome = "white.png"
         Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf

@@ -1368,15 +1368,19 @@ Public Class FormQueryMySQL
         End If
 
         Dim ds As New DataSet
+        ' The statements run on a connection of their own, opened here and closed at the end, so
+        ' the handlers of the window's thread keep MySQL_Connection to themselves meanwhile.
+        Dim conn As MySqlConnection = Nothing
         ' One Try covers the whole loop. The first failing statement stops the rest, and
         ' statements already run keep their effect. The DataSet keeps the tables filled before the
         ' error.
         Try
+            conn = Form_account_user.NuovaConnessione()
             If query_list.Count > 0 Then
                 For k = 0 To query_list.Count - 1
                     query_list(k) = query_list(k).Trim
 
-                    Dim q2 As New MySqlDataAdapter(query_list(k), MySQL_Connection)
+                    Dim q2 As New MySqlDataAdapter(query_list(k), conn)
                     ' A timeout of 0 lets the command wait without limit, so a long query holds
                     ' the worker until the server answers.
                     q2.SelectCommand.CommandTimeout = 0
@@ -1396,6 +1400,7 @@ Public Class FormQueryMySQL
         Catch ex As Exception
             MessageBox.Show(StringaTesto(2631) & ": " & ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        If conn IsNot Nothing Then conn.Close()
         Return ds
     End Function
 #End Region
