@@ -314,6 +314,18 @@ Public Class HD35APSDataTests
     End Sub
 
     <Fact>
+    Public Sub Collezione_NodoDiUnDatabaseCancellato_NessunaInformazione()
+        Dati(1)
+        Dim q As New FormQueryMySQL()
+        q.Show()
+        Application.DoEvents()
+        Sql("drop database if exists ap_" & AP)
+        q.treeViewMySQL.SelectedNode = q.treeViewMySQL.Nodes("ap_" & AP.ToLowerInvariant).Nodes(0)
+        Assert.Equal(" - ", q.Label1B_1B1.Text)
+        q.Close()
+    End Sub
+
+    <Fact>
     Public Sub DocumentoPdf_CopertinaEIntestazione()
         V.FileNameLogo.nome = "white.png"
         Dim d As DocumentPdf = HD35AP_S.My.MyProject.Forms.DocumentPdf

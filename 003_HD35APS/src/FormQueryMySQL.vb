@@ -483,7 +483,7 @@ Public Class FormQueryMySQL
     ''' <summary>
     ''' Fills the upper panel with the latest info record of the selected node's AP. For a unit or
     ''' measurement node it also fills the lower panel with the unit's latest record. Selecting an
-    ''' AP resets the lower panel to " - ".
+    ''' AP resets the lower panel to " - ". A missing database or a dropped connection shows " - ".
     ''' </summary>
     Private Sub ReadInfo(e_node As TreeNode)
         Dim dtAP As New DataTable
@@ -496,9 +496,9 @@ Public Class FormQueryMySQL
                 ' The info table name comes from the database name, for example "ap_x" becomes
                 ' "info_x". Only the newest row by DATE_TIME is read.
                 Dim ap_info_name As String = e_node.Text.ToLowerInvariant.Replace("ap_", "info_")
-                Dim cmd As New MySqlCommand("USE " & ap_name & ";", MySQL_Connection)
-                cmd.ExecuteNonQuery()
                 Try
+                    Dim cmd As New MySqlCommand("USE " & ap_name & ";", MySQL_Connection)
+                    cmd.ExecuteNonQuery()
                     dam = New MySqlDataAdapter("SELECT * FROM " & ap_name & "." & ap_info_name & " ORDER BY DATE_TIME DESC LIMIT 1", MySQL_Connection)
                     cb = New MySqlCommandBuilder(dam)
                     dam.Fill(dtAP)
@@ -564,9 +564,9 @@ Public Class FormQueryMySQL
             Case 1
                 Dim ap_name = e_node.Parent.Text
                 Dim ap_info_name As String = e_node.Parent.Text.ToLowerInvariant.Replace("ap_", "info_")
-                Dim cmd As New MySqlCommand("USE " & ap_name & ";", MySQL_Connection)
-                cmd.ExecuteNonQuery()
                 Try
+                    Dim cmd As New MySqlCommand("USE " & ap_name & ";", MySQL_Connection)
+                    cmd.ExecuteNonQuery()
                     dam = New MySqlDataAdapter("SELECT * FROM " & ap_name & "." & ap_info_name & " ORDER BY DATE_TIME DESC LIMIT 1", MySQL_Connection)
                     cb = New MySqlCommandBuilder(dam)
                     dam.Fill(dtAP)
@@ -667,9 +667,9 @@ Public Class FormQueryMySQL
                 'leggi dati AP
                 Dim ap_name = e_node.Parent.Parent.Text
                 Dim ap_info_name As String = e_node.Parent.Parent.Text.ToLowerInvariant.Replace("ap_", "info_")
-                Dim cmd As New MySqlCommand("USE " & ap_name & ";", MySQL_Connection)
-                cmd.ExecuteNonQuery()
                 Try
+                    Dim cmd As New MySqlCommand("USE " & ap_name & ";", MySQL_Connection)
+                    cmd.ExecuteNonQuery()
                     dam = New MySqlDataAdapter("SELECT * FROM " & ap_name & "." & ap_info_name & " ORDER BY DATE_TIME DESC LIMIT 1", MySQL_Connection)
                     cb = New MySqlCommandBuilder(dam)
                     dam.Fill(dtAP)
