@@ -24,12 +24,15 @@ Partial Public Class HD35APSDeviceTests
                 c.ComboBox3B_1.SelectedIndex = 7   ' 2 min
                 c.TextBox2B_2.Text = "PIANO2"   ' the group list, rewritten with the new group, keeps its other names as they are
                 IO.File.WriteAllText(V.DirectoryIni & "GroupsListA1B2C3D4.txt", "CAFFÈ" & vbCrLf)
+                Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
                 Premi(c.Button_Apply)
                 c.Label1B_5B.Text = ""
                 Gira(Function() V.SetAL_state = -1 AndAlso c.Label1B_5B.Text <> "" AndAlso f.ListBox_SerCmd.Items.Count = 0)   ' the end of the sequence reads the unit again
                 Assert.Equal("SIRENA", ap.Nodi(1).UserCode)
                 Assert.Equal("<000>DAP;1;002;0;0;0;0;0;4", ap.Rispondi("<000>DAP;1;002").Trim)
                 Assert.Equal("<002>TZ;1", ap.Rispondi("<002>TZ").Trim)
+                ' The audit trail keeps the buzzer's change as the user made it: from off to on.
+                Assert.Equal(c.RadioButton4B_2.Text & ">" & c.RadioButton4B_1.Text, CStr(Sql("SELECT CONCAT(old_data, '>', new_data) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "' AND remark = '" & HD35RAP_S_EMAIL.Dizionario.StringaTesto(2226) & "' LIMIT 1")))
                 Assert.Equal(120, ap.Nodi(1).LogSecondi)
                 Assert.Contains("CAFFÈ", IO.File.ReadAllLines(V.DirectoryIni & "GroupsListA1B2C3D4.txt"))
                 c.TextBox2B_1.Text = "" : c.NumericUpDown8B_3.Value = 0 : c.RadioButton4B_2.Checked = True : c.ComboBox3B_1.SelectedIndex = 0

@@ -362,12 +362,12 @@ Partial Public Class MDIParent1
                         ' the other commands in this file use addr_AP or "<000>".
                         ListBox_SerCmd.Items.Add("<" & String.Format("{0:000}", CInt(IndirizzoSetup)) & ">" & "TZ" & ";" & "1")
                         .Label5.Text = StringaTesto(2226)
-                        Info_Activity.new_data = .RadioButton4B_2.Text
+                        Info_Activity.new_data = .RadioButton4B_1.Text
 
                     Else
                         ListBox_SerCmd.Items.Add("<" & String.Format("{0:000}", CInt(IndirizzoSetup)) & ">" & "TZ" & ";" & "0")
                         .Label5.Text = StringaTesto(2225)
-                        Info_Activity.new_data = .RadioButton4B_1.Text
+                        Info_Activity.new_data = .RadioButton4B_2.Text
 
                     End If
 
