@@ -285,10 +285,18 @@ Partial Public Class MDIParent1
                 Dim new_data As String = ""
                 AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, old_data, new_data)
                 fg_new_command = True
-            ' Ends the step without a status message, audit entry or fg_new_command.
             Case 3
                 SetED_state = 18
                 fg_req_ED_cal_fact_user = -1
+                FormImposta_ED.Label5.Text = StringaTesto(2268)
+                Dim NET As String = Info_NET(matr, CInt(IndirizzoSetup)).InstrType & "_" & Info_NET(matr, CInt(IndirizzoSetup)).MacAddress
+                Info_Activity.dateActivity = Now
+                Info_Activity.category = FormImposta_ED.Label5.Text
+                Info_Activity.remark = NET
+                Dim old_data As String = ""
+                Dim new_data As String = ""
+                AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, old_data, new_data)
+                fg_new_command = True
         End Select
     End Sub
 

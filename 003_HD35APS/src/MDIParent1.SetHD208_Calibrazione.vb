@@ -355,11 +355,18 @@ Partial Public Class MDIParent1
                     Dim strNewData As String = ""
                     AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, strOldData, strNewData)
                     fg_new_command = True
-                ' On error only the flag and the step change, and the step still advances to 18.
-                ' Label5, the audit trail and fg_new_command are left as they were.
                 Case 3 'reply Error
                     SetHD208_state = 18
                     fg_req_ED_cal_fact_user = -1
+                    .Label5.Text = StringaTesto(2268)
+                    Dim strInfo As String = Info_NET(matr, IndirizzoSetup).InstrType + "_" + Info_NET(matr, IndirizzoSetup).MacAddress
+                    Info_Activity.dateActivity = Now
+                    Info_Activity.category = .Label5.Text
+                    Info_Activity.remark = strInfo
+                    Dim strOldData As String = ""
+                    Dim strNewData As String = ""
+                    AddTo_AuditTrail_MySQL(Info_Activity.dateActivity, Info_Activity.computer, Info_USER.login, Info_Activity.category, Info_Activity.remark, strOldData, strNewData)
+                    fg_new_command = True
             End Select
         End With
     End Sub
