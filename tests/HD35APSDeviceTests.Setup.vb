@@ -372,4 +372,49 @@ Partial Public Class HD35APSDeviceTests
         V.fg_leggiInfoGSM = False : V.statoLeggiInfoGSM = -1 : V.fgLeggiInfoGSM_inviato = False
     End Sub
 
+    ''' <summary>
+    ''' An end device refuses a setup step's command ("?"): the calibration type (CC, also the HD208's)
+    ''' ends with its failure shown, in the audit trail and with the next command let go; the channel
+    ''' list (D8) ends and the setup goes on to its next step.
+    ''' </summary>
+    <Fact>
+    Public Sub Setup_EndDevice_RefusedCalibrationTypeAndChannelList_EndTheirStepsAsFailed()
+        Avvia()
+        V.IndirizzoSetup = "1"
+        Dim passo = Sub(nome As String) GetType(MDIParent1).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+        ' The step's command goes out, as the main loop sends it, and the device refuses it.
+        Dim rifiutato = Sub(risposta As String)
+                            f.ListBoxTx.Items.Add(f.ListBox_SerCmd.Items(0)) : f.ListBox_SerCmd.Items.RemoveAt(0)
+                            Analizza(risposta & vbCrLf)
+                        End Sub
+        Dim forme = HD35AP_S.My.MyProject.Forms
+        Dim inizio As String = Now.AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss")
+        Try
+            For Each caso As Tuple(Of String, Func(Of String), Func(Of Integer)) In {Tuple.Create(Of String, Func(Of String), Func(Of Integer))("setED_CalType", Function() forme.FormImposta_ED.Label5.Text, Function() V.SetED_state),
+                              Tuple.Create(Of String, Func(Of String), Func(Of Integer))("SetHD208_CalType", Function() forme.FormImposta_ED_HD208.Label5.Text, Function() V.SetHD208_state)}
+                V.fg_req_ED_cal_fact_user = 0 : V.fg_new_command = False
+                passo(caso.Item1)
+                rifiutato("<001>CC;?")
+                passo(caso.Item1)
+                Assert.Equal(-1, V.fg_req_ED_cal_fact_user)
+                Assert.Equal(18, caso.Item3.Invoke())
+                Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2268), caso.Item2.Invoke())
+                Assert.True(V.fg_new_command)
+            Next
+            Assert.Equal(2L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM HD35AP_S.audit_trail_rev2 WHERE DATE_TIME >= '" & inizio & "' AND category = '" & HD35RAP_S_EMAIL.Dizionario.StringaTesto(2268) & "'")))
+            forme.FormImposta_ED.ListBox3.Items.Clear() : forme.FormImposta_ED.ListBox3.Items.Add("   1  [0] T")   ' the device's channel list, as its setup shows it
+            V.fg_modify_channel_meas = 0 : V.SetED_state = 64
+            passo("setED_modify_channel_meas")
+            rifiutato("<001>D8;?")
+            passo("setED_modify_channel_meas")
+            Assert.Equal(-1, V.fg_modify_channel_meas)
+            Assert.Equal(65, V.SetED_state)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(3507), forme.FormImposta_ED.Label5.Text)
+        Finally
+            V.SetED_state = -1 : V.SetHD208_state = -1 : V.fg_req_ED_cal_fact_user = -1 : V.fg_modify_channel_meas = -1
+            f.ListBox_SerCmd.Items.Clear()
+            forme.FormImposta_ED.Dispose() : forme.FormImposta_ED_HD208.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -394,6 +394,8 @@ Partial Public Class MDIParent1
 
             Case 3, 4, 5
                 'messaggio errore
+                fg_modify_channel_meas = -1 ' reset della richiesta
+                SetED_state = 65
                 FormImposta_ED.Label5.Text = StringaTesto(3507)
 
         End Select
