@@ -71,4 +71,40 @@ Partial Public Class HD35APSDeviceTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Over the TCP link the XMODEM replies are not read (they come through the CP2110 alone): the
+    ''' transfer ends as a failure, with only the three CANs sent after the access point's last command.
+    ''' </summary>
+    <Fact>
+    Public Sub Network_APReplacement_OverTcpEndsAsAFailure()
+        Avvia()
+        Dim c As FormImposta_NET = FinestraRete()
+        dialoghi.NomeFile = cartella & "salvata_tcp.bin"
+        IO.File.WriteAllText(dialoghi.NomeFile, "ed=2;ED;HD35EDW1NB;20000002;00AA0002;1.50;2019/06/01;LAB;ROOM;60;0/0/1/21/2/30" & vbCrLf)
+        dialoghi.Altro = Sub(d)
+                             Dim p = TryCast(d, Form_Request_Password)
+                             If p Is Nothing Then Return
+                             p.TextBox1.Text = "9876" : p.Button_Apply.PerformClick() : p.Button_Exit.PerformClick()
+                         End Sub
+        Dim righe As New Concurrent.ConcurrentQueue(Of String)
+        ap.Risponditore = Function(r)
+                              righe.Enqueue(r)
+                              Return ap.Rispondi(r)
+                          End Function
+        Try
+            Premi(c.Label5A)
+            c.TextBox5B_2.Text = "1"
+            Premi(c.Button5B_2)
+            Gira(Function() V.fg_scriviNetFileAP = -1 AndAlso c.RichTextBox5B_1.Text.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2747)), 60)
+            ' The line after DNT: the CANs, then the next command (each command ends with CR and a zero byte).
+            Gira(Function() righe.SkipWhile(Function(r) Not r.Contains(">DNT;")).Count() > 1)
+            Assert.Matches("^\x18{0,3}\x00?<", righe.SkipWhile(Function(r) Not r.Contains(">DNT;")).ElementAt(1))
+            Assert.Equal(2, ap.Nodi.Count)
+        Finally
+            dialoghi.Altro = Nothing
+            ap.Risponditore = Nothing
+            c.Dispose()
+        End Try
+    End Sub
+
 End Class

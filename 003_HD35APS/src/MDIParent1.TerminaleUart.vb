@@ -730,8 +730,8 @@ Partial Public Class MDIParent1
 
         Try
 
-            ' The loop ends only on status 0 or 18. Any other status keeps reading, and only an
-            ' exception ends the call through the Catch.
+            ' Status 0 or 18 returns the byte read. Any other status (no device open, as on a TCP
+            ' link, or a read error) ends the loop too, so the call returns 0 like an empty read.
             While True
                 ' call HidUart_Read with updated read pointer  
                 status = SLAB_CP2110.HidUart_Read(Variabili.m_hidUart, ReadBytes, CType(AddressToRead, UInt32), numBytesRead)
@@ -739,7 +739,7 @@ Partial Public Class MDIParent1
                     Return ReadBytes(0)
 
                 End If
-
+                Exit While
             End While
         Catch
 
@@ -751,7 +751,7 @@ Partial Public Class MDIParent1
 
 
     ''' <summary>
-    ''' offset is not used. The HID path writes the first count bytes of c. Exceptions end the call
+    ''' offset is not used. The HID and socket paths write the first count bytes of c. Exceptions end the call
     ''' without notice, so XmodemTransmit sees a failed write only as a missing ACK.
     ''' </summary>
     Private Sub Outbyte(ByVal c As Byte(), ByVal offset As Integer, ByVal count As Integer)
@@ -773,14 +773,14 @@ Partial Public Class MDIParent1
 
             Case (2) 'Modbus TCP Client
                 Try
-                    senderSock(0).Send(c)
+                    senderSock(0).Send(c, count, System.Net.Sockets.SocketFlags.None)
                 Catch ex As Exception
                     Exit Sub
                 End Try
 
             Case (4) 'Modbus UDP Client
                 Try
-                    senderSock(0).Send(c)
+                    senderSock(0).Send(c, count, System.Net.Sockets.SocketFlags.None)
                 Catch ex As Exception
                     Exit Sub
                 End Try
