@@ -178,8 +178,8 @@ Public Class TerminalTests
             Listener.Stop()
         End Sub
 
-        ''' <summary>XMODEM receiver with the 8-bit checksum: NAK until the first block, ACK each good one.</summary>
-        Public Function XmodemReceive() As Byte()
+        ''' <summary>XMODEM receiver with the 8-bit checksum: NAK until the first block, ACK each good one (and EOT, unless ackEot is False).</summary>
+        Public Function XmodemReceive(Optional ackEot As Boolean = True) As Byte()
             Dim data As New List(Of Byte)
             Dim expected As Byte = 1
             Dim until As Date = Date.Now.AddSeconds(30)
@@ -213,7 +213,7 @@ Public Class TerminalTests
                 End If
                 c = Stream.ReadByte()
             End While
-            If c = 4 Then Stream.WriteByte(6)
+            If c = 4 AndAlso ackEot Then Stream.WriteByte(6)
             Return data.ToArray()
         End Function
 
@@ -384,6 +384,25 @@ Public Class TerminalTests
                      Assert.Equal(data, received.Take(data.Length).ToArray())
                      Assert.Equal(Enumerable.Repeat(CByte(&H1A), 384 - data.Length).ToArray(), received.Skip(data.Length).ToArray())
                      Assert.Contains(messages, Function(m) m.StartsWith("TX ") AndAlso m.EndsWith("Normal end"))
+                     f.Close()
+                 End Using
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Xmodem_UploadWithTheEndNeverAcknowledgedIsAnError()
+        OnUi(Sub()
+                 Using dev As New Instrument
+                     Dim f = StartTerminal("0", 1470)
+                     f.m_check_connect.PerformClick()
+                     fileName = Path.Combine(Path.GetTempPath(), "h005_up_noeot.bin")
+                     File.WriteAllBytes(fileName, Enumerable.Range(0, 200).Select(Function(i) CByte(i)).ToArray())
+                     Dim receiver As New Thread(Sub() dev.XmodemReceive(ackEot:=False))
+                     receiver.Start()
+                     f.m_sendXmodem.PerformClick()
+                     receiver.Join(10000)
+                     Assert.Contains("xmit error", messages)
+                     Assert.DoesNotContain(messages, Function(m) m.EndsWith("Normal end"))
                      f.Close()
                  End Using
              End Sub)

@@ -259,8 +259,8 @@ Partial Public Class MDIParent1
                 Dim txResult As Long
                 Dim caseIndex As Long
                 txResult = XmodemTransmit()
-                ' Moves results -4 to -1 to cases 0 to 3. Any other result is the byte count of a
-                ' normal end.
+                ' Moves results -5 to -1 to cases -1 to 3; -5, an EOT never acknowledged, is an xmit
+                ' error like -4. Any other result is the byte count of a normal end.
                 caseIndex = txResult - -4
                 Select Case caseIndex
                     Case 3 'Case XMODEM_TX_CANCEL_BY_REMOTE
@@ -275,7 +275,7 @@ Partial Public Class MDIParent1
                         fg_scriviNetFileAP = 3
                         .Label5.Text = "Too many retry error"
 
-                    Case 0 'Case XMODEM_XMIT_ERROR
+                    Case 0, -1 'Case XMODEM_XMIT_ERROR
                         fg_scriviNetFileAP = 3
                         .Label5.Text = "xmit error"
                     Case Else

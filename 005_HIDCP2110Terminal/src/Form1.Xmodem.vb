@@ -456,7 +456,7 @@ xmit: 'send a block
 
             Select Case tt
                 ' Negative results are error codes. Any other value is shown as the byte count.
-                Case -4 To -1
+                Case -5 To -1
 
                     Select Case tt
                         Case -1
@@ -467,7 +467,7 @@ xmit: 'send a block
                         Case -3
 
                             MessageBox.Show("Too many retry error", "HID_CP2110_Terminal", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Case -4
+                        Case -4, -5
 
                             MessageBox.Show("xmit error", "HID_CP2110_Terminal", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End Select
