@@ -77,6 +77,7 @@ Public Class HD35APSStartTests
     <Fact>
     Public Sub Avvio_PrimaVoltaLaSessione_PoiDatabaseEUscita()
         Sql("DROP DATABASE IF EXISTS hd35_stored_procedure")
+        Sql("DROP USER IF EXISTS 'root'@'%'")
         Quando(Of FormImposta_MySQL)(Sub(d)
                                          d.TextBox1B_3.Text = "root"
                                          d.Button_Save.PerformClick()
@@ -90,6 +91,10 @@ Public Class HD35APSStartTests
         Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.routines WHERE routine_schema='hd35_stored_procedure' AND routine_name='rain_hystogram'")))
         Assert.Equal(1L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema='hd35ap_s' AND table_name='alarm_list'")))
         Assert.DoesNotContain(">root<", File.ReadAllText(cartella & "MySQL_CurrentSession.xml").Replace("<user>root<", ""))
+        ' The session's account, made for the suite's other PCs, may do everything but grant.
+        Dim diritti As String = CStr(Sql("SHOW GRANTS FOR 'root'@'%'"))
+        Assert.StartsWith("GRANT ALL PRIVILEGES ON *.* TO `root`@`%`", diritti)
+        Assert.DoesNotContain("WITH GRANT OPTION", diritti)
 
         f.ToolBarToolStripMenuItem.Checked = False
         Chiudi(f)

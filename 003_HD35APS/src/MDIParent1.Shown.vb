@@ -229,7 +229,7 @@ Partial Public Class MDIParent1
                     End If
 
                     ' Concedi i privilegi
-                    Dim grantCmd As New MySql.Data.MySqlClient.MySqlCommand($"GRANT ALL PRIVILEGES ON *.* TO '{userEsc}'@'%' WITH GRANT OPTION;", rootConnection)
+                    Dim grantCmd As New MySql.Data.MySqlClient.MySqlCommand($"GRANT ALL PRIVILEGES ON *.* TO '{userEsc}'@'%';", rootConnection)
                     grantCmd.ExecuteNonQuery()
 
                     Dim flushCmd As New MySql.Data.MySqlClient.MySqlCommand("FLUSH PRIVILEGES;", rootConnection)
