@@ -153,6 +153,18 @@ Public Class HD35APSUsersTests
         Assert.Equal(0, Verifica("carla", "Carla-1"))
     End Sub
 
+    ''' <summary>MDIParent1's write of a user: the second write of the same user (its id read back) updates its row.</summary>
+    <Fact>
+    Public Sub ScritturaUtente_LaSecondaVoltaAggiornaLaStessaRiga()
+        Dim utente As New V.InfoUser With {.login = "dario", .password = "x", .description = "prima", .inactive = "0", .firstname = "Dario", .surname = "D", .email = "", .profile = "1", .changePasswordAtLogon = "0"}
+        Passo("Write_DataBase_InfoUSER_MySQL", utente)
+        utente.id = CInt(Sql("select id from hd35ap_s.members_rev1 where login='dario'"))
+        utente.description = "seconda"
+        Passo("Write_DataBase_InfoUSER_MySQL", utente)
+        Assert.Equal(1L, CLng(Sql("select count(*) from hd35ap_s.members_rev1 where login='dario'")))
+        Assert.Equal("seconda", Sql("select description from hd35ap_s.members_rev1 where login='dario'"))
+    End Sub
+
     <Fact>
     Public Sub AuditTrail_VistaFiltriEStampa()
         Sql("create database if not exists HD35AP_S")

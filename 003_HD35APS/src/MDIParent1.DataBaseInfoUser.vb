@@ -485,11 +485,12 @@ Partial Public Class MDIParent1
         Dim timeriferimento1 As DateTime = Now
         Dim datariferimento As String = String.Format("{0:00}", timeriferimento1.Year) + String.Format("{0:00}", timeriferimento1.Month) + String.Format("{0:00}", timeriferimento1.Day) + String.Format("{0:00}", timeriferimento1.Hour) + String.Format("{0:00}", timeriferimento1.Minute) + String.Format("{0:00}", timeriferimento1.Second)
 
-        str_testo = " (date_reg,login,password,description,inactive,firstname,surname,email,profile,changePasswordAtLogon,batch,defaultView,id_guid,lastWriteTime,en_redatto,en_verificato,en_approvato,firma,retry) VALUES (@date_reg,@login,@password,@description,@inactive,@firstname,@surname,@email,@profile,@changePasswordAtLogon,@batch,@defaultView,@id_guid,@lastWriteTime,@en_redatto,@en_verificato,@en_approvato,@firma,@retry);"
+        str_testo = " (id,date_reg,login,password,description,inactive,firstname,surname,email,profile,changePasswordAtLogon,batch,defaultView,id_guid,lastWriteTime,en_redatto,en_verificato,en_approvato,firma,retry) VALUES (@id,@date_reg,@login,@password,@description,@inactive,@firstname,@surname,@email,@profile,@changePasswordAtLogon,@batch,@defaultView,@id_guid,@lastWriteTime,@en_redatto,@en_verificato,@en_approvato,@firma,@retry);"
 
         str_testo1 = "replace into hd35ap_s.members_rev1" + str_testo
 
         Dim sql As New MySqlCommand(str_testo1, MySQL_Connection)
+        sql.Parameters.AddWithValue("@id", utente.id)
         sql.Parameters.AddWithValue("@date_reg", datariferimento)
         sql.Parameters.AddWithValue("@login", utente.login & "")
         sql.Parameters.AddWithValue("@password", utente.password & "")
