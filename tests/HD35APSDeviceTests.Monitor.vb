@@ -125,10 +125,16 @@ Partial Public Class HD35APSDeviceTests
         Dim dati() As Byte = Text.Encoding.ASCII.GetBytes("<002>M;190101120000;1;1;0;0;215;0;1" & vbCr)
         Using flusso = invio.GetRequestStream() : flusso.Write(dati, 0, dati.Length) : End Using
         invio.GetResponse().Close()
+        ' The pass colours the FTP status label, from the window's own thread.
+        Dim daAltroThread As Boolean = False
+        Dim colore As EventHandler = Sub() daAltroThread = daAltroThread OrElse f.St_backFTP.InvokeRequired
+        AddHandler f.St_backFTP.BackColorChanged, colore
         f.FtpstartstopToolStripMenuItem.PerformClick()
         Try
             Gira(Function() Convert.ToInt64(Sql("SELECT COUNT(*) FROM ap_a1b2c3d4.ed_00aa0002 WHERE DATE_TIME = '2019-01-01 12:00:00' AND MEAS_1 = 21.5")) = 1, 60)
+            Assert.False(daAltroThread)
         Finally
+            RemoveHandler f.St_backFTP.BackColorChanged, colore
             f.FtpstartstopToolStripMenuItem.PerformClick()
         End Try
     End Sub
@@ -171,6 +177,22 @@ Partial Public Class HD35APSDeviceTests
         Finally
             FineNuovoAvvio()
             secondo.Ferma()
+        End Try
+    End Sub
+
+    ''' <summary>Connection type 4 with a host name in its list: the program starts and reads the access point it names.</summary>
+    <Fact>
+    Public Sub Start_WithConnectionType4_AHostNameInTheList_ReadsItsAccessPoint()
+        NuovoAvvio()
+        Try
+            Avvia(connessione:={"4", "", "", "localhost:{porta}"})
+            V.TipoConnessione = "4"
+            Assert.Equal("localhost", CStr(f.DataGridView2.Rows(0).Cells(1).Value))
+            f.Strip_Connet.PerformClick()
+            Gira(Function() V.statoConnessione = 2 AndAlso f.ListBox_SerCmd.Items.Count = 0)
+            Assert.Equal("A1B2C3D4", V.Info_AP(0).MacAddress)
+        Finally
+            FineNuovoAvvio()
         End Try
     End Sub
 

@@ -454,8 +454,10 @@ Partial Public Class MDIParent1
                         Next
                     Next
                     If lista_path_file_ftp.Count > 0 Then
-                        St_backFTP.BackColor = Color.Red
-                        St_backFTP.ForeColor = Color.White
+                        Me.Invoke(Sub()
+                                      St_backFTP.BackColor = Color.Red
+                                      St_backFTP.ForeColor = Color.White
+                                  End Sub)
 
                         Dim lista_file_semaphore As New List(Of String)
 

@@ -905,10 +905,8 @@ Partial Public Class MDIParent1
                             DataGridView2.Rows(idxRow).Cells(2).Value = app_addr_num(1)
                             TcpMultiAddress(Ih) = app_addr_num(0)
                             TcpMultiPort(Ih) = app_addr_num(1)
-                            ' IPAddress.Parse accepts only a literal address and throws
-                            ' FormatException for a host name or a malformed entry. Nothing here
-                            ' catches it, so Load stops.
-                            multiIpAddr(Ih) = Net.IPAddress.Parse(app_addr_num(0))
+                            ' A host name leaves the slot empty: the connect resolves it through DNS.
+                            Net.IPAddress.TryParse(app_addr_num(0), multiIpAddr(Ih))
                             multiPort(Ih) = app_addr_num(1)
 
 
@@ -931,7 +929,7 @@ Partial Public Class MDIParent1
                         DataGridView2.Rows(0).Cells(2).Value = app_addr_num(1)
                         TcpMultiAddress(0) = app_addr_num(0)
                         TcpMultiPort(0) = app_addr_num(1)
-                        multiIpAddr(0) = Net.IPAddress.Parse(app_addr_num(0))
+                        Net.IPAddress.TryParse(app_addr_num(0), multiIpAddr(0))
                         multiPort(0) = app_addr_num(1)
 
                     End If
