@@ -106,6 +106,13 @@ Public Class HD35APSDataTests
         Dim coda As New Coda()
         Threading.SynchronizationContext.SetSynchronizationContext(coda)
         If TypeOf pulsante Is Button Then CType(pulsante, Button).PerformClick() Else CType(pulsante, ToolStripButton).PerformClick()
+        Scorri(coda, Function() f.BackgroundWorker4.IsBusy)
+        Application.DoEvents()
+        Return Campo(Of DataSet)(f, "dset")
+    End Function
+
+    ''' <summary>Runs the window's events and the queued ends of the background work while it is busy (30 s at most).</summary>
+    Private Shared Sub Scorri(coda As Coda, occupato As Func(Of Boolean))
         Dim fine As Date = Now.AddSeconds(30)
         Do
             Application.DoEvents()
@@ -114,10 +121,8 @@ Public Class HD35APSDataTests
             While coda.Lavori.TryDequeue(lavoro)
                 lavoro()
             End While
-        Loop While f.BackgroundWorker4.IsBusy AndAlso Now < fine
-        Application.DoEvents()
-        Return Campo(Of DataSet)(f, "dset")
-    End Function
+        Loop While occupato() AndAlso Now < fine
+    End Sub
 
     Private Class Coda
         Inherits Threading.SynchronizationContext
@@ -299,15 +304,7 @@ Public Class HD35APSDataTests
         ' The unit's information is read while the query runs.
         q.treeViewMySQL.SelectedNode = q.treeViewMySQL.Nodes("ap_" & AP.ToLowerInvariant).Nodes(0)
         Assert.Equal("1", q.Label1B_1B1.Text)
-        Dim fine As Date = Now.AddSeconds(30)
-        Do While q.BackgroundWorker1.IsBusy AndAlso Now < fine
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-            Dim lavoro As Action = Nothing
-            While coda.Lavori.TryDequeue(lavoro)
-                lavoro()
-            End While
-        Loop
+        Scorri(coda, Function() q.BackgroundWorker1.IsBusy)
         Assert.Equal(1, q.TabControl2.TabPages.Count)
         Assert.Empty(dialoghi.Testi)
         q.Close()

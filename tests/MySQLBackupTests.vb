@@ -88,6 +88,16 @@ Public Class MySQLBackupTests
         Return Directory.GetFiles(cartellaDati, "*.sql")
     End Function
 
+    ''' <summary>Connects, adds file to the restore list and restores it, as the third entry's buttons do.</summary>
+    Private Sub Ripristina(file As String)
+        Connetti()
+        Clicca(f.Label3A)
+        f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
+        f.bt_3B_1.PerformClick()
+        f.bt_restore.PerformClick()
+        Attendi(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843)))
+    End Sub
+
     <Fact>
     Public Sub Connect_ListsTheDatabasesWithTheirLastBackup()
         Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.backup (DATE_TIME DATETIME PRIMARY KEY, backup_type VARCHAR(50)); INSERT INTO hd35t_full.backup VALUES ('2024-03-05 06:07:08', 'absolute');")
@@ -122,12 +132,7 @@ Public Class MySQLBackupTests
         Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10), (2, 20);")
         Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
         Sql("DROP TABLE hd35t_full.misure; CREATE TABLE hd35t_full.altra (id INT);")
-        Connetti()
-        Clicca(f.Label3A)
-        f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
-        f.bt_3B_1.PerformClick()
-        f.bt_restore.PerformClick()
-        Attendi(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843)))
+        Ripristina(file)
         Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
         Assert.Equal(1, f.ListView3B_2.Items(0).StateImageIndex)
     End Sub
@@ -141,12 +146,7 @@ Public Class MySQLBackupTests
         Try
             f.TextBox1B_2.Text = "hd35t"
             f.TextBox1B_3.Text = "hd35t"
-            Connetti()
-            Clicca(f.Label3A)
-            f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
-            f.bt_3B_1.PerformClick()
-            f.bt_restore.PerformClick()
-            Attendi(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843)))
+            Ripristina(file)
             Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
         Finally
             Sql("DROP USER IF EXISTS 'hd35t'@'127.0.0.1'")
