@@ -154,6 +154,22 @@ Public Class MySQLBackupTests
     End Sub
 
     <Fact>
+    Public Sub BackupAndRestore_AsAUserWithNoPassword_BringBackTheTable()
+        Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10), (2, 20);" &
+            "DROP USER IF EXISTS 'hd35t'@'127.0.0.1'; CREATE USER 'hd35t'@'127.0.0.1'; GRANT ALL ON hd35t_full.* TO 'hd35t'@'127.0.0.1';")
+        Try
+            f.TextBox1B_2.Text = "hd35t"
+            f.TextBox1B_3.Text = ""
+            Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
+            Sql("DROP TABLE hd35t_full.misure")
+            Ripristina(file)
+            Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
+        Finally
+            Sql("DROP USER IF EXISTS 'hd35t'@'127.0.0.1'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Backup_WithAWrongPassword_IsShownAsFailedAndRecordsNoBackup()
         Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10);")
         Connetti()
@@ -167,6 +183,22 @@ Public Class MySQLBackupTests
         Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2943) & vbCrLf & vbCrLf & "hd35t_full", dialoghi.Testi(1))
         Assert.Empty(Directory.GetFiles(cartellaDati, "*.sql"))
         Assert.Equal(0L, Convert.ToInt64(Sql("SELECT COUNT(*) FROM hd35t_full.backup")))
+    End Sub
+
+    <Fact>
+    Public Sub Restore_WithAWrongPassword_IsShownAsFailed()
+        Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10);")
+        Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
+        Sql("DROP TABLE hd35t_full.misure")
+        Connetti()
+        f.TextBox1B_3.Text = "sbagliata"
+        Clicca(f.Label3A)
+        f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
+        f.bt_3B_1.PerformClick()
+        f.bt_restore.PerformClick()
+        Attendi(Function() f.bt_restore.Enabled AndAlso dialoghi.Testi.Count = 4)
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2943) & vbCrLf & vbCrLf & file, dialoghi.Testi(3))
+        Assert.NotEqual(1, f.ListView3B_2.Items(0).StateImageIndex)
     End Sub
 
     <Fact>

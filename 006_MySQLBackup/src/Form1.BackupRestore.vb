@@ -149,8 +149,9 @@ Partial Public Class Form1
                     Next
 
 
-                    ' -p and -h are glued to their values because mysqldump reads "-p value" with
-                    ' a space as a password prompt followed by a name. -h and -P are the server and
+                    ' The password goes as --password=value, so an empty one is sent as empty:
+                    ' a bare -p (or "-p value" with a space) makes the tool prompt for it on the
+                    ' hidden console. -h is glued to its value. -h and -P are the server and
                     ' port of the connection. --databases reads every name after it as a database,
                     ' so the database alone is named (the list of its tables is not passed): it is
                     ' dumped whole, with the CREATE DATABASE and USE lines that the restore, run
@@ -158,7 +159,7 @@ Partial Public Class Form1
                     ' existing tables on restore. --skip-extended-insert writes one INSERT per
                     ' row, so a restore run with --force skips only the rows that fail and still
                     ' loads the rest.
-                    Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                    Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " --password=" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                     Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                     SvFile.SubItems.Add("0")
 
@@ -207,10 +208,10 @@ Partial Public Class Form1
                             ' yyMMddHHmmss number when comparing with DATE_TIME. Because the test
                             ' is >=, rows written in the same second as the last backup are
                             ' included again.
-                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --where=""DATE_TIME >= " & last_TIME_STAMP & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " --password=" & QuoteArg(mypassword) & " --databases" + mydblist + " --where=""DATE_TIME >= " & last_TIME_STAMP & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                             Save_TimeStamp_Backup(ListView2B_1.CheckedItems(i).Text.ToLower(), "incremental")
                         Else
-                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                            arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " --password=" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                         End If
                         Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                         SvFile.SubItems.Add("0")
@@ -234,7 +235,7 @@ Partial Public Class Form1
                             tabelle = tabelle & " " & QuoteArg(listTABLES(lt))
                         Next
 
-                        Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                        Dim arguments As String = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " --password=" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                         Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                         SvFile.SubItems.Add("0")
 
@@ -271,9 +272,9 @@ Partial Public Class Form1
                     If ListView2B_1.CheckedItems(i).Text.ToLower().StartsWith("ap_") Then
                         ' Both ends of the range are inclusive. D1 and D2 go into the quoted
                         ' --where value exactly as FromDate and ToDate return them.
-                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --where=""DATE_TIME >= " & D1 & " AND DATE_TIME <= " & D2 & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " --password=" & QuoteArg(mypassword) & " --databases" + mydblist + " --where=""DATE_TIME >= " & D1 & " AND DATE_TIME <= " & D2 & """ --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                     Else
-                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " -p" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
+                        arguments = " -u " & QuoteArg(myusername) & " -h" & QuoteArg(myhost) & " -P" & NumericUpDown1B_1.Value.ToString & " --password=" & QuoteArg(mypassword) & " --databases" + mydblist + " --skip-add-drop-table --skip-extended-insert -r " + QuoteArg(DirectoryDati + _saveDialogFiles(i) + estensione_temporanea)
                     End If
                     Dim SvFile As ListViewItem = ListView2B_2.Items.Add(_saveDialogFiles(i) + estensione_temporanea)
                     SvFile.SubItems.Add("0")
@@ -365,7 +366,7 @@ Partial Public Class Form1
                 tmpPath = fi.FullName
                 ' --force makes mysql carry on after an SQL error, such as a row that already
                 ' exists, instead of stopping at the first one.
-                myStreamWriter.WriteLine("mysql -u " + QuoteArg(myusername) + " -h" + QuoteArg(myhost) + " -P" + NumericUpDown1B_1.Value.ToString + " -p" + QuoteArg(mypassword) + " --force < " + QuoteArg(tmpPath))
+                myStreamWriter.WriteLine("mysql -u " + QuoteArg(myusername) + " -h" + QuoteArg(myhost) + " -P" + NumericUpDown1B_1.Value.ToString + " --password=" + QuoteArg(mypassword) + " --force < " + QuoteArg(tmpPath))
                 ' Closing standard input ends cmd's input, so cmd exits after this one command and
                 ' HasExited can become true.
                 myStreamWriter.Close()
@@ -549,22 +550,29 @@ Partial Public Class Form1
         Dim res As DialogResult
         Dim terminati As Boolean = True 'spegnere timer quando tutti i processi sono finiti
         For i = 0 To Me.myProcess.Length - 1
-            ' A row is marked done only when it and every earlier process have exited. The exit
-            ' code is not read here.
+            ' A row is marked done only when it and every earlier process have exited. A restore
+            ' that exited with an error (a wrong password, an unknown host) is not marked, and is
+            ' named in the message below.
             If (Me.myProcess(i).HasExited = False) Then
                 terminati = False
                 Exit For
             End If
-            ListView3B_2.Items(i).StateImageIndex = 1 '-----aggiornamento stato campo (OK)
+            If myProcess(i).ExitCode = 0 Then ListView3B_2.Items(i).StateImageIndex = 1 '-----aggiornamento stato campo (OK)
         Next
         If terminati Then
+            Dim falliti As String = ""
             For i = 0 To Me.myProcess.Length - 1
+                If myProcess(i).ExitCode <> 0 Then falliti = falliti & vbCrLf & ListView3B_2.Items(i).Text
                 ' Close releases the process handles once every restore has exited.
                 myProcess(i).Close()
             Next
             Timer_polling_ripristino.Enabled = False
             bt_restore.Enabled = True
-            res = MessageBox.Show(Dizionario.StringaTesto(2843), "HD35AP-S", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If falliti = "" Then
+                res = MessageBox.Show(Dizionario.StringaTesto(2843), "HD35AP-S", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                res = MessageBox.Show(Dizionario.StringaTesto(2943) & vbCrLf & falliti, "HD35AP-S", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
         End If
 
     End Sub
