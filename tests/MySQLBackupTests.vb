@@ -88,15 +88,19 @@ Public Class MySQLBackupTests
         Return Directory.GetFiles(cartellaDati, "*.sql")
     End Function
 
-    ''' <summary>Connects, adds file to the restore list and restores it, as the third entry's buttons do.</summary>
-    Private Sub Ripristina(file As String)
+    ''' <summary>Connects, types password (when given), adds file to the restore list and restores it, as the third entry's buttons do; returns the message that ends the restore.</summary>
+    Private Function Ripristina(file As String, Optional password As String = Nothing) As String
         Connetti()
+        If password IsNot Nothing Then f.TextBox1B_3.Text = password
         Clicca(f.Label3A)
         f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
         f.bt_3B_1.PerformClick()
+        Dim prima As Integer = dialoghi.Testi.Count
         f.bt_restore.PerformClick()
-        Attendi(Function() dialoghi.Testi.Contains(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843)))
-    End Sub
+        ' The question, then the message at the end.
+        Attendi(Function() f.bt_restore.Enabled AndAlso dialoghi.Testi.Count = prima + 2)
+        Return dialoghi.Testi.Last()
+    End Function
 
     <Fact>
     Public Sub Connect_ListsTheDatabasesWithTheirLastBackup()
@@ -132,7 +136,7 @@ Public Class MySQLBackupTests
         Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10), (2, 20);")
         Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
         Sql("DROP TABLE hd35t_full.misure; CREATE TABLE hd35t_full.altra (id INT);")
-        Ripristina(file)
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843), Ripristina(file))
         Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
         Assert.Equal(1, f.ListView3B_2.Items(0).StateImageIndex)
     End Sub
@@ -146,7 +150,7 @@ Public Class MySQLBackupTests
         Try
             f.TextBox1B_2.Text = "hd35t"
             f.TextBox1B_3.Text = "hd35t"
-            Ripristina(file)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843), Ripristina(file))
             Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
         Finally
             Sql("DROP USER IF EXISTS 'hd35t'@'127.0.0.1'")
@@ -162,7 +166,7 @@ Public Class MySQLBackupTests
             f.TextBox1B_3.Text = ""
             Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
             Sql("DROP TABLE hd35t_full.misure")
-            Ripristina(file)
+            Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2843), Ripristina(file))
             Assert.Equal(30L, Convert.ToInt64(Sql("SELECT SUM(v) FROM hd35t_full.misure")))
         Finally
             Sql("DROP USER IF EXISTS 'hd35t'@'127.0.0.1'")
@@ -190,14 +194,7 @@ Public Class MySQLBackupTests
         Sql("CREATE DATABASE hd35t_full; CREATE TABLE hd35t_full.misure (id INT PRIMARY KEY, v INT); INSERT INTO hd35t_full.misure VALUES (1, 10);")
         Dim file As String = Path.GetFileName(Backup(f.RadioButton1, "hd35t_full").Single())
         Sql("DROP TABLE hd35t_full.misure")
-        Connetti()
-        f.TextBox1B_3.Text = "sbagliata"
-        Clicca(f.Label3A)
-        f.ListView3B_1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = file).Selected = True
-        f.bt_3B_1.PerformClick()
-        f.bt_restore.PerformClick()
-        Attendi(Function() f.bt_restore.Enabled AndAlso dialoghi.Testi.Count = 4)
-        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2943) & vbCrLf & vbCrLf & file, dialoghi.Testi(3))
+        Assert.Equal(HD35RAP_S_EMAIL.Dizionario.StringaTesto(2943) & vbCrLf & vbCrLf & file, Ripristina(file, "sbagliata"))
         Assert.NotEqual(1, f.ListView3B_2.Items(0).StateImageIndex)
     End Sub
 

@@ -151,7 +151,7 @@ Partial Public Class Form1
 
                     ' The password goes as --password=value, so an empty one is sent as empty:
                     ' a bare -p (or "-p value" with a space) makes the tool prompt for it on the
-                    ' hidden console. -h is glued to its value. -h and -P are the server and
+                    ' hidden console. -h (glued to its value) and -P are the server and
                     ' port of the connection. --databases reads every name after it as a database,
                     ' so the database alone is named (the list of its tables is not passed): it is
                     ' dumped whole, with the CREATE DATABASE and USE lines that the restore, run
